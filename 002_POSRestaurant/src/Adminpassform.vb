@@ -1,0 +1,3 @@
+Public Class Adminpassform
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Order_dev
+    Inherits System.Windows.Forms.Form
+
+End Class

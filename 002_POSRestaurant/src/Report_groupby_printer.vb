@@ -1,0 +1,18 @@
+Public Class Report_groupby_printer
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.Close()
+        ' Me.Close does not end this handler, so these lines still run.
+        shadow_frm.Close()
+        Report_frm.Show()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' Modal: this screen stays blocked until Report_day closes.
+        Report_day.ShowDialog()
+    End Sub
+
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        rptSales_currenttime.ShowDialog()
+    End Sub
+End Class

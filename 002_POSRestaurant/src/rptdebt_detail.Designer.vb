@@ -1,0 +1,329 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class rptdebt_detail
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.TbReport = New System.Windows.Forms.ToolStripButton
+        Me.tbExport = New System.Windows.Forms.ToolStripButton
+        Me.TbClose = New System.Windows.Forms.ToolStripButton
+        Me.dgvBill = New System.Windows.Forms.DataGridView
+        Me.ShopName = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.payment_date = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.dept_owner = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.billid = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.debt_date = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.payment = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.deposit_amount = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.bilcdate = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Emp_Name = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.ComboBox2 = New System.Windows.Forms.ComboBox
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox
+        Me.fdate = New System.Windows.Forms.DateTimePicker
+        Me.tdate = New System.Windows.Forms.DateTimePicker
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.rbYear = New System.Windows.Forms.RadioButton
+        Me.rbMonth = New System.Windows.Forms.RadioButton
+        Me.rbDay = New System.Windows.Forms.RadioButton
+        Me.crvSales = New CrystalDecisions.Windows.Forms.CrystalReportViewer
+        Me.CrysDebt_owner1 = New POS_Restaurant.CrysDebt_owner
+        Me.ToolStrip1.SuspendLayout()
+        CType(Me.dgvBill, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TbReport, Me.tbExport, Me.TbClose})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(1272, 71)
+        Me.ToolStrip1.TabIndex = 3
+        Me.ToolStrip1.Text = "ToolStrip1"
+        '
+        'TbReport
+        '
+        Me.TbReport.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TbReport.Image = My.Resources.Resources.interact
+        Me.TbReport.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.TbReport.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.TbReport.Name = "TbReport"
+        Me.TbReport.Size = New System.Drawing.Size(127, 68)
+        Me.TbReport.Text = "Refresh"
+        '
+        'tbExport
+        '
+        Me.tbExport.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tbExport.Image = My.Resources.Resources.XLS_64
+        Me.tbExport.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.tbExport.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.tbExport.Name = "tbExport"
+        Me.tbExport.Size = New System.Drawing.Size(156, 68)
+        Me.tbExport.Text = "Export ข้อมูล"
+        '
+        'TbClose
+        '
+        Me.TbClose.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TbClose.Image = My.Resources.Resources.exit13
+        Me.TbClose.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.TbClose.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.TbClose.Name = "TbClose"
+        Me.TbClose.Size = New System.Drawing.Size(140, 68)
+        Me.TbClose.Text = "ปิดหน้าจอ"
+        '
+        'dgvBill
+        '
+        Me.dgvBill.AllowUserToAddRows = False
+        Me.dgvBill.AllowUserToDeleteRows = False
+        Me.dgvBill.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgvBill.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ShopName, Me.payment_date, Me.dept_owner, Me.billid, Me.debt_date, Me.payment, Me.deposit_amount, Me.bilcdate, Me.Emp_Name})
+        Me.dgvBill.Location = New System.Drawing.Point(46, 33)
+        Me.dgvBill.Name = "dgvBill"
+        Me.dgvBill.ReadOnly = True
+        Me.dgvBill.Size = New System.Drawing.Size(257, 89)
+        Me.dgvBill.TabIndex = 5
+        Me.dgvBill.Visible = False
+        '
+        'ShopName
+        '
+        Me.ShopName.DataPropertyName = "ShopName"
+        Me.ShopName.HeaderText = "ShopName"
+        Me.ShopName.Name = "ShopName"
+        Me.ShopName.ReadOnly = True
+        '
+        'payment_date
+        '
+        Me.payment_date.DataPropertyName = "payment_date"
+        Me.payment_date.HeaderText = "payment_date"
+        Me.payment_date.Name = "payment_date"
+        Me.payment_date.ReadOnly = True
+        '
+        'dept_owner
+        '
+        Me.dept_owner.DataPropertyName = "dept_owner"
+        Me.dept_owner.HeaderText = "dept_owner"
+        Me.dept_owner.Name = "dept_owner"
+        Me.dept_owner.ReadOnly = True
+        '
+        'billid
+        '
+        Me.billid.DataPropertyName = "billid"
+        Me.billid.HeaderText = "billid"
+        Me.billid.Name = "billid"
+        Me.billid.ReadOnly = True
+        '
+        'debt_date
+        '
+        Me.debt_date.DataPropertyName = "debt_date"
+        Me.debt_date.HeaderText = "debt_date"
+        Me.debt_date.Name = "debt_date"
+        Me.debt_date.ReadOnly = True
+        '
+        'payment
+        '
+        Me.payment.DataPropertyName = "payment"
+        Me.payment.HeaderText = "payment"
+        Me.payment.Name = "payment"
+        Me.payment.ReadOnly = True
+        '
+        'deposit_amount
+        '
+        Me.deposit_amount.DataPropertyName = "deposit_amount"
+        Me.deposit_amount.HeaderText = "deposit_amount"
+        Me.deposit_amount.Name = "deposit_amount"
+        Me.deposit_amount.ReadOnly = True
+        '
+        'bilcdate
+        '
+        Me.bilcdate.DataPropertyName = "bilcdate"
+        Me.bilcdate.HeaderText = "bilcdate"
+        Me.bilcdate.Name = "bilcdate"
+        Me.bilcdate.ReadOnly = True
+        '
+        'Emp_Name
+        '
+        Me.Emp_Name.DataPropertyName = "Emp_Name"
+        Me.Emp_Name.HeaderText = "Emp_Name"
+        Me.Emp_Name.Name = "Emp_Name"
+        Me.Emp_Name.ReadOnly = True
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.BackColor = System.Drawing.Color.Transparent
+        Me.GroupBox1.Controls.Add(Me.ComboBox2)
+        Me.GroupBox1.Controls.Add(Me.ComboBox1)
+        Me.GroupBox1.Controls.Add(Me.fdate)
+        Me.GroupBox1.Controls.Add(Me.tdate)
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.rbYear)
+        Me.GroupBox1.Controls.Add(Me.rbMonth)
+        Me.GroupBox1.Controls.Add(Me.rbDay)
+        Me.GroupBox1.Controls.Add(Me.dgvBill)
+        Me.GroupBox1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GroupBox1.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.GroupBox1.Location = New System.Drawing.Point(0, 71)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(1272, 139)
+        Me.GroupBox1.TabIndex = 6
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "กรุณาเลือก"
+        '
+        'ComboBox2
+        '
+        Me.ComboBox2.FormattingEnabled = True
+        Me.ComboBox2.Location = New System.Drawing.Point(467, 87)
+        Me.ComboBox2.Name = "ComboBox2"
+        Me.ComboBox2.Size = New System.Drawing.Size(171, 24)
+        Me.ComboBox2.TabIndex = 87
+        '
+        'ComboBox1
+        '
+        Me.ComboBox1.FormattingEnabled = True
+        Me.ComboBox1.Location = New System.Drawing.Point(467, 53)
+        Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Size = New System.Drawing.Size(171, 24)
+        Me.ComboBox1.TabIndex = 86
+        '
+        'fdate
+        '
+        Me.fdate.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.fdate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.fdate.Location = New System.Drawing.Point(467, 20)
+        Me.fdate.Name = "fdate"
+        Me.fdate.Size = New System.Drawing.Size(171, 23)
+        Me.fdate.TabIndex = 83
+        '
+        'tdate
+        '
+        Me.tdate.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.tdate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.tdate.Location = New System.Drawing.Point(694, 20)
+        Me.tdate.Name = "tdate"
+        Me.tdate.Size = New System.Drawing.Size(171, 23)
+        Me.tdate.TabIndex = 84
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.Black
+        Me.Label3.Location = New System.Drawing.Point(654, 23)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(24, 16)
+        Me.Label3.TabIndex = 85
+        Me.Label3.Text = "ถึง"
+        '
+        'rbYear
+        '
+        Me.rbYear.AutoSize = True
+        Me.rbYear.Location = New System.Drawing.Point(386, 89)
+        Me.rbYear.Name = "rbYear"
+        Me.rbYear.Size = New System.Drawing.Size(64, 20)
+        Me.rbYear.TabIndex = 8
+        Me.rbYear.TabStop = True
+        Me.rbYear.Text = "เลือกปี"
+        Me.rbYear.UseVisualStyleBackColor = True
+        '
+        'rbMonth
+        '
+        Me.rbMonth.AutoSize = True
+        Me.rbMonth.Location = New System.Drawing.Point(385, 55)
+        Me.rbMonth.Name = "rbMonth"
+        Me.rbMonth.Size = New System.Drawing.Size(85, 20)
+        Me.rbMonth.TabIndex = 7
+        Me.rbMonth.TabStop = True
+        Me.rbMonth.Text = "เลือกเดือน"
+        Me.rbMonth.UseVisualStyleBackColor = True
+        '
+        'rbDay
+        '
+        Me.rbDay.AutoSize = True
+        Me.rbDay.Location = New System.Drawing.Point(385, 23)
+        Me.rbDay.Name = "rbDay"
+        Me.rbDay.Size = New System.Drawing.Size(76, 20)
+        Me.rbDay.TabIndex = 6
+        Me.rbDay.TabStop = True
+        Me.rbDay.Text = "ช่วงเวลา"
+        Me.rbDay.UseVisualStyleBackColor = True
+        '
+        'crvSales
+        '
+        Me.crvSales.ActiveViewIndex = 0
+        Me.crvSales.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.crvSales.DisplayGroupTree = False
+        Me.crvSales.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.crvSales.Location = New System.Drawing.Point(0, 210)
+        Me.crvSales.Name = "crvSales"
+        Me.crvSales.ReportSource = Me.CrysDebt_owner1
+        Me.crvSales.Size = New System.Drawing.Size(1272, 570)
+        Me.crvSales.TabIndex = 4
+        '
+        'rptdebt_detail
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackgroundImage = My.Resources.Resources.menu_5_back1
+        Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.ClientSize = New System.Drawing.Size(1272, 780)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.crvSales)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.MinimizeBox = False
+        Me.Name = "rptdebt_detail"
+        Me.Text = "         "
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        CType(Me.dgvBill, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents TbReport As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbExport As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TbClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents dgvBill As System.Windows.Forms.DataGridView
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents crvSales As CrystalDecisions.Windows.Forms.CrystalReportViewer
+    Friend WithEvents rbYear As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMonth As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDay As System.Windows.Forms.RadioButton
+    Friend WithEvents fdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents CrysDebt_owner1 As POS_Restaurant.CrysDebt_owner
+    Friend WithEvents ShopName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents payment_date As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dept_owner As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents billid As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents debt_date As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents payment As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents deposit_amount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents bilcdate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Emp_Name As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
