@@ -7,6 +7,9 @@ Public Class ChaThreadWorker
     Inherits ThreadWorker(Of DataToWriteToDB)
 
     Dim DataModel As DataToWriteToDB
+    Public Sub New(ByVal WorkItem As DataToWriteToDB, Optional ByRef ResetEvent As System.Threading.ManualResetEvent = Nothing)
+        MyBase.New(WorkItem, ResetEvent)
+    End Sub
 
     Private objacc As New Manage.ManageCon
 

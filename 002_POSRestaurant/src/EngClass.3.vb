@@ -108,11 +108,11 @@ Partial Public Class EngClass
         Printer_menu.Text = "Printer Management"
     End Sub
     Public Sub CheckLang_PrintKit_set()
-        PrintKit_set.ToolStripButton2.Text = "   Save"
-        PrintKit_set.ToolStripButton1.Text = "  Cancel"
+        Setting_print.ToolStripButton2.Text = "   Save"
+        Setting_print.ToolStripButton1.Text = "  Cancel"
 
-        ' This method sets only the two toolbar buttons and the title bar caption of PrintKit_set.
-        PrintKit_set.Text = "Set Style Print Ticket"
+        ' This method sets only the two toolbar buttons and the title bar caption of Setting_print.
+        Setting_print.Text = "Set Style Print Ticket"
     End Sub
     Public Sub CheckLang_Setting_print()
         Setting_print.Label4.Text = "Print Bill"

@@ -107,8 +107,8 @@ Partial Public Class EngClass
     ''' keep their existing text.
     ''' </summary>
     Sub CheckLang_Setting_Member()
-        Setting_Member.RadioButton1.Text = "System set Coding members"
-        Setting_Member.RadioButton2.Text = "Custom"
+        MainMenu.MemberTool.Text = "System set Coding members"
+        MainMenu.MemberTool2.Text = "Custom"
     End Sub
     ''' <summary>
     ''' Only the window title is set for this form.
@@ -214,46 +214,46 @@ Partial Public Class EngClass
     ''' sees, and the column names stay unchanged.
     ''' </summary>
     Sub CheckLang_frmShopx()
-        frmShopx.ToolStripButton1.Text = "Save Change"
-        frmShopx.ToolStripButton2.Text = "SaveAs New"
-        frmShopx.ToolStripButton3.Text = "Delete"
-        frmShopx.ToolStripButton4.Text = "Clear   "
-        frmShopx.ToolStripButton5.Text = "Exit"
-        frmShopx.GroupBox2.Text = "Data suppliers"
+        frmShop.ToolStripButton1.Text = "Save Change"
+        frmShop.ToolStripButton2.Text = "SaveAs New"
+        frmShop.ToolStripButton3.Text = "Delete"
+        frmShop.ToolStripButton4.Text = "Clear   "
+        frmShop.ToolStripButton5.Text = "Exit"
+        frmShop.GroupBox2.Text = "Data suppliers"
 
-        frmShopx.ShopID.HeaderText = "Show ID"
-        frmShopx.ShopName.HeaderText = "ShopName"
-        frmShopx.ShopBranch.HeaderText = "Branch"
-        frmShopx.ShopTaxID.HeaderText = "No. Tax"
-        frmShopx.Shop_RegID.HeaderText = "Registration No."
-        frmShopx.Shop_Add.HeaderText = "Address"
-        frmShopx.Province.HeaderText = "Province"
-        frmShopx.Postcode.HeaderText = "Postcode"
-        frmShopx.Shop_Tel.HeaderText = "Tel."
-        frmShopx.Shop_Fax.HeaderText = "Fax."
+        frmShop.ShopID.HeaderText = "Show ID"
+        frmShop.ShopName.HeaderText = "ShopName"
+        frmShop.ShopBranch.HeaderText = "Branch"
+        frmShop.ShopTaxID.HeaderText = "No. Tax"
+        frmShop.Shop_RegID.HeaderText = "Registration No."
+        frmShop.Shop_Add.HeaderText = "Address"
+        frmShop.Province.HeaderText = "Province"
+        frmShop.Postcode.HeaderText = "Postcode"
+        frmShop.Shop_Tel.HeaderText = "Tel."
+        frmShop.Shop_Fax.HeaderText = "Fax."
 
-        frmShopx.Label2.Text = "Shop ID :"
-        frmShopx.Label3.Text = "ShopName Thai :"
-        frmShopx.Label4.Text = "Address Thai :"
-        frmShopx.Label5.Text = "Telephone :"
-        frmShopx.Label6.Text = "Fax :"
-
-
-        frmShopx.Label1.Text = "Branch Thai :"
-        frmShopx.Label8.Text = "Registration No.:"
-        frmShopx.Label9.Text = "No. Tax:"
-        frmShopx.Label11.Text = "Province Thai :"
-        frmShopx.Label10.Text = "Postcode :"
+        frmShop.Label2.Text = "Shop ID :"
+        frmShop.Label3.Text = "ShopName Thai :"
+        frmShop.Label4.Text = "Address Thai :"
+        frmShop.Label5.Text = "Telephone :"
+        frmShop.Label6.Text = "Fax :"
 
 
-        frmShopx.CheckBox1.Text = "Select If this restaurant branch of the system at this time"
-        frmShopx.Label21.Text = "ShopName English :"
-        frmShopx.Label20.Text = "Address English :"
-        frmShopx.Label16.Text = "Branch English:"
-        frmShopx.Label13.Text = "Province English :"
+        frmShop.Label1.Text = "Branch Thai :"
+        frmShop.Label8.Text = "Registration No.:"
+        frmShop.Label9.Text = "No. Tax:"
+        frmShop.Label11.Text = "Province Thai :"
+        frmShop.Label10.Text = "Postcode :"
 
-        frmShopx.GroupBox1.Text = "Add/Delete/Edit suppliers"
-        frmShopx.Text = "Shop Detail"
+
+        frmShop.cbxCurrent.Text = "Select If this restaurant branch of the system at this time"
+        frmShop.Label21.Text = "ShopName English :"
+        frmShop.Label20.Text = "Address English :"
+        frmShop.Label16.Text = "Branch English:"
+        frmShop.Label13.Text = "Province English :"
+
+        frmShop.GroupBox1.Text = "Add/Delete/Edit suppliers"
+        frmShop.Text = "Shop Detail"
 
 
     End Sub
@@ -329,28 +329,28 @@ Partial Public Class EngClass
     ''' built with.
     ''' </summary>
     Sub CheckLang_rollback_bill()
-        rollback_bill.Label5.Text = "Bill number :"
+        re_printbill.Label5.Text = "Bill number :"
 
-        rollback_bill.index.HeaderText = "Order"
+        re_printbill.index.HeaderText = "Order"
 
-        rollback_bill.ordfnamesp.HeaderText = "Item"
-        rollback_bill.ordqty.HeaderText = "Amount"
-        rollback_bill.ordprice.HeaderText = "Price"
-        rollback_bill.Label10.Text = "Bath"
-        rollback_bill.Label9.Text = "Bath"
-        rollback_bill.Label12.Text = "Member Disc(%)"
-        rollback_bill.Label11.Text = "Nett"
-        rollback_bill.Label8.Text = "Nett"
-        rollback_bill.Label7.Text = "Bath"
-        rollback_bill.Label6.Text = "Bath"
-        rollback_bill.Label4.Text = "Status"
-        rollback_bill.Label3.Text = "Sub Total"
-        rollback_bill.Label1.Text = "ash Disc"
-        rollback_bill.Label2.Text = "Discount (%)"
-        rollback_bill.ToolStripButton1.Text = "   Reprint Bill"
-        rollback_bill.ToolStripButton2.Text = "Go to Bill Status  "
-        rollback_bill.ToolStripButton3.Text = " Exit"
-        rollback_bill.Text = "Go to Bill Status (Today Only)"
+        re_printbill.ordfnamesp.HeaderText = "Item"
+        re_printbill.ordqty.HeaderText = "Amount"
+        re_printbill.ordprice.HeaderText = "Price"
+        re_printbill.Label10.Text = "Bath"
+        re_printbill.Label9.Text = "Bath"
+        re_printbill.Label12.Text = "Member Disc(%)"
+        re_printbill.Label11.Text = "Nett"
+        re_printbill.Label8.Text = "Nett"
+        re_printbill.Label7.Text = "Bath"
+        re_printbill.Label6.Text = "Bath"
+        re_printbill.Label4.Text = "Status"
+        re_printbill.Label3.Text = "Sub Total"
+        re_printbill.Label1.Text = "ash Disc"
+        re_printbill.Label2.Text = "Discount (%)"
+        re_printbill.ToolStripButton1.Text = "   Reprint Bill"
+        re_printbill.ToolStripButton2.Text = "Go to Bill Status  "
+        re_printbill.ToolStripButton3.Text = " Exit"
+        re_printbill.Text = "Go to Bill Status (Today Only)"
     End Sub
 
     ''' <summary>

@@ -366,11 +366,11 @@ Partial Public Class EngClass
     ''' fill the month choices.
     ''' </summary>
     Sub CheckLang_frmAccMonth()
-        frmAccMonth.ToolStripButton1.Text = "Show Report"
-        frmAccMonth.ToolStripButton5.Text = "Exit"
-        frmAccMonth.GroupBox1.Text = "Select Month"
-        frmAccMonth.Label4.Text = "Month :"
-        frmAccMonth.Text = "Revenues - Expenditures Monthly Report"
+        rptAccount_Daily.ToolStripButton1.Text = "Show Report"
+        rptAccount_Daily.ToolStripButton5.Text = "Exit"
+        rptAccount_Daily.GroupBox1.Text = "Select Month"
+        rptAccount_Daily.Label2.Text = "Month :"
+        rptAccount_Daily.Text = "Revenues - Expenditures Monthly Report"
     End Sub
 
 

@@ -6,6 +6,9 @@
 Public Class FullReceipt_ThreadWorker : Inherits ThreadWorker(Of ThreadParms_Invoice)
 
     Dim DataModel As ThreadParms_Invoice
+    Public Sub New(ByVal WorkItem As ThreadParms_Invoice, Optional ByRef ResetEvent As System.Threading.ManualResetEvent = Nothing)
+        MyBase.New(WorkItem, ResetEvent)
+    End Sub
 
     Private objacc As New POS_Restaurant.Manage.ManageCon
     Private ObjGen As New General

@@ -1,6 +1,5 @@
 Imports POS_Restaurant.Manage
 Imports System.Management
-Imports System.String
 
 Public Class Kitchen
     Dim curr_button As New Button

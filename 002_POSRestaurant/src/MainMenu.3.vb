@@ -83,7 +83,7 @@ Partial Public Class MainMenu
         End If
     End Sub
 
-    Private Sub กำหนดจำนวนRecordในหนาToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub กำหนดจำนวนRecordในหนาToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles กำหนดจำนวนRecordในหนาToolStripMenuItem.Click
         ' The menu is hidden and shadow_frm shown before the modal dialog; neither is restored
         ' here.
         Me.Hide()

@@ -4,7 +4,7 @@ Partial Public Class MainMenu
     Inherits System.Windows.Forms.Form
 
     Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
-        If ShareValue.CheckRole("manage printer") = True Or ShareValue.CheckRole("manage cashdrawer") = True Then
+        If ShareValue.CheckRole("manage printer", False) = True Or ShareValue.CheckRole("manage cashdrawer", False) = True Then
             Printer_menu.Show()
             Me.Hide()
         Else
@@ -21,7 +21,7 @@ Partial Public Class MainMenu
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        If ShareValue.CheckRole("backup database") = True Then
+        If ShareValue.CheckRole("backup database", False) = True Then
             Database_utilities.Show()
             Me.Hide()
         Else
@@ -38,7 +38,7 @@ Partial Public Class MainMenu
     End Sub
 
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
-        If ShareValue.CheckRole("manage Shop") = True Then
+        If ShareValue.CheckRole("manage Shop", False) = True Then
             frmShop.Show()
             Me.Hide()
         Else
@@ -55,7 +55,7 @@ Partial Public Class MainMenu
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
-        If ShareValue.CheckRole("key money of day") = True Then
+        If ShareValue.CheckRole("key money of day", False) = True Then
             Me.Hide()
             shadow_frm.Show()
             moneyofday.ShowDialog()
@@ -75,7 +75,7 @@ Partial Public Class MainMenu
     End Sub
 
     Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
-        If ShareValue.CheckRole("manage special food group") = True Then
+        If ShareValue.CheckRole("manage special food group", False) = True Then
             Me.Hide()
             shadow_frm.Show()
             specialfood_group.ShowDialog()
@@ -95,7 +95,7 @@ Partial Public Class MainMenu
     End Sub
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles signup.Click
-        If ShareValue.CheckRole("member signup") = True Then
+        If ShareValue.CheckRole("member signup", False) = True Then
             frmMember.Show()
             Me.Hide()
         Else
@@ -118,7 +118,7 @@ Partial Public Class MainMenu
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Dim num As Decimal
-        If ShareValue.CheckRole("open cashdraw") = True Then
+        If ShareValue.CheckRole("open cashdraw", False) = True Then
             If ShareValue.open_cashdrawer = "Y" Then
                 Reason.group = "เปิดลิ้นชัก"
                 Reason.ShowDialog()
@@ -211,7 +211,7 @@ Partial Public Class MainMenu
     End Sub
 
     Private Sub กำหนดPathของฐานขอมลToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles กำหนดPathของฐานขอมลToolStripMenuItem.Click
-        If ShareValue.CheckRole("edit database path") = True Then
+        If ShareValue.CheckRole("edit database path", False) = True Then
             ManagePathDb.ManagePathDbtype = ""
             Me.Hide()
             shadow_frm.Show()
@@ -246,7 +246,7 @@ Partial Public Class MainMenu
     End Sub
 
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
-        If ShareValue.CheckRole("manage Supplier") = True Then
+        If ShareValue.CheckRole("manage Supplier", False) = True Then
             frmSupplier.Show()
             Me.Hide()
         Else
@@ -313,7 +313,7 @@ Partial Public Class MainMenu
     End Sub
 
     Private Sub กำหนดPathของฐานขอมลToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles กำหนดPathของฐานขอมลToolStripMenuItem1.Click
-        If ShareValue.CheckRole("edit database path") = True Then
+        If ShareValue.CheckRole("edit database path", False) = True Then
             If ShareValue.IsClient_version = "Y" Then
                 ManagePathDb2.ManagePathDbtype = ""
                 Me.Hide()
@@ -361,7 +361,7 @@ Partial Public Class MainMenu
         MToolStripMenuItem.Checked = True
     End Sub
     Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
-        If ShareValue.CheckRole("Tax") = True Then
+        If ShareValue.CheckRole("Tax", False) = True Then
             Me.Hide()
             frmInvoice.ShowDialog()
         Else
@@ -379,7 +379,7 @@ Partial Public Class MainMenu
     End Sub
 
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
-        If ShareValue.CheckRole("Alcohol_Deposit") = True Then
+        If ShareValue.CheckRole("Alcohol_Deposit", False) = True Then
             Me.Hide()
             shadow_frm.Show()
             frmAlcohol_Deposits.ShowDialog()

@@ -21,7 +21,7 @@ Public Class Report_acc
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        frmAccMonth.Show()
+        rptAccount_Daily.Show()
     End Sub
 
     Private Sub Report_acc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -52,18 +52,18 @@ Public Class frmBooking
     Private Sub BD()
         D()
         MyDate = DDate
-        Blockdate = Format(DateAdd(DateInterval.Minute, Pre_Time * -1, MyDate), "dd/MM/yyyy hh:mm:ss tt")
+        Blockdate = Format(DateAdd(DateInterval.Minute, Pre_Time * -1, CDate(MyDate)), "dd/MM/yyyy hh:mm:ss tt")
         Blockdate = Blockdate.ToString.Replace("12:00 PM", "11:59 PM")
     End Sub
     Private Sub RD()
         D()
         MyDate = DDate
-        ReleaseDate = Format(DateAdd(DateInterval.Minute, Define_Time, MyDate), "dd/MM/yyyy hh:mm:ss tt")
+        ReleaseDate = Format(DateAdd(DateInterval.Minute, Define_Time, CDate(MyDate)), "dd/MM/yyyy hh:mm:ss tt")
         ReleaseDate = ReleaseDate.Replace("12:00 PM", "11:59 PM")
     End Sub
     Private Sub PT()
         MyDate = Now
-        PreBookDate = Format(DateAdd(DateInterval.Minute, Pre_Book_Time, MyDate), "dd/MM/yyyy hh:mm:ss tt")
+        PreBookDate = Format(DateAdd(DateInterval.Minute, Pre_Book_Time, CDate(MyDate)), "dd/MM/yyyy hh:mm:ss tt")
         PreBookDate = PreBookDate.Replace("12:00 PM", "11:59 PM")
     End Sub
     Private Sub D()

@@ -2,7 +2,7 @@ Partial Public Class frmMember
     Inherits System.Windows.Forms.Form
     Dim ObjAcc As New POS_Restaurant.Manage.ManageCon
     Dim ObjGen As New General
-    Dim Type_Member As String = ""
+    Friend Type_Member As String = ""
     Dim rankid As String
     Dim dt As New DataTable
     Dim isMemberSelect As Boolean = True
@@ -14,14 +14,6 @@ Partial Public Class frmMember
         InitializeComponent()
     End Sub
 
-    ''' <summary>
-    ''' Doubles each single quote so the value can sit inside a '...' SQL literal. Callers add the
-    ''' surrounding quotes themselves. Nothing is returned as Nothing.
-    ''' </summary>
-    Private Function SqlText(ByVal value As String) As String
-        If value Is Nothing Then Return Nothing
-        Return value.Replace("'", "''")
-    End Function
 
     ''' <summary>
     ''' Parses with the current culture and writes the invariant form, so the SQL always gets "." as

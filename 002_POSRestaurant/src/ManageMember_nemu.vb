@@ -1,0 +1,34 @@
+Imports POS_Restaurant.Manage
+
+Public Class ManageMember_nemu
+    Dim ObjAcc As New ManageCon
+
+    Private Sub ManageMember_nemu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.screenWidth <= 1280 And ShareValue.screenHeight < 1024 Then
+            ObjAcc.check_environment_Membermenu()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' frmPrivilegeMember's close button only shows this menu again, so it is opened modeless.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.Hide()
+        frmPrivilegeMember.Show()
+    End Sub
+
+    ''' <summary>
+    ''' frmInitial's close button also closes shadow_frm, so it is opened over the shadow.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Me.Hide()
+        shadow_frm.Show()
+        frmInitial.ShowDialog()
+    End Sub
+
+    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
+        Me.Close()
+        shadow_frm.Close()
+        MainMenu.Show()
+    End Sub
+End Class

@@ -1,0 +1,41 @@
+Public Class PrintKit_set1
+    Dim objacc As New Manage.ManageCon
+    Dim objgen As New General
+
+    Private Sub PrintKit_set1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim frm As New FormFader
+        frm.SetscreenCenter(Me)
+        TextBox1.Text = CStr(time_inter)
+    End Sub
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        Me.Close()
+        shadow_frm.Close()
+        MainMenu.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the kitchen screen refresh (seconds) to tblsetting row kit_refresh, which
+    ''' ManageCon.define_setting reads, and sets time_inter the same way: 0 or less gives 8.
+    ''' </summary>
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        Dim sec As Integer = CInt(Val(TextBox1.Text))
+        If objacc.ExecNonquery("update tblsetting set s_value = @p0 where function_name = 'kit_refresh'", CStr(sec)) = True Then
+            If sec > 0 Then
+                time_inter = sec
+            Else
+                time_inter = 8
+            End If
+        End If
+        Me.Close()
+        shadow_frm.Close()
+        MainMenu.Show()
+    End Sub
+
+    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
+        If Asc(e.KeyChar) = 13 Then
+            Exit Sub
+        End If
+        objgen.chkNumericKeyPress(e)
+    End Sub
+End Class

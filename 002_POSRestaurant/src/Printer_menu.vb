@@ -1,0 +1,64 @@
+Imports POS_Restaurant.Manage
+
+Public Class Printer_menu
+    Dim ObjAcc As New ManageCon
+
+    Private Sub Printer_menu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.screenWidth <= 1280 And ShareValue.screenHeight < 1024 Then
+            ObjAcc.check_environment_Printermenu()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' MainMenu lets in either role, so each button checks the one it needs and, like MainMenu,
+    ''' offers the supervisor password when the user lacks it.
+    ''' </summary>
+    Private Function Allow(ByVal role As String, ByVal msg As String) As Boolean
+        If CheckRole(role, False) Then Return True
+        If MsgBox("พนักงานไม่มีสิทธิ์์" & msg & " กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
+            LogInauthen.type = role
+            LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์" & msg
+            LogInauthen.ShowDialog()
+            Return LogInauthen.PasswordTextBox.Text <> ""
+        End If
+        Return False
+    End Function
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If Allow("manage printer", "จัดการเครื่องพิมพ์") Then
+            Me.Hide()
+            shadow_frm.Show()
+            Setting_print.ShowDialog()
+        End If
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If Allow("manage printer", "จัดการเครื่องพิมพ์") Then
+            Me.Hide()
+            shadow_frm.Show()
+            Addprinter.ShowDialog()
+        End If
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        If Allow("manage printer", "จัดการเครื่องพิมพ์") Then
+            Me.Hide()
+            shadow_frm.Show()
+            setting_bill.ShowDialog()
+        End If
+    End Sub
+
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        If Allow("manage cashdrawer", "จัดการลิ้นชักเก็บเงิน") Then
+            Me.Hide()
+            shadow_frm.Show()
+            cashdrawer.ShowDialog()
+        End If
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Me.Close()
+        shadow_frm.Close()
+        MainMenu.Show()
+    End Sub
+End Class

@@ -1,0 +1,26 @@
+''' <summary>
+''' Sub-menu of stock. Like stock, it hides itself before opening a screen, and each screen's close
+''' button shows it again.
+''' </summary>
+Public Class frm_Bevstock
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Me.Hide()
+        shadow_frm.Hide()
+        shadow_frm.Show()
+        frmInventory1.ShowDialog()
+    End Sub
+
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        Me.Hide()
+        shadow_frm.Hide()
+        shadow_frm.Show()
+        frmItem1.ShowDialog()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Hide()
+        shadow_frm.Hide()
+        shadow_frm.Show()
+        stock.Show()
+    End Sub
+End Class

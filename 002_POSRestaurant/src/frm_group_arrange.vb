@@ -1,0 +1,23 @@
+''' <summary>
+''' Both arrange screens go back to MainMenu when closed, so this menu closes itself and the shadow
+''' before opening one.
+''' </summary>
+Public Class frm_group_arrange
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
+        Me.Close()
+        shadow_frm.Close()
+        FoodGroup.Show()
+    End Sub
+
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
+        Me.Close()
+        shadow_frm.Close()
+        FoodDetail_arrange.Show()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.Close()
+        shadow_frm.Close()
+        MainMenu.Show()
+    End Sub
+End Class

@@ -1,0 +1,32 @@
+Public Class setting_bill
+    Dim objacc As New Manage.ManageCon
+
+    Private Sub setting_bill_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim frm As New FormFader
+        frm.SetscreenCenter(Me)
+        TextBox1.Text = foot_bill
+    End Sub
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        Me.Close()
+        shadow_frm.Close()
+        Printer_menu.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the bill footer to tblsetting row foot_bill, which ManageCon.define_setting reads,
+    ''' and sets foot_bill the same way: empty text gives the default thank-you line.
+    ''' </summary>
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        If objacc.ExecNonquery("update tblsetting set s_value = @p0 where function_name = 'foot_bill'", TextBox1.Text) = True Then
+            If TextBox1.Text <> "" Then
+                foot_bill = TextBox1.Text
+            Else
+                foot_bill = "Thank you please come again."
+            End If
+        End If
+        Me.Close()
+        shadow_frm.Close()
+        Printer_menu.Show()
+    End Sub
+End Class

@@ -1,0 +1,169 @@
+Imports System.Threading
+Imports System.Windows.Forms
+Imports System.Data.SqlClient
+Imports POS_Restaurant
+
+' The program keeps its state in shared fields and default form instances, so tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs test code on one long-lived UI thread, as the program's own forms run on one thread, and
+''' answers the modal dialogs and message boxes the program opens while a test waits on them.
+''' </summary>
+Public Module Ui
+    Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private uiThread As Thread
+    Private ReadOnly handlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    ''' <summary>The texts of the message boxes shown, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>How to answer the next message boxes, in order; OK once it is empty.</summary>
+    Public ReadOnly Replies As New Queue(Of DialogResult)
+
+    ''' <summary>Runs work on the UI thread and waits for it; an exception in it fails the test.</summary>
+    Public Sub Run(ByVal action As Action)
+        If uiThread Is Nothing Then
+            uiThread = New Thread(AddressOf Loop_)
+            uiThread.IsBackground = True
+            uiThread.SetApartmentState(ApartmentState.STA)
+            uiThread.Start()
+        End If
+        Dim err As Exception = Nothing
+        Dim done As New ManualResetEventSlim
+        work.Add(Sub()
+                     Try
+                         action()
+                         Application.DoEvents()
+                     Catch ex As Exception
+                         err = ex
+                     End Try
+                     done.Set()
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("UI work did not finish")
+        If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
+    End Sub
+
+    Private Sub Loop_()
+        Dim timer As New Windows.Forms.Timer With {.Interval = 150}
+        AddHandler timer.Tick, AddressOf Answer
+        timer.Start()
+        For Each a As Action In work.GetConsumingEnumerable()
+            a()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The next time a modal form of type T is shown, handle is called with it (to fill it in and
+    ''' press its button). Handlers are used once, in the order they were added.
+    ''' </summary>
+    Public Sub OnDialog(Of T As Form)(ByVal handle As Action(Of T))
+        SyncLock handlers
+            handlers.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) handle(CType(f, T))))
+        End SyncLock
+    End Sub
+
+    ''' <summary>Forgets answers and texts left over from an earlier test.</summary>
+    Public Sub Reset()
+        SyncLock handlers
+            handlers.Clear()
+        End SyncLock
+        Messages.Clear()
+        Replies.Clear()
+    End Sub
+
+    Private busy As Boolean
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        If busy Then Return
+        busy = True
+        Try
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If Not f.Visible OrElse Not f.Modal Then Continue For
+                Dim box = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                If box IsNot Nothing Then
+                    Messages.Add(CStr(box.GetValue(f)))
+                    f.DialogResult = If(Replies.Count > 0, Replies.Dequeue(), DialogResult.OK)
+                    Continue For
+                End If
+                Dim handle As Action(Of Form) = Nothing
+                SyncLock handlers
+                    Dim i As Integer = handlers.FindIndex(Function(h) h.Key.IsInstanceOfType(f))
+                    If i >= 0 Then
+                        handle = handlers(i).Value
+                        handlers.RemoveAt(i)
+                    End If
+                End SyncLock
+                If handle IsNot Nothing Then handle(f)
+            Next
+        Finally
+            busy = False
+        End Try
+    End Sub
+
+    ''' <summary>Clicks a button or menu item by its field name, as a user would.</summary>
+    Public Sub Click(ByVal form As Object, ByVal name As String)
+        Dim c As Object = CallByName(form, name, CallType.Get)
+        If TypeOf c Is ToolStripItem Then
+            CType(c, ToolStripItem).PerformClick()
+        Else
+            CType(c, Button).PerformClick()
+        End If
+    End Sub
+End Module
+
+''' <summary>
+''' Puts the program in the state LogIn.LoginPG leaves after a good PIN on a 1366x768 screen (the
+''' licence check before it stays in force, so tests start behind it), and reaches the database.
+''' </summary>
+Public Module Pos
+    Public Const ManagerPin As String = "1234"
+    Public Const EmployeePin As String = "1111"
+
+    Public Sub LogInAs(ByVal pin As String)
+        Dim acc As New Manage.ManageCon
+        UserDetail.Clear()
+        UserRole.Clear()
+        Assert.True(acc.CheckAuthen(pin, UserDetail, UserRole))
+        ' LoginPG's layout for a 1366x768 screen.
+        MaxTable = TABLE_num : W = 108 : H = 78 : fontHeight_table = 27 : PerPageKT = 6
+        Maxkitdisplay = 30 : H_Kt = 120 : W_Kt = 184 : B_hight = 60 : H_foodgrp = 65 : W_foodgrp = 115
+        MaxFoodgroup = 4 : PerPageFoodgroup = GFood_Max_Button_row : fontHeight_group = 13
+        W_foodlist = 130 : H_foodlist = 110 : MaxFoodlist = 20 : PerPageFoodlist = 5
+        fontHeight_foodlist = 13 : fontHeight_foodlist2 = 10 : fontHeight_foodpic = 12
+        MaxEmpbtn = Emp_Max_Button_page : PerPageEmp = Emp_Max_Button_row : W_Emp = 125 : H_Emp = 70
+        fontHeight_orderlist1 = 12 : fontHeight_orderlist2 = 276 : H_foodSp = 65 : W_foodSp = 94
+        MaxSP = 10 : PerPageSP = SPFood_Max_Button_row : H_Reason = 100 : W_Reason = 125
+        fontHeight_reason = 12 : MaxReason = 15 : PerPageReason = 5 : W_tblsplit = 120 : H_tblsplit = 100
+        W_SP = 127 : H_SP = 107
+        acc.check_environment_menu()
+        acc.check_environment_table()
+        acc.check_environment_table_plan()
+        Loginpass = (UserDetail(1) = "Level 1 - Employee")
+        acc.create_all_folder()
+        acc.define_setting()
+        acc.checkprinter()
+        GetType(LogIn).GetMethod("check_pos_date", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(POS_Restaurant.My.MyProject.Forms.LogIn, Nothing)
+    End Sub
+
+    ''' <summary>Runs SQL on a catalog of the SQL Server stand-in, values as @p0, @p1, ...</summary>
+    Public Function Query(ByVal catalog As String, ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
+        Using cn As New SqlConnection("Data Source=127.0.0.1,1433;Initial Catalog=" & catalog & ";User ID=admin;Password=YOUR_PASSWORD;")
+            Dim cmd As New SqlCommand(sql, cn)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Dim dt As New DataTable
+            Call New SqlDataAdapter(cmd).Fill(dt)
+            Return dt
+        End Using
+    End Function
+
+    Public Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Dim dt As DataTable = Query("pos_admin", sql, values)
+        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
+    End Function
+
+    ''' <summary>Everything a printer stand-in has printed on printer so far.</summary>
+    Public Function Printed(ByVal printer As String) As String
+        Dim f As String = IO.Path.Combine(If(Environment.GetEnvironmentVariable("POS_PRINTER_OUT"), "/tmp/pos-printers"), printer & ".txt")
+        Return If(IO.File.Exists(f), IO.File.ReadAllText(f), "")
+    End Function
+End Module
