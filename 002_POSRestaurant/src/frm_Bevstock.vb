@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Sub-menu of stock. Like stock, it hides itself before opening a screen, and each screen's close
-''' button shows it again.
+''' button shows it again. Its exit closes it, so stock's ShowDialog ends before stock shows again.
 ''' </summary>
 Public Class frm_Bevstock
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
@@ -18,7 +18,7 @@ Public Class frm_Bevstock
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Hide()
+        Me.Close()
         shadow_frm.Hide()
         shadow_frm.Show()
         stock.Show()

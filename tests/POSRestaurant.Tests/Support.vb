@@ -100,7 +100,8 @@ Public Module Ui
 
     ''' <summary>Clicks a button or menu item by its field name, as a user would.</summary>
     Public Sub Click(ByVal form As Object, ByVal name As String)
-        Dim c As Object = CallByName(form, name, CallType.Get)
+        ' The designer's controls are Friend, which late binding does not reach.
+        Dim c As Object = form.GetType().GetProperty(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form, Nothing)
         If TypeOf c Is ToolStripItem Then
             CType(c, ToolStripItem).PerformClick()
         Else
