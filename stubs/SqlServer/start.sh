@@ -4,6 +4,7 @@
 # database is missing or those files changed. A second start while running does nothing.
 # Usage: start.sh start|stop   (TDS_STATE overrides the state folder, default /var/lib/sqlserver-standin)
 set -e
+LC_COLLATE=C  # load the .sql files in byte order: pos_admin.sql before pos_admin_data.sql
 DIR=$(cd "$(dirname "$0")" && pwd)
 ROOT=$(cd "$DIR/../.." && pwd)
 STATE=${TDS_STATE:-/var/lib/sqlserver-standin}
@@ -37,7 +38,7 @@ start)
     if [ ${#files[@]} -eq 0 ] || dotnet "$OUT/SqlServer.dll" --load "${files[@]}"; then echo "$sum" >"$STATE/schema.md5"
       # the starting data's printers belong to this machine
       echo "update pos_admin.printmast set pcname = :'h'" | $PSQL -d sqlserver -v h="$(hostname)" >/dev/null
-    else echo "schema load reported errors (see above)"; rm -f "$STATE/schema.md5"; fi
+    else echo "schema load reported errors (see above)"; rm -f "$STATE/schema.md5"; exit 1; fi
   fi
   if ! listening; then
     nohup dotnet "$OUT/SqlServer.dll" >>"$STATE/sqlserver.log" 2>&1 &
