@@ -12,7 +12,7 @@ Public Class FullReceipt_ThreadWorker : Inherits ThreadWorker(Of ThreadParms_Inv
 
     Private objacc As New POS_Restaurant.Manage.ManageCon
     Private ObjGen As New General
-    Dim Full_receipt_arraylist, Full_receipt_arraylist2 As ArrayList
+    Dim Full_receipt_arraylist As New ArrayList, Full_receipt_arraylist2 As New ArrayList
     Private objprint As New POS_Restaurant.Manage_kitchen.Print_Ticket
 
     ''' <summary>
@@ -307,10 +307,8 @@ Public Class FullReceipt_ThreadWorker : Inherits ThreadWorker(Of ThreadParms_Inv
             If vat_type = "E" AndAlso vat_percent <> 0 Then
                 str_devicename &= "3" & ";"
                 str_devicename &= IIf(Receipt_lang = "T", "ภาษีมูลค่าเพิ่ม", "Vat Exc.") & ";"
-                ' VAT excluded uses totalmoney as its base when vat_cal is "D", otherwise
-                ' total_before_vat. The result is floored to whole baht, e.g. 999 at 7% gives
-                ' 69.00.
-                str_devicename &= Format(Math.Floor(((IIf((vat_cal = "D"), totalmoney, total_before_vat) * vat_percent) / 100)), "#,##0.00") & ";"
+                ' The VAT the bill worked out and stored, so the invoice agrees with the bill.
+                str_devicename &= Format(dt_newbill.Rows(0).Item("Vat_Value"), "#,##0.00") & ";"
                 str_devicename &= IIf(Receipt_lang = "T", "บาท", "฿") & ";"
                 Full_receipt_arraylist.Add(str_devicename)
                 str_devicename = ""
@@ -318,9 +316,8 @@ Public Class FullReceipt_ThreadWorker : Inherits ThreadWorker(Of ThreadParms_Inv
             If SV_charge = "Y" AndAlso SV_percent <> 0 Then
                 str_devicename &= "3" & ";"
                 str_devicename &= "Service Charge" & ";"
-                ' Service charge follows the same base rule through SV_cal, e.g. a 500 base at
-                ' 10% gives 50.00.
-                str_devicename &= Format(Math.Floor(((IIf((SV_cal = "D"), totalmoney, total_before_vat) * SV_percent) / 100)), "#,##0.00") & ";"
+                ' Likewise the service charge the bill stored.
+                str_devicename &= Format(dt_newbill.Rows(0).Item("SV_value"), "#,##0.00") & ";"
                 str_devicename &= IIf(Receipt_lang = "T", "บาท", "฿") & ";"
                 Full_receipt_arraylist.Add(str_devicename)
                 str_devicename = ""

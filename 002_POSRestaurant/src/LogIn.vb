@@ -65,6 +65,9 @@ Public Class LogIn
             ' 222 is half of Panel1's 444 width. 275 is 17 more than half its 516 height, so the
             ' panel sits a little above centre. On a 1366x768 screen it lands at (461, 109).
             Panel1.Location = New Point((screenWidth / 2) - 222, (screenHeight / 2) - 275)
+            ' The logo and background saved from the right-click menus.
+            If Intro_logo <> "" AndAlso File.Exists(Intro_logo) Then PictureBox2.Image = Image.FromFile(Intro_logo)
+            If bg_logoff <> "" AndAlso File.Exists(bg_logoff) Then Me.BackgroundImage = Image.FromFile(bg_logoff)
         End If
     End Sub
 
@@ -1101,7 +1104,7 @@ Public Class LogIn
                 Me.BackgroundImage = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
                 Me.BackgroundImageLayout = ImageLayout.Stretch
 
-                bg_display_table = OpenFileDialog1.FileName
+                bg_logoff = OpenFileDialog1.FileName
                 AppConfigFileSettings.UpdateAppSettings("bg_logoff", OpenFileDialog1.FileName)
             End If
         ElseIf OpenFileDialog1.FileName = "" Then

@@ -161,7 +161,7 @@ Partial Public Class Order_Bill_dev1600
         Dim servicecharge As Integer
 
         SumAmount()
-        If t_rtotal.Text <> "0" Or t_total.Text = "00.00" Then
+        If t_rtotal.Text = "0" AndAlso t_total.Text <> "00.00" Then
             MessageBox.Show("ท่านยังไม่ระบุยอดเงินรับมา โปรดตรวจสอบ!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
         ElseIf CDec(t_rnet.Text) < 0 Then
             MessageBox.Show("ยอดเงินรับมา ไม่พอชำระค่าสินค้า!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)

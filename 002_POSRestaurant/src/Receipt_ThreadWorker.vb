@@ -60,6 +60,10 @@ Public Class Receipt_ThreadWorker
         sql = "select * from Shop_detail where current_shop = 'Y'"
         Dim DTStoreP As New DataTable
         DTStoreP = objacc.GetDataTable(sql, "")
+        Dim bill_amounts As New DataTable
+        Dim cmd As New SqlCommand("select SV_value, Vat_Value from billctrl where billid = @p0", New SqlConnection(ShareValue.strConn))
+        cmd.Parameters.AddWithValue("@p0", billid)
+        Call New SqlDataAdapter(cmd).Fill(bill_amounts)
 
         ' Each receipt entry is one ";"-separated record whose first field is a row type. "1" is
         ' the header and "3" is a label/amount/unit line.
@@ -165,10 +169,8 @@ Public Class Receipt_ThreadWorker
         If vat_type = "E" And vat_per <> 0 Then
             printdata = printdata & "3" & ";"
             printdata = printdata & IIf(v_shopname = "T", "ภาษีมูลค่าเพิ่ม", "Vat Exc.") & ";"
-            ' Vat_cal "D" bases the VAT on t_total (the amount due) and any other value uses
-            ' t_bilbeforetotal. Either way it is floored to whole baht. Example: t_total 900 at 7%
-            ' gives 63.
-            printdata = printdata & Format(Math.Floor(((IIf(vat_cal = "D", t_total, t_bilbeforetotal) * vat_per) / 100)), "#,##0.00") & ";"
+            ' The VAT the bill worked out and stored (Vat_Value), so the receipt agrees with the bill.
+            printdata = printdata & Format(bill_amounts.Rows(0)("Vat_Value"), "#,##0.00") & ";"
             printdata = printdata & IIf(v_shopname = "T", "บาท", "฿") & ";"
 
             receipt_arraylist.Add(printdata)
@@ -179,9 +181,8 @@ Public Class Receipt_ThreadWorker
             printdata = printdata & "3" & ";"
             ' The service charge label is the same in both languages.
             printdata = printdata & "Service Charge" & ";"
-            ' Service charge follows the same base rule through SV_cal and is also floored.
-            ' Example: a base of 1234 at 10% gives floor(123.4) = 123.
-            printdata = printdata & Format(Math.Floor(((IIf(sv_cal = "D", t_total, t_bilbeforetotal) * service_per) / 100)), "#,##0.00") & ";"
+            ' Likewise the service charge the bill stored (SV_value).
+            printdata = printdata & Format(bill_amounts.Rows(0)("SV_value"), "#,##0.00") & ";"
             printdata = printdata & IIf(v_shopname = "T", "บาท", "฿") & ";"
 
             receipt_arraylist.Add(printdata)

@@ -218,6 +218,7 @@ Public Class SearchFood
             SFoodSusales = dvgFood.Rows(e.RowIndex).Cells("fodsusales").Value.ToString
             SFoodOutofstock = dvgFood.Rows(e.RowIndex).Cells("outofstock").Value.ToString
             SFoodPrinter = dvgFood.Rows(e.RowIndex).Cells("printername").Value.ToString
+            SFoodprintid = dvgFood.Rows(e.RowIndex).Cells("fodprinter").Value.ToString
             SFoodMemo1 = dvgFood.Rows(e.RowIndex).Cells("fodmemo1").Value.ToString
             SFoodMemo2 = dvgFood.Rows(e.RowIndex).Cells("fodmemo2").Value.ToString
             SFoodMemo3 = dvgFood.Rows(e.RowIndex).Cells("fodmemo3").Value.ToString

@@ -124,25 +124,25 @@ Public Class addfoodset
     Private Sub dvgFood_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dvgFood.CellClick
         ' Row index -1 is the column header.
         If e.RowIndex <> -1 Then
-            FoodSetName = dvgFood.Rows(e.RowIndex).Cells(1).Value.ToString()
-            FoodSetGroup = dvgFood.Rows(e.RowIndex).Cells(2).Value.ToString()
-            FoodSetSubGroup = dvgFood.Rows(e.RowIndex).Cells(3).Value.ToString()
+            FoodSetName = dvgFood.Rows(e.RowIndex).Cells(2).Value.ToString()
+            FoodSetGroup = dvgFood.Rows(e.RowIndex).Cells(3).Value.ToString()
+            FoodSetSubGroup = dvgFood.Rows(e.RowIndex).Cells(4).Value.ToString()
             ' Pads to at least two integer digits without thousands separators, so 5 becomes
             ' "05.00" and 1234.5 becomes "1234.50". CDbl can then read the value back when the
             ' total is updated.
-            FoodSetPrice = Format(CDbl(dvgFood.Rows(e.RowIndex).Cells(4).Value.ToString()), "00.00")
-            FoodSetSet = dvgFood.Rows(e.RowIndex).Cells(5).Value.ToString()
-            FoodSetDiscount = dvgFood.Rows(e.RowIndex).Cells(6).Value.ToString()
-            FoodSetProm = dvgFood.Rows(e.RowIndex).Cells(7).Value.ToString()
-            FoodSetSusales = dvgFood.Rows(e.RowIndex).Cells(8).Value.ToString()
-            FoodSetOutofstock = dvgFood.Rows(e.RowIndex).Cells(9).Value.ToString()
-            FoodSetPrinter = dvgFood.Rows(e.RowIndex).Cells(10).Value.ToString()
-            FoodSetMemo1 = dvgFood.Rows(e.RowIndex).Cells(11).Value.ToString()
-            FoodSetMemo2 = dvgFood.Rows(e.RowIndex).Cells(12).Value.ToString()
-            FoodSetMemo3 = dvgFood.Rows(e.RowIndex).Cells(13).Value.ToString()
-            FoodSetDiagram = dvgFood.Rows(e.RowIndex).Cells(14).Value.ToString()
+            FoodSetPrice = Format(CDbl(dvgFood.Rows(e.RowIndex).Cells(5).Value.ToString()), "00.00")
+            FoodSetSet = dvgFood.Rows(e.RowIndex).Cells(6).Value.ToString()
+            FoodSetDiscount = dvgFood.Rows(e.RowIndex).Cells(7).Value.ToString()
+            FoodSetProm = dvgFood.Rows(e.RowIndex).Cells(8).Value.ToString()
+            FoodSetSusales = dvgFood.Rows(e.RowIndex).Cells(9).Value.ToString()
+            FoodSetOutofstock = dvgFood.Rows(e.RowIndex).Cells(10).Value.ToString()
+            FoodSetPrinter = dvgFood.Rows(e.RowIndex).Cells(11).Value.ToString()
+            FoodSetMemo1 = dvgFood.Rows(e.RowIndex).Cells(12).Value.ToString()
+            FoodSetMemo2 = dvgFood.Rows(e.RowIndex).Cells(13).Value.ToString()
+            FoodSetMemo3 = dvgFood.Rows(e.RowIndex).Cells(14).Value.ToString()
+            FoodSetDiagram = dvgFood.Rows(e.RowIndex).Cells(15).Value.ToString()
             ' CInt and CDbl throw if the cell is empty, because DBNull.ToString() gives "".
-            FoodSetID = CInt(dvgFood.Rows(e.RowIndex).Cells(15).Value.ToString())
+            FoodSetID = CInt(dvgFood.Rows(e.RowIndex).Cells(0).Value.ToString())
             FoodSetimage = dvgFood.Rows(e.RowIndex).Cells(16).Value.ToString()
             FoodSetflag_hide = dvgFood.Rows(e.RowIndex).Cells(17).Value.ToString()
             FoodSetgrpid = CInt(dvgFood.Rows(e.RowIndex).Cells(18).Value.ToString())
@@ -155,9 +155,10 @@ Public Class addfoodset
             foodset.Dvg_foodset.Rows.Add(1)
             foodset.Dvg_foodset.Rows(foodset.Dvg_foodset.Rows.Count - 1).Cells(0).Value = FoodSetID
             foodset.Dvg_foodset.Rows(foodset.Dvg_foodset.Rows.Count - 1).Cells(1).Value = FoodSetName
-            foodset.Dvg_foodset.Rows(foodset.Dvg_foodset.Rows.Count - 1).Cells(2).Value = FoodSetPrice
-            foodset.Dvg_foodset.Rows(foodset.Dvg_foodset.Rows.Count - 1).Cells(3).Value = FoodSetPrinter
-            foodset.Dvg_foodset.Rows(foodset.Dvg_foodset.Rows.Count - 1).Cells(4).Value = FoodSetfodunit
+            foodset.Dvg_foodset.Rows(foodset.Dvg_foodset.Rows.Count - 1).Cells(2).Value = dvgFood.Rows(e.RowIndex).Cells(20).Value.ToString()
+            foodset.Dvg_foodset.Rows(foodset.Dvg_foodset.Rows.Count - 1).Cells(3).Value = FoodSetPrice
+            foodset.Dvg_foodset.Rows(foodset.Dvg_foodset.Rows.Count - 1).Cells(4).Value = FoodSetPrinter
+            foodset.Dvg_foodset.Rows(foodset.Dvg_foodset.Rows.Count - 1).Cells(5).Value = FoodSetfodunit
 
 
             ' The running total is an Integer, so both the label text and the sum are rounded to

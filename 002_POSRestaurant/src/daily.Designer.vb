@@ -58,6 +58,7 @@ Partial Class daily
         '
         Me.fdate.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
         Me.fdate.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.fdate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.fdate.Location = New System.Drawing.Point(260, 43)
         Me.fdate.Name = "fdate"
         Me.fdate.Size = New System.Drawing.Size(167, 22)
@@ -67,6 +68,7 @@ Partial Class daily
         '
         Me.tdate.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
         Me.tdate.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.tdate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.tdate.Location = New System.Drawing.Point(260, 79)
         Me.tdate.Name = "tdate"
         Me.tdate.Size = New System.Drawing.Size(167, 22)

@@ -169,7 +169,7 @@ Public Class deposit_frm
             t_tel.Text = dgvSpec.Rows(e.RowIndex).Cells("dep_tel").Value.ToString
             t_fax.Text = dgvSpec.Rows(e.RowIndex).Cells("dep_fax").Value.ToString
             t_remark.Text = dgvSpec.Rows(e.RowIndex).Cells("remark").Value.ToString
-            t_date.Text = dgvSpec.Rows(e.RowIndex).Cells("dep_date").Value.ToString
+            t_date.Value = CDate(dgvSpec.Rows(e.RowIndex).Cells("dep_date").Value)
             t_depid.Text = dgvSpec.Rows(e.RowIndex).Cells("depid").Value.ToString
         End If
 

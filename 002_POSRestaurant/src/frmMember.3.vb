@@ -256,8 +256,9 @@ Partial Public Class frmMember
                 Old_memid = ObjGen.CheckNull(tbMember.Rows(0)("MemberID"), "")
                 txtCitizen.Text = ObjGen.CheckNull(tbMember.Rows(0)("IDCard"), "")
 
-                ' A null InitialID sets SelectedValue to "", which leaves no title selected.
-                txtTitle.SelectedValue = ObjGen.CheckNull(tbMember.Rows(0)("InitialID"), "")
+                ' The stored InitialID goes in as it is, a number like the list's values; a null one
+                ' matches no title and leaves none selected.
+                txtTitle.SelectedValue = tbMember.Rows(0)("InitialID")
                 txtName.Text = ObjGen.CheckNull(tbMember.Rows(0)("FullName"), "")
                 txtSex.Text = ObjGen.CheckNull(tbMember.Rows(0)("Sex"), "")
 
@@ -296,7 +297,7 @@ Partial Public Class frmMember
 
                 txtProvice.Text = ObjGen.CheckNull(tbMember.Rows(0)("Province"), "")
                 txtPostcode.Text = ObjGen.CheckNull(tbMember.Rows(0)("PostCode"), "")
-                txtBirthdate.Text = ObjGen.CheckNull(tbMember.Rows(0)("Birthday"), "")
+                txtBirthdate.Value = CDate(ObjGen.CheckNull(tbMember.Rows(0)("Birthday"), Now))
                 txtTel.Text = ObjGen.CheckNull(tbMember.Rows(0)("Telephone"), "")
 
                 tbx_email1.Text = ObjGen.CheckNull(tbMember.Rows(0)("M_Email"), "")
@@ -306,7 +307,7 @@ Partial Public Class frmMember
                 tbx_twister.Text = ObjGen.CheckNull(tbMember.Rows(0)("M_twister"), "")
                 tbx_remark.Text = ObjGen.CheckNull(tbMember.Rows(0)("M_other"), "")
 
-                txtRegisDay.Text = ObjGen.CheckNull(tbMember.Rows(0)("AdmitDate"), "")
+                txtRegisDay.Value = CDate(ObjGen.CheckNull(tbMember.Rows(0)("AdmitDate"), Now))
                 txtPeriod.Text = ObjGen.CheckNull(tbMember.Rows(0)("MemberDuration"), "")
                 txtMem.Text = ObjGen.CheckNull(tbMember.Rows(0)("MemberType"), "")
 

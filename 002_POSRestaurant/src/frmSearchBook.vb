@@ -101,7 +101,7 @@ Public Class frmSearchBook
             frmBooking.txtID.Text = A
             frmBooking.txtTbName.Text = B
             frmBooking.txtName.Text = C
-            frmBooking.dtpBDate.Text = D
+            frmBooking.dtpBDate.Value = CDate(D)
             ' D is the grid text written by ChgDate mode 1, so CDate must be able to parse it
             ' back. "hh" is the 12-hour hour and "tt" is the AM/PM designator, so 14:05 gives H
             ' "02", M "05" and Ship "PM".

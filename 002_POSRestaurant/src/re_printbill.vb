@@ -204,7 +204,7 @@ Public Class re_printbill
 
             If enableprint = "Y" Then
                 m_MessageMonitorThread = MessageMonitorThread2.GetInstance
-                m_MessageMonitorThread.Enqueue(New ThreadParms_Bill("บิลซ้ำ", "จ่าย", bilid_tbx.Text, t_disp.Text, t_disc.Text, tmp_total, bilcusid, bilcuslot, billttdis_m, bilttdisperM, IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Charge, 0), CInt(ShareValue.Vat_Percent), ShareValue.Bill_copy, ShareValue.Bill_language, ShareValue.Vat_Type, "", 0, 0, 0, 0, 0, 0, "", "", "", "", bilttdisp_amount, bilttdis_m_amount, 0, 0, fdate.Text))
+                m_MessageMonitorThread.Enqueue(New ThreadParms_Bill("บิลซ้ำ", "จ่าย", bilid_tbx.Text, t_disp.Text, t_disc.Text, tmp_total, bilcusid, bilcuslot, billttdis_m, bilttdisperM, IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), CInt(ShareValue.Vat_Percent), ShareValue.Bill_copy, ShareValue.Bill_language, ShareValue.Vat_Type, "", 0, 0, 0, 0, 0, 0, "", "", "", "", bilttdisp_amount, bilttdis_m_amount, 0, 0, fdate.Text))
                 MsgBox("สั่งพิมพ์เรียบร้อย")
             Else
                 MsgBox("เครื่องพิมพ์สำหรับพิมพ์รายงานไม่ได้ถูกติดตั้ง")

@@ -153,6 +153,10 @@ Public Class Session
         Dim dbOff = BitConverter.ToUInt16(m, 68), dbLen = BitConverter.ToUInt16(m, 70)
         Dim db = Encoding.Unicode.GetString(m, dbOff, dbLen * 2)
         If db = "" Then db = "pos_admin"
+        If Not Catalogs.Contains(db.ToLowerInvariant()) Then
+            ErrorToken(4060, "Cannot open database """ & db & """ requested by the login. The login failed.")
+            Done(&HFD, DoneError, 0, 0) : Flush() : Return
+        End If
         Try
             Open(db)
         Catch ex As Exception

@@ -2,7 +2,7 @@
 # Stand-in for Microsoft SQL Server: starts/stops PostgreSQL 15 (127.0.0.1:5433, own data folder) and the TDS server
 # (127.0.0.1:1433). Creates the database and loads 002_POSRestaurant/src/Database/*.sql through the stand-in when the
 # database is missing or those files changed. A second start while running does nothing.
-# Usage: start.sh start|stop   (TDS_STATE overrides the state folder, default /var/lib/sqlserver-standin)
+# Usage: start.sh start|stop|reset   (TDS_STATE overrides the state folder, default /var/lib/sqlserver-standin)
 set -e
 LC_COLLATE=C  # load the .sql files in byte order: pos_admin.sql before pos_admin_data.sql
 DIR=$(cd "$(dirname "$0")" && pwd)
@@ -14,6 +14,9 @@ OUT=$STATE/bin
 PSQL="psql -h 127.0.0.1 -p 5433 -U postgres -tA"
 asPg() { runuser -u postgres -- "$@"; }
 listening() { (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null; }
+
+# the starting data's printers belong to this machine
+here() { echo "update pos_admin.printmast set pcname = :'h'" | $PSQL -d sqlserver -v h="$(hostname)" >/dev/null; }
 
 case "${1:-start}" in
 start)
@@ -36,8 +39,7 @@ start)
     if [ -f "$STATE/sqlserver.pid" ]; then kill "$(cat "$STATE/sqlserver.pid")" 2>/dev/null || true; rm -f "$STATE/sqlserver.pid"; sleep 1; fi
     $PSQL -c "drop database if exists sqlserver" -c "create database sqlserver template template0 encoding 'UTF8'" >/dev/null
     if [ ${#files[@]} -eq 0 ] || dotnet "$OUT/SqlServer.dll" --load "${files[@]}"; then echo "$sum" >"$STATE/schema.md5"
-      # the starting data's printers belong to this machine
-      echo "update pos_admin.printmast set pcname = :'h'" | $PSQL -d sqlserver -v h="$(hostname)" >/dev/null
+      here
     else echo "schema load reported errors (see above)"; rm -f "$STATE/schema.md5"; exit 1; fi
   fi
   if ! listening; then
@@ -48,10 +50,21 @@ start)
   fi
   echo "SQL Server stand-in up on 127.0.0.1,1433 (PostgreSQL on 127.0.0.1:5433, logs in $STATE)"
   ;;
+reset)
+  # every table back to the starting data (the tests start each job from it)
+  $PSQL -d sqlserver >/dev/null <<'SQL'
+do $$ declare r record; begin
+  for r in select schemaname, tablename from pg_tables where schemaname in ('pos_admin', 'pos_admin_report', 'printserver') loop
+    execute format('truncate %I.%I restart identity cascade', r.schemaname, r.tablename);
+  end loop;
+end $$;
+SQL
+  dotnet "$OUT/SqlServer.dll" --load "$ROOT"/002_POSRestaurant/src/Database/*_data.sql >/dev/null && here
+  ;;
 stop)
   if [ -f "$STATE/sqlserver.pid" ]; then kill "$(cat "$STATE/sqlserver.pid")" 2>/dev/null || true; rm -f "$STATE/sqlserver.pid"; fi
   if [ -f "$PGDATA/PG_VERSION" ]; then asPg "$PGBIN/pg_ctl" -D "$PGDATA" -m fast stop >/dev/null 2>&1 || true; fi
   echo "SQL Server stand-in stopped"
   ;;
-*) echo "usage: $0 start|stop"; exit 2 ;;
+*) echo "usage: $0 start|stop|reset"; exit 2 ;;
 esac

@@ -1,4 +1,5 @@
 Imports POS_Restaurant
+Imports System.Windows.Forms
 Imports POS_Restaurant.My.MyProject
 
 ''' <summary>Checking the bill, payment, cancel, reprint, drawer, float, deposits, bottles, invoices.</summary>
@@ -27,11 +28,82 @@ Public Class BillTests
         Next
     End Sub
 
-    Private Shared Sub Keypad(ByVal value As String)
-        Ui.OnDialog(Of Calculator)(Sub(c)
-                                       c.TextBox1.Text = value
-                                       Ui.Click(c, "Button3")
-                                   End Sub)
+    ''' <summary>Answers the next Calculator with value; a wrong first try is refused by its own check first.</summary>
+    Private Shared Sub Keypad(ByVal value As String, Optional ByVal wrongFirst As String = Nothing)
+        Ui.OnDialog(Of Calculator)(Sub(c) c.BeginInvoke(Sub()
+                                                             If wrongFirst IsNot Nothing Then
+                                                                 c.TextBox1.Text = wrongFirst
+                                                                 Ui.Click(c, "Button3")
+                                                             End If
+                                                             c.TextBox1.Text = value
+                                                             Ui.Click(c, "Button3")
+                                                         End Sub))
+    End Sub
+
+    Private Shared Sub Money(ByVal value As String)
+        Ui.OnDialog(Of casheir_calculator)(Sub(c)
+                                               c.TextBox1.Text = value
+                                               Ui.Click(c, "Button3")
+                                           End Sub)
+    End Sub
+
+    ''' <summary>Pays table 7's bill in cash through Order_frm «รับชำระ» and Casheir1366 «รับเงิน».</summary>
+    Private Shared Sub PayCash(ByVal cash As String)
+        Forms.Order_frm.tb_name = Tbl
+        Forms.Order_frm.Show()
+        Ui.Click(Forms.Order_frm, "Button8")
+        Money(cash) : Ui.Click(Forms.Casheir1366, "B_Cash")
+        Ui.Click(Forms.Casheir1366, "B_Recieve")
+    End Sub
+
+    Private Shared Function PrintedSince(ByVal before As Integer, ByVal text As String) As String
+        Dim printed As String = ""
+        For i As Integer = 1 To 40
+            printed = Pos.Printed("BillPrinter").Substring(before)
+            If printed.Contains(text) Then Exit For
+            Threading.Thread.Sleep(250)
+        Next
+        Return printed
+    End Function
+
+    Private Shared failure As Exception
+
+    ''' <summary>Works a modal screen once it is up (after the handler that found it returns, so the
+    ''' screen's own dialogs and message boxes are answered too); a failed assert closes it.</summary>
+    Private Shared Sub OnModal(Of T As Form)(ByVal work As Action(Of T))
+        failure = Nothing
+        Ui.OnDialog(Of T)(Sub(f) f.BeginInvoke(Sub()
+                                                   Try
+                                                       work(f)
+                                                   Catch ex As Exception
+                                                       failure = ex
+                                                       f.Close()
+                                                   End Try
+                                               End Sub))
+    End Sub
+
+    Private Shared Sub Check()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
+    End Sub
+
+    ''' <summary>Picks the first reason of the Reason screen, or none (its close button).</summary>
+    Private Shared Sub PickReason(Optional ByVal none As Boolean = False)
+        Ui.OnDialog(Of Reason)(Sub(r) r.BeginInvoke(Sub()
+                                                         If none Then Ui.Click(r, "Button2") Else CType(r.Panel2.Controls(0), Button).PerformClick()
+                                                     End Sub))
+    End Sub
+
+    ''' <summary>A user's click on a grid row.</summary>
+    Private Shared Sub ClickRow(ByVal grid As DataGridView, ByVal row As Integer)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, row)})
+    End Sub
+
+    ''' <summary>Bills table 7 through Order_frm «เช็คบิล» and Order_Bill «พิมพ์บิล».</summary>
+    Private Shared Sub CheckBill()
+        Forms.Order_frm.tb_name = Tbl
+        Forms.Order_frm.Show()
+        Ui.Click(Forms.Order_frm, "Button7")
+        Ui.Click(Forms.Order_Bill, "bt_Bill")
     End Sub
 
     Private Shared Sub Supervisor(ByVal pin As String)
@@ -74,17 +146,417 @@ Public Class BillTests
                        Ui.Click(b, "bt_Bill")
                    End Sub)
             Dim r As DataRow = Bill()
-            Assert.Equal(240D, r("bilbeforetotal"))
+            Assert.Equal(240D, CDec(r("bilbeforetotal")))
             ' Net 196 plus 10 % service charge on the discounted net (19, rounded down).
-            Assert.Equal(215D, r("biltotal"))
-            Assert.Equal(19D, r("SV_value"))
-            Assert.Equal(10D, r("ServiceCharge"))
-            Assert.Equal(0D, r("Vateexc"))
-            Assert.Equal(24D, r("bildiscountp_amount"))
+            Assert.Equal(215D, CDec(r("biltotal")))
+            Assert.Equal(19D, CDec(r("SV_value")))
+            Assert.Equal(10D, CDec(r("ServiceCharge")))
+            Assert.Equal(0D, CDec(r("Vateexc")))
+            Assert.Equal(24D, CDec(r("bildiscountp_amount")))
             Dim lines As DataTable = Pos.Query("pos_admin", "select ordfnamesp, ordstat, ordbill from ordtrans where ordtableno = @p0 order by ordid", Tbl)
             Assert.Equal({"บิล", "บิล", "ส่ง"}, lines.Rows.Cast(Of DataRow).Select(Function(x) CStr(x("ordstat"))).ToArray())
             Assert.Equal(r("billid"), lines.Rows(0)("ordbill"))
             Assert.Equal(2, Ui.Messages.Count)
+        Finally
+            Pos.Query("pos_admin", "update fodmast set fodprom = 0; update empmast set Dis_Percent = 0, Dis_Cash = 0")
+        End Try
+    End Sub
+    <Fact>
+    Public Sub TakePayment_CardVoucherDebtDepositCash_PostsPaymentAccountReceiptAndFreesTable()
+        Ui.Reset()
+        SeedTable("ข้าวผัดกุ้ง", 2, 120, "ชาเย็น", 1, 35)
+        Pos.Query("pos_admin", "update tblsetting set s_value2 = 'Y' where function_name = 'port'; delete from debt_detail where dept_owner = N'คุณสมชาย'")
+        Dim printedBefore As Integer = Pos.Printed("BillPrinter").Length
+        Try
+            Ui.Run(Sub()
+                       Pos.LogInAs(Pos.ManagerPin)
+                       CheckBill()
+                       Forms.Order_frm.tb_name = Tbl
+                       Forms.Order_frm.Show()
+                       Ui.Click(Forms.Order_frm, "Button8")
+                   End Sub)
+            Dim billid As Integer = Bill()("billid")
+            Ui.Run(Sub()
+                       Dim c As Casheir1366 = Forms.Casheir1366
+                       Assert.True(c.Visible)
+                       Assert.Equal("170.00", c.t_total.Text)
+                       ' Nothing received yet: refused.
+                       Ui.Click(c, "B_Recieve")
+                       Assert.Contains("ยังไม่ระบุยอดเงิน", Ui.Messages.Last())
+                       Keypad("4111111111111111", "4111") : Money("100")
+                       Ui.Click(c, "B_Credit")
+                       Money("20") : Ui.Click(c, "B_Gif")
+                       Ui.OnDialog(Of dept_name)(Sub(d)
+                                                     d.TextBox1.Text = "คุณสมชาย"
+                                                     Ui.Click(d, "Button1")
+                                                 End Sub)
+                       Money("10") : Ui.Click(c, "debt_btn")
+                       Money("10") : Ui.Click(c, "dep_btn")
+                       Money("100") : Ui.Click(c, "B_Cash")
+                       Assert.Equal("240.00", c.t_rtotal.Text)
+                       Assert.Equal(70D, CDec(c.t_rnet.Text))
+                       Ui.Click(c, "B_Recieve")
+                   End Sub)
+            Dim r As DataRow = Bill()
+            Assert.Equal("จ่าย", r("bilstatus"))
+            Assert.Equal(100D, CDec(r("billcash_receive")))
+            Assert.Equal(100D, CDec(r("billcredit_receive")))
+            Assert.Equal("4111111111111111", r("bilcreditno"))
+            Assert.Equal("VISA", r("credit_type"))
+            Assert.Equal(20D, CDec(r("billvoucher_receive")))
+            Assert.Equal(10D, CDec(r("debt_amount")))
+            Assert.Equal(10D, CDec(r("deposit_amount")))
+            Assert.Equal("คุณสมชาย", r("dept_owner"))
+            Assert.Equal(70D, CDec(r("bilchng")))
+            Assert.Equal("Y", r("cashopen"))
+            Assert.Equal(10D, CDec(Pos.Scalar("select deposit_amount from debt_detail where billid = @p0 and dept_owner = N'คุณสมชาย'", billid)))
+            Assert.Equal(0, CInt(Pos.Scalar("select count(*) from ordtrans where ordtableno = @p0 and ordstat <> N'จ่าย'", Tbl)))
+            Assert.Equal(170D, CDec(Pos.Scalar("select Amount from Accounting where Remark = @p0", "หมายเลขบิล :" & billid)))
+            Assert.Equal(0, CInt(Pos.Scalar("select count(*) from trn_open_table where tableno = @p0", Tbl)))
+            Assert.Contains("กรุณาระบุหมายเลขบัตรเครดิต 16 หลัก", Ui.Messages)
+            Dim printed As String = ""
+            For i As Integer = 1 To 40
+                printed = Pos.Printed("BillPrinter").Substring(printedBefore)
+                If printed.Contains("ยอดที่ต้องชำระ") Then Exit For
+                Threading.Thread.Sleep(250)
+            Next
+            Assert.Contains("[DRAWER]", printed)
+            ' The receipt shows the bill's own service charge: 155 + 15 = 170.
+            Assert.Matches("ค่าอาหาร-เครื่องดื่ม:\s+155\.00", printed)
+            Assert.Matches("Service Charge\s+:\s+15\.00", printed)
+            Assert.Matches("ยอดที่ต้องชำระ\s+:\s+170\.00", printed)
+            Assert.Matches("เงินทอน\s+:\s+70\.00", printed)
+        Finally
+            Pos.Query("pos_admin", "update tblsetting set s_value2 = 'N' where function_name = 'port'")
+        End Try
+    End Sub
+    <Fact>
+    Public Sub CancelBill_WithReason_PutsLinesBackAndFreesTable()
+        Ui.Reset()
+        SeedTable("ผัดไทย", 1, 50, "น้ำเปล่า", 2, 30)
+        Ui.Run(Sub()
+                   Pos.LogInAs(Pos.ManagerPin)
+                   CheckBill()
+                   Forms.Order_frm.tb_name = Tbl
+                   Forms.Order_frm.Show()
+                   Ui.Click(Forms.Order_frm, "Button9")
+                   Dim c As Order_Bill_Cancel = Forms.Order_Bill_Cancel
+                   Assert.Equal(2, c.DataGrid_list.Rows.Count)
+                   ' No reason given: nothing happens.
+                   PickReason(none:=True)
+                   Ui.Click(c, "b_submit")
+                   Assert.True(c.Visible)
+                   PickReason()
+                   Ui.Click(c, "b_submit")
+               End Sub)
+        Dim r As DataRow = Bill()
+        Assert.Equal("ยกเลิก", r("bilstatus"))
+        Assert.Equal("ออกบิลผิด", r("bilcclrs"))
+        Assert.Equal("52001", r("bilcclnm"))
+        Assert.Equal(0, CInt(Pos.Scalar("select count(*) from ordtrans where ordtableno = @p0 and ordstat <> N'ส่ง'", Tbl)))
+        Assert.Equal(0, CInt(Pos.Scalar("select count(*) from trn_open_table where tableno = @p0", Tbl)))
+    End Sub
+
+    <Fact>
+    Public Sub OpenCashDrawer_WithReasonAndAmount_RecordsAndKicksDrawer()
+        Ui.Reset()
+        Pos.Query("pos_admin", "delete from opncashdrawer where Amount = 432; delete from Accounting where Amount = 432")
+        Dim printedBefore As Integer = Pos.Printed("BillPrinter").Length
+        Try
+            ' Drawer switched off in the settings: refused.
+            Ui.Run(Sub()
+                       Pos.LogInAs(Pos.ManagerPin)
+                       Forms.MainMenu.Show()
+                       Ui.Click(Forms.MainMenu, "Button10")
+                   End Sub)
+            Assert.Contains("ไม่สามารถเปิดลิ้นชักได้", Ui.Messages.Last())
+            Pos.Query("pos_admin", "update tblsetting set s_value2 = 'Y' where function_name = 'port'")
+            Ui.Run(Sub()
+                       Pos.LogInAs(Pos.ManagerPin)
+                       PickReason() : Money("432")
+                       Ui.Click(Forms.MainMenu, "Button10")
+                   End Sub)
+        Finally
+            Pos.Query("pos_admin", "update tblsetting set s_value2 = 'N' where function_name = 'port'")
+        End Try
+        Dim d As DataRow = Pos.Query("pos_admin", "select * from opncashdrawer where Amount = 432").Rows(0)
+        Assert.Equal("แลกเงินทอน", d("reason"))
+        Assert.Equal(52001, CInt(d("byuser")))
+        Dim a As DataRow = Pos.Query("pos_admin", "select * from Accounting where Amount = 432").Rows(0)
+        Assert.Equal("P", a("Acc_type"))
+        Assert.Equal("แลกเงินทอน", a("ItemName"))
+        Assert.Contains("[DRAWER]", Pos.Printed("BillPrinter").Substring(printedBefore))
+    End Sub
+
+    <Fact>
+    Public Sub MoneyOfDay_KeyedOnCalculator_IsSavedForThePosDate()
+        Ui.Reset()
+        Pos.Query("pos_admin", "delete from money_of_day")
+        OnModal(Of moneyofday)(Sub(m)
+                                   ' The keypad's exit keeps what was there.
+                                   Dim before As String = m.t_money.Text
+                                   Ui.OnDialog(Of Calculator)(Sub(c) c.BeginInvoke(Sub() Ui.Click(c, "Button2")))
+                                   Ui.Click(m, "Button1")
+                                   Assert.Equal(before, m.t_money.Text)
+                                   Keypad("1500.50")
+                                   Ui.Click(m, "Button1")
+                                   Assert.Equal("1500.50", m.t_money.Text)
+                                   Ui.Click(m, "ToolStripButton2")
+                               End Sub)
+        Ui.Run(Sub()
+                   Pos.LogInAs(Pos.ManagerPin)
+                   Forms.MainMenu.Show()
+                   Ui.Click(Forms.MainMenu, "Button11")
+               End Sub)
+        Check()
+        Dim r As DataRow = Pos.Query("pos_admin", "select * from money_of_day").Rows(0)
+        Assert.Equal(1500.5D, CDec(r("u_money")))
+        Assert.Equal(Date.Today, CDate(r("u_date")))
+    End Sub
+
+    <Fact>
+    Public Sub Deposits_NewEditDelete()
+        Ui.Reset()
+        Pos.Query("pos_admin", "delete from tbl_dep where dep_tel in ('0811111111', '0822222222')")
+        OnModal(Of deposit_frm)(Sub(f)
+                                    ' No name: refused.
+                                    f.t_surname.Text = "ใจดี" : f.t_amount.Text = "500" : f.t_tel.Text = "0811111111"
+                                    Ui.Click(f, "ToolStripButton1")
+                                    Assert.Contains("โปรดระบุชื่อผู้วางมัดจำ", Ui.Messages.Last())
+                                    f.t_name.Text = "สมหญิง"
+                                    Ui.Click(f, "ToolStripButton1")
+                                    f.t_name.Text = "สมปอง" : f.t_surname.Text = "รักดี" : f.t_amount.Text = "300" : f.t_tel.Text = "0822222222"
+                                    Ui.Click(f, "ToolStripButton1")
+                                    Assert.Equal("สมปอง", f.dgvSpec.Rows(0).Cells("dep_name").Value)
+                                    ClickRow(f.dgvSpec, 1)
+                                    Assert.Equal("สมหญิง", f.t_name.Text)
+                                    f.t_amount.Text = "700"
+                                    Ui.Click(f, "ToolStripButton2")
+                                    ClickRow(f.dgvSpec, 0)
+                                    Ui.Click(f, "ToolStripButton3")
+                                    Ui.Click(f, "ToolStripButton4")
+                                End Sub)
+        Ui.Run(Sub()
+                   Pos.LogInAs(Pos.ManagerPin)
+                   Forms.MainMenu.Show()
+                   Ui.Click(Forms.MainMenu, "Button13")
+               End Sub)
+        Check()
+        Dim t As DataTable = Pos.Query("pos_admin", "select * from tbl_dep where dep_tel in ('0811111111', '0822222222')")
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal("สมหญิง", t.Rows(0)("dep_name"))
+        Assert.Equal(700D, CDec(t.Rows(0)("dep_amount")))
+    End Sub
+    <Fact>
+    Public Sub ReprintBill_PaidBillOfThePosDate_GoesToTheBillPrinter()
+        Ui.Reset()
+        SeedTable("ต้มยำกุ้ง", 1, 120)
+        Dim printedBefore As Integer = Pos.Printed("BillPrinter").Length
+        ' Bill printing on (as the print settings screen sets it): LoginPG then starts the bill queue.
+        ShareValue.SetParameter("Bill_Print", "Y")
+        Try
+            Ui.Run(Sub()
+                       Pos.LogInAs(Pos.ManagerPin)
+                       CheckBill()
+                       PayCash("200")
+                   End Sub)
+            Dim billid As Integer = Bill()("billid")
+            OnModal(Of re_printbill)(Sub(f)
+                                         ' No bill chosen: refused.
+                                         Ui.Click(f, "ToolStripButton1")
+                                         Assert.Contains("โปรดเลือก Bill id ก่อน", Ui.Messages.Last())
+                                         f.bilid_tbx.SelectedItem = f.bilid_tbx.Items.Cast(Of Object).First(Function(x) x.ToString() = billid.ToString())
+                                         Assert.Equal(1, f.DataGrid_list.Rows.Count)
+                                         Ui.Click(f, "ToolStripButton1")
+                                         Assert.Contains("สั่งพิมพ์เรียบร้อย", Ui.Messages.Last())
+                                         Ui.Click(f, "ToolStripButton3")
+                                     End Sub)
+            Ui.Run(Sub()
+                       Forms.MainMenu.Show()
+                       Ui.Click(Forms.MainMenu, "Button14")
+                   End Sub)
+            Check()
+            Dim printed As String = PrintedSince(printedBefore, "ต้มยำกุ้ง")
+            Assert.Contains("ต้มยำกุ้ง", printed)
+            Assert.Contains("132.00", printed)
+        Finally
+            ShareValue.SetParameter("Bill_Print", "N")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BottleKeeping_KeepFindAndHandBack()
+        Ui.Reset()
+        Pos.Query("pos_admin", "delete from Alcohol where DepositsName = N'คุณวิชัย'")
+        ' MainMenu keeps «รับฝากเหล้า» disabled (Show_alcohol = "N"); the screen itself is opened as its handler does.
+        OnModal(Of frmAlcohol_Deposits)(Sub(f)
+                                            Ui.Click(f, "ToolStripButton1")
+                                            f.txtBrand.Text = "Black Label"
+                                            ' No depositor: refused.
+                                            Ui.Click(f, "ToolStripButton2")
+                                            Assert.Contains("ชื่อผู้ฝาก", Ui.Messages.Last())
+                                            f.txtName.Text = "คุณวิชัย" : f.txtQuantity.Text = "0.5"
+                                            Ui.Click(f, "ToolStripButton2")
+                                            Assert.Contains("เพิ่มข้อมูลใหม่เรียบร้อย", Ui.Messages.Last())
+                                            OnModal(Of frmAllist)(Sub(l)
+                                                                      l.rbName.Checked = True
+                                                                      l.txtData.Text = "วิชัย"
+                                                                      Ui.Click(l, "Button2")
+                                                                      Assert.Equal(1, l.dgvAllist.Rows.Count)
+                                                                      ClickRow(l.dgvAllist, 0)
+                                                                  End Sub)
+                                            Ui.Click(f, "ToolStripButton6")
+                                            Assert.Equal("Black Label", f.txtBrand.Text)
+                                            Assert.True(f.BtnRe.Enabled)
+                                            Ui.Click(f, "BtnRe")
+                                            Ui.Click(f, "ToolStripButton5")
+                                        End Sub)
+        Ui.Run(Sub()
+                   Pos.LogInAs(Pos.ManagerPin)
+                   Forms.MainMenu.Show()
+                   Assert.False(Forms.MainMenu.Button22.Enabled)
+                   Forms.MainMenu.Hide()
+                   Forms.frmAlcohol_Deposits.ShowDialog()
+               End Sub)
+        Check()
+        Dim r As DataRow = Pos.Query("pos_admin", "select * from Alcohol where DepositsName = N'คุณวิชัย'").Rows(0)
+        Assert.Equal("Y", r("Re_Status"))
+        Assert.Equal(0.5D, CDec(r("quantity")))
+        Assert.Equal(Date.Today.AddDays(CInt(ShareValue.Time_deposits)), CDate(r("ExpirationDate")).Date)
+        Assert.False(IsDBNull(r("ReceiveDate")))
+    End Sub
+
+    <Fact>
+    Public Sub TaxInvoice_ForAPaidBillAndAMember_IsSavedAndPrinted()
+        Ui.Reset()
+        SeedTable("ข้าวผัดกุ้ง", 1, 60)
+        If CInt(Pos.Scalar("select count(*) from Initial")) = 0 Then Pos.Query("pos_admin", "insert into Initial (InitialName) values (N'นาย')")
+        Pos.Query("pos_admin", "delete from Member where MemberID = 'C99001'; " &
+                  "insert into Member (MemberID, InitialID, FullName, Address, Province, PostCode, Telephone, Expiredate) " &
+                  "select 'C99001', min(InitialID), N'บริษัท ทดสอบ จำกัด', N'9 ถนนสุขุมวิท', N'กรุงเทพมหานคร', '10110', '021234567', '2099-01-01' from Initial")
+        Dim printedBefore As Integer = Pos.Printed("BillPrinter").Length
+        Ui.Run(Sub()
+                   Pos.LogInAs(Pos.ManagerPin)
+                   CheckBill()
+                   PayCash("100")
+               End Sub)
+        Dim billid As Integer = Bill()("billid")
+        Pos.Query("pos_admin", "delete from Invoice where billid = @p0", billid)
+        OnModal(Of frmInvoice)(Sub(f)
+                                   ' No bill chosen: refused.
+                                   Ui.Click(f, "ToolStripButton1")
+                                   Assert.Contains("กรุณาระบุหมายเลขบิล", Ui.Messages.Last())
+                                   f.bilid_tbx.SelectedItem = f.bilid_tbx.Items.Cast(Of Object).First(Function(x) x.ToString() = billid.ToString())
+                                   OnModal(Of frmMemberList2)(Sub(l) ClickRow(l.dgvmember2, l.dgvmember2.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("MemberID").Value) = "C99001").Index))
+                                   Ui.Click(f, "ToolStripButton3")
+                                   Assert.Equal("บริษัท ทดสอบ จำกัด", f.txtName.Text)
+                                   Ui.Click(f, "ToolStripButton1")
+                               End Sub)
+        Ui.Run(Sub()
+                   Forms.MainMenu.Show()
+                   Ui.Click(Forms.MainMenu, "Button21")
+               End Sub)
+        Check()
+        Assert.Contains("สั่งพิมเรียบร้อย", Ui.Messages)
+        Assert.Equal("C99001", Pos.Scalar("select memid from Invoice where billid = @p0", billid))
+        Dim printed As String = PrintedSince(printedBefore, "บริษัท ทดสอบ จำกัด")
+        Assert.Contains("บริษัท ทดสอบ จำกัด", printed)
+        Assert.Contains("66.00", printed)
+    End Sub
+    ''' <summary>Food 240, cash discount 40 (net 200): the bill's service charge and VAT follow the
+    ''' settings, and the payment, the sales entry and the receipt carry the bill's amounts.</summary>
+    <Theory>
+    <InlineData("Y", "D", "I", "N", "D", 220, 20, 0)>
+    <InlineData("Y", "T", "I", "N", "D", 224, 24, 0)>
+    <InlineData("N", "D", "E", "Y", "D", 214, 0, 14)>
+    <InlineData("Y", "T", "E", "Y", "T", 240, 24, 16)>
+    <InlineData("N", "D", "I", "Y", "D", 200, 0, 0)>
+    Public Sub BillPaymentReceipt_AgreeUnderServiceAndVatSettings(ByVal sv As String, ByVal svCal As String, ByVal vatType As String, ByVal invoice As String, ByVal vatCal As String,
+                                                                  ByVal total As Integer, ByVal svAmount As Integer, ByVal vatAmount As Integer)
+        Ui.Reset()
+        SeedTable("ข้าวผัดกุ้ง", 2, 120, "ต้มยำกุ้ง", 1, 120)
+        Pos.Query("pos_admin", "update empmast set Dis_Cash = 100 where Emp_ID = 52001")
+        Dim printedBefore As Integer = Pos.Printed("BillPrinter").Length
+        Dim saved() As String = {ShareValue.SV_Charge, ShareValue.SV_cal, ShareValue.Vat_Type, ShareValue.show_invoice, ShareValue.Vat_cal}
+        ShareValue.SetParameter("SV_Charge", sv) : ShareValue.SetParameter("SV_cal", svCal)
+        ShareValue.SetParameter("Vat_Type", vatType) : ShareValue.SetParameter("Vat_cal", vatCal)
+        ShareValue.show_invoice = invoice
+        Try
+            Ui.Run(Sub()
+                       Pos.LogInAs(Pos.ManagerPin)
+                       Forms.Order_frm.tb_name = Tbl
+                       Forms.Order_frm.Show()
+                       Ui.Click(Forms.Order_frm, "Button7")
+                       Keypad("40")
+                       Ui.Click(Forms.Order_Bill, "Button2")
+                       Ui.Click(Forms.Order_Bill, "bt_Bill")
+                   End Sub)
+            Dim b As DataRow = Bill()
+            Assert.Equal(240D, CDec(b("bilbeforetotal")))
+            Assert.Equal(40D, CDec(b("bildiscountc")))
+            Assert.Equal(CDec(total), CDec(b("biltotal")))
+            Assert.Equal(CDec(svAmount), CDec(b("SV_value")))
+            Assert.Equal(CDec(vatAmount), CDec(b("Vat_Value")))
+            Assert.Equal(If(invoice = "Y", 7D, 0D), CDec(b("Vateexc")))
+            Ui.Run(Sub() PayCash(CStr(total)))
+            b = Bill()
+            Assert.Equal("จ่าย", b("bilstatus"))
+            Assert.Equal(0D, CDec(b("bilchng")))
+            Assert.Equal(CDec(total), CDec(Pos.Scalar("select Amount from Accounting where Remark = @p0", "หมายเลขบิล :" & b("billid"))))
+            Dim printed As String = PrintedSince(printedBefore, "เงินทอน")
+            Assert.Matches("ยอดที่ต้องชำระ\s+:\s+" & total & "\.00", printed)
+            Assert.Matches("ส่วนลดเงินสด\s*:\s+40\.00", printed)
+            If sv = "Y" Then Assert.Matches("Service Charge\s+:\s+" & svAmount & "\.00", printed) Else Assert.DoesNotContain("Service Charge", printed)
+            If vatType = "E" Then Assert.Matches("ภาษีมูลค่าเพิ่ม\s+:\s+" & vatAmount & "\.00", printed)
+        Finally
+            ShareValue.SetParameter("SV_Charge", saved(0)) : ShareValue.SetParameter("SV_cal", saved(1))
+            ShareValue.SetParameter("Vat_Type", saved(2)) : ShareValue.show_invoice = saved(3) : ShareValue.SetParameter("Vat_cal", saved(4))
+            Pos.Query("pos_admin", "update empmast set Dis_Cash = 0")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Discounts_CappedPerFoodAndByTotal_FreeBillPaysNothing()
+        Ui.Reset()
+        SeedTable("ข้าวผัดกุ้ง", 2, 120, "ต้มยำกุ้ง", 1, 120)
+        Pos.Query("pos_admin", "update fodmast set fodprom = 5 where fodname = N'ข้าวผัดกุ้ง'; update fodmast set fodprom = 50 where fodname = N'ต้มยำกุ้ง'; " &
+                  "update empmast set Dis_Percent = 100, Dis_Cash = 1000 where Emp_ID = 52001")
+        Try
+            Ui.Run(Sub()
+                       Pos.LogInAs(Pos.ManagerPin)
+                       Forms.Order_frm.tb_name = Tbl
+                       Forms.Order_frm.Show()
+                       Ui.Click(Forms.Order_frm, "Button7")
+                       Dim b As Order_Bill = Forms.Order_Bill
+                       ' 10 %: the fried rice gives at most its 5 % (6), the soup 10 % (12).
+                       Keypad("10") : Ui.Click(b, "Button1")
+                       Assert.Equal("222.00", b.t_net.Text)
+                       Assert.Equal("18", b.TextBox1.Text)
+                       ' A member's 20 % comes first (fried rice still capped at 5 %): member 6 + 24, other 12.
+                       b.Label5.Text = "20" : b.CalDiscount()
+                       Assert.Equal("198.00", b.t_net.Text)
+                       Assert.Equal("12", b.TextBox1.Text)
+                       Assert.Equal("30", b.TextBox2.Text)
+                       b.Label5.Text = "0" : b.CalDiscount()
+                       ' Over 100 % or over the food total: refused, nothing changes.
+                       Keypad("150") : Ui.Click(b, "Button1")
+                       Keypad("300") : Ui.Click(b, "Button2")
+                       Assert.Equal("10", b.t_disper.Text)
+                       Assert.Equal("0.00", b.t_discash.Text)
+                       ' Percent and cash together over the food total: both cleared.
+                       Keypad("230") : Ui.Click(b, "Button2")
+                       Assert.Equal("240.00", b.t_net.Text)
+                       Assert.Equal("0", b.t_discash.Text)
+                       Ui.Click(b, "Button4")
+                       Assert.Equal("0", b.t_net.Text)
+                       Ui.Click(b, "bt_Bill")
+                   End Sub)
+            Assert.Contains("ไม่สามารถให้ส่วนลดเกิน 100 %", Ui.Messages)
+            Assert.Contains("ไม่สามารถให้ส่วนลดเกินราคาอาหาร", Ui.Messages)
+            Dim r As DataRow = Bill()
+            Assert.Equal(0D, CDec(r("biltotal")))
+            Assert.Equal(240D, CDec(r("bildiscountc")))
+            Assert.Equal("Y", r("freebill"))
         Finally
             Pos.Query("pos_admin", "update fodmast set fodprom = 0; update empmast set Dis_Percent = 0, Dis_Cash = 0")
         End Try

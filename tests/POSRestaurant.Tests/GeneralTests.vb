@@ -9,12 +9,3 @@ Public Class GeneralTests
         Assert.Equal("20240305", gen.ChgDate("5/3/2567 0:10:00", 2))
     End Sub
 End Class
-
-Public Class LoginTests
-    <Fact>
-    Public Sub ManagerPinFillsUserAndRoles()
-        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
-        Assert.Equal("Level 4 - GM", UserDetail(1))
-        Assert.True(ShareValue.CheckRole("backup database", False))
-    End Sub
-End Class

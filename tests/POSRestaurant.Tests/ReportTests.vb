@@ -19,9 +19,9 @@ Public Class ReportTests
             Pos.Query("pos_admin", "delete from " & t)
             Pos.Query("pos_admin_report", "delete from " & t)
         Next
-        Dim b1 As Integer = Sale("1", {{"ข้าวผัดกุ้ง", 2}, {"ชาเย็น", 1}, {"ผัดไทย", 1}}, 155, 16, 171, 200, 0, "")
-        Dim b2 As Integer = Sale("2", {{"ต้มยำกุ้ง", 1}, {"น้ำเปล่า", 2}}, 150, 15, 165, 0, 165, "VISA")
-        Dim b3 As Integer = Sale("3", {{"ผัดไทย", 1}}, 50, 5, 55, -1, 0, "")
+        Sale("1", {{"ข้าวผัดกุ้ง", 2}, {"ชาเย็น", 1}, {"ผัดไทย", 1}}, 155, 200, 0, "")
+        Sale("2", {{"ต้มยำกุ้ง", 1}, {"น้ำเปล่า", 2}}, 150, 0, 165, "VISA")
+        Sale("3", {{"ผัดไทย", 1}}, 50, -1, 0, "")
     End Sub
 
     ''' <summary>
@@ -30,9 +30,12 @@ Public Class ReportTests
     ''' the bill (Order_Bill_Cancel). A third item on table 1 is cancelled before the bill
     ''' (Order_frm.7.vb).
     ''' </summary>
-    Private Shared Function Sale(ByVal table As String, ByVal items(,) As Object, ByVal total As Decimal, ByVal sv As Integer,
-                                 ByVal net As Decimal, ByVal cash As Decimal, ByVal credit As Decimal, ByVal card As String) As Integer
+    Private Shared Function Sale(ByVal table As String, ByVal items(,) As Object, ByVal total As Decimal,
+                                 ByVal cash As Decimal, ByVal credit As Decimal, ByVal card As String) As Integer
         Dim billid As Integer
+        ' Order_Bill.5.vb with SV_Charge "Y" and show_invoice "N": service is 10% rounded down, no VAT.
+        Dim sv As Integer = Math.Floor(total * 10 / 100)
+        Dim net As Decimal = total + sv
         Ui.Run(Sub()
                    For i As Integer = 0 To items.GetUpperBound(0)
                        Dim f As DataRow = Pos.Query("pos_admin", "select fodid, fodprice, fodname_eng from fodmast where fodname = @p0", items(i, 0)).Rows(0)
@@ -43,7 +46,8 @@ Public Class ReportTests
                        End If
                    Next
                    Acc.ExecNonquery("Update ordtrans set ordtrans.ordstat = 'ครัว' where  ordstat = 'ปกติ' and ordbillto = '" & table & "' and  ordbillto_lotid= 0 ")
-                   Assert.True(Acc.NewBill(billid, table, 0, total, net, 0, 0, 0, "0000000", 0, 10, 7, "D", "D", sv, Math.Round(net * 7 / 107), 0, 0))
+                   Assert.True(Acc.NewBill(billid, table, 0, total, net, 0, 0, 0, "0000000", 0, 10, 0, "D", "D", sv, 0, 0, 0))
+                   Acc.ExecNonquery("Update ordtrans set Real_commission = 0 , dis_percent = 0, dis_member = 0  where ordstat in ('ส่ง','ครัว') and ordbillto = '" & table & "'")
                    Acc.ExecNonquery("Update ordtrans set ordbill = " & billid & " , ordstat = 'บิล' ,memo1 = 'สั่งเช็คบิลก่อนออกของ' where ordstat = 'ครัว' and ordbillto = '" & table & "'")
                    If cash < 0 Then
                        Acc.ExecNonquery("update billctrl SET billctrl.bilstatus = 'ยกเลิก', bilcclrs = 'ลูกค้าเปลี่ยนใจ', bilccldt = '" & New General().ChgDate(CStr(Now), 0) & "',  bilcclnm = '" & UserDetail(0) & "' WHERE billid = " & billid)
@@ -55,6 +59,21 @@ Public Class ReportTests
                End Sub)
         Return billid
     End Function
+
+    ''' <summary>Types path into the report's save dialog once it shows and presses its Save button.</summary>
+    Friend Shared Sub SaveAs(ByVal dialog As SaveFileDialog, ByVal path As String)
+        IO.File.Delete(path)
+        Dim save As Button = CType(GetType(FileDialog).GetField("openSaveButton", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog), Button)
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               If save.Visible Then
+                                   t.Stop()
+                                   CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog), ComboBox).Text = path
+                                   save.PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+    End Sub
 
     ''' <summary>The rows each Crystal viewer on a form shows.</summary>
     Friend Shared Function Shown(ByVal f As Control) As List(Of DataTable)
@@ -69,36 +88,225 @@ Public Class ReportTests
         Return r
     End Function
 
+    ''' <summary>
+    ''' Exports copy Application.StartupPath\Template\*.xls. Under the test host that is the host's own
+    ''' folder, so the templates built next to the program are put there once.
+    ''' </summary>
+    Private Shared Sub Templates()
+        Dim dest As String = IO.Path.Combine(Application.StartupPath, "Template")
+        If Not IO.Directory.Exists(dest) Then IO.Directory.CreateDirectory(dest)
+        For Each f As String In IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Template"))
+            IO.File.Copy(f, IO.Path.Combine(dest, IO.Path.GetFileName(f)), True)
+        Next
+    End Sub
+
+    ''' <summary>The text cells of an exported workbook's Sheet1, by address (A4, B7, ...).</summary>
+    Private Shared Function Cells(ByVal path As String) As Dictionary(Of String, String)
+        Dim r As New Dictionary(Of String, String)
+        Using s As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read)
+            Dim sheet = New NPOI.HSSF.UserModel.HSSFWorkbook(s).GetSheet("Sheet1")
+            For Each row As NPOI.SS.UserModel.IRow In sheet
+                For Each c As NPOI.SS.UserModel.ICell In row
+                    r(c.Address.ToString()) = c.ToString()
+                Next
+            Next
+        End Using
+        Return r
+    End Function
+
+    Private Shared Function Opened(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().Single()
+    End Function
+
+    ''' <summary>
+    ''' Job 1 and its export: MainMenu «รายงาน» → «รายงานขาย วัน/เดือน/ปี» → «พิมพ์ออก POS Printer» →
+    ''' «ยอดขายประจำวัน»: print on the Report printer, then «ดูรายงาน (Excel)» to a file.
+    ''' </summary>
     <Fact>
-    Public Sub Smoke()
+    Public Sub DailySalesPrintOnReportPrinterAndExcel()
         Ui.Reset()
         Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
         SellToday()
-        Dim names() As String = Environment.GetEnvironmentVariable("SMOKE").Split(","c)
-        Dim log As New Text.StringBuilder
-        For Each n As String In names
-            Dim name As String = n
-            Try
-                Ui.Run(Sub()
-                           Dim f As Form = CType(CallByName(POS_Restaurant.My.MyProject.Forms, name, CallType.Get), Form)
-                           f.Show()
-                           Application.DoEvents()
-                           For Each t As DataTable In Shown(f)
-                               log.AppendLine(name & ": " & If(t Is Nothing, "null", t.Rows.Count & " rows; cols " & String.Join("|", t.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName))))
-                               If t IsNot Nothing Then
-                                   For Each r As DataRow In t.Rows
-                                       log.AppendLine("   " & String.Join("|", r.ItemArray.Select(Function(x) Convert.ToString(x))))
-                                   Next
-                               End If
-                           Next
-                           f.Close()
-                       End Sub)
-            Catch ex As Exception
-                log.AppendLine(name & " FAILED: " & ex.Message.Split(Chr(10)).Take(6).Aggregate(Function(a, b) a & " / " & b))
-            End Try
-            log.AppendLine(name & " messages: " & String.Join(" ## ", Ui.Messages))
-            Ui.Messages.Clear()
+        Ui.Run(AddressOf Templates)
+        Dim before As Integer = Pos.Printed("ReportPrinter").Length
+        Dim xls As String = IO.Path.Combine(IO.Path.GetTempPath(), "w19_daily.xls")
+        ' Each screen is modal on the one before, so each is answered after its handler returns.
+        Ui.OnDialog(Of Report_groupby_printer)(Sub(f) f.BeginInvoke(Sub()
+                                                                          Ui.Click(f, "Button1")
+                                                                          Ui.Click(f, "Button2")
+                                                                      End Sub))
+        Ui.OnDialog(Of Report_day)(Sub(f) f.BeginInvoke(Sub()
+                                                              Ui.Click(f, "Button13")
+                                                              Ui.Click(f, "Button2")
+                                                          End Sub))
+        Ui.OnDialog(Of daily)(Sub(f) f.BeginInvoke(Sub()
+                                                         Ui.Click(f, "Button1")
+                                                         SaveAs(f.SaveFileDialog1, xls)
+                                                         Ui.Click(f, "Button2")
+                                                         f.Close()
+                                                     End Sub))
+        Ui.Run(Sub()
+                   POS_Restaurant.My.MyProject.Forms.MainMenu.Show()
+                   Ui.Click(POS_Restaurant.My.MyProject.Forms.MainMenu, "Button2")
+                   Ui.Click(POS_Restaurant.My.MyProject.Forms.Report_frm, "Button2")
+               End Sub)
+        Assert.Equal({"พิมพ์รายงานเรียบร้อย"}, Ui.Messages.ToArray())
+        Dim printed As String = Pos.Printed("ReportPrinter").Substring(before)
+        ' Paid 170 (cash) + 165 (card); service 15 + 15; table 3's bill and a pad thai cancelled.
+        Assert.Matches("ยอดรับสุทธิ\s+335\.00", printed)
+        Assert.Matches("Service Charge\s+30\.00", printed)
+        Assert.Matches("เครดิตรับมา\s+165\.00", printed)
+        Assert.Matches("ยกเลิกบิล ทั้งหมด\s+1", printed)
+        Assert.Matches("ข้าวผัดกุ้ง\s+2\s+120\.00", printed)
+        Assert.Matches("ผัดไทย\s+1\s+50\.00", printed)
+        ' The workbook holds the same lines where previewdata4 writes them (label in A, figure in B).
+        Dim c As Dictionary(Of String, String) = Cells(xls)
+        Dim net As String = c.First(Function(k) k.Value.StartsWith("ยอดรับสุทธิ")).Key
+        Assert.Equal(335D, CDec(c("B" & net.Substring(1))))
+        Dim rice As String = c.First(Function(k) k.Value.Trim() = "ข้าวผัดกุ้ง").Key
+        Assert.Equal(2D, CDec(c("B" & rice.Substring(1))))
+        Assert.Equal(120D, CDec(c("C" & rice.Substring(1))))
+    End Sub
+
+    ''' <summary>
+    ''' Jobs 2, 3 and 6: report screens opened from Report_frm and Report_cat show in their viewers what
+    ''' was sold; rptRe_Name prints the same on the Report printer and frmBillDetail exports it.
+    ''' </summary>
+    <Fact>
+    Public Sub ReportScreensShowTodaysSalesInViewerPrinterAndWorkbook()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        ShareValue.select_database_history = "N"
+        SellToday()
+        Ui.Run(AddressOf Templates)
+        Dim xls As String = IO.Path.Combine(IO.Path.GetTempPath(), "w19_bills.xls")
+        Dim rows As New Dictionary(Of String, DataTable)
+        Dim before As Integer = Pos.Printed("ReportPrinter").Length
+        Dim open As Action(Of String, String) = Sub(button, screen)
+                                                    Dim menu As Report_frm = POS_Restaurant.My.MyProject.Forms.Report_frm
+                                                    menu.Show()
+                                                    Ui.Click(menu, button)
+                                                    Dim f As Form = Application.OpenForms.Cast(Of Form)().Single(Function(x) x.Name = screen)
+                                                    rows(screen) = Shown(f).First()
+                                                End Sub
+        Ui.OnDialog(Of Report_cat)(Sub(f) f.BeginInvoke(Sub()
+                                                              Ui.Click(f, "Button24")
+                                                              Ui.Click(f, "Button3")
+                                                              Ui.Click(f, "Button2")
+                                                          End Sub))
+        Ui.Run(Sub()
+                   open("Button1", "frmBillDetail")
+                   open("Button8", "Rpt_cancel_Order")
+                   open("Button23", "rptCredit2")
+                   open("Button19", "rptSales_currenttimex")
+                   Dim menu As Report_frm = POS_Restaurant.My.MyProject.Forms.Report_frm
+                   menu.Show()
+                   Ui.Click(menu, "Button22")
+                   rows("rptRe_Name") = Shown(Opened(Of rptRe_Name)()).First()
+                   rows("rptPayment") = Shown(Opened(Of rptPayment)()).First()
+                   Ui.Click(Opened(Of rptRe_Name)(), "ToolStripButton1")
+                   Dim bills As frmBillDetail = Opened(Of frmBillDetail)()
+                   SaveAs(bills.SaveFileDialog1, xls)
+                   Ui.Click(bills, "tbExport")
+               End Sub)
+        Dim bill As DataTable = rows("frmBillDetail")
+        Assert.Equal({"1", "2"}, bill.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("biltblnm"))).ToArray())
+        Assert.Equal(335D, bill.Rows.Cast(Of DataRow).Sum(Function(r) CDec(r("biltotal"))))
+        Assert.Equal(305D, bill.Rows.Cast(Of DataRow).Sum(Function(r) CDec(r("bilbeforetotal"))))
+        Assert.Equal("ผัดไทย|1|50.00|สั่งผิด", String.Join("|", rows("Rpt_cancel_Order").Rows(0).ItemArray.Skip(1).Take(4)))
+        Assert.Equal("VISA", rows("rptCredit2").Rows.Cast(Of DataRow).Single()("credit_type"))
+        Assert.Equal(165D, CDec(rows("rptCredit2").Rows(0)("billcredit_receive")))
+        Assert.Equal(335D, CDec(rows("rptSales_currenttimex").Rows(0)("get_get")))
+        Assert.Equal(170D, CDec(rows("rptSales_currenttimex").Rows(0)("cash_get")))
+        Assert.Equal(305D, rows("rptRe_Name").Rows.Cast(Of DataRow).Sum(Function(r) CDec(r("sumPrice"))))
+        Assert.Equal({170D, 165D}, rows("rptPayment").Rows.Cast(Of DataRow).Select(Function(r) CDec(r("biltotal"))).ToArray())
+        Dim printed As String = Pos.Printed("ReportPrinter").Substring(before)
+        Assert.Matches("ข้าวผัดกุ้ง\s+2\s+120\.00", printed)
+        ' BillDetail.xls: one bill a row from row 4 in the grid's column order: billid in A, bilbeforetotal in F, biltotal in J.
+        Dim c As Dictionary(Of String, String) = Cells(xls)
+        Assert.Equal(bill.Rows(0)("billid").ToString(), c("A4"))
+        Assert.Equal({155D, 170D, 165D}, {CDec(c("F4")), CDec(c("J4")), CDec(c("J5"))})
+    End Sub
+
+    ''' <summary>
+    ''' Job 4: ledger entries written as frmAccounting writes them, read by rptAccount_Daily (by day
+    ''' and by month), rptAnnual_Account and rptBuyAccount; a cancelled entry (status C) is left out.
+    ''' </summary>
+    <Fact>
+    Public Sub AccountingReportsByDayMonthAndYear()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        ShareValue.select_database_history = "N"
+        Pos.Query("pos_admin", "delete from Accounting")
+        Dim cat As Object = Pos.Scalar("insert into AccItemCategory (CatName) values ('วัตถุดิบ'); select max(CatID) from AccItemCategory")
+        Dim unit As Object = Pos.Scalar("insert into Unit (UnitName) values ('กก.'); select max(UnitID) from Unit")
+        For Each e As Object() In {New Object() {"I", "ขายเศษอาหาร", 1, 500, "A"}, New Object() {"P", "กุ้ง", 2, 200, "A"}, New Object() {"P", "หมู", 1, 90, "C"}}
+            Pos.Query("pos_admin", "Insert Into Accounting(Acc_type,ItemName,CatID,Quanlity,UnitID,Amount,AvgCost,Remark,CreateDate,CreateUser,SupID,Status,pos_date)values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,'',getdate(),@p7,0,@p8,@p9)",
+                      e(0), e(1), cat, e(2), unit, e(3), e(3) / e(2), UserDetail(2), e(4), New General().ChgDate(ShareValue.pos_date, 0))
         Next
-        IO.File.WriteAllText("/tmp/w19_smoke.txt", log.ToString())
+        Dim rows As New Dictionary(Of String, DataTable)
+        Ui.OnDialog(Of Report_acc)(Sub(f) f.BeginInvoke(Sub()
+                                                              Ui.Click(f, "Button13")
+                                                              Ui.Click(f, "Button3")
+                                                              Ui.Click(f, "Button2")
+                                                          End Sub))
+        Ui.Run(Sub()
+                   Dim menu As Report_frm = POS_Restaurant.My.MyProject.Forms.Report_frm
+                   menu.Show()
+                   Ui.Click(menu, "Button12")
+                   Dim daily As rptAccount_Daily = Opened(Of rptAccount_Daily)()
+                   rows("day") = Shown(daily).First()
+                   daily.RadioButton2.Checked = True
+                   Ui.Click(daily, "ToolStripButton1")
+                   rows("month") = Shown(daily).First()
+                   rows("year") = Shown(Opened(Of rptAnnual_Account)()).First()
+                   POS_Restaurant.My.MyProject.Forms.Report_frm.Show()
+                   Ui.Click(POS_Restaurant.My.MyProject.Forms.Report_frm, "Button11")
+                   rows("buy") = Shown(Opened(Of rptBuyAccount)()).First()
+               End Sub)
+        Dim d As DataRow = rows("day").Rows.Cast(Of DataRow).Single()
+        Assert.Equal({500D, 200D, 300D}, {CDec(d("Income")), CDec(d("Payment")), CDec(d("remain"))})
+        Assert.Equal(500D, CDec(rows("month").Rows.Cast(Of DataRow).Single()("Income")))
+        Dim y As DataRow = rows("year").Rows.Cast(Of DataRow).Single(Function(r) Not IsDBNull(r("Income")) AndAlso CDec(r("Income")) <> 0)
+        Assert.Equal({500D, 200D}, {CDec(y("Income")), CDec(y("Payment"))})
+        Assert.Equal("กุ้ง", rows("buy").Rows.Cast(Of DataRow).Single()("ItemName"))
+    End Sub
+
+    ''' <summary>
+    ''' Job 7 (and job 5's gate): MainMenu «ฐานข้อมูล History» makes the reports read pos_admin_report;
+    ''' the stock and commission reports stay shut while Show_Stock and show_Commission are "N".
+    ''' </summary>
+    <Fact>
+    Public Sub HistoryCatalogIsReadOnceChosen()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        SellToday()
+        Dim current, history As DataTable
+        Ui.Run(Sub()
+                   ' End of day copies the paid and cancelled bills into the history catalog (Backup_db_frm).
+                   Acc.BackupDatabase_bill("billctrl", 0)
+                   Acc.BackupDatabase("empmast", 0)
+                   Pos.Query("pos_admin", "update billctrl set biltotal = 0")
+                   Dim main As POS_Restaurant.MainMenu = POS_Restaurant.My.MyProject.Forms.MainMenu
+                   main.Show()
+                   Ui.Click(main, "MHistoryToolStripMenuItem")
+                   Ui.Click(main, "Button2")
+                   Dim menu As Report_frm = POS_Restaurant.My.MyProject.Forms.Report_frm
+                   Assert.Contains("History", menu.Text)
+                   Assert.False(menu.Button13.Enabled OrElse menu.Button14.Enabled OrElse menu.Button20.Enabled OrElse menu.Button6.Enabled)
+                   Ui.Click(menu, "Button1")
+                   history = Shown(Opened(Of frmBillDetail)()).First()
+                   Opened(Of frmBillDetail)().Close()
+                   Ui.Click(main, "MToolStripMenuItem")
+                   main.Show()
+                   Ui.Click(main, "Button2")
+                   menu = POS_Restaurant.My.MyProject.Forms.Report_frm
+                   Assert.DoesNotContain("History", menu.Text)
+                   Ui.Click(menu, "Button1")
+                   current = Shown(Opened(Of frmBillDetail)()).First()
+                   Opened(Of frmBillDetail)().Close()
+               End Sub)
+        Assert.Equal(335D, history.Rows.Cast(Of DataRow).Sum(Function(r) CDec(r("biltotal"))))
+        Assert.Equal(0D, current.Rows.Cast(Of DataRow).Sum(Function(r) CDec(r("biltotal"))))
     End Sub
 End Class

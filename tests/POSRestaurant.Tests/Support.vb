@@ -5,6 +5,23 @@ Imports POS_Restaurant
 
 ' The program keeps its state in shared fields and default form instances, so tests run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: StartingData>
+
+''' <summary>
+''' Before each test the database goes back to its starting data (stubs/SqlServer/start.sh reset),
+''' so no test sees the rows, closed days or settings rows another test left.
+''' </summary>
+<AttributeUsage(AttributeTargets.Assembly)>
+Public Class StartingData
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+
+    Public Overrides Sub Before(ByVal methodUnderTest As Reflection.MethodInfo)
+        Dim root As String = GetType(StartingData).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyMetadataAttribute), False).Cast(Of Reflection.AssemblyMetadataAttribute)().First(Function(a) a.Key = "RepoRoot").Value
+        Dim p As Process = Process.Start(New ProcessStartInfo("bash", "stubs/SqlServer/start.sh reset") With {.WorkingDirectory = root, .UseShellExecute = False})
+        p.WaitForExit()
+        Assert.Equal(0, p.ExitCode)
+    End Sub
+End Class
 
 ''' <summary>
 ''' Runs test code on one long-lived UI thread, as the program's own forms run on one thread, and
@@ -43,6 +60,7 @@ Public Module Ui
     End Sub
 
     Private Sub Loop_()
+        POS_Restaurant.My.MyApplication.UseWindowsThai()
         Dim timer As New Windows.Forms.Timer With {.Interval = 150}
         AddHandler timer.Tick, AddressOf Answer
         timer.Start()
@@ -122,6 +140,7 @@ Public Module Pos
         Dim acc As New Manage.ManageCon
         UserDetail.Clear()
         UserRole.Clear()
+        PasswordLogin = pin
         Assert.True(acc.CheckAuthen(pin, UserDetail, UserRole))
         ' LoginPG's layout for a 1366x768 screen.
         MaxTable = TABLE_num : W = 108 : H = 78 : fontHeight_table = 27 : PerPageKT = 6
@@ -134,9 +153,9 @@ Public Module Pos
         MaxSP = 10 : PerPageSP = SPFood_Max_Button_row : H_Reason = 100 : W_Reason = 125
         fontHeight_reason = 12 : MaxReason = 15 : PerPageReason = 5 : W_tblsplit = 120 : H_tblsplit = 100
         W_SP = 127 : H_SP = 107
-        acc.check_environment_menu()
-        acc.check_environment_table()
-        acc.check_environment_table_plan()
+        ' The print monitors the settings ask for, started as LoginPG starts them.
+        If Bill_Print = "Y" OrElse Easy_Receipt_Print = "Y" Then MessageMonitorThread2.GetInstance.Start()
+        If Receipt_Print = "Y" Then MessageMonitorThread3.GetInstance.Start()
         Loginpass = (UserDetail(1) = "Level 1 - Employee")
         acc.create_all_folder()
         acc.define_setting()

@@ -420,7 +420,7 @@ CREATE TABLE ordtrans (
     packbill_id int,
     Terminal nvarchar(255),
     pos_date datetime,
-    ordbill int,
+    ordbill int DEFAULT 0,
     ordcclnam int,
     ordccldate datetime,
     ordid_parent int,
@@ -432,7 +432,7 @@ CREATE TABLE ordtrans (
     Real_commission decimal(18,2),
     dis_percent decimal(18,2),
     dis_member decimal(18,2),
-    ordprn_time int
+    ordprn_time int DEFAULT 0
 );
 
 CREATE TABLE ordtrans_sp (

@@ -372,7 +372,9 @@ CREATE TABLE printmast (
     printdesc nvarchar(255),
     pcname nvarchar(255),
     print_version nvarchar(255),
-    order_style nvarchar(255)
+    order_style nvarchar(255),
+    memo1 nvarchar(255),
+    sendtoprint nvarchar(255)
 );
 
 CREATE TABLE Shop_detail (

@@ -195,7 +195,7 @@ Partial Public Class ManageCon
         CMD = CMD.Replace("<user_receive>", empid)
         ' The drawer flag is "Y" only when open_cashdrawer is exactly "Y"; every other value gives
         ' "N".
-        CMD = CMD.Replace("<flag>", IIf(open_cashdrawer = "Y", "Y", "N"))
+        CMD = CMD.Replace("<flag>", IIf(ShareValue.open_cashdrawer = "Y", "Y", "N"))
         ' A debt_detail row is written only when both a debtor name and a non-zero debt are given.
         ' It is inserted before the bill update, and its result does not affect the return value.
         If dep_name <> "" And debt <> 0 Then
