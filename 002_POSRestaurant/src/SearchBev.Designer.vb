@@ -115,7 +115,7 @@ Partial Class SearchBev
         Me.dvgFood.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle11
         Me.dvgFood.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.dvgFood.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.dvgFood.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.fodid, Me.fodcdate, Me.fodname, Me.fodgrp, Me.fodcat, Me.fodprice, Me.fodset, Me.fdiscount, Me.fodprom, Me.fodsusales, Me.outofstock, Me.printername, Me.fodmemo1, Me.fodmemo2, Me.fodmemo3, Me.diagram, Me.fod_image, Me.flag_hide, Me.grpid, Me.fodname_eng})
+        Me.dvgFood.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.fodcdate, Me.fodname, Me.fodgrp, Me.fodcat, Me.fodprice, Me.fodset, Me.fdiscount, Me.fodprom, Me.fodsusales, Me.outofstock, Me.printername, Me.fodmemo1, Me.fodmemo2, Me.fodmemo3, Me.diagram, Me.fodid, Me.fod_image, Me.flag_hide, Me.grpid, Me.fodname_eng})
         Me.dvgFood.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dvgFood.Location = New System.Drawing.Point(3, 19)
         Me.dvgFood.MultiSelect = False

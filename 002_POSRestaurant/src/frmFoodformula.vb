@@ -169,7 +169,7 @@ Public Class frmFoodformula
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         'close form
-        Me.Hide()
+        Me.Close()
         shadow_frm.Hide()
         shadow_frm.Show()
         frm_Foodtock.Show()

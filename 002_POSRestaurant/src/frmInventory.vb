@@ -387,7 +387,7 @@ Public Class frmInventory
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        Me.Hide()
+        Me.Close()
         shadow_frm.Hide()
         shadow_frm.Show()
         frm_Foodtock.Show()

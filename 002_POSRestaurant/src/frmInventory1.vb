@@ -467,8 +467,8 @@ Public Class frmInventory1
 
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        ' The form is hidden, not closed, so it keeps its state for the next Show.
-        Me.Hide()
+        ' Closing the dialog hides it without disposing it, so it keeps its state for the next Show.
+        Me.Close()
         shadow_frm.Hide()
         shadow_frm.Show()
         frm_Bevstock.Show()

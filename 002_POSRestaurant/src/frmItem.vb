@@ -354,8 +354,9 @@ Public Class frmItem
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        ' The form is hidden, not closed, so its instance and fields survive until shown again.
-        Me.Hide()
+        ' Closing the dialog hides it without disposing it, so its instance and fields survive until
+        ' shown again.
+        Me.Close()
         shadow_frm.Hide()
         shadow_frm.Show()
         frm_Foodtock.Show()

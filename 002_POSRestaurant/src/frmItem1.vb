@@ -324,9 +324,10 @@ Public Class frmItem1
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        ' The form is hidden, not closed, so its fields keep their values if it is shown again.
+        ' Closing the dialog hides it without disposing it, so its fields keep their values if it is
+        ' shown again.
         ' ControlBox is off, so this button is the way out.
-        Me.Hide()
+        Me.Close()
         shadow_frm.Hide()
         shadow_frm.Show()
         frm_Bevstock.Show()

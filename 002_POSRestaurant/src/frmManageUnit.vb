@@ -288,9 +288,9 @@ Public Class frmManageUnit
 
     End Sub
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        ' The form is only hidden, so showing the same instance again does not raise Load and the
-        ' grid is not refreshed until a save, delete or clear.
-        Me.Hide()
+        ' Closing the dialog hides it without disposing it, so showing the same instance again does
+        ' not raise Load and the grid is not refreshed until a save, delete or clear.
+        Me.Close()
 
         shadow_frm.Hide()
         shadow_frm.Show()

@@ -163,7 +163,7 @@ Public Class frmSearchItem
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         itemID = 0
         stock.Show()
-        Me.Hide()
+        Me.Close()
         shadow_frm.Hide()
         shadow_frm.Show()
         stock.Show()

@@ -149,7 +149,7 @@ Public Class frmZone
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        Me.Hide()
+        Me.Close()
         shadow_frm.Hide()
         shadow_frm.Show()
         stock.Show()

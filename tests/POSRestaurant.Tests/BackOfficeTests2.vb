@@ -137,7 +137,7 @@ Public Class BackOfficeTests2
         Assert.Equal("ตลาดมหาชัย", dt.Rows(0)("SupAdd"))
     End Sub
 
-    <Fact(Skip:="hangs after frmAuthorizeMenu closes under Mono; not yet found")>
+    <Fact>
     Public Sub Staff_NewGroupWithRoles_NewEmployeeLogsInWithExactlyThoseRoles()
         Start()
         Pos.Query("pos_admin", "delete from tbUserRole where Emp_ID in (select Emp_ID from empmast where Emp_Name like 'BO%'); delete from tbUser where Emp_ID in (select Emp_ID from empmast where Emp_Name like 'BO%'); delete from empmast where Emp_Name like 'BO%'")
@@ -417,7 +417,7 @@ Public Class BackOfficeTests2
         End Try
     End Sub
 
-    <Fact(Skip:="stock's nested dialogs hang under Mono; not yet found")>
+    <Fact>
     Public Sub Stock_MenusReachTheirScreensAndComeBack_BeverageItemSaved()
         Start()
         Pos.Query("pos_admin", "delete from item_detail where item_name = N'ชาเย็น'")
@@ -429,7 +429,13 @@ Public Class BackOfficeTests2
                         End Sub
         OnModal(Of frmSearchItem)(Sub(f) closeWith(f, "Button3"))
         OnModal(Of frmZone)(Sub(f) closeWith(f, "ToolStripButton5"))
-        OnModal(Of frmManageUnit)(Sub(f) closeWith(f, "ToolStripButton5"))
+        ' A beverage unit, which frmInventory1 lists.
+        OnModal(Of frmManageUnit)(Sub(f)
+                                      f.txtName.Text = "BO ขวด" : f.txtUnit.Text = "1" : f.tbx_smallunit.Text = "BO ขวด"
+                                      f.cbxCat.Text = "คลังเครื่องดื่ม"
+                                      Ui.Click(f, "ToolStripButton2")
+                                      closeWith(f, "ToolStripButton5")
+                                  End Sub)
         OnModal(Of frmInventory1)(Sub(f) closeWith(f, "ToolStripButton3"))
         OnModal(Of SearchBev)(Sub(s)
                                   s.Foodname_tbx.Text = "ชาเย็น"
@@ -468,13 +474,17 @@ Public Class BackOfficeTests2
         Check()
         Assert.Equal({"frmSearchItem", "frmZone", "frmManageUnit", "frmInventory1", "frmItem1", "frm_Bevstock"}, reached.ToArray())
         Assert.Contains("โปรดระบุชื่อวัตถุดิบ โดยใช้ปุ่มค้นหา", Ui.Messages)
+        Assert.DoesNotContain(Ui.Messages, Function(m) m.Contains(" at "))
+        Assert.Equal("B", Pos.Scalar("select type from Unit where UnitName = 'BO ขวด'"))
         Assert.Equal(3, CInt(Pos.Scalar("select Pointlow from item_detail where item_name = N'ชาเย็น'")))
     End Sub
 
-    <Fact(Skip:="not yet run; same nesting as the stock test")>
+    <Fact>
     Public Sub FoodStockMenu_WhenSwitchedOn_ReachesItsScreensAndComesBack()
         Start()
         Dim old As String = ShareValue.foodstock
+        ' A food unit, which frmInventory lists.
+        Pos.Query("pos_admin", "insert into Unit (UnitName, QuantityperUnit, smallunit, type) values ('BO กิโลกรัม', 1, 'BO กิโลกรัม', 'F')")
         ShareValue.foodstock = "Y"
         Dim reached As New List(Of String)
         Try
@@ -508,6 +518,7 @@ Public Class BackOfficeTests2
                    End Sub)
             Check()
             Assert.Equal({"frmInventory", "frmFoodformula", "frmItem"}, reached.ToArray())
+            Assert.DoesNotContain(Ui.Messages, Function(m) m.Contains(" at "))
         Finally
             ShareValue.foodstock = old
         End Try
