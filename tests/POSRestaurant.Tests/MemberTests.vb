@@ -265,7 +265,8 @@ Public Class MemberTests
                        Assert.True(F.MainMenu.STool2.Checked)
                    End Sub)
             Dim watch As Stopwatch = Stopwatch.StartNew()
-            Do While CInt(Pos.Query("PrintServer", "select count(*) from PrintList").Rows(0)(0)) > 2 AndAlso watch.Elapsed.TotalSeconds < 20
+            ' The monitor deletes the rows before it closes (writes) the log.
+            Do While (CInt(Pos.Query("PrintServer", "select count(*) from PrintList").Rows(0)(0)) > 2 OrElse Not IO.Directory.GetFiles(logDir, "NotPrintKit_*.txt").Any(Function(l) New IO.FileInfo(l).Length > 0)) AndAlso watch.Elapsed.TotalSeconds < 20
                 Threading.Thread.Sleep(300)
             Loop
             Dim left As DataTable = Pos.Query("PrintServer", "select ordid from PrintList order by ordid")
@@ -546,15 +547,6 @@ Public Class MemberTests
                                                          b.Ship.Text = If(d.Hour < 12, "AM", "PM")
                                                      End Sub
         Dim pickTable As Action(Of String) = Sub(t) Ui.OnDialog(Of frmTableList)(Sub(l) CType(l.GroupBox1.Controls(t), Button).PerformClick())
-        ' Windows' th-TH has the AM/PM designators the booking times are written with; Mono's has none.
-        Dim culture As Globalization.CultureInfo = Nothing
-        Ui.Run(Sub()
-                   culture = Threading.Thread.CurrentThread.CurrentCulture
-                   Dim thai As Globalization.CultureInfo = CType(culture.Clone(), Globalization.CultureInfo)
-                   thai.DateTimeFormat.AMDesignator = "AM"
-                   thai.DateTimeFormat.PMDesignator = "PM"
-                   Threading.Thread.CurrentThread.CurrentCulture = thai
-               End Sub)
         Try
             ' Defaults: an empty box is refused, then saved.
             OnModal(Of Setting_Booking)(Sub(s)
@@ -639,7 +631,6 @@ Public Class MemberTests
             Assert.Equal("B", Pos.Scalar("select ResStatus from Tbl_reserv"))
         Finally
             IO.File.WriteAllText(config, saved)
-            Ui.Run(Sub() Threading.Thread.CurrentThread.CurrentCulture = culture)
             Define_Time = CInt(before(0)) : Pre_Time = CInt(before(1)) : Pretime2 = CStr(before(2)) : Pre_Book_Time = CInt(before(3)) : before_reserve_Time = CStr(before(4))
         End Try
     End Sub

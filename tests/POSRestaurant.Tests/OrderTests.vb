@@ -16,12 +16,7 @@ Public Class OrderTests
     ''' <summary>Closes what an earlier test left open, logs in and clears the rows of the given tables.</summary>
     Private Shared Sub Start(ByVal pin As String, ByVal ParamArray tables() As String)
         Ui.Reset()
-        ' Mono's th-TH calls the baht "THB"; Windows' th-TH, which the program's "0,0.00 ฿" amounts are read back with, has "฿".
-        Dim th As New Globalization.CultureInfo("th-TH")
-        th.NumberFormat.CurrencySymbol = "฿"
-        Globalization.CultureInfo.DefaultThreadCurrentCulture = th
         Ui.Run(Sub()
-                   Threading.Thread.CurrentThread.CurrentCulture = th
                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                        f.Close()
                    Next

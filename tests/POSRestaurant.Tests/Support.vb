@@ -20,6 +20,8 @@ Public Class StartingData
         Dim p As Process = Process.Start(New ProcessStartInfo("bash", "stubs/SqlServer/start.sh reset") With {.WorkingDirectory = root, .UseShellExecute = False})
         p.WaitForExit()
         Assert.Equal(0, p.ExitCode)
+        Ui.Reset()
+        Ui.Run(AddressOf Pos.Restart)
     End Sub
 End Class
 
@@ -135,6 +137,45 @@ End Module
 Public Module Pos
     Public Const ManagerPin As String = "1234"
     Public Const EmployeePin As String = "1111"
+
+    Private config As String
+    Private ReadOnly settings As New Dictionary(Of Reflection.FieldInfo, Object)
+
+    ''' <summary>
+    ''' Back to a program just started (on the UI thread, before each test): no form open and fresh default
+    ''' instances, the config file and ShareValue's fields as before the first test, Windows' th-TH, no printer output.
+    ''' </summary>
+    Public Sub Restart()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        Dim forms As Object = POS_Restaurant.My.MyProject.Forms
+        For Each fld As Reflection.FieldInfo In forms.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If GetType(Form).IsAssignableFrom(fld.FieldType) Then fld.SetValue(forms, Nothing)
+        Next
+        Dim file As String = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile
+        If config Is Nothing Then config = IO.File.ReadAllText(file) Else IO.File.WriteAllText(file, config)
+        Configuration.ConfigurationManager.RefreshSection("appSettings")
+        For Each fld As Reflection.FieldInfo In GetType(ShareValue).GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+            If fld.IsLiteral OrElse fld.IsInitOnly Then Continue For
+            If Not settings.ContainsKey(fld) Then settings(fld) = fld.GetValue(Nothing)
+            Dim v As Object = settings(fld)
+            fld.SetValue(Nothing, If(TypeOf v Is ArrayList, CType(v, ArrayList).Clone(), v))
+        Next
+        ' A closed LogIn stops the print monitors for good (the program ends then); the next login starts new ones.
+        For Each t As Type In {GetType(MessageMonitorThread2), GetType(MessageMonitorThread3)}
+            Dim self As Reflection.FieldInfo = t.GetField("m_Self", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+            Dim m As Object = self.GetValue(Nothing)
+            If m IsNot Nothing AndAlso Not CBool(t.GetProperty("IsRunning").GetValue(m, Nothing)) Then self.SetValue(Nothing, Nothing)
+        Next
+        POS_Restaurant.My.MyApplication.UseWindowsThai()
+        Dim folder As String = If(Environment.GetEnvironmentVariable("POS_PRINTER_OUT"), "/tmp/pos-printers")
+        If IO.Directory.Exists(folder) Then
+            For Each f As String In IO.Directory.GetFiles(folder, "*.txt")
+                IO.File.Delete(f)
+            Next
+        End If
+    End Sub
 
     Public Sub LogInAs(ByVal pin As String)
         Dim acc As New Manage.ManageCon
