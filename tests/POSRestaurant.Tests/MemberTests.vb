@@ -540,6 +540,8 @@ Public Class MemberTests
         Dim before As Object() = {Define_Time, Pre_Time, Pretime2, Pre_Book_Time, before_reserve_Time}
         Pos.Query("pos_admin", "delete from Tbl_reserv; delete from ordtrans where ordbillto in ('4', '5')")
         Dim at As Date = Now.AddMinutes(5)
+        ' Not a time whose text holds "12:00 PM", which frmBooking writes as 11:59 PM.
+        If at.Minute = 12 OrElse at.Minute = 0 Then at = at.AddMinutes(2)
         Dim setTime As Action(Of frmBooking, Date) = Sub(b, d)
                                                          b.dtpBDate.Value = d
                                                          b.H.Text = Format(d, "hh")
