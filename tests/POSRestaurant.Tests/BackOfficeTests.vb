@@ -12,10 +12,6 @@ Public Class BackOfficeTests
                End Sub)
     End Sub
 
-    ''' <summary>Calls a form's private handler, e.g. a grid's CellClick.</summary>
-    Private Shared Sub Handler(ByVal target As Object, ByVal name As String, ByVal e As EventArgs, Optional ByVal sender As Object = Nothing)
-        target.GetType().GetMethod(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {If(sender, target), e})
-    End Sub
 
     ''' <summary>
     ''' Opens a colour dialog through open and answers it with colour, as a user picking that colour
@@ -51,34 +47,6 @@ Public Class BackOfficeTests
             Ui.Click(f, "Button1")
         Next
         Assert.True(False, text & " not on screen")
-    End Sub
-
-    ''' <summary>The index of the grid row whose column holds value.</summary>
-    Private Shared Function RowOf(ByVal grid As DataGridView, ByVal column As String, ByVal value As String) As Integer
-        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(column).Value.ToString()) = value).Index
-    End Function
-
-    ''' <summary>
-    ''' Runs work on a modal form once its ShowDialog loop is running, where message boxes and
-    ''' further dialogs can be answered. A failure closes the form; Check then fails the test.
-    ''' </summary>
-    Private Shared Sub Later(ByVal f As Form, ByVal work As Action)
-        f.BeginInvoke(Sub()
-                          Try
-                              work()
-                          Catch ex As Exception
-                              failure = ex
-                              f.Close()
-                          End Try
-                      End Sub)
-    End Sub
-    Private Shared failure As Exception
-
-    ''' <summary>Fails the test if work run by Later failed.</summary>
-    Private Shared Sub Check()
-        Dim ex As Exception = failure
-        failure = Nothing
-        If ex IsNot Nothing Then Throw New Exception(ex.ToString(), ex)
     End Sub
 
     <Fact>

@@ -12,39 +12,6 @@ Public Class BackOfficeTests2
                End Sub)
     End Sub
 
-    ''' <summary>Calls a form's private handler, e.g. a grid's CellClick.</summary>
-    Private Shared Sub Handler(ByVal target As Object, ByVal name As String, ByVal e As EventArgs)
-        target.GetType().GetMethod(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {target, e})
-    End Sub
-
-    Private Shared Function RowOf(ByVal grid As DataGridView, ByVal column As String, ByVal value As String) As Integer
-        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(column).Value) = value).Index
-    End Function
-
-    ''' <summary>Runs work on a modal form once its ShowDialog loop runs; a failure closes it and Check fails.</summary>
-    Private Shared Sub Later(ByVal f As Form, ByVal work As Action)
-        f.BeginInvoke(Sub()
-                          Try
-                              work()
-                          Catch ex As Exception
-                              failure = ex
-                              f.Close()
-                          End Try
-                      End Sub)
-    End Sub
-    Private Shared failure As Exception
-
-    Private Shared Sub Check()
-        Dim ex As Exception = failure
-        failure = Nothing
-        If ex IsNot Nothing Then Throw New Exception(ex.ToString(), ex)
-    End Sub
-
-    ''' <summary>Answers the next modal T with work, run inside its loop.</summary>
-    Private Shared Sub OnModal(Of T As Form)(ByVal work As Action(Of T))
-        Ui.OnDialog(Of T)(Sub(f) Later(f, Sub() work(f)))
-    End Sub
-
     <Fact>
     Public Sub Shop_NewCurrentShop_HeadsTheReceipt()
         Start()

@@ -66,25 +66,6 @@ Public Class BillTests
         Return printed
     End Function
 
-    Private Shared failure As Exception
-
-    ''' <summary>Works a modal screen once it is up (after the handler that found it returns, so the
-    ''' screen's own dialogs and message boxes are answered too); a failed assert closes it.</summary>
-    Private Shared Sub OnModal(Of T As Form)(ByVal work As Action(Of T))
-        failure = Nothing
-        Ui.OnDialog(Of T)(Sub(f) f.BeginInvoke(Sub()
-                                                   Try
-                                                       work(f)
-                                                   Catch ex As Exception
-                                                       failure = ex
-                                                       f.Close()
-                                                   End Try
-                                               End Sub))
-    End Sub
-
-    Private Shared Sub Check()
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
-    End Sub
 
     ''' <summary>Picks the first reason of the Reason screen, or none (its close button).</summary>
     Private Shared Sub PickReason(Optional ByVal none As Boolean = False)

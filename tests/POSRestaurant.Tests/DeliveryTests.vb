@@ -65,24 +65,6 @@ Public Class DeliveryTests
                                            End Sub)
     End Sub
 
-    Private Shared failure As Exception
-
-    ''' <summary>Works a modal screen from its own message loop, so its own dialogs and message boxes are answered too.</summary>
-    Private Shared Sub OnModal(Of T As Form)(ByVal work As Action(Of T))
-        failure = Nothing
-        Ui.OnDialog(Of T)(Sub(fm) fm.BeginInvoke(Sub()
-                                                     Try
-                                                         work(fm)
-                                                     Catch ex As Exception
-                                                         failure = ex
-                                                         fm.Close()
-                                                     End Try
-                                                 End Sub))
-    End Sub
-
-    Private Shared Sub Check()
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
-    End Sub
 
     Private Shared Function Row(ByVal list As frm_dev_list, ByVal devId As String) As Integer
         Return list.dgvDev.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("A").Value) = devId).Index

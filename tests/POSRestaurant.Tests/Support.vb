@@ -131,6 +131,52 @@ Public Module Ui
 End Module
 
 ''' <summary>
+''' Work done on a modal screen from its own message loop, where its message boxes and further
+''' dialogs are answered too. A failure closes the screen; Check then fails the test.
+''' </summary>
+Public Module Modal
+    Private failure As Exception
+
+    Public Sub Later(ByVal f As Form, ByVal work As Action)
+        f.BeginInvoke(Sub()
+                          Try
+                              work()
+                          Catch ex As Exception
+                              failure = ex
+                              f.Close()
+                          End Try
+                      End Sub)
+    End Sub
+
+    ''' <summary>Works the next modal T, once it is up, with work.</summary>
+    Public Sub OnModal(Of T As Form)(ByVal work As Action(Of T))
+        Ui.OnDialog(Of T)(Sub(f) Later(f, Sub() work(f)))
+    End Sub
+
+    ''' <summary>Fails the test if work run by Later failed.</summary>
+    Public Sub Check()
+        Dim ex As Exception = failure
+        failure = Nothing
+        If ex IsNot Nothing Then Throw New Exception(ex.ToString(), ex)
+    End Sub
+
+    ''' <summary>Forgets a failure left from an earlier test.</summary>
+    Friend Sub Forget()
+        failure = Nothing
+    End Sub
+
+    ''' <summary>Calls a form's private handler, e.g. a grid's CellClick.</summary>
+    Public Sub Handler(ByVal target As Object, ByVal name As String, ByVal e As EventArgs, Optional ByVal sender As Object = Nothing)
+        target.GetType().GetMethod(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {If(sender, target), e})
+    End Sub
+
+    ''' <summary>The index of the grid row whose column holds value.</summary>
+    Public Function RowOf(ByVal grid As DataGridView, ByVal column As String, ByVal value As String) As Integer
+        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(column).Value) = value).Index
+    End Function
+End Module
+
+''' <summary>
 ''' Puts the program in the state LogIn.LoginPG leaves after a good PIN on a 1366x768 screen (the
 ''' licence check before it stays in force, so tests start behind it), and reaches the database.
 ''' </summary>
@@ -169,6 +215,7 @@ Public Module Pos
             If m IsNot Nothing AndAlso Not CBool(t.GetProperty("IsRunning").GetValue(m, Nothing)) Then self.SetValue(Nothing, Nothing)
         Next
         POS_Restaurant.My.MyApplication.UseWindowsThai()
+        Modal.Forget()
         Dim folder As String = If(Environment.GetEnvironmentVariable("POS_PRINTER_OUT"), "/tmp/pos-printers")
         If IO.Directory.Exists(folder) Then
             For Each f As String In IO.Directory.GetFiles(folder, "*.txt")
