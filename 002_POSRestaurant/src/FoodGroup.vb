@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports POS_Restaurant.ShareValue
 Imports POS_Restaurant.Manage
 
@@ -78,28 +77,12 @@ Public Class FoodGroup
             TextBox1.Text = bt.Text
         ElseIf source_id <> CInt(bt.Tag) Then
             TextBox2.Text = bt.Text
-            If ExecParam("update foodgrp set order_id = @p0 where grpid = @p1", source_pos, bt.Tag) Then
-                ExecParam("update foodgrp set order_id = @p0 where grpid = @p1", pos, source_id)
+            If ObjAcc.ExecNonquery("update foodgrp set order_id = @p0 where grpid = @p1", source_pos, bt.Tag) Then
+                ObjAcc.ExecNonquery("update foodgrp set order_id = @p0 where grpid = @p1", pos, source_id)
             End If
             RefreshForm()
         End If
     End Sub
-
-    Private Function ExecParam(ByVal sql As String, ByVal ParamArray values() As Object) As Boolean
-        Try
-            Using conn As New SqlConnection(strConn), cmd As New SqlCommand(sql, conn)
-                For i As Integer = 0 To values.Length - 1
-                    cmd.Parameters.AddWithValue("@p" & i, values(i))
-                Next
-                conn.Open()
-                cmd.ExecuteNonQuery()
-            End Using
-            Return True
-        Catch ex As Exception
-            MsgBox(ex.Message)
-            Return False
-        End Try
-    End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If min_fg + MaxFoodgroup < tb.Rows.Count Then
@@ -117,18 +100,18 @@ Public Class FoodGroup
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         If ColorDialog1.ShowDialog = DialogResult.OK Then
-            ExecParam("update foodgrp set Red = @p0, Green = @p1, Blue = @p2 where grpid = @p3", CInt(ColorDialog1.Color.R), CInt(ColorDialog1.Color.G), CInt(ColorDialog1.Color.B), curr_button.Tag)
+            ObjAcc.ExecNonquery("update foodgrp set Red = @p0, Green = @p1, Blue = @p2 where grpid = @p3", CInt(ColorDialog1.Color.R), CInt(ColorDialog1.Color.G), CInt(ColorDialog1.Color.B), curr_button.Tag)
             RefreshForm()
         End If
     End Sub
 
     Private Sub แสดงปมToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles แสดงปมToolStripMenuItem.Click
-        ExecParam("update foodgrp set flag_hide = @p0 where grpid = @p1", "N", curr_button.Tag)
+        ObjAcc.ExecNonquery("update foodgrp set flag_hide = @p0 where grpid = @p1", "N", curr_button.Tag)
         RefreshForm()
     End Sub
 
     Private Sub ซอนปมToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ซอนปมToolStripMenuItem.Click
-        ExecParam("update foodgrp set flag_hide = @p0 where grpid = @p1", "Y", curr_button.Tag)
+        ObjAcc.ExecNonquery("update foodgrp set flag_hide = @p0 where grpid = @p1", "Y", curr_button.Tag)
         RefreshForm()
     End Sub
 
@@ -138,7 +121,7 @@ Public Class FoodGroup
     Private Sub Move_pos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_pos.Click
         Me.Cursor = Cursors.WaitCursor
         For i As Integer = 0 To tb.Rows.Count - 1
-            ExecParam("update foodgrp set order_id = @p0 where grpid = @p1", i + 1, tb.Rows(i)("grpid"))
+            ObjAcc.ExecNonquery("update foodgrp set order_id = @p0 where grpid = @p1", i + 1, tb.Rows(i)("grpid"))
         Next
         RefreshForm()
         Me.Cursor = Cursors.Default
