@@ -218,10 +218,44 @@ Public Class re_printbill
         End If
     End Sub
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
-
+        Me.Cursor = Cursors.WaitCursor
+        If CheckRole("rollback bill status", False) = True Then
+            billrollback()
+        Else
+            If MsgBox("พนักงานไม่มีสิทธิ์์ถอยสถานะบิลกลับได้ กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
+                LogInauthen.type = "rollback bill status"
+                LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์ถอยสถานะบิลกลับได้"
+                LogInauthen.ShowDialog()
+                If LogInauthen.PasswordTextBox.Text <> "" Then
+                    billrollback()
+                End If
+            End If
+        End If
+        Me.Cursor = Cursors.Default
     End Sub
+    ''' <summary>
+    ''' Takes a paid bill of today's POS date back to the status before check bill: its stock comes
+    ''' back, the bill is voided the way a cancelled bill is, its lines return to the table
+    ''' (kitchen or served, as Order_Bill_Cancel does), its lot reopens and its sale entry in
+    ''' Accounting is voided (status D).
+    ''' </summary>
     Sub billrollback()
-
+        If bilid_tbx.Text = "โปรดเลือก Bill id" Then
+            MsgBox("โปรดเลือก Bill id ก่อน")
+        ElseIf ShareValue.select_database_history = "Y" OrElse ObjGen.ChgDate(fdate.Text, 2) <> ObjGen.ChgDate(ShareValue.pos_date, 2) Then
+            MsgBox("ถอยสถานะบิลกลับได้เฉพาะบิลของวันนี้ในฐานข้อมูลปัจจุบัน")
+        Else
+            Dim billid As Integer = CInt(bilid_tbx.Text)
+            ObjAcc.stock(billid, "in")
+            ObjAcc.ExecNonquery("update billctrl set bilstatus = 'ยกเลิก', bilcclrs = 'ถอยสถานะบิลกลับ', bilccldt = @p0, bilcclnm = @p1 where billid = @p2 and bilstatus = 'จ่าย'", ObjGen.ChgDate(CStr(Now), 0), CStr(ShareValue.UserDetail(0)), billid)
+            ObjAcc.ExecNonquery("update ordtrans set ordstat = 'ครัว' where memo1 = 'สั่งเช็คบิลก่อนออกของ' and ordstat = 'จ่าย' and ordbill = @p0", billid)
+            ObjAcc.ExecNonquery("update ordtrans set ordstat = 'ส่ง' where (memo1 <> 'สั่งเช็คบิลก่อนออกของ' or memo1 is null) and ordstat = 'จ่าย' and ordbill = @p0", billid)
+            ObjAcc.ExecNonquery("update tblsplit set Lot_status = 'A' where Lot_tblname = @p0 and Lotnum = @p1 and Lot_status = 'D'", tb_S.Rows(0).Item("biltblnm"), tb_S.Rows(0).Item("billtbllot"))
+            ObjAcc.ExecNonquery("update Accounting set Status = 'D' where ItemName = 'ยอดขาย' and Remark = @p0", "หมายเลขบิล :" & billid)
+            MsgBox("ถอยสถานะบิลกลับเรียบร้อย")
+            bindbilid()
+            Me.DataGrid_list.Rows.Clear()
+        End If
     End Sub
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
 

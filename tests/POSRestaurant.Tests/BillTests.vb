@@ -366,6 +366,43 @@ Public Class BillTests
     End Sub
 
     <Fact>
+    Public Sub RollBackBill_PaidBillGoesBackToTheTableAndIsBilledAgain()
+        Ui.Reset()
+        SeedTable("ต้มยำกุ้ง", 1, 120, "น้ำเปล่า", 2, 30)
+        Ui.Run(Sub()
+                   Pos.LogInAs(Pos.ManagerPin)
+                   CheckBill()
+                   PayCash("200")
+               End Sub)
+        Dim billid As Integer = Bill()("billid")
+        OnModal(Of re_printbill)(Sub(f)
+                                     ' No bill chosen: refused.
+                                     Ui.Click(f, "ToolStripButton2")
+                                     Assert.Contains("โปรดเลือก Bill id ก่อน", Ui.Messages.Last())
+                                     f.bilid_tbx.SelectedItem = f.bilid_tbx.Items.Cast(Of Object).First(Function(x) x.ToString() = billid.ToString())
+                                     Ui.Click(f, "ToolStripButton2")
+                                     Assert.Contains("ถอยสถานะบิลกลับเรียบร้อย", Ui.Messages.Last())
+                                     Assert.DoesNotContain(f.bilid_tbx.Items.Cast(Of Object), Function(x) x.ToString() = billid.ToString())
+                                     Ui.Click(f, "ToolStripButton3")
+                                 End Sub)
+        Ui.Run(Sub()
+                   Forms.MainMenu.Show()
+                   Ui.Click(Forms.MainMenu, "Button7")
+               End Sub)
+        Check()
+        Dim r As DataRow = Bill()
+        Assert.Equal("ยกเลิก", r("bilstatus"))
+        Assert.Equal("52001", r("bilcclnm"))
+        Assert.Equal(0, CInt(Pos.Scalar("select count(*) from ordtrans where ordtableno = @p0 and ordstat <> N'ส่ง'", Tbl)))
+        Assert.Equal("D", Pos.Scalar("select Status from Accounting where Remark = @p0", "หมายเลขบิล :" & billid))
+        ' The lines are on the table again: a new check bill bills them anew.
+        Ui.Run(Sub() CheckBill())
+        r = Bill()
+        Assert.NotEqual(billid, CInt(r("billid")))
+        Assert.Equal(2, CInt(Pos.Scalar("select count(*) from ordtrans where ordbill = @p0 and ordstat = N'บิล'", r("billid"))))
+    End Sub
+
+    <Fact>
     Public Sub BottleKeeping_KeepFindAndHandBack()
         Ui.Reset()
         Pos.Query("pos_admin", "delete from Alcohol where DepositsName = N'คุณวิชัย'")
