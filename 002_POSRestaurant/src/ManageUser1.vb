@@ -154,7 +154,7 @@ Public Class ManageUser1
         If Not tbUser Is Nothing Then
             If tbUser.Rows.Count > 0 Then
                 t_add.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_Address"), "")
-                t_birthdate.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_Birthday"), "")
+                t_birthdate.Value = If(IsDBNull(tbUser.Rows(0).Item("Emp_Birthday")), Now, tbUser.Rows(0).Item("Emp_Birthday"))
                 t_citizen.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_IDCard"), "")
                 t_commission.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("WorkOnCom"), "")
                 t_dcash.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("dis_cash"), "")
@@ -162,7 +162,7 @@ Public Class ManageUser1
                 t_empid.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_ID"), "")
                 t_fname.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_Name"), "")
                 t_job.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_Status"), "")
-                t_last.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_TerDate"), "")
+                t_last.Value = If(IsDBNull(tbUser.Rows(0).Item("Emp_TerDate")), Now, tbUser.Rows(0).Item("Emp_TerDate"))
                 t_lname.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_SName"), "")
                 t_mail.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_Email"), "")
                 t_password.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_Password"), "")
@@ -177,7 +177,7 @@ Public Class ManageUser1
                 t_provice.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_Provcode"), "")
                 t_salary.Value = ObjGen.CheckNull(tbUser.Rows(0).Item("HourlyPayRate"), "")
                 t_sex.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_Sex"), "")
-                t_start.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_JoinDate"), "")
+                t_start.Value = If(IsDBNull(tbUser.Rows(0).Item("Emp_JoinDate")), Now, tbUser.Rows(0).Item("Emp_JoinDate"))
                 t_status.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_Married"), "")
                 t_tax.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Exemption"), "")
                 t_tel.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("Emp_Tel"), "")
@@ -190,7 +190,7 @@ Public Class ManageUser1
                 c_relation.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("RalationToemp"), "")
                 c_tel.Text = ObjGen.CheckNull(tbUser.Rows(0).Item("ContactPhone"), "")
 
-                t_perrmiss.SelectedValue = ObjGen.CheckNull(tbUser.Rows(0).Item("GroupID"), "")
+                t_perrmiss.SelectedValue = tbUser.Rows(0).Item("GroupID")
 
                 BindRole()
             Else

@@ -149,6 +149,13 @@ Public Class BackOfficeTests2
                                          Ui.Click(u, "B_Save")
                                          u.t_password.Text = "97531"
                                          Ui.Click(u, "B_Save")
+                                         ' Picked again from the employee list (UserList), it is shown with its group's roles and edited.
+                                         Ui.OnDialog(Of UserList)(Sub(l) l.BeginInvoke(Sub() Handler(l, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, RowOf(l.DataGridView1, "Emp_ID", CStr(user))))))
+                                         Ui.Click(u, "B_Search")
+                                         Assert.Equal(gid, u.t_perrmiss.SelectedValue)
+                                         Assert.Equal(roles.Length, u.TreeView1.Nodes.Cast(Of TreeNode).Sum(Function(n) n.Nodes.Count))
+                                         u.t_lname.Text = "ใจงาม"
+                                         Ui.Click(u, "B_Save")
                                          Ui.Click(u, "B_Exit")
                                          Assert.True(m.Visible)
                                          Ui.Click(m, "Button28")
@@ -162,6 +169,8 @@ Public Class BackOfficeTests2
         Assert.Contains("ข้อมูลนี้มีอยู่แล้วในระบบ", Ui.Messages)
         Assert.Contains(Ui.Messages, Function(x) x.Contains("Password ต้องมี 5 - 8 ตำแหน่ง"))
         Assert.Contains("เพิ่มข้อมูลพนักงานใหม่เรียบร้อย", Ui.Messages)
+        Assert.Contains("ปรับปรุงข้อมูลพนักงานเรียบร้อย", Ui.Messages)
+        Assert.Equal("ใจงาม", Pos.Scalar("select Emp_SName from empmast where Emp_ID = @p0", user))
         Dim detail As New ArrayList, granted As New ArrayList
         Assert.True(New Manage.ManageCon().CheckAuthen("97531", detail, granted))
         Assert.Equal(user, CInt(detail(0)))

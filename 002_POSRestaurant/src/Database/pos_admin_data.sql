@@ -90,9 +90,9 @@ SELECT 4, RoleName, '2024-01-01 00:00:00', 52001 FROM Role;
 
 -- Users: manager 52001 (PIN 1234, Level 4 - GM) and employee 52002 (PIN 1111, Level 1 - Employee).
 -- ManageUser numbers new employees from max(Emp_ID)+1, counting from 52001.
-INSERT INTO empmast (Emp_ID, Emp_Title, Emp_Name, Emp_SName, Emp_Status, Positions, Dis_Cash, dis_percent, Emp_JoinDate, CreateDate) VALUES
-(52001, N'นาย', N'ผู้จัดการ', N'ทดสอบ', N'ทำงาน', 'Level 4 - GM', 0, 0, '2024-01-01 00:00:00', '2024-01-01 00:00:00'),
-(52002, N'นาย', N'พนักงาน', N'ทดสอบ', N'ทำงาน', 'Level 1 - Employee', 0, 0, '2024-01-01 00:00:00', '2024-01-01 00:00:00');
+INSERT INTO empmast (Emp_ID, Emp_Title, Emp_Name, Emp_SName, Emp_Status, Positions, Dis_Cash, dis_percent, HourlyPayRate, Emp_JoinDate, CreateDate) VALUES
+(52001, N'นาย', N'ผู้จัดการ', N'ทดสอบ', N'ทำงาน', 'Level 4 - GM', 0, 0, 0, '2024-01-01 00:00:00', '2024-01-01 00:00:00'),
+(52002, N'นาย', N'พนักงาน', N'ทดสอบ', N'ทำงาน', 'Level 1 - Employee', 0, 0, 0, '2024-01-01 00:00:00', '2024-01-01 00:00:00');
 
 INSERT INTO tbUser (Emp_ID, Emp_Password, GroupID, status, CreateUser) VALUES
 (52001, 1234, 3, 'D', '52001'),
