@@ -325,7 +325,7 @@ Public Class Adding_Sp
             sp_grpid_tbx.Text = dgvSpec.Rows(e.RowIndex).Cells("msp_grpid").Value.ToString
             ' Saves write SelectedValue (specgrpid) to master_special, while special_spec_order is
             ' matched on the group text.
-            sp_grp_cmb.SelectedValue = dgvSpec.Rows(e.RowIndex).Cells("msp_grpid").Value.ToString
+            sp_grp_cmb.SelectedValue = CInt(Val(dgvSpec.Rows(e.RowIndex).Cells("msp_grpid").Value))
             special_grpid = dgvSpec.Rows(e.RowIndex).Cells("msp_grpid").Value.ToString
             ' msp_background holds a path relative to SavePath; an empty value means no picture.
             t_picture.ImageLocation = IIf(dgvSpec.Rows(e.RowIndex).Cells("msp_background").Value.ToString <> "", (ShareValue.SavePath & dgvSpec.Rows(e.RowIndex).Cells("msp_background").Value.ToString), "")

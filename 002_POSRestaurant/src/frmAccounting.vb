@@ -446,11 +446,11 @@ Public Class frmAccounting
             ' ItemName, 3 CatID, 5 Quanlity, 6 UnitID, 8 Amount, 11 SupID. Users can drag columns
             ' because AllowUserToOrderColumns only moves DisplayIndex. Reordering columns in the
             ' designer shifts these indexes.
-            cbxType.SelectedValue = dgvRe.Rows(e.RowIndex).Cells(3).Value.ToString
+            cbxType.SelectedValue = CInt(Val(dgvRe.Rows(e.RowIndex).Cells(3).Value))
             txtQuanlity.Text = dgvRe.Rows(e.RowIndex).Cells(5).Value.ToString
-            txtDis.SelectedValue = dgvRe.Rows(e.RowIndex).Cells(6).Value.ToString
+            txtDis.SelectedValue = CInt(Val(dgvRe.Rows(e.RowIndex).Cells(6).Value))
             txtCost.Text = dgvRe.Rows(e.RowIndex).Cells(8).Value.ToString
-            cbxSup.SelectedValue = dgvRe.Rows(e.RowIndex).Cells(11).Value.ToString
+            cbxSup.SelectedValue = CInt(Val(dgvRe.Rows(e.RowIndex).Cells(11).Value))
             txtRemark.Text = dgvRe.Rows(e.RowIndex).Cells("Remark").Value.ToString
         End If
     End Sub

@@ -404,7 +404,7 @@ Public Class frmInventory
             txtQuanlity.Text = dgvStock.Rows(e.RowIndex).Cells("Real_Qty").Value.ToString
             cbxUnit.Text = dgvStock.Rows(e.RowIndex).Cells("smallunit").Value.ToString
             txtCost.Text = dgvStock.Rows(e.RowIndex).Cells("Amount").Value.ToString
-            cbxUnit.SelectedValue = dgvStock.Rows(e.RowIndex).Cells("UnitID").Value.ToString
+            cbxUnit.SelectedValue = dgvStock.Rows(e.RowIndex).Cells("UnitID").Value
 
             tbxItemId.Text = dgvStock.Rows(e.RowIndex).Cells("item_id").Value.ToString
             old_unitname = dgvStock.Rows(e.RowIndex).Cells("smallunit").Value.ToString

@@ -489,7 +489,7 @@ Public Class frmInventory1
             ' selection.
             cbxUnit.Text = dgvStock.Rows(e.RowIndex).Cells("smallunit").Value.ToString
             txtCost.Text = dgvStock.Rows(e.RowIndex).Cells("Amount").Value.ToString
-            cbxUnit.SelectedValue = dgvStock.Rows(e.RowIndex).Cells("UnitID").Value.ToString
+            cbxUnit.SelectedValue = dgvStock.Rows(e.RowIndex).Cells("UnitID").Value
             tbxItemId.Text = dgvStock.Rows(e.RowIndex).Cells("item_id").Value.ToString
             ' Kept for the unit comparison in UpdateNum, UpdateNum2 and NewTran2, and for the
             ' reversal line's unit.

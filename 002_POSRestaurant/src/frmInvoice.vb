@@ -138,7 +138,7 @@ Public Class frmInvoice
                 txtID.Text = ObjGen.CheckNull(dtMember.Rows(0)("MemberID"), "")
                 ' SelectedValue picks the bound title by ID, and Text then shows the joined title
                 ' name.
-                txtTitle.SelectedValue = ObjGen.CheckNull(dtMember.Rows(0)("InitialID"), "")
+                txtTitle.SelectedValue = dtMember.Rows(0)("InitialID")
                 txtTitle.Text = ObjGen.CheckNull(dtMember.Rows(0)("InitialName"), "")
                 txtName.Text = ObjGen.CheckNull(dtMember.Rows(0)("FullName"), "")
                 txtAdd.Text = ObjGen.CheckNull(dtMember.Rows(0)("Address"), "")

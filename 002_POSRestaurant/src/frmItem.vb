@@ -321,7 +321,7 @@ Public Class frmItem
 
             ' Zone 0 means none. In that case the zone combo keeps whatever it already showed.
             If dgvItem.Rows(e.RowIndex).Cells("ZoneID").Value <> 0 Then
-                cbxZone.SelectedValue = dgvItem.Rows(e.RowIndex).Cells("ZoneID").Value.ToString
+                cbxZone.SelectedValue = CInt(Val(dgvItem.Rows(e.RowIndex).Cells("ZoneID").Value))
             End If
 
             ShowP()

@@ -295,7 +295,7 @@ Public Class frmItem1
             old_unitname = dgvItem.Rows(e.RowIndex).Cells("UnitName").Value.ToString
             ' A ZoneID of 0 means no zone; cbxZone then keeps its previous selection.
             If dgvItem.Rows(e.RowIndex).Cells("ZoneID").Value <> 0 Then
-                Me.cbxZone.SelectedValue = dgvItem.Rows(e.RowIndex).Cells("ZoneID").Value.ToString
+                Me.cbxZone.SelectedValue = CInt(Val(dgvItem.Rows(e.RowIndex).Cells("ZoneID").Value))
             End If
             ShowP()
         End If

@@ -539,7 +539,10 @@ Public Class BackOfficeTests2
         Assert.Equal(200D, CDec(dt.Rows(1)("Amount")))
         ' 200 over 4 bags.
         Assert.Equal(50D, CDec(dt.Rows(1)("AvgCost")))
-        Assert.Equal({"BO วัตถุดิบ", "BO ถุง", "BO น้ำแข็งเย็น"}, {dt.Rows(0)("CatName"), dt.Rows(0)("UnitName"), dt.Rows(0)("SupName")})
+        ' The edit keeps the entry's category, unit and supplier.
+        For Each r As DataRow In dt.Rows
+            Assert.Equal({"BO วัตถุดิบ", "BO ถุง", "BO น้ำแข็งเย็น"}, {r("CatName"), r("UnitName"), r("SupName")})
+        Next
         Dim sale As DataRow = Pos.Query("pos_admin", "select Acc_type, Status, AvgCost from Accounting where ItemName = 'BO ขายขวด'").Rows(0)
         Assert.Equal({"I", "D"}, {CStr(sale(0)), CStr(sale(1))})
         Assert.Equal(4.5D, CDec(sale(2)))
