@@ -43,10 +43,10 @@ Partial Public Class MainMenu
     End Sub
 
     ''' <summary>
-    ''' The role check of the other MainMenu buttons: True when the user has the role, or when a
+    ''' The role check of MainMenu's buttons and re_printbill's roll-back: True when the user has the role, or when a
     ''' user who has it enters a password in LogInauthen.
     ''' </summary>
-    Private Function AllowRole(ByVal role As String, ByVal what As String) As Boolean
+    Public Shared Function AllowRole(ByVal role As String, ByVal what As String) As Boolean
         If ShareValue.CheckRole(role, False) = True Then
             Return True
         End If

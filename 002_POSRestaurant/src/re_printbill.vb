@@ -218,20 +218,9 @@ Public Class re_printbill
         End If
     End Sub
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
-        Me.Cursor = Cursors.WaitCursor
-        If CheckRole("rollback bill status", False) = True Then
+        If MainMenu.AllowRole("rollback bill status", "ถอยสถานะบิลกลับเป็นสถานะก่อนเช็คบิล") Then
             billrollback()
-        Else
-            If MsgBox("พนักงานไม่มีสิทธิ์์ถอยสถานะบิลกลับได้ กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
-                LogInauthen.type = "rollback bill status"
-                LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์ถอยสถานะบิลกลับได้"
-                LogInauthen.ShowDialog()
-                If LogInauthen.PasswordTextBox.Text <> "" Then
-                    billrollback()
-                End If
-            End If
         End If
-        Me.Cursor = Cursors.Default
     End Sub
     ''' <summary>
     ''' Takes a paid bill of today's POS date back to the status before check bill: its stock comes

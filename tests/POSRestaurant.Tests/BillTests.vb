@@ -328,6 +328,38 @@ Public Class BillTests
         Assert.Equal("สมหญิง", t.Rows(0)("dep_name"))
         Assert.Equal(700D, CDec(t.Rows(0)("dep_amount")))
     End Sub
+    ''' <summary>Logs the manager in, bills table 7 and pays it in cash: the paid bill's id.</summary>
+    Private Shared Function PaidBill(ByVal cash As String) As Integer
+        Ui.Run(Sub()
+                   Pos.LogInAs(Pos.ManagerPin)
+                   CheckBill()
+                   PayCash(cash)
+               End Sub)
+        Return Bill()("billid")
+    End Function
+
+    ''' <summary>
+    ''' Pays table 7's bill in cash, opens re_printbill by MainMenu's button and clicks its tool button
+    ''' with no bill chosen (refused), then with the paid bill; work checks the screen then.
+    ''' </summary>
+    Private Shared Function OnPaidBill(ByVal menuButton As String, ByVal toolButton As String, ByVal work As Action(Of re_printbill, Integer)) As Integer
+        Dim billid As Integer = PaidBill("200")
+        OnModal(Of re_printbill)(Sub(f)
+                                     Ui.Click(f, toolButton)
+                                     Assert.Contains("โปรดเลือก Bill id ก่อน", Ui.Messages.Last())
+                                     f.bilid_tbx.SelectedItem = f.bilid_tbx.Items.Cast(Of Object).First(Function(x) x.ToString() = billid.ToString())
+                                     Ui.Click(f, toolButton)
+                                     work(f, billid)
+                                     Ui.Click(f, "ToolStripButton3")
+                                 End Sub)
+        Ui.Run(Sub()
+                   Forms.MainMenu.Show()
+                   Ui.Click(Forms.MainMenu, menuButton)
+               End Sub)
+        Check()
+        Return billid
+    End Function
+
     <Fact>
     Public Sub ReprintBill_PaidBillOfThePosDate_GoesToTheBillPrinter()
         Ui.Reset()
@@ -336,27 +368,10 @@ Public Class BillTests
         ' Bill printing on (as the print settings screen sets it): LoginPG then starts the bill queue.
         ShareValue.SetParameter("Bill_Print", "Y")
         Try
-            Ui.Run(Sub()
-                       Pos.LogInAs(Pos.ManagerPin)
-                       CheckBill()
-                       PayCash("200")
-                   End Sub)
-            Dim billid As Integer = Bill()("billid")
-            OnModal(Of re_printbill)(Sub(f)
-                                         ' No bill chosen: refused.
-                                         Ui.Click(f, "ToolStripButton1")
-                                         Assert.Contains("โปรดเลือก Bill id ก่อน", Ui.Messages.Last())
-                                         f.bilid_tbx.SelectedItem = f.bilid_tbx.Items.Cast(Of Object).First(Function(x) x.ToString() = billid.ToString())
-                                         Assert.Equal(1, f.DataGrid_list.Rows.Count)
-                                         Ui.Click(f, "ToolStripButton1")
-                                         Assert.Contains("สั่งพิมพ์เรียบร้อย", Ui.Messages.Last())
-                                         Ui.Click(f, "ToolStripButton3")
-                                     End Sub)
-            Ui.Run(Sub()
-                       Forms.MainMenu.Show()
-                       Ui.Click(Forms.MainMenu, "Button14")
-                   End Sub)
-            Check()
+            OnPaidBill("Button14", "ToolStripButton1", Sub(f, billid)
+                                                           Assert.Equal(1, f.DataGrid_list.Rows.Count)
+                                                           Assert.Contains("สั่งพิมพ์เรียบร้อย", Ui.Messages.Last())
+                                                       End Sub)
             Dim printed As String = PrintedSince(printedBefore, "ต้มยำกุ้ง")
             Assert.Contains("ต้มยำกุ้ง", printed)
             Assert.Contains("132.00", printed)
@@ -369,27 +384,10 @@ Public Class BillTests
     Public Sub RollBackBill_PaidBillGoesBackToTheTableAndIsBilledAgain()
         Ui.Reset()
         SeedTable("ต้มยำกุ้ง", 1, 120, "น้ำเปล่า", 2, 30)
-        Ui.Run(Sub()
-                   Pos.LogInAs(Pos.ManagerPin)
-                   CheckBill()
-                   PayCash("200")
-               End Sub)
-        Dim billid As Integer = Bill()("billid")
-        OnModal(Of re_printbill)(Sub(f)
-                                     ' No bill chosen: refused.
-                                     Ui.Click(f, "ToolStripButton2")
-                                     Assert.Contains("โปรดเลือก Bill id ก่อน", Ui.Messages.Last())
-                                     f.bilid_tbx.SelectedItem = f.bilid_tbx.Items.Cast(Of Object).First(Function(x) x.ToString() = billid.ToString())
-                                     Ui.Click(f, "ToolStripButton2")
-                                     Assert.Contains("ถอยสถานะบิลกลับเรียบร้อย", Ui.Messages.Last())
-                                     Assert.DoesNotContain(f.bilid_tbx.Items.Cast(Of Object), Function(x) x.ToString() = billid.ToString())
-                                     Ui.Click(f, "ToolStripButton3")
-                                 End Sub)
-        Ui.Run(Sub()
-                   Forms.MainMenu.Show()
-                   Ui.Click(Forms.MainMenu, "Button7")
-               End Sub)
-        Check()
+        Dim billid As Integer = OnPaidBill("Button7", "ToolStripButton2", Sub(f, id)
+                                                                             Assert.Contains("ถอยสถานะบิลกลับเรียบร้อย", Ui.Messages.Last())
+                                                                             Assert.DoesNotContain(f.bilid_tbx.Items.Cast(Of Object), Function(x) x.ToString() = id.ToString())
+                                                                         End Sub)
         Dim r As DataRow = Bill()
         Assert.Equal("ยกเลิก", r("bilstatus"))
         Assert.Equal("52001", r("bilcclnm"))
@@ -453,12 +451,7 @@ Public Class BillTests
                   "insert into Member (MemberID, InitialID, FullName, Address, Province, PostCode, Telephone, Expiredate) " &
                   "select 'C99001', min(InitialID), N'บริษัท ทดสอบ จำกัด', N'9 ถนนสุขุมวิท', N'กรุงเทพมหานคร', '10110', '021234567', '2099-01-01' from Initial")
         Dim printedBefore As Integer = Pos.Printed("BillPrinter").Length
-        Ui.Run(Sub()
-                   Pos.LogInAs(Pos.ManagerPin)
-                   CheckBill()
-                   PayCash("100")
-               End Sub)
-        Dim billid As Integer = Bill()("billid")
+        Dim billid As Integer = PaidBill("100")
         Pos.Query("pos_admin", "delete from Invoice where billid = @p0", billid)
         OnModal(Of frmInvoice)(Sub(f)
                                    ' No bill chosen: refused.
