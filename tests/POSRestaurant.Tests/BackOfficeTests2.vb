@@ -268,13 +268,6 @@ Public Class BackOfficeTests2
         End Try
     End Sub
 
-    ''' <summary>A key as the config file now holds it.</summary>
-    Private Shared Function ConfigValue(ByVal key As String) As String
-        Dim doc As New Xml.XmlDocument
-        doc.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-        Return doc.SelectSingleNode("//appSettings/add[@key='" & key & "']").Attributes("value").Value
-    End Function
-
     <Fact>
     Public Sub RowsPerPage_TheBillCancelListShowsTheNewNumber()
         Start()

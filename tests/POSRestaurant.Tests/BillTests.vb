@@ -28,25 +28,6 @@ Public Class BillTests
         Next
     End Sub
 
-    ''' <summary>Answers the next Calculator with value; a wrong first try is refused by its own check first.</summary>
-    Private Shared Sub Keypad(ByVal value As String, Optional ByVal wrongFirst As String = Nothing)
-        Ui.OnDialog(Of Calculator)(Sub(c) c.BeginInvoke(Sub()
-                                                             If wrongFirst IsNot Nothing Then
-                                                                 c.TextBox1.Text = wrongFirst
-                                                                 Ui.Click(c, "Button3")
-                                                             End If
-                                                             c.TextBox1.Text = value
-                                                             Ui.Click(c, "Button3")
-                                                         End Sub))
-    End Sub
-
-    Private Shared Sub Money(ByVal value As String)
-        Ui.OnDialog(Of casheir_calculator)(Sub(c)
-                                               c.TextBox1.Text = value
-                                               Ui.Click(c, "Button3")
-                                           End Sub)
-    End Sub
-
     ''' <summary>Pays table 7's bill in cash through Order_frm «รับชำระ» and Casheir1366 «รับเงิน».</summary>
     Private Shared Sub PayCash(ByVal cash As String)
         Forms.Order_frm.tb_name = Tbl
@@ -72,11 +53,6 @@ Public Class BillTests
         Ui.OnDialog(Of Reason)(Sub(r) r.BeginInvoke(Sub()
                                                          If none Then Ui.Click(r, "Button2") Else CType(r.Panel2.Controls(0), Button).PerformClick()
                                                      End Sub))
-    End Sub
-
-    ''' <summary>A user's click on a grid row.</summary>
-    Private Shared Sub ClickRow(ByVal grid As DataGridView, ByVal row As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, row)})
     End Sub
 
     ''' <summary>Bills table 7 through Order_frm «เช็คบิล» and Order_Bill «พิมพ์บิล».</summary>
@@ -309,11 +285,11 @@ Public Class BillTests
                                     f.t_name.Text = "สมปอง" : f.t_surname.Text = "รักดี" : f.t_amount.Text = "300" : f.t_tel.Text = "0822222222"
                                     Ui.Click(f, "ToolStripButton1")
                                     Assert.Equal("สมปอง", f.dgvSpec.Rows(0).Cells("dep_name").Value)
-                                    ClickRow(f.dgvSpec, 1)
+                                    ClickCell(f.dgvSpec, 1, 0)
                                     Assert.Equal("สมหญิง", f.t_name.Text)
                                     f.t_amount.Text = "700"
                                     Ui.Click(f, "ToolStripButton2")
-                                    ClickRow(f.dgvSpec, 0)
+                                    ClickCell(f.dgvSpec, 0, 0)
                                     Ui.Click(f, "ToolStripButton3")
                                     Ui.Click(f, "ToolStripButton4")
                                 End Sub)
@@ -419,7 +395,7 @@ Public Class BillTests
                                                                       l.txtData.Text = "วิชัย"
                                                                       Ui.Click(l, "Button2")
                                                                       Assert.Equal(1, l.dgvAllist.Rows.Count)
-                                                                      ClickRow(l.dgvAllist, 0)
+                                                                      ClickCell(l.dgvAllist, 0, 0)
                                                                   End Sub)
                                             Ui.Click(f, "ToolStripButton6")
                                             Assert.Equal("Black Label", f.txtBrand.Text)
@@ -458,7 +434,7 @@ Public Class BillTests
                                    Ui.Click(f, "ToolStripButton1")
                                    Assert.Contains("กรุณาระบุหมายเลขบิล", Ui.Messages.Last())
                                    f.bilid_tbx.SelectedItem = f.bilid_tbx.Items.Cast(Of Object).First(Function(x) x.ToString() = billid.ToString())
-                                   OnModal(Of frmMemberList2)(Sub(l) ClickRow(l.dgvmember2, l.dgvmember2.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("MemberID").Value) = "C99001").Index))
+                                   OnModal(Of frmMemberList2)(Sub(l) ClickCell(l.dgvmember2, l.dgvmember2.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("MemberID").Value) = "C99001").Index, 0))
                                    Ui.Click(f, "ToolStripButton3")
                                    Assert.Equal("บริษัท ทดสอบ จำกัด", f.txtName.Text)
                                    Ui.Click(f, "ToolStripButton1")

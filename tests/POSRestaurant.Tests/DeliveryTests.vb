@@ -21,48 +21,8 @@ Public Class DeliveryTests
                   "insert into Member (MemberID, FullName, MemberType, status, DeliveryName, Home2, road2, Province2, mobile, Birthday, AdmitDate, Expiredate) " &
                   "select 'DLV01', N'ส่งหนึ่ง ใจดี', MemberType, 'A', N'คุณหนึ่ง', '9/1', N'สุขุมวิท', N'กรุงเทพฯ', '0812345678', '1990-05-01', getdate(), dateadd(year, 1, getdate()) from PrivilegeMember where MemberTypeName = N'ส่งถึงบ้าน'; " &
                   "insert into Initial (InitialName) values (N'คุณส่ง'); update fodmast set fodprom = 50 where fodname in (N'ข้าวผัดกุ้ง', N'ต้มยำกุ้ง')")
-        Ui.Run(Sub()
-                   For Each fm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                       fm.Close()
-                   Next
-                   Pos.LogInAs(Pos.ManagerPin)
-               End Sub)
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
         Ui.Messages.Clear()
-    End Sub
-
-    Private Shared Sub Finish()
-        Pos.Query("pos_admin", "update fodmast set fodprom = 0 where fodname in (N'ข้าวผัดกุ้ง', N'ต้มยำกุ้ง')")
-        Ui.Run(Sub()
-                   For Each fm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                       fm.Close()
-                   Next
-                   ' The member dialogs keep the lists they loaded; the next user gets fresh ones.
-                   F.frmMember = Nothing
-                   F.frmMemberList = Nothing
-               End Sub)
-    End Sub
-
-    Private Shared Sub ClickText(ByVal container As Control, ByVal text As String)
-        container.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
-    End Sub
-
-    Private Shared Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal col As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(col)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(col, row)})
-    End Sub
-
-    Private Shared Sub Keypad(ByVal value As String)
-        Ui.OnDialog(Of Calculator)(Sub(c)
-                                       c.TextBox1.Text = value
-                                       Ui.Click(c, "Button3")
-                                   End Sub)
-    End Sub
-
-    Private Shared Sub Money(ByVal value As String)
-        Ui.OnDialog(Of casheir_calculator)(Sub(c)
-                                               c.TextBox1.Text = value
-                                               Ui.Click(c, "Button3")
-                                           End Sub)
     End Sub
 
 
@@ -79,112 +39,108 @@ Public Class DeliveryTests
     Public Sub Delivery_MemberOrderBillAndPay_NewCustomer_DetailAndDelete()
         Start()
         Dim title As Integer = CInt(Pos.Scalar("select InitialID from Initial where InitialName = N'คุณส่ง'"))
-        Try
-            ' «รับ Order» before a customer is chosen is refused.
-            Ui.Run(Sub()
-                       F.MainMenu.Show()
-                       Ui.Click(F.MainMenu, "Button8")
-                       Assert.True(F.frm_dev_list.Visible)
-                       Ui.Click(F.frm_dev_list, "Button1")
-                       Assert.True(F.frm_dev_detail.Visible)
-                       Ui.Click(F.frm_dev_detail, "ToolStripButton4")
-                   End Sub)
-            Assert.Equal("กรุณาระบุข้อมูลลูกค้าและสถานที่จัดส่งก่อน", Ui.Messages.Last())
-            OnModal(Of frmMemberList)(Sub(l)
-                                          l.txtName.Text = "ส่งหนึ่ง"
-                                          Ui.Click(l, "Button2")
-                                          ClickCell(l.dgvmember2, 0, 2)
-                                      End Sub)
-            Ui.Run(Sub()
-                       Dim d As frm_dev_detail = F.frm_dev_detail
-                       Ui.Click(d, "ToolStripButton2")
-                       Assert.Equal("DLV01", d.lblMem.Text)
-                       Assert.Equal("คุณหนึ่ง", d.txtDeName.Text)
-                       d.txtroom2.Text = "12"
-                       Ui.Click(d, "ToolStripButton3")
-                       Ui.Click(d, "ToolStripButton4")
-                       Assert.True(F.Order_dev.Visible)
-                   End Sub)
-            Check()
-            Assert.Equal("12", Pos.Scalar("select room2 from Member where MemberID = 'DLV01'"))
-            Assert.Equal("DLV01", Pos.Scalar("select Mem_id from Devmast where dev_id = 'D1'"))
-            ' Two rice (quantity on the keypad) and a soup, sent to the kitchen, then billed.
-            Keypad("2")
-            Ui.Run(Sub()
-                       ClickText(F.Order_dev.p_Gfood_dis, "อาหารจานเดียว")
-                       ClickText(F.Order_dev.GroupBox3, "ข้าวผัดกุ้ง")
-                   End Sub)
-            Keypad("1")
-            Ui.Run(Sub()
-                       ClickText(F.Order_dev.GroupBox3, "ต้มยำกุ้ง")
-                       Ui.Click(F.Order_dev, "Btn_HoldPage")
-                       Ui.Click(F.Order_dev, "Button7")
-                       Dim b As Order_Bill_dev1 = F.Order_Bill_dev1
-                       Assert.True(b.Visible)
-                       Assert.Equal("240.00", b.t_total.Text)
-                       Assert.Equal("10.00", b.Label5.Text)
-                       Assert.Equal("216.00", b.t_net.Text)
-                       ' No money entered yet.
-                       Ui.Click(b, "bt_Bill")
-                       Money("300")
-                       Ui.Click(b, "B_Cash")
-                       Ui.Click(b, "bt_Bill")
-                       Assert.True(F.frm_dev_list.Visible)
-                   End Sub)
-            Assert.Equal("ท่านยังไม่ระบุยอดเงินรับมา โปรดตรวจสอบ!!", Ui.Messages.Last())
-            Dim bill As DataRow = Pos.Query("pos_admin", "select billid, bilstatus, biltotal, memid from billctrl where biltblnm = 'D1'").Rows(0)
-            Dim billid As Integer = CInt(bill("billid"))
-            Assert.Equal({"จ่าย", "DLV01"}, {CStr(bill("bilstatus")), CStr(bill("memid"))})
-            Assert.Equal(237D, CDec(bill("biltotal")))
-            Assert.Equal(billid, CInt(Pos.Scalar("select billid from Devmast where dev_id = 'D1'")))
-            Dim lines As DataTable = Pos.Query("pos_admin", "select ordfname, ordqty, ordstat, ordbill from ordtrans where ordtableno = 'D1' order by ordid")
-            Assert.Equal({"ข้าวผัดกุ้ง:2:จ่าย", "ต้มยำกุ้ง:1:จ่าย"}, lines.Rows.Cast(Of DataRow)().Select(Function(r) r("ordfname") & ":" & CInt(r("ordqty")) & ":" & r("ordstat")))
-            Assert.All(lines.Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal(billid, CInt(r("ordbill"))))
-            ' The dispatched bill opens in detail_dev.
-            Ui.Run(Sub()
-                       Dim l As frm_dev_list = F.frm_dev_list
-                       Dim r As Integer = Row(l, "D1")
-                       Assert.Equal({"จัดส่ง", "237.00"}, {CStr(l.dgvDev.Rows(r).Cells("ordstat").Value), CStr(l.dgvDev.Rows(r).Cells("sumPrice").Value)})
-                       ClickCell(l.dgvDev, r, 1)
-                       Dim v As detail_dev = F.detail_dev
-                       Assert.True(v.Visible)
-                       Assert.Equal(2, v.DataGrid_list.Rows.Count)
-                       Assert.Equal({CStr(billid), "237.00", "12"}, {v.TextBox6.Text, v.TextBox4.Text, v.txtroom2.Text})
-                       Ui.Click(v, "ToolStripButton3")
-                   End Sub)
-            ' A new customer: frmMember signs up and hands the member back to frm_dev_detail.
-            OnModal(Of frmMember)(Sub(m)
-                                      Ui.Click(m, "B_add")
-                                      m.txtCitizen.Text = "1100100100100"
-                                      m.txtTitle.SelectedValue = title
-                                      m.txtName.Text = "ส่งสอง รักดี"
-                                      m.txtTel.Text = "0822222222"
-                                      m.txtDeName.Text = "คุณสอง"
-                                      ClickCell(m.dgvMember, m.dgvMember.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells(1).Value) = "ส่งถึงบ้าน").Index, 1)
-                                      Ui.Click(m, "B_save")
+        ' «รับ Order» before a customer is chosen is refused.
+        Ui.Run(Sub()
+                   F.MainMenu.Show()
+                   Ui.Click(F.MainMenu, "Button8")
+                   Assert.True(F.frm_dev_list.Visible)
+                   Ui.Click(F.frm_dev_list, "Button1")
+                   Assert.True(F.frm_dev_detail.Visible)
+                   Ui.Click(F.frm_dev_detail, "ToolStripButton4")
+               End Sub)
+        Assert.Equal("กรุณาระบุข้อมูลลูกค้าและสถานที่จัดส่งก่อน", Ui.Messages.Last())
+        OnModal(Of frmMemberList)(Sub(l)
+                                      l.txtName.Text = "ส่งหนึ่ง"
+                                      Ui.Click(l, "Button2")
+                                      ClickCell(l.dgvmember2, 0, 2)
                                   End Sub)
-            Ui.Run(Sub()
-                       Ui.Click(F.frm_dev_list, "Button1")
-                       Dim d As frm_dev_detail = F.frm_dev_detail
-                       Ui.Click(d, "ToolStripButton1")
-                       Assert.Equal({"ส่งสอง รักดี", "คุณสอง"}, {d.lblName.Text, d.txtDeName.Text})
-                       Ui.Click(d, "ToolStripButton4")
-                       Assert.True(F.Order_dev.Visible)
-                       ' «ออก» without an order: the bill waits in the list until «ลบบิลที่ยังไม่รับ order».
-                       Ui.Click(F.Order_dev, "Button1")
-                       Dim l As frm_dev_list = F.frm_dev_list
-                       Assert.Equal("ยังไม่รับ  order", CStr(l.dgvDev.Rows(Row(l, "D2")).Cells("ordstat").Value))
-                       Ui.Click(l, "Button4")
-                       Assert.Equal({"D1"}, l.dgvDev.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells("A").Value)))
-                       Ui.Click(l, "Button2")
-                       Assert.True(F.MainMenu.Visible)
-                   End Sub)
-            Check()
-            Assert.Equal(1, CInt(Pos.Scalar("select count(*) from Member where FullName = N'ส่งสอง รักดี' and DeliveryName = N'คุณสอง'")))
-            Assert.Equal(1, CInt(Pos.Scalar("select count(*) from Devmast")))
-        Finally
-            Finish()
-        End Try
+        Ui.Run(Sub()
+                   Dim d As frm_dev_detail = F.frm_dev_detail
+                   Ui.Click(d, "ToolStripButton2")
+                   Assert.Equal("DLV01", d.lblMem.Text)
+                   Assert.Equal("คุณหนึ่ง", d.txtDeName.Text)
+                   d.txtroom2.Text = "12"
+                   Ui.Click(d, "ToolStripButton3")
+                   Ui.Click(d, "ToolStripButton4")
+                   Assert.True(F.Order_dev.Visible)
+               End Sub)
+        Check()
+        Assert.Equal("12", Pos.Scalar("select room2 from Member where MemberID = 'DLV01'"))
+        Assert.Equal("DLV01", Pos.Scalar("select Mem_id from Devmast where dev_id = 'D1'"))
+        ' Two rice (quantity on the keypad) and a soup, sent to the kitchen, then billed.
+        Keypad("2")
+        Ui.Run(Sub()
+                   ClickText(F.Order_dev.p_Gfood_dis, "อาหารจานเดียว")
+                   ClickText(F.Order_dev.GroupBox3, "ข้าวผัดกุ้ง")
+               End Sub)
+        Keypad("1")
+        Ui.Run(Sub()
+                   ClickText(F.Order_dev.GroupBox3, "ต้มยำกุ้ง")
+                   Ui.Click(F.Order_dev, "Btn_HoldPage")
+                   Ui.Click(F.Order_dev, "Button7")
+                   Dim b As Order_Bill_dev1 = F.Order_Bill_dev1
+                   Assert.True(b.Visible)
+                   Assert.Equal("240.00", b.t_total.Text)
+                   Assert.Equal("10.00", b.Label5.Text)
+                   Assert.Equal("216.00", b.t_net.Text)
+                   ' No money entered yet.
+                   Ui.Click(b, "bt_Bill")
+                   Money("300")
+                   Ui.Click(b, "B_Cash")
+                   Ui.Click(b, "bt_Bill")
+                   Assert.True(F.frm_dev_list.Visible)
+               End Sub)
+        Assert.Equal("ท่านยังไม่ระบุยอดเงินรับมา โปรดตรวจสอบ!!", Ui.Messages.Last())
+        Dim bill As DataRow = Pos.Query("pos_admin", "select billid, bilstatus, biltotal, memid from billctrl where biltblnm = 'D1'").Rows(0)
+        Dim billid As Integer = CInt(bill("billid"))
+        Assert.Equal({"จ่าย", "DLV01"}, {CStr(bill("bilstatus")), CStr(bill("memid"))})
+        Assert.Equal(237D, CDec(bill("biltotal")))
+        Assert.Equal(billid, CInt(Pos.Scalar("select billid from Devmast where dev_id = 'D1'")))
+        Dim lines As DataTable = Pos.Query("pos_admin", "select ordfname, ordqty, ordstat, ordbill from ordtrans where ordtableno = 'D1' order by ordid")
+        Assert.Equal({"ข้าวผัดกุ้ง:2:จ่าย", "ต้มยำกุ้ง:1:จ่าย"}, lines.Rows.Cast(Of DataRow)().Select(Function(r) r("ordfname") & ":" & CInt(r("ordqty")) & ":" & r("ordstat")))
+        Assert.All(lines.Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal(billid, CInt(r("ordbill"))))
+        ' The dispatched bill opens in detail_dev.
+        Ui.Run(Sub()
+                   Dim l As frm_dev_list = F.frm_dev_list
+                   Dim r As Integer = Row(l, "D1")
+                   Assert.Equal({"จัดส่ง", "237.00"}, {CStr(l.dgvDev.Rows(r).Cells("ordstat").Value), CStr(l.dgvDev.Rows(r).Cells("sumPrice").Value)})
+                   ClickCell(l.dgvDev, r, 1)
+                   Dim v As detail_dev = F.detail_dev
+                   Assert.True(v.Visible)
+                   Assert.Equal(2, v.DataGrid_list.Rows.Count)
+                   Assert.Equal({CStr(billid), "237.00", "12"}, {v.TextBox6.Text, v.TextBox4.Text, v.txtroom2.Text})
+                   Ui.Click(v, "ToolStripButton3")
+               End Sub)
+        ' A new customer: frmMember signs up and hands the member back to frm_dev_detail.
+        OnModal(Of frmMember)(Sub(m)
+                                  Ui.Click(m, "B_add")
+                                  m.txtCitizen.Text = "1100100100100"
+                                  m.txtTitle.SelectedValue = title
+                                  m.txtName.Text = "ส่งสอง รักดี"
+                                  m.txtTel.Text = "0822222222"
+                                  m.txtDeName.Text = "คุณสอง"
+                                  ClickCell(m.dgvMember, m.dgvMember.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells(1).Value) = "ส่งถึงบ้าน").Index, 1)
+                                  Ui.Click(m, "B_save")
+                              End Sub)
+        Ui.Run(Sub()
+                   Ui.Click(F.frm_dev_list, "Button1")
+                   Dim d As frm_dev_detail = F.frm_dev_detail
+                   Ui.Click(d, "ToolStripButton1")
+                   Assert.Equal({"ส่งสอง รักดี", "คุณสอง"}, {d.lblName.Text, d.txtDeName.Text})
+                   Ui.Click(d, "ToolStripButton4")
+                   Assert.True(F.Order_dev.Visible)
+                   ' «ออก» without an order: the bill waits in the list until «ลบบิลที่ยังไม่รับ order».
+                   Ui.Click(F.Order_dev, "Button1")
+                   Dim l As frm_dev_list = F.frm_dev_list
+                   Assert.Equal("ยังไม่รับ  order", CStr(l.dgvDev.Rows(Row(l, "D2")).Cells("ordstat").Value))
+                   Ui.Click(l, "Button4")
+                   Assert.Equal({"D1"}, l.dgvDev.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells("A").Value)))
+                   Ui.Click(l, "Button2")
+                   Assert.True(F.MainMenu.Visible)
+               End Sub)
+        Check()
+        Assert.Equal(1, CInt(Pos.Scalar("select count(*) from Member where FullName = N'ส่งสอง รักดี' and DeliveryName = N'คุณสอง'")))
+        Assert.Equal(1, CInt(Pos.Scalar("select count(*) from Devmast")))
     End Sub
 
     ''' <summary>
@@ -199,40 +155,36 @@ Public Class DeliveryTests
         Pos.Query("pos_admin", "insert into Devmast (dev_id, Mem_id, Emp_ID, CreateDate, pos_date) values ('D5', 'DLV01', '', getdate(), getdate()); " &
                   "insert into ordtrans (ordtableno, ordfood, ordfname, ordfnamesp, ordkit, ordstat, ordprice, orddiscpercent, orddisccash, ordprom, ordtax, ordqty, ordtype, orddate, ordtime, ordprn, ordbillto, ordbillto_lotid, ordlot, ordrcvnam, packbill_id, Terminal, pos_date, memo2) " &
                   "select 'D5', fodid, fodname, fodname, '', N'ครัว', 120, 0, 0, 0, 0, 1, 'D', getdate(), getdate(), fodprinter, 'D5', 0, 0, 52001, 0, 'T', getdate(), '' from fodmast where fodname in (N'ข้าวผัดกุ้ง', N'ต้มยำกุ้ง')")
-        Try
-            Ui.OnDialog(Of casheir_calculator)(Sub(c)
-                                                   c.TextBox1.Text = "300"
-                                                   Ui.Click(c, "Button3")
-                                               End Sub)
-            Money("200") : Money("220")
-            Ui.Run(Sub()
-                       F.Order_dev.tb_name = "D5"
-                       F.Order_dev.memid = "DLV01"
-                       F.Order_dev.Show()
-                       Ui.Click(F.Order_dev, "Button7")
-                       Dim b As Order_Bill_dev1 = F.Order_Bill_dev1
-                       Assert.Equal("216.00", b.t_net.Text)
-                       ' A 300 voucher is over the 240 total: no change is given on it.
-                       Ui.Click(b, "B_Gif")
-                       Ui.Click(b, "bt_Bill")
-                       Ui.Click(b, "B_Clear")
-                       ' 200 cash is short of the 216 net; 220 pays.
-                       Ui.Click(b, "B_Cash")
-                       Ui.Click(b, "bt_Bill")
-                       Ui.Click(b, "B_Cash")
-                       Assert.Equal("4.00", b.t_rnet.Text)
-                       Ui.Click(b, "bt_Bill")
-                   End Sub)
-            Assert.Equal({"กรุณากำหนดยอดเงินรับมา ไม่ให้เกิดยอดเงินสุทธิที่ต้องจ่าย เนื่องจากไม่มีเงินทอนสำหรับ บัตรเครดิต  , Voucher", "ยอดเงินรับมา ไม่พอชำระค่าสินค้า!!"}, Ui.Messages)
-            Dim bill As DataRow = Pos.Query("pos_admin", "select * from billctrl where biltblnm = 'D5'").Rows(0)
-            Assert.Equal("จ่าย", CStr(bill("bilstatus")))
-            ' 240 less the member's 10 % (24) is 216; the service charge is 10 % of that, rounded down (21).
-            Assert.Equal({240D, 24D, 21D, 237D}, {"bilbeforetotal", "bildiscountpm_amount", "SV_value", "biltotal"}.Select(Function(c) CDec(bill(c))))
-            Assert.Equal({220D, 0D, 4D}, {"billcash_receive", "billvoucher_receive", "bilchng"}.Select(Function(c) CDec(bill(c))))
-            Assert.Equal(52001, CInt(bill("user_receive")))
-            Assert.Equal(240D, CDec(Pos.Scalar("select Amount from Accounting where Acc_type = 'I' and ItemName = N'ยอดขาย' and Remark = @p0", "หมายเลขบิล :" & CInt(bill("billid")))))
-        Finally
-            Finish()
-        End Try
+        Ui.OnDialog(Of casheir_calculator)(Sub(c)
+                                               c.TextBox1.Text = "300"
+                                               Ui.Click(c, "Button3")
+                                           End Sub)
+        Money("200") : Money("220")
+        Ui.Run(Sub()
+                   F.Order_dev.tb_name = "D5"
+                   F.Order_dev.memid = "DLV01"
+                   F.Order_dev.Show()
+                   Ui.Click(F.Order_dev, "Button7")
+                   Dim b As Order_Bill_dev1 = F.Order_Bill_dev1
+                   Assert.Equal("216.00", b.t_net.Text)
+                   ' A 300 voucher is over the 240 total: no change is given on it.
+                   Ui.Click(b, "B_Gif")
+                   Ui.Click(b, "bt_Bill")
+                   Ui.Click(b, "B_Clear")
+                   ' 200 cash is short of the 216 net; 220 pays.
+                   Ui.Click(b, "B_Cash")
+                   Ui.Click(b, "bt_Bill")
+                   Ui.Click(b, "B_Cash")
+                   Assert.Equal("4.00", b.t_rnet.Text)
+                   Ui.Click(b, "bt_Bill")
+               End Sub)
+        Assert.Equal({"กรุณากำหนดยอดเงินรับมา ไม่ให้เกิดยอดเงินสุทธิที่ต้องจ่าย เนื่องจากไม่มีเงินทอนสำหรับ บัตรเครดิต  , Voucher", "ยอดเงินรับมา ไม่พอชำระค่าสินค้า!!"}, Ui.Messages)
+        Dim bill As DataRow = Pos.Query("pos_admin", "select * from billctrl where biltblnm = 'D5'").Rows(0)
+        Assert.Equal("จ่าย", CStr(bill("bilstatus")))
+        ' 240 less the member's 10 % (24) is 216; the service charge is 10 % of that, rounded down (21).
+        Assert.Equal({240D, 24D, 21D, 237D}, {"bilbeforetotal", "bildiscountpm_amount", "SV_value", "biltotal"}.Select(Function(c) CDec(bill(c))))
+        Assert.Equal({220D, 0D, 4D}, {"billcash_receive", "billvoucher_receive", "bilchng"}.Select(Function(c) CDec(bill(c))))
+        Assert.Equal(52001, CInt(bill("user_receive")))
+        Assert.Equal(240D, CDec(Pos.Scalar("select Amount from Accounting where Acc_type = 'I' and ItemName = N'ยอดขาย' and Remark = @p0", "หมายเลขบิล :" & CInt(bill("billid")))))
     End Sub
 End Class

@@ -12,13 +12,6 @@ Public Class LoginTests
         End Get
     End Property
 
-    ''' <summary>A key of the running program's config file, as UpdateAppSettings writes it.</summary>
-    Private Shared Function ConfigKey(ByVal key As String) As String
-        Dim doc As New Xml.XmlDocument
-        doc.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-        Return doc.SelectSingleNode("//appSettings/add[@key='" & key & "']").Attributes("value").Value
-    End Function
-
     ''' <summary>Settles every open order, so a day can close; returns nothing.</summary>
     Private Shared Sub SettleAllTables()
         Pos.Scalar("delete from ordtrans where ordtableno = 'W14'")
@@ -111,10 +104,10 @@ Public Class LoginTests
                       "กรุณาระบุชื่อฐานข้อมูล"}, Ui.Messages.Take(5).ToArray())
         Assert.StartsWith("คุณไม่ได้ทำการแก้ไข Path ใดๆ", Ui.Messages(5))
         ' What «บันทึก» writes once a path changed (it then ends the program, so not clicked here).
-        Dim old As String = ConfigKey("conSQLH")
+        Dim old As String = ConfigValue("conSQLH")
         Try
             AppConfigFileSettings.UpdateAppSettings("conSQLH", old.Replace("pos_admin_report", "pos_admin_report2"))
-            Assert.Contains("Initial Catalog=pos_admin_report2;", ConfigKey("conSQLH"))
+            Assert.Contains("Initial Catalog=pos_admin_report2;", ConfigValue("conSQLH"))
         Finally
             AppConfigFileSettings.UpdateAppSettings("conSQLH", old)
         End Try
@@ -190,8 +183,8 @@ Public Class LoginTests
                    End Sub)
             Assert.Equal(png, Intro_logo)
             Assert.Equal(png, bg_logoff)
-            Assert.Equal(png, ConfigKey("Intro_logo"))
-            Assert.Equal(png, ConfigKey("bg_logoff"))
+            Assert.Equal(png, ConfigValue("Intro_logo"))
+            Assert.Equal(png, ConfigValue("bg_logoff"))
             ' The next start shows them.
             Ui.Run(Sub()
                        Using again As New LogIn
@@ -204,7 +197,7 @@ Public Class LoginTests
                        Ui.Click(Forms.LogIn, "ไมใสภาพพนหลงToolStripMenuItem")
                        Assert.Null(Forms.LogIn.PictureBox2.Image)
                    End Sub)
-            Assert.Equal("", Intro_logo & bg_logoff & ConfigKey("Intro_logo") & ConfigKey("bg_logoff"))
+            Assert.Equal("", Intro_logo & bg_logoff & ConfigValue("Intro_logo") & ConfigValue("bg_logoff"))
             ' The display table plan's background.
             Ui.Run(Sub()
                        Forms.Table_frm2.Show()
@@ -213,12 +206,12 @@ Public Class LoginTests
                        Assert.NotNull(Forms.Table_frm2.GroupBox1.BackgroundImage)
                    End Sub)
             Assert.Equal(png, bg_display_table)
-            Assert.Equal(png, ConfigKey("bg_display_table"))
+            Assert.Equal(png, ConfigValue("bg_display_table"))
             Ui.Run(Sub()
                        Ui.Click(Forms.Table_frm2, "ไมใชรปพนหลงToolStripMenuItem")
                        Forms.Table_frm2.Close()
                    End Sub)
-            Assert.Equal("", bg_display_table & ConfigKey("bg_display_table"))
+            Assert.Equal("", bg_display_table & ConfigValue("bg_display_table"))
         Finally
             AppConfigFileSettings.UpdateAppSettings("Intro_logo", "")
             AppConfigFileSettings.UpdateAppSettings("bg_logoff", "")
@@ -303,7 +296,7 @@ Public Class LoginTests
                    End Sub)
             Assert.True(IO.File.Exists(client & "food/1.jpg"))
             Assert.Equal("555", MinimumCredit)
-            Assert.Equal("555", ConfigKey("MinimumCredit"))
+            Assert.Equal("555", ConfigValue("MinimumCredit"))
             ' A server path that is not the program's config file is refused.
             ServerName = root
             Ui.Run(Sub() Ui.Click(Forms.MainMenu, "Mstrip3"))

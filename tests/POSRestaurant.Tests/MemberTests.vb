@@ -73,18 +73,6 @@ Public Class MemberTests
         Return asked
     End Function
 
-    Private Function ConfigValue(ByVal key As String) As String
-        Dim doc As New Xml.XmlDocument
-        doc.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-        Return CType(doc.SelectSingleNode("//appSettings/add[@key='" & key & "']"), Xml.XmlElement).GetAttribute("value")
-    End Function
-
-    ''' <summary>A click on a grid cell, as the user makes it.</summary>
-    Private Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal col As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(col)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(col, row)})
-    End Sub
-
     Private ReadOnly failures As New List(Of Exception)
     Private ReadOnly modalWork As New Dictionary(Of Type, Queue(Of Action(Of Form)))
     Private ReadOnly working As New HashSet(Of Form)

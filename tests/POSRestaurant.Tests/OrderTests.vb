@@ -13,15 +13,10 @@ Public Class OrderTests
         End Get
     End Property
 
-    ''' <summary>Closes what an earlier test left open, logs in and clears the rows of the given tables.</summary>
+    ''' <summary>Logs in and clears the rows of the given tables.</summary>
     Private Shared Sub Start(ByVal pin As String, ByVal ParamArray tables() As String)
         Ui.Reset()
-        Ui.Run(Sub()
-                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                       f.Close()
-                   Next
-                   Pos.LogInAs(pin)
-               End Sub)
+        Ui.Run(Sub() Pos.LogInAs(pin))
         For Each t As String In tables
             Pos.Scalar("delete from ordtrans_sp where ordid in (select ordid from ordtrans where ordbillto = @p0 or ordtableno = @p0)", t)
             Pos.Scalar("delete from ordtrans where ordbillto = @p0 or ordtableno = @p0", t)
@@ -47,11 +42,6 @@ Public Class OrderTests
         Return container.Controls.Cast(Of Control)().OfType(Of Button)()
     End Function
 
-    ''' <summary>Clicks the button of container whose text is text (the program's run-time buttons).</summary>
-    Private Shared Sub ClickText(ByVal container As Control, ByVal text As String)
-        Buttons(container).First(Function(b) b.Text = text).PerformClick()
-    End Sub
-
     ''' <summary>Leaves an open order screen («ออก») and clicks the table's button on the plan; returns its colour before the click.</summary>
     Private Shared Function ClickTable(ByVal name As String) As Drawing.Color
         Dim colour As Drawing.Color
@@ -71,14 +61,6 @@ Public Class OrderTests
                    ClickText(Forms.Order_frm.p_Gfood_dis, group)
                    ClickText(Forms.Order_frm.GroupBox3, food)
                End Sub)
-    End Sub
-
-    ''' <summary>Answers the next Calculator with value and its OK button.</summary>
-    Private Shared Sub Keypad(ByVal value As String)
-        Ui.OnDialog(Of Calculator)(Sub(f)
-                                       f.TextBox1.Text = value
-                                       Ui.Click(f, "Button3")
-                                   End Sub)
     End Sub
 
     ''' <summary>Answers the next Reason with the reason button text.</summary>

@@ -174,6 +174,37 @@ Public Module Modal
     Public Function RowOf(ByVal grid As DataGridView, ByVal column As String, ByVal value As String) As Integer
         Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(column).Value) = value).Index
     End Function
+
+    ''' <summary>Answers the next Calculator with value; a wrong first try is refused by its own check first.</summary>
+    Public Sub Keypad(ByVal value As String, Optional ByVal wrongFirst As String = Nothing)
+        Ui.OnDialog(Of Calculator)(Sub(c) c.BeginInvoke(Sub()
+                                                             If wrongFirst IsNot Nothing Then
+                                                                 c.TextBox1.Text = wrongFirst
+                                                                 Ui.Click(c, "Button3")
+                                                             End If
+                                                             c.TextBox1.Text = value
+                                                             Ui.Click(c, "Button3")
+                                                         End Sub))
+    End Sub
+
+    ''' <summary>Answers the next casheir_calculator with value.</summary>
+    Public Sub Money(ByVal value As String)
+        Ui.OnDialog(Of casheir_calculator)(Sub(c)
+                                               c.TextBox1.Text = value
+                                               Ui.Click(c, "Button3")
+                                           End Sub)
+    End Sub
+
+    ''' <summary>Clicks the button of container whose text is text (the program's run-time buttons).</summary>
+    Public Sub ClickText(ByVal container As Control, ByVal text As String)
+        container.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
+    End Sub
+
+    ''' <summary>A click on a grid cell, as the user makes it.</summary>
+    Public Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal col As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(col)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(col, row)})
+    End Sub
 End Module
 
 ''' <summary>
@@ -273,5 +304,12 @@ Public Module Pos
     Public Function Printed(ByVal printer As String) As String
         Dim f As String = IO.Path.Combine(If(Environment.GetEnvironmentVariable("POS_PRINTER_OUT"), "/tmp/pos-printers"), printer & ".txt")
         Return If(IO.File.Exists(f), IO.File.ReadAllText(f), "")
+    End Function
+
+    ''' <summary>A key of the running program's config file, as UpdateAppSettings writes it.</summary>
+    Public Function ConfigValue(ByVal key As String) As String
+        Dim doc As New Xml.XmlDocument
+        doc.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
+        Return doc.SelectSingleNode("//appSettings/add[@key='" & key & "']").Attributes("value").Value
     End Function
 End Module
