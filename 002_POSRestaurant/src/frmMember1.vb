@@ -230,7 +230,7 @@ Public Class frmMember1
             If tbMember.Rows.Count > 0 Then
                 txtID.Text = ObjGen.CheckNull(tbMember.Rows(0).Item("MemberID"), "")
                 txtCitizen.Text = ObjGen.CheckNull(tbMember.Rows(0).Item("IDCard"), "")
-                txtTitle.SelectedValue = tbMember.Rows(0).Item("InitialID")
+                txtTitle.SelectedValue = ObjGen.CheckNull(tbMember.Rows(0).Item("InitialID"), "")
                 txtName.Text = ObjGen.CheckNull(tbMember.Rows(0).Item("FullName"), "")
                 txtSex.Text = ObjGen.CheckNull(tbMember.Rows(0).Item("Sex"), "")
                 txtAdd.Text = ObjGen.CheckNull(tbMember.Rows(0).Item("Address"), "")
