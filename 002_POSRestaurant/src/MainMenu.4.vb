@@ -43,7 +43,7 @@ Partial Public Class MainMenu
     End Sub
 
     ''' <summary>
-    ''' The role check of MainMenu's buttons and re_printbill's roll-back: True when the user has the role, or when a
+    ''' The role check of MainMenu's buttons, Printer_menu's and re_printbill's roll-back: True when the user has the role, or when a
     ''' user who has it enters a password in LogInauthen.
     ''' </summary>
     Public Shared Function AllowRole(ByVal role As String, ByVal what As String) As Boolean

@@ -15,17 +15,13 @@ Public Class PrintKit_set1
     End Sub
 
     ''' <summary>
-    ''' Writes the kitchen screen refresh (seconds) to tblsetting row kit_refresh, which
-    ''' ManageCon.define_setting reads, and sets time_inter the same way: 0 or less gives 8.
+    ''' Writes the kitchen screen refresh (seconds) to tblsetting row kit_refresh and reads the
+    ''' settings back through ManageCon.define_setting, which sets time_inter (0 or less gives 8).
     ''' </summary>
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Dim sec As Integer = CInt(Val(TextBox1.Text))
         If objacc.ExecNonquery("update tblsetting set s_value = @p0 where function_name = 'kit_refresh'", CStr(sec)) = True Then
-            If sec > 0 Then
-                time_inter = sec
-            Else
-                time_inter = 8
-            End If
+            objacc.define_setting()
         End If
         Me.Close()
         shadow_frm.Close()

@@ -9,23 +9,9 @@ Public Class Printer_menu
         End If
     End Sub
 
-    ''' <summary>
-    ''' MainMenu lets in either role, so each button checks the one it needs and, like MainMenu,
-    ''' offers the supervisor password when the user lacks it.
-    ''' </summary>
-    Private Function Allow(ByVal role As String, ByVal msg As String) As Boolean
-        If CheckRole(role, False) Then Return True
-        If MsgBox("พนักงานไม่มีสิทธิ์์" & msg & " กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
-            LogInauthen.type = role
-            LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์" & msg
-            LogInauthen.ShowDialog()
-            Return LogInauthen.PasswordTextBox.Text <> ""
-        End If
-        Return False
-    End Function
-
+    ' MainMenu lets in either role, so each button checks the one it needs as MainMenu does.
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If Allow("manage printer", "จัดการเครื่องพิมพ์") Then
+        If MainMenu.AllowRole("manage printer", "จัดการเครื่องพิมพ์") Then
             Me.Hide()
             shadow_frm.Show()
             Setting_print.ShowDialog()
@@ -33,7 +19,7 @@ Public Class Printer_menu
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If Allow("manage printer", "จัดการเครื่องพิมพ์") Then
+        If MainMenu.AllowRole("manage printer", "จัดการเครื่องพิมพ์") Then
             Me.Hide()
             shadow_frm.Show()
             Addprinter.ShowDialog()
@@ -41,7 +27,7 @@ Public Class Printer_menu
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        If Allow("manage printer", "จัดการเครื่องพิมพ์") Then
+        If MainMenu.AllowRole("manage printer", "จัดการเครื่องพิมพ์") Then
             Me.Hide()
             shadow_frm.Show()
             setting_bill.ShowDialog()
@@ -49,7 +35,7 @@ Public Class Printer_menu
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        If Allow("manage cashdrawer", "จัดการลิ้นชักเก็บเงิน") Then
+        If MainMenu.AllowRole("manage cashdrawer", "จัดการลิ้นชักเก็บเงิน") Then
             Me.Hide()
             shadow_frm.Show()
             cashdrawer.ShowDialog()

@@ -16,16 +16,15 @@ Public Class cashdrawer
     End Sub
 
     ''' <summary>
-    ''' Writes tblsetting row port, which ManageCon.define_setting reads: s_value is the drawer
-    ''' pin, s_value2 is Y to open the drawer on payment. Items alternate open/not open, so an
-    ''' even index means Y whatever language list was appended.
+    ''' Writes tblsetting row port and reads the settings back through ManageCon.define_setting:
+    ''' s_value is the drawer pin, s_value2 is Y to open the drawer on payment. Items alternate
+    ''' open/not open, so an even index means Y whatever language list was appended.
     ''' </summary>
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Dim pin As Integer = CInt(Val(TextBox1.Text))
         Dim opendrawer As String = IIf(ComboBox1.SelectedIndex Mod 2 = 0, "Y", "N")
         If objacc.ExecNonquery("update tblsetting set s_value = @p0, s_value2 = @p1 where function_name = 'port'", CStr(pin), opendrawer) = True Then
-            comport_data = pin
-            open_cashdrawer = opendrawer
+            objacc.define_setting()
         End If
         Me.Close()
         shadow_frm.Close()

@@ -14,16 +14,12 @@ Public Class setting_bill
     End Sub
 
     ''' <summary>
-    ''' Writes the bill footer to tblsetting row foot_bill, which ManageCon.define_setting reads,
-    ''' and sets foot_bill the same way: empty text gives the default thank-you line.
+    ''' Writes the bill footer to tblsetting row foot_bill and reads the settings back through
+    ''' ManageCon.define_setting, which sets foot_bill (empty text gives the default thank-you line).
     ''' </summary>
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         If objacc.ExecNonquery("update tblsetting set s_value = @p0 where function_name = 'foot_bill'", TextBox1.Text) = True Then
-            If TextBox1.Text <> "" Then
-                foot_bill = TextBox1.Text
-            Else
-                foot_bill = "Thank you please come again."
-            End If
+            objacc.define_setting()
         End If
         Me.Close()
         shadow_frm.Close()
