@@ -5,7 +5,8 @@ Imports System.Net.Sockets
 Imports Npgsql
 
 Public Module Program
-    Public PgConn As String = If(Environment.GetEnvironmentVariable("TDS_PG"), "Host=127.0.0.1;Port=5433;Username=postgres;Database=sqlserver;Timezone=Asia/Bangkok;Options=-c DateStyle=ISO,DMY")
+    ' getdate() is the host's local time, as on SQL Server, so the session keeps this machine's time zone.
+    Public PgConn As String = If(Environment.GetEnvironmentVariable("TDS_PG"), "Host=127.0.0.1;Port=5433;Username=postgres;Database=sqlserver;Timezone=" & TimeZoneInfo.Local.Id & ";Options=-c DateStyle=ISO,DMY")
     ' lower-case name -> spelling from the CREATE TABLE scripts (kept in public.tds_names)
     Public Names As New Dictionary(Of String, String)
 

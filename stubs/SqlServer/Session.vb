@@ -602,7 +602,7 @@ Public Class Session
                     d = CType(v, DateOnly).ToDateTime(TimeOnly.MinValue)
                 Else
                     d = CDate(v)
-                    If d.Kind = DateTimeKind.Utc Then d = TimeZoneInfo.ConvertTimeFromUtc(d, Bangkok)
+                    If d.Kind = DateTimeKind.Utc Then d = d.ToLocalTime()
                 End If
                 Dim days = CInt(Math.Floor((d.Date - New Date(1900, 1, 1)).TotalDays))
                 Dim ticks = CUInt(Math.Min(25919999, Math.Round(d.TimeOfDay.TotalMilliseconds * 0.3)))
@@ -628,6 +628,4 @@ Public Class Session
                 I32(0)
         End Select
     End Sub
-
-    Private Shared ReadOnly Bangkok As TimeZoneInfo = TimeZoneInfo.FindSystemTimeZoneById("Asia/Bangkok")
 End Class

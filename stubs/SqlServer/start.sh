@@ -26,7 +26,7 @@ start)
   fi
   if ! asPg "$PGBIN/pg_ctl" -D "$PGDATA" status >/dev/null 2>&1; then
     asPg "$PGBIN/pg_ctl" -D "$PGDATA" -l "$STATE/postgres.log" -w \
-      -o "-p 5433 -c listen_addresses=127.0.0.1 -k $STATE -c timezone=Asia/Bangkok -c datestyle=ISO,DMY" start >/dev/null
+      -o "-p 5433 -c listen_addresses=127.0.0.1 -k $STATE -c datestyle=ISO,DMY" start >/dev/null
   fi
   if [ ! -f "$OUT/SqlServer.dll" ] || [ -n "$(find "$DIR" -name '*.vb*' -newer "$OUT/SqlServer.dll")" ]; then
     dotnet build "$DIR/SqlServer.vbproj" -c Release -o "$OUT" -nologo -v q >"$STATE/build.log" 2>&1 || { cat "$STATE/build.log"; exit 1; }
