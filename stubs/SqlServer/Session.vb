@@ -611,7 +611,7 @@ Public Class Session
                 Dim dv = CDec(v)
                 If scale <= 28 Then dv = Math.Round(dv, scale)
                 Dim bits = Decimal.GetBits(dv)
-                Dim mag = (New BigInteger(CUInt(bits(2))) << 64) Or (New BigInteger(CUInt(bits(1))) << 32) Or New BigInteger(CUInt(bits(0)))
+                Dim mag = (New BigInteger(bits(2) And &HFFFFFFFFL) << 64) Or (New BigInteger(bits(1) And &HFFFFFFFFL) << 32) Or New BigInteger(bits(0) And &HFFFFFFFFL)
                 mag *= BigInteger.Pow(10, Math.Max(0, scale - ((bits(3) >> 16) And 255)))
                 Dim bytes = mag.ToByteArray()
                 Dim buf(15) As Byte
