@@ -55,8 +55,8 @@ Public Class ManagePrinter
 
         Else
             ' Nothing else keeps the app running once this form closes when the POS is absent, so
-            ' the whole application exits.
-            Application.Exit()
+            ' the whole application exits; Mono raises this event again from Application.Exit itself.
+            If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
         End If
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
