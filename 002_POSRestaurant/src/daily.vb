@@ -54,10 +54,10 @@ Public Class daily
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         Try
-            ' Both pickers are parsed with the current culture and reformatted as dd/MM/yyyy on
-            ' every press, even for month and year reports that do not use them.
-            to_date = Format(CDate(tdate.Text), "dd/MM/yyyy")
-            from_date = Format(CDate(fdate.Text), "dd/MM/yyyy")
+            ' Both pickers' values are formatted as dd/MM/yyyy on every press, even for month and
+            ' year reports that do not use them.
+            to_date = Format(tdate.Value, "dd/MM/yyyy")
+            from_date = Format(fdate.Value, "dd/MM/yyyy")
             If ShareValue.report_type = "daily" Then
                 Me.Cursor = Cursors.WaitCursor
                 ' The print path passes "" as the third argument. The Excel path passes "Y" to the
@@ -343,8 +343,8 @@ Public Class daily
     ''' </summary>
     Private Sub Button1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.DoubleClick
         Try
-            to_date = Format(CDate(tdate.Text), "dd/MM/yyyy")
-            from_date = Format(CDate(fdate.Text), "dd/MM/yyyy")
+            to_date = Format(tdate.Value, "dd/MM/yyyy")
+            from_date = Format(fdate.Value, "dd/MM/yyyy")
             If ShareValue.report_type = "daily" Then
                 Me.Cursor = Cursors.WaitCursor
                 If Prapare_data.genreporttoprintx(from_date, to_date, "") = True Then
@@ -422,12 +422,12 @@ Public Class daily
 
     ''' <summary>
     ''' Excel path: each builder is called with "Y", and on success the matching previewdata method
-    ''' fills its own template. This handler has no Try, so exceptions from date parsing or the
-    ''' builders propagate to the caller.
+    ''' fills its own template. This handler has no Try, so exceptions from the builders propagate
+    ''' to the caller.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        to_date = Format(CDate(tdate.Text), "dd/MM/yyyy")
-        from_date = Format(CDate(fdate.Text), "dd/MM/yyyy")
+        to_date = Format(tdate.Value, "dd/MM/yyyy")
+        from_date = Format(fdate.Value, "dd/MM/yyyy")
         ' daily goes to previewdata4, daily_time to previewdata, monthly_detail_time to
         ' previewdata3, monthly_D to previewdata5, year_detail to previewdata6, and every other
         ' type to previewdata2.
@@ -905,8 +905,8 @@ Public Class daily
     ''' Mirrors Button2_Click branch for branch. A change to one must be made in the other.
     ''' </summary>
     Private Sub Button2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.DoubleClick
-        to_date = Format(CDate(tdate.Text), "dd/MM/yyyy")
-        from_date = Format(CDate(fdate.Text), "dd/MM/yyyy")
+        to_date = Format(tdate.Value, "dd/MM/yyyy")
+        from_date = Format(fdate.Value, "dd/MM/yyyy")
         If ShareValue.report_type = "daily" Then
             Me.Cursor = Cursors.WaitCursor
             If Prapare_data.genreporttoprintx(from_date, to_date, "Y") = True Then

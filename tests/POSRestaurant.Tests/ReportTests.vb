@@ -169,6 +169,39 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>
+    ''' Issue 29: «ยอดขายประจำเดือน» and then «ยอดขายประจำปี» on the one daily screen, whose date pickers
+    ''' stay hidden for both; each prints, the year with today's sales.
+    ''' </summary>
+    <Fact>
+    Public Sub YearDetailPrintsAfterMonthly()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        SellToday()
+        Dim before As Integer = Pos.Printed("ReportPrinter").Length
+        Ui.OnDialog(Of Report_groupby_printer)(Sub(f) f.BeginInvoke(Sub()
+                                                                          Ui.Click(f, "Button1")
+                                                                          Ui.Click(f, "Button2")
+                                                                      End Sub))
+        Ui.OnDialog(Of Report_day)(Sub(f) f.BeginInvoke(Sub()
+                                                              For Each b As String In {"Button8", "Button3"}
+                                                                  Ui.OnDialog(Of daily)(Sub(d) d.BeginInvoke(Sub()
+                                                                                                                 Ui.Click(d, "Button1")
+                                                                                                                 d.Close()
+                                                                                                             End Sub))
+                                                                  Ui.Click(f, b)
+                                                              Next
+                                                              Ui.Click(f, "Button2")
+                                                          End Sub))
+        Ui.Run(Sub()
+                   POS_Restaurant.My.MyProject.Forms.MainMenu.Show()
+                   Ui.Click(POS_Restaurant.My.MyProject.Forms.MainMenu, "Button2")
+                   Ui.Click(POS_Restaurant.My.MyProject.Forms.Report_frm, "Button2")
+               End Sub)
+        Assert.Equal({"พิมพ์รายงานเรียบร้อย", "พิมพ์รายงานเรียบร้อย"}, Ui.Messages.ToArray())
+        Assert.Matches("รายงานขายประจำปี[\s\S]*ยอดรับสุทธิ\s+335\.00", Pos.Printed("ReportPrinter").Substring(before))
+    End Sub
+
+    ''' <summary>
     ''' Jobs 2, 3 and 6: report screens opened from Report_frm and Report_cat show in their viewers what
     ''' was sold; rptRe_Name prints the same on the Report printer and frmBillDetail exports it.
     ''' </summary>
