@@ -202,7 +202,7 @@ Partial Public Class Order_frm
                 Else
 
                     If MsgBox("พนักงานไม่มีสิทธิ์์พิมครัว กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
-                        LogInauthen.type = "Thread's print kit"
+                        LogInauthen.type = "print ticket"
                         LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์พิมพ์ครัว"
                         LogInauthen.ShowDialog()
                         If LogInauthen.PasswordTextBox.Text <> "" Then
@@ -243,7 +243,7 @@ Partial Public Class Order_frm
                     ClearOrder()
                 Else
                     If MsgBox("พนักงานไม่มีสิทธิ์์พิมครัว กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
-                        LogInauthen.type = "Thread's print kit"
+                        LogInauthen.type = "print ticket"
                         LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์พิมพ์ครัว"
                         LogInauthen.ShowDialog()
                         If LogInauthen.PasswordTextBox.Text <> "" Then

@@ -87,7 +87,7 @@ Partial Public Class Order_dev
 
                 Else
                     If MsgBox("พนักงานไม่มีสิทธิ์์พิมครัว กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
-                        LogInauthen.type = "Thread's print kit"
+                        LogInauthen.type = "print ticket"
                         LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์พิมพ์ครัว"
                         LogInauthen.ShowDialog()
                         ' The override continues only if the password box is non-empty after the

@@ -233,7 +233,7 @@ Partial Public Class Order_dev
                     If MsgBox("พนักงานไม่มีสิทธิ์์พิมครัว กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
 
 
-                        LogInauthen.type = "Thread's print kit"
+                        LogInauthen.type = "print ticket"
                         LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์พิมพ์ครัว"
                         LogInauthen.ShowDialog()
 
@@ -299,7 +299,7 @@ Partial Public Class Order_dev
 
                     If MsgBox("พนักงานไม่มีสิทธิ์์พิมครัว กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
 
-                        LogInauthen.type = "Thread's print kit"
+                        LogInauthen.type = "print ticket"
                         LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์พิมพ์ครัว"
                         LogInauthen.ShowDialog()
 

@@ -197,7 +197,7 @@ Partial Public Class Order_frm
                 Else
                     cnt = MsgBox("พนักงานไม่มีสิทธิ์์พิมครัว กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel)
                     If cnt = MsgBoxResult.Ok Then
-                        LogInauthen.type = "Thread's print kit"
+                        LogInauthen.type = "print ticket"
                         LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์พิมพ์ครัว"
                         LogInauthen.ShowDialog()
 

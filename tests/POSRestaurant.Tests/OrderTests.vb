@@ -242,6 +242,26 @@ Public Class OrderTests
         End Try
     End Sub
 
+    ''' <summary>Job 9 without the role: an employee who lacks "print ticket" is refused at พิมพ์ครัว with his own PIN and sends with the manager's.</summary>
+    <Fact>
+    Public Sub PrintKit_WithoutTheRole_SentWithTheManagersPin()
+        Pos.Scalar("delete from tbUserRole where Emp_ID = 52002 and RoleName = 'print ticket'")
+        Start(Pos.EmployeePin, "1")
+        ClickTable("1")
+        Keypad("1")
+        ClickFood("อาหารจานเดียว", "ผัดไทย")
+        OnModal(Of LogInauthen)(Sub(f)
+                                    f.PasswordTextBox.Text = Pos.EmployeePin
+                                    Ui.Click(f, "OK")
+                                    Assert.Equal("พนักงานไม่มีสิทธิ์์์พิมครัวกรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", Ui.Messages.Last())
+                                    f.PasswordTextBox.Text = Pos.ManagerPin
+                                    Ui.Click(f, "OK")
+                                End Sub)
+        Ui.Run(Sub() Ui.Click(Forms.Order_frm, "btn_PrintKit"))
+        Check()
+        Assert.Equal({"ครัว"}, Lines("1").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ordstat"))).ToArray())
+    End Sub
+
     ''' <summary>Job 3: more, less and a keyed quantity before the kitchen; then, at the kitchen, less and cancel with a reason queue tickets. An employee's less needs a manager's PIN.</summary>
     <Fact>
     Public Sub ChangeLines_MoreLessQuantityAndCancel()
