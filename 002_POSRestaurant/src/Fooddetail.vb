@@ -565,7 +565,7 @@ Public Class FoodDetail
         myGraphics.DrawString(strText, myFont, New SolidBrush(Color.FromArgb(0, 0, 0)), 0.5F, 0.5F)
         ' Saving overwrites any existing file with the same name. The folder was created above if
         ' missing.
-        myBitmap.Save(ShareValue.SavePath & "foodprice\" & fod_id & ".PNG", System.Drawing.Imaging.ImageFormat.Png)
+        Using s As IO.Stream = IO.File.Create(ShareValue.SavePath & "foodprice\" & fod_id & ".PNG") : myBitmap.Save(s, System.Drawing.Imaging.ImageFormat.Png) : End Using
         myGraphics.Flush()
         myBitmap.Dispose()
     End Sub

@@ -92,12 +92,12 @@ Partial Public Class Order_dev
                     If ObjGen.CheckNull(tb_fl_tmp.Rows(i).Item("fodprice_iamge"), "") <> "" Then
                         Dim f1 As New FileInfo(ShareValue.SavePath & ObjGen.CheckNull(tb_fl_tmp.Rows(i).Item("fodprice_iamge"), ""))
                         If f1.Exists Then
-                            b.Image = Image.FromFile(ShareValue.SavePath & tb_fl_tmp.Rows(i).Item("fodprice_iamge"))
+                            b.Image = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & tb_fl_tmp.Rows(i).Item("fodprice_iamge")))
                         End If
                     End If
                     Dim f As New FileInfo(ShareValue.SavePath & tb_fl_tmp.Rows(i).Item("fod_image"))
                     If f.Exists Then
-                        b.BackgroundImage = Image.FromFile(ShareValue.SavePath & tb_fl_tmp.Rows(i).Item("fod_image"))
+                        b.BackgroundImage = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & tb_fl_tmp.Rows(i).Item("fod_image")))
                     End If
                 End If
 
@@ -109,7 +109,7 @@ Partial Public Class Order_dev
                     If ObjGen.CheckNull(tb_fl_tmp.Rows(i).Item("fodprice_iamge"), "") <> "" Then
                         Dim f As New FileInfo(ShareValue.SavePath & ObjGen.CheckNull(tb_fl_tmp.Rows(i).Item("fodprice_iamge"), ""))
                         If f.Exists Then
-                            b.Image = Image.FromFile(ShareValue.SavePath & tb_fl_tmp.Rows(i).Item("fodprice_iamge"))
+                            b.Image = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & tb_fl_tmp.Rows(i).Item("fodprice_iamge")))
                         End If
                     End If
                 End If
@@ -295,7 +295,7 @@ Partial Public Class Order_dev
             If ObjGen.CheckNull(dv(i)("spec_background"), "") <> "" Then
                 Dim f As New FileInfo(ShareValue.SavePath & dv(i)("spec_background"))
                 If f.Exists Then
-                    b.Image = Image.FromFile(ShareValue.SavePath & dv(i)("spec_background"))
+                    b.Image = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & dv(i)("spec_background")))
                 End If
                 b.TextAlign = ContentAlignment.BottomLeft
                 b.Font = font2

@@ -269,7 +269,7 @@ Partial Public Class Order_frm
 
                         Dim fi_focus As IO.FileInfo = New IO.FileInfo(ShareValue.SavePath & ObjGen.CheckNull(Me.tb_fl_tmp.Rows(i)("fodprice_iamge"), ""))
                         If fi_focus.Exists Then
-                            b.Image = Image.FromFile(ShareValue.SavePath & Me.tb_fl_tmp.Rows(i)("fodprice_iamge"))
+                            b.Image = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & Me.tb_fl_tmp.Rows(i)("fodprice_iamge")))
                         End If
 
                     End If
@@ -277,7 +277,7 @@ Partial Public Class Order_frm
                     Dim fi_back As IO.FileInfo = New IO.FileInfo(ShareValue.SavePath & Me.tb_fl_tmp.Rows(i)("fod_image"))
 
                     If fi_back.Exists Then
-                        b.BackgroundImage = Image.FromFile(ShareValue.SavePath & Me.tb_fl_tmp.Rows(i)("fod_image"))
+                        b.BackgroundImage = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & Me.tb_fl_tmp.Rows(i)("fod_image")))
                     End If
                 End If
 
@@ -291,7 +291,7 @@ Partial Public Class Order_frm
 
                         Dim fi_focus As IO.FileInfo = New IO.FileInfo(ShareValue.SavePath & ObjGen.CheckNull(Me.tb_fl_tmp.Rows(i)("fodprice_iamge"), ""))
                         If fi_focus.Exists Then
-                            b.Image = Image.FromFile(ShareValue.SavePath & Me.tb_fl_tmp.Rows(i)("fodprice_iamge"))
+                            b.Image = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & Me.tb_fl_tmp.Rows(i)("fodprice_iamge")))
                         End If
 
                     End If

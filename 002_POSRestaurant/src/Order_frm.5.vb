@@ -72,7 +72,7 @@ Partial Public Class Order_frm
                 Dim fileOrd As New FileInfo(SavePath & dv(i)("spec_background"))
 
                 If fileOrd.Exists Then
-                    btn.Image = System.Drawing.Image.FromFile(SavePath & dv(i)("spec_background"))
+                    btn.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(SavePath & dv(i)("spec_background")))
                 End If
 
                 btn.TextAlign = ContentAlignment.BottomLeft

@@ -173,7 +173,7 @@ Public Class Table_Plan
                 ' button has no image.
                 Dim obj_fi As New System.IO.FileInfo(SavePath & tb_tmp.Rows(i).Item("tbl_seat_image"))
                 If obj_fi.Exists = True Then
-                    Btn_new.Image = System.Drawing.Image.FromFile(SavePath & tb_tmp.Rows(i).Item("tbl_seat_image"))
+                    Btn_new.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(SavePath & tb_tmp.Rows(i).Item("tbl_seat_image")))
                 End If
             End If
             ' Colour is set before SetProperties, which changes only font and alignment, so the

@@ -153,16 +153,16 @@ Public Class Table_frm
             If ObjGen.CheckNull(tb.Rows(icount).Item("tbl_background"), "") <> "" Then
                 If ObjGen.CheckNull(tb.Rows(icount).Item("tbl_seat_image"), "") <> "" Then
                     ' SavePath is joined to the file name with no separator, so it must end with
-                    ' one. Missing files are skipped. Image.FromFile keeps the file open while the
+                    ' one. Missing files are skipped. The opened file stays open while the
                     ' image lives.
                     Dim d As New FileInfo(SavePath & tb.Rows(icount).Item("tbl_seat_image"))
                     If d.Exists Then
-                        btn.Image = System.Drawing.Image.FromFile(SavePath & tb.Rows(icount).Item("tbl_seat_image"))
+                        btn.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(SavePath & tb.Rows(icount).Item("tbl_seat_image")))
                     End If
                 End If
                 Dim a As New FileInfo(SavePath & tb.Rows(icount).Item("tbl_background"))
                 If a.Exists Then
-                    btn.BackgroundImage = System.Drawing.Image.FromFile(SavePath & tb.Rows(icount).Item("tbl_background"))
+                    btn.BackgroundImage = System.Drawing.Image.FromStream(IO.File.OpenRead(SavePath & tb.Rows(icount).Item("tbl_background")))
                 End If
                 btn.TextAlign = ContentAlignment.TopCenter
                 btn.Font = font_dat_font
@@ -170,7 +170,7 @@ Public Class Table_frm
                 If ObjGen.CheckNull(tb.Rows(icount).Item("tbl_seat_image"), "") <> "" Then
                     Dim b As New FileInfo(SavePath & tb.Rows(icount).Item("tbl_seat_image"))
                     If b.Exists Then
-                        btn.Image = System.Drawing.Image.FromFile(SavePath & tb.Rows(icount).Item("tbl_seat_image"))
+                        btn.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(SavePath & tb.Rows(icount).Item("tbl_seat_image")))
                     End If
                 End If
                 btn.TextAlign = ContentAlignment.MiddleCenter

@@ -236,12 +236,12 @@ Public Class Table_frm2
                 If ObjGen.CheckNull(tb.Rows(n)("tbl_seat_image"), "") <> "" Then
                     Dim ptr As New System.IO.FileInfo(ShareValue.SavePath & tb.Rows(n)("tbl_seat_image"))
                     If ptr.Exists = True Then
-                        bt.Image = Image.FromFile(ShareValue.SavePath & tb.Rows(n)("tbl_seat_image"))
+                        bt.Image = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & tb.Rows(n)("tbl_seat_image")))
                     End If
                 End If
                 Dim ptr2 As New System.IO.FileInfo(ShareValue.SavePath & tb.Rows(n)("tbl_background"))
                 If ptr2.Exists = True Then
-                    bt.BackgroundImage = Image.FromFile(ShareValue.SavePath & tb.Rows(n)("tbl_background"))
+                    bt.BackgroundImage = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & tb.Rows(n)("tbl_background")))
                 End If
                 bt.TextAlign = ContentAlignment.TopCenter
                 bt.Font = fnt2
@@ -249,7 +249,7 @@ Public Class Table_frm2
                 If ObjGen.CheckNull(tb.Rows(n)("tbl_seat_image"), "") <> "" Then
                     Dim ptr As New System.IO.FileInfo(ShareValue.SavePath & tb.Rows(n)("tbl_seat_image"))
                     If ptr.Exists = True Then
-                        bt.Image = Image.FromFile(ShareValue.SavePath & tb.Rows(n)("tbl_seat_image"))
+                        bt.Image = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & tb.Rows(n)("tbl_seat_image")))
                     End If
                 End If
                 bt.TextAlign = ContentAlignment.MiddleCenter

@@ -101,12 +101,12 @@ Public Class frmTableList
                 If ObjGen.CheckNull(tb.Rows(i)("tbl_seat_image"), "") <> "" Then
                     Dim file1 As New System.IO.FileInfo(SavePath & tb.Rows(i)("tbl_seat_image"))
                     If file1.Exists() Then
-                        b.Image = Image.FromFile(SavePath & tb.Rows(i)("tbl_seat_image"))
+                        b.Image = Image.FromStream(IO.File.OpenRead(SavePath & tb.Rows(i)("tbl_seat_image")))
                     End If
                 End If
                 Dim file As New System.IO.FileInfo(SavePath & tb.Rows(i)("tbl_background"))
                 If file.Exists() Then
-                    b.BackgroundImage = Image.FromFile(SavePath & tb.Rows(i)("tbl_background"))
+                    b.BackgroundImage = Image.FromStream(IO.File.OpenRead(SavePath & tb.Rows(i)("tbl_background")))
                 End If
                 b.TextAlign = System.Drawing.ContentAlignment.TopCenter
                 b.Font = fontweb
@@ -114,7 +114,7 @@ Public Class frmTableList
                 If ObjGen.CheckNull(tb.Rows(i)("tbl_seat_image"), "") <> "" Then
                     Dim file1 As New System.IO.FileInfo(SavePath & tb.Rows(i)("tbl_seat_image"))
                     If file1.Exists() Then
-                        b.Image = Image.FromFile(SavePath & tb.Rows(i)("tbl_seat_image"))
+                        b.Image = Image.FromStream(IO.File.OpenRead(SavePath & tb.Rows(i)("tbl_seat_image")))
                     End If
                 End If
                 b.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

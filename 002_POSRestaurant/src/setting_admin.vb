@@ -107,7 +107,7 @@ Public Class setting_admin
             aGrGraphics.DrawString(string_input, aFont, New SolidBrush(Color.FromArgb(0, 0, 0)), 0.5, 0.5)
             ' The file name must stay fodid plus ".PNG", because the UPDATE in Button1_Click
             ' points fodprice_iamge at exactly that name.
-            aBitmap.Save(ShareValue.SavePath & "foodprice\" & fod_idFile & ".PNG", System.Drawing.Imaging.ImageFormat.Png)
+            Using s As IO.Stream = IO.File.Create(ShareValue.SavePath & "foodprice\" & fod_idFile & ".PNG") : aBitmap.Save(s, System.Drawing.Imaging.ImageFormat.Png) : End Using
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถอัพเดทไฟล์ภาพได้ เนื่องจากภาพเก่าที่เคยสร้างไว้ถูก Lock เนื่องจากก่อนใช้งานฟังก์ชั่นนี้คุณได้เปิดหน้าแผนผังโต๊ะก่อนแล้ว")
             Exit Sub
@@ -132,7 +132,7 @@ Public Class setting_admin
             aGrGraphics.DrawString(string_input, aFont, New SolidBrush(Color.FromArgb(0, 0, 0)), 0.5, 0.5)
             ' The name must stay tblid plus ".PNG" to match the path set in tbl_seat_image by
             ' Button2_Click.
-            aBitmap.Save(ShareValue.SavePath & "table_seat\" & fod_idFile & ".PNG", System.Drawing.Imaging.ImageFormat.Png)
+            Using s As IO.Stream = IO.File.Create(ShareValue.SavePath & "table_seat\" & fod_idFile & ".PNG") : aBitmap.Save(s, System.Drawing.Imaging.ImageFormat.Png) : End Using
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถอัพเดทไฟล์ภาพได้ เนื่องจากภาพเก่าที่เคยสร้างไว้ถูก Lock เนื่องจากก่อนใช้งานฟังก์ชั่นนี้คุณได้เปิดหน้าแผนผังโต๊ะก่อนแล้ว")
             Exit Sub

@@ -86,6 +86,15 @@ Public Class BackOfficeTests
         Dim image As String = CStr(Pos.Scalar("select fod_image from fodmast where fodid = @p0", id))
         Assert.StartsWith("foodpic\", image)
         Assert.True(IO.File.Exists(ShareValue.SavePath & image))
+        ' The order screen shows the dish with its picture among the rest of its group.
+        OrderTests.ClickTable("1")
+        Ui.Run(Sub()
+                   ClickText(Forms.Order_frm.p_Gfood_dis, "อาหารจานเดียว")
+                   Dim dishes = Forms.Order_frm.GroupBox3.Controls.OfType(Of Button)()
+                   Assert.NotNull(dishes.First(Function(b) b.Text = "BO ต้มยำ").BackgroundImage)
+                   Assert.Contains(dishes, Function(b) b.Text = "ข้าวผัดกุ้ง")
+                   Ui.Click(Forms.Order_frm, "Button1")
+               End Sub)
         ' Edit through the search dialog.
         Ui.OnDialog(Of SearchFoodDetail)(Sub(s)
                                              s.Foodname_tbx.Text = "BO ต้มยำ"

@@ -208,13 +208,9 @@ Public Class EndOfDayTests
         Assert.Equal(0, CInt(Pos.Query("PrintServer", "select count(*) from PrintList_lot").Rows(0)(0)))
     End Sub
 
-    ''' <summary>
-    ''' True when the picture the program names (SavePath plus e.g. "foodprice\6.PNG") was written. Under
-    ''' Mono, Bitmap.Save takes the backslash literally, so the file may sit in SavePath under that name.
-    ''' </summary>
+    ''' <summary>True when the picture the program names (SavePath plus e.g. "foodprice\6.PNG") was written where the screens load it.</summary>
     Private Shared Function PictureSaved(ByVal name As String) As Boolean
-        Return IO.File.Exists(IO.Path.Combine(ShareValue.SavePath, name.Replace("\"c, "/"c))) OrElse
-            IO.Directory.GetFiles(ShareValue.SavePath).Any(Function(f) f.EndsWith("/" & name))
+        Return IO.File.Exists(IO.Path.Combine(ShareValue.SavePath, name.Replace("\"c, "/"c)))
     End Function
 
     Private Shared Sub Press(ByVal f As Form, ByVal key As Char)

@@ -43,7 +43,7 @@ Public Class OrderTests
     End Function
 
     ''' <summary>Leaves an open order screen («ออก») and clicks the table's button on the plan; returns its colour before the click.</summary>
-    Private Shared Function ClickTable(ByVal name As String) As Drawing.Color
+    Friend Shared Function ClickTable(ByVal name As String) As Drawing.Color
         Dim colour As Drawing.Color
         Ui.Run(Sub()
                    If Application.OpenForms.OfType(Of Order_frm)().Any() Then Ui.Click(Forms.Order_frm, "Button1")
