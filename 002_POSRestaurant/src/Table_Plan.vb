@@ -302,8 +302,10 @@ Public Class Table_Plan
         dlg.StartPosition = FormStartPosition.CenterParent
         If dlg.tblid <> 0 Then
             NewBlankTable(dlg.tblid, dlg.t_name.Text, Convert.ToInt32(dlg.t_seat.Value))
+            dlg.Dispose()
             Return True
         Else
+            dlg.Dispose()
             Return False
         End If
 
@@ -483,6 +485,7 @@ Public Class Table_Plan
         dlg.type = "Edit"
         dlg.t_name.Text = curr_button.Name
         dlg.ShowDialog()
+        dlg.Dispose()
         RefreshForm()
 
     End Sub
