@@ -33,12 +33,12 @@ Partial Public Class MainMenu
     End Sub
 
     ''' <summary>
-    ''' F2 opens a dialog, as on the other screens. Here it is Setting_password, which hides this
-    ''' menu when the admin password opens setting_admin.
+    ''' F2 opens Setting_password, which hides this menu when the admin password opens setting_admin. It only
+    ''' hides itself, so it is shown modeless: a hidden modal dialog would leave this menu disabled under Mono.
     ''' </summary>
     Private Sub MainMenu_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
-            Setting_password.ShowDialog()
+            Setting_password.Show()
         End If
     End Sub
 

@@ -166,12 +166,6 @@ Public Class EndOfDayTests
         Pos.Query("pos_admin", "update tblmast set tbl_seat_image = ''")
 
         ' F2 on the main menu asks for the password: a wrong one is refused, POS123 opens the screen.
-        Ui.OnDialog(Of Setting_password)(Sub(f) f.BeginInvoke(Sub()
-                                                                  f.TextBox1.Text = "1234"
-                                                                  Press(f, Chr(13))
-                                                                  f.TextBox1.Text = "POS123"
-                                                                  Press(f, Chr(13))
-                                                              End Sub))
         Ui.Replies.Enqueue(DialogResult.OK)
         Ui.Replies.Enqueue(DialogResult.OK)
         Ui.Replies.Enqueue(DialogResult.OK)
@@ -180,6 +174,10 @@ Public Class EndOfDayTests
         Ui.Run(Sub()
                    Forms.MainMenu.Show()
                    GetType(Form).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.MainMenu, New Object() {New KeyEventArgs(Keys.F2)})
+                   Forms.Setting_password.TextBox1.Text = "1234"
+                   Press(Forms.Setting_password, Chr(13))
+                   Forms.Setting_password.TextBox1.Text = "POS123"
+                   Press(Forms.Setting_password, Chr(13))
                    shown = Forms.setting_admin.Visible
                    menuHidden = Not Forms.MainMenu.Visible
                    Ui.Click(Forms.setting_admin, "Button1")
@@ -187,6 +185,11 @@ Public Class EndOfDayTests
                    Ui.Click(Forms.setting_admin, "Button3")
                    Ui.Click(Forms.setting_admin, "Button28")
                    menuHidden = menuHidden And Forms.MainMenu.Visible
+               End Sub)
+        ' Back on the main menu, its buttons work again.
+        Ui.Run(Sub()
+                   Ui.Click(Forms.MainMenu, "Button6")
+                   Assert.True(Forms.Table_frm.Visible)
                End Sub)
         Assert.Equal("รหัสผ่านไม่ถูกต้อง", Ui.Messages(0))
         Assert.True(shown)
