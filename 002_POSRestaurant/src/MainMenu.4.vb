@@ -92,7 +92,9 @@ Partial Public Class MainMenu
         If AllowRole("rollback bill status", "ถอยสถานะบิลกลับเป็นสถานะก่อนเช็คบิล") Then
             Me.Hide()
             shadow_frm.Show()
+            re_printbill.ToolStripButton2.Visible = True
             re_printbill.ShowDialog()
+            re_printbill.ToolStripButton2.Visible = False
         End If
     End Sub
 

@@ -321,6 +321,8 @@ Public Class BillTests
     Private Shared Function OnPaidBill(ByVal menuButton As String, ByVal toolButton As String, ByVal work As Action(Of re_printbill, Integer)) As Integer
         Dim billid As Integer = PaidBill("200")
         OnModal(Of re_printbill)(Sub(f)
+                                     ' The roll-back button shows only when «ถอยสถานะบิลกลับ» opened the screen.
+                                     Assert.Equal(menuButton = "Button7", f.ToolStripButton2.Visible)
                                      Ui.Click(f, toolButton)
                                      Assert.Contains("โปรดเลือก Bill id ก่อน", Ui.Messages.Last())
                                      f.bilid_tbx.SelectedItem = f.bilid_tbx.Items.Cast(Of Object).First(Function(x) x.ToString() = billid.ToString())
@@ -360,6 +362,12 @@ Public Class BillTests
     Public Sub RollBackBill_PaidBillGoesBackToTheTableAndIsBilledAgain()
         Ui.Reset()
         SeedTable("ต้มยำกุ้ง", 1, 120, "น้ำเปล่า", 2, 30)
+        ' Stock on: 3 of the water (a beverage item) and 3 of shrimp, of which the soup takes 2.
+        ShareValue.Show_Stock = "Y" : ShareValue.foodstock = "Y"
+        Pos.Query("pos_admin", "insert into Unit (UnitName, type) values (N'ขวด', 'B'), (N'กก.', 'F'); " &
+                  "insert into item_detail (item_name, Item_UnitID) select N'น้ำเปล่า', UnitID from Unit where type = 'B' union all select N'กุ้ง', UnitID from Unit where type = 'F'; " &
+                  "insert into Inventory (item_id, Real_Qty, Amount, AvgCost) select item_id, 3, 30, 10 from item_detail; " &
+                  "insert into food_formula (fodid, item_id, Amount) select fodid, (select item_id from item_detail where item_name = N'กุ้ง'), 2 from fodmast where fodname = N'ต้มยำกุ้ง'")
         Dim billid As Integer = OnPaidBill("Button7", "ToolStripButton2", Sub(f, id)
                                                                              Assert.Contains("ถอยสถานะบิลกลับเรียบร้อย", Ui.Messages.Last())
                                                                              Assert.DoesNotContain(f.bilid_tbx.Items.Cast(Of Object), Function(x) x.ToString() = id.ToString())
@@ -369,6 +377,9 @@ Public Class BillTests
         Assert.Equal("52001", r("bilcclnm"))
         Assert.Equal(0, CInt(Pos.Scalar("select count(*) from ordtrans where ordtableno = @p0 and ordstat <> N'ส่ง'", Tbl)))
         Assert.Equal("D", Pos.Scalar("select Status from Accounting where Remark = @p0", "หมายเลขบิล :" & billid))
+        ' The sale took 2 of each (3 to 1); the roll-back put the 2 back.
+        Assert.Equal({-2D, 2D, -2D, 2D}, Pos.Query("pos_admin", "select Real_Qty from AdjustItem order by item_id, Real_Qty").Rows.Cast(Of DataRow).Select(Function(x) CDec(x(0))).ToArray())
+        Assert.Equal({3D, 3D}, Pos.Query("pos_admin", "select Real_Qty from Inventory order by item_id").Rows.Cast(Of DataRow).Select(Function(x) CDec(x(0))).ToArray())
         ' The lines are on the table again: a new check bill bills them anew.
         Ui.Run(Sub() CheckBill())
         r = Bill()

@@ -270,23 +270,14 @@ Partial Public Class ManageCon
             Dim mov_qty, mov_amt, bal_qty_new, bal_avgcost_new, bal_amt_new As Decimal
             Dim strsql, strsqlTrans, msgdesc As String
 
-            If ordqty >= bal_qty Then
-                mov_qty = Format(Convert.ToDouble(bal_qty) * 1, "00.00")
-                mov_amt = Format(Convert.ToDouble(bal_qty * avgcost) * 1, "00.00")
-                bal_qty_new = 0
-                bal_amt_new = 0
-                bal_avgcost_new = 0
-                bal_qty = bal_qty + mov_qty
-            Else
-                ' The movement is positive here. Example: balance 5, AvgCost 12, returning 3 adds
-                ' +3 and +36, giving 8.
-                mov_qty = Format(Convert.ToDouble(ordqty) * 1, "00.00")
-                mov_amt = Format(Convert.ToDouble(ordqty * avgcost) * 1, "00.00")
-                bal_qty_new = Format(Convert.ToDouble(bal_qty + mov_qty), "00.00")
-                bal_amt_new = Format(Convert.ToDouble(bal_amt + mov_amt), "00.00")
-                bal_avgcost_new = Format(Convert.ToDouble(avgcost), "00.00")
-                bal_qty = bal_qty + mov_qty
-            End If
+            ' The movement is positive here. Example: balance 5, AvgCost 12, returning 3 adds
+            ' +3 and +36, giving 8.
+            mov_qty = Format(Convert.ToDouble(ordqty) * 1, "00.00")
+            mov_amt = Format(Convert.ToDouble(ordqty * avgcost) * 1, "00.00")
+            bal_qty_new = Format(Convert.ToDouble(bal_qty + mov_qty), "00.00")
+            bal_amt_new = Format(Convert.ToDouble(bal_amt + mov_amt), "00.00")
+            bal_avgcost_new = Format(Convert.ToDouble(avgcost), "00.00")
+            bal_qty = bal_qty + mov_qty
 
             strsql = "Update Inventory set Real_Qty = " & bal_qty_new & " ,Amount = " & bal_amt_new & " , AvgCost = " & bal_avgcost_new & "  where  item_id = " & item_id
             ExecNonquery(strsql)
@@ -324,21 +315,12 @@ Partial Public Class ManageCon
             Dim mov_qty, mov_amt, bal_qty_new, bal_avgcost_new, bal_amt_new As Decimal
             Dim strsql, strsqlTrans, msgdesc As String
 
-            If (ordqty * for_Qty) >= bal_qty Then
-                mov_qty = Format(Convert.ToDouble(bal_qty) * 1, "00.00")
-                mov_amt = Format(Convert.ToDouble(bal_qty * avgcost) * 1, "00.00")
-                bal_qty_new = 0
-                bal_amt_new = 0
-                bal_avgcost_new = 0
-                bal_qty = bal_qty + mov_qty
-            Else
-                mov_qty = Format(Convert.ToDouble(ordqty * for_Qty) * 1, "00.00")
-                mov_amt = Format(Convert.ToDouble(ordqty * for_Qty * avgcost) * 1, "00.00")
-                bal_qty_new = Format(Convert.ToDouble(bal_qty + mov_qty), "00.00")
-                bal_amt_new = Format(Convert.ToDouble(bal_amt + mov_amt), "00.00")
-                bal_avgcost_new = Format(Convert.ToDouble(avgcost), "00.00")
-                bal_qty = bal_qty + mov_qty
-            End If
+            mov_qty = Format(Convert.ToDouble(ordqty * for_Qty) * 1, "00.00")
+            mov_amt = Format(Convert.ToDouble(ordqty * for_Qty * avgcost) * 1, "00.00")
+            bal_qty_new = Format(Convert.ToDouble(bal_qty + mov_qty), "00.00")
+            bal_amt_new = Format(Convert.ToDouble(bal_amt + mov_amt), "00.00")
+            bal_avgcost_new = Format(Convert.ToDouble(avgcost), "00.00")
+            bal_qty = bal_qty + mov_qty
 
             strsql = "Update Inventory set Real_Qty = " & bal_qty_new & " ,Amount = " & bal_amt_new & " , AvgCost = " & bal_avgcost_new & "  where  item_id = " & item_id
             ExecNonquery(strsql)
