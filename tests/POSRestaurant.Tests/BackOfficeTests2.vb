@@ -185,7 +185,7 @@ Public Class BackOfficeTests2
         ShareValue.Strict_login = "Y"
         Try
             Dim detail As New ArrayList, granted As New ArrayList
-            Pos.Query("pos_admin", "update tbUser set status = 'D' where Emp_Password = 1111")
+            Pos.Query("pos_admin", "update tbUser set status = 'D' where Emp_Password = @p0", CInt(Pos.EmployeePin))
             ' Logged in and never logged off: the next login finds the account in use.
             Dim acc As New Manage.ManageCon
             Assert.True(acc.CheckAuthen(Pos.EmployeePin, detail, granted))
@@ -212,7 +212,7 @@ Public Class BackOfficeTests2
             Assert.Equal("D", detail(6))
         Finally
             ShareValue.Strict_login = old
-            Pos.Query("pos_admin", "update tbUser set status = 'D' where Emp_Password in (1111, 1234)")
+            Pos.Query("pos_admin", "update tbUser set status = 'D' where Emp_Password in (@p0, @p1)", CInt(Pos.EmployeePin), CInt(Pos.ManagerPin))
         End Try
     End Sub
 

@@ -237,11 +237,10 @@ Public Class BillTests
             Pos.Query("pos_admin", "update tblsetting set s_value2 = 'N' where function_name = 'port'")
         End Try
         Dim d As DataRow = Pos.Query("pos_admin", "select * from opncashdrawer where Amount = 432").Rows(0)
-        Assert.Equal("แลกเงินทอน", d("reason"))
+        Assert.Equal("แลกเงิน", d("reason"))
         Assert.Equal(52001, CInt(d("byuser")))
-        Dim a As DataRow = Pos.Query("pos_admin", "select * from Accounting where Amount = 432").Rows(0)
-        Assert.Equal("P", a("Acc_type"))
-        Assert.Equal("แลกเงินทอน", a("ItemName"))
+        ' Change given from the drawer is no expense.
+        Assert.Equal(0, Pos.Query("pos_admin", "select * from Accounting where Amount = 432").Rows.Count)
         Assert.Contains("[DRAWER]", Pos.Printed("BillPrinter").Substring(printedBefore))
     End Sub
 

@@ -212,8 +212,8 @@ End Module
 ''' licence check before it stays in force, so tests start behind it), and reaches the database.
 ''' </summary>
 Public Module Pos
-    Public Const ManagerPin As String = "1234"
-    Public Const EmployeePin As String = "1111"
+    Public Const ManagerPin As String = "12345"
+    Public Const EmployeePin As String = "11111"
 
     Private config As String
     Private ReadOnly settings As New Dictionary(Of Reflection.FieldInfo, Object)

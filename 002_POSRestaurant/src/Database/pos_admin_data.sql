@@ -88,15 +88,15 @@ SELECT 3, RoleName, '2024-01-01 00:00:00', 52001 FROM Role;
 INSERT INTO tbGroupRole (GroupID, RoleName, CreateDate, CreateUser)
 SELECT 4, RoleName, '2024-01-01 00:00:00', 52001 FROM Role;
 
--- Users: manager 52001 (PIN 1234, Level 4 - GM) and employee 52002 (PIN 1111, Level 1 - Employee).
+-- Users: manager 52001 (PIN 12345, Level 4 - GM) and employee 52002 (PIN 11111, Level 1 - Employee).
 -- ManageUser numbers new employees from max(Emp_ID)+1, counting from 52001.
 INSERT INTO empmast (Emp_ID, Emp_Title, Emp_Name, Emp_SName, Emp_Status, Positions, Dis_Cash, dis_percent, HourlyPayRate, Emp_JoinDate, CreateDate) VALUES
 (52001, N'นาย', N'ผู้จัดการ', N'ทดสอบ', N'ทำงาน', 'Level 4 - GM', 0, 0, 0, '2024-01-01 00:00:00', '2024-01-01 00:00:00'),
 (52002, N'นาย', N'พนักงาน', N'ทดสอบ', N'ทำงาน', 'Level 1 - Employee', 0, 0, 0, '2024-01-01 00:00:00', '2024-01-01 00:00:00');
 
 INSERT INTO tbUser (Emp_ID, Emp_Password, GroupID, status, CreateUser) VALUES
-(52001, 1234, 3, 'D', '52001'),
-(52002, 1111, 2, 'D', '52001');
+(52001, 12345, 3, 'D', '52001'),
+(52002, 11111, 2, 'D', '52001');
 
 INSERT INTO tbUserRole (Emp_ID, RoleName) SELECT 52001, RoleName FROM Role;
 INSERT INTO tbUserRole (Emp_ID, RoleName) SELECT 52002, RoleName FROM Role WHERE type = 'FRONT';
@@ -133,7 +133,7 @@ INSERT INTO reasonmast (reasongrp, reasondesc, reasondesc_eng) VALUES
 (N'ยกเลิกบิล', N'ออกบิลผิด', 'Wrong bill'),
 (N'พิมพ์ซ้ำ', N'กระดาษติด', 'Paper jam'),
 (N'ย้ายโต๊ะ', N'ลูกค้าขอย้าย', 'Customer asked to move'),
-(N'เปิดลิ้นชัก', N'แลกเงินทอน', 'Change');
+(N'เปิดลิ้นชัก', N'แลกเงิน', 'Change');
 
 -- Special-request groups (no screen inserts them; specialfood_group only edits).
 INSERT INTO specgrp_tbl (specgrp, specgrp_eng, memo1, memo2, spec_background, flag_hide) VALUES (N'ระดับความเผ็ด', 'Spiciness', '', '', '', 'N');
