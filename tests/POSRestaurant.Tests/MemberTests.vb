@@ -11,19 +11,6 @@ Public Class MemberTests
         End Get
     End Property
 
-    ''' <summary>An ordtrans line as the order screens leave it; returns its ordid.</summary>
-    Private Function AddOrder(ByVal table As String, ByVal food As Integer, ByVal name As String, ByVal stat As String, ByVal qty As Integer) As Integer
-        Pos.Query("pos_admin", "insert into ordtrans (ordtableno, ordfood, ordfname, ordfnamesp, ordstat, ordprice, ordqty, ordtype, ordbillto, ordbillto_lotid, ordlot, ordcdate, ordid_parent, pos_date, ordtime, orddate) " &
-                  "values (@p0, @p1, @p2, @p2, @p3, 50, @p4, 'ปกติ', @p0, 1, 1, getdate(), 0, getdate(), getdate(), getdate())", table, food, name, stat, qty)
-        Return CInt(Pos.Scalar("select max(ordid) from ordtrans where ordtableno = @p0 and ordfname = @p1", table, name))
-    End Function
-
-    ''' <summary>The kitstat row ChaThreadWorker writes for an order line when Show_Kitchen = "Y".</summary>
-    Private Sub AddKitstat(ByVal ordid As Integer, ByVal minutesAgo As Integer)
-        Pos.Query("pos_admin", "insert into kitstat (kstordid, kstcdate, ksttableno, kstlotid, kstfood, kstfname, kstkit, kststat, kstqty, ksttype) " &
-                  "select ordid, dateadd(minute, -@p1, getdate()), ordbillto, ordbillto_lotid, ordfood, ordfnamesp, '', 'ปกติ', ordqty, ordtype from ordtrans where ordid = @p0", ordid, minutesAgo)
-    End Sub
-
     Private Function Tiles(ByVal k As Kitchen) As List(Of Button)
         Return k.GroupBox1.Controls.OfType(Of Button)().ToList()
     End Function
@@ -120,13 +107,26 @@ Public Class MemberTests
     <Fact>
     Public Sub Kitchen_TilesServeSortClearAndBack()
         Ui.Reset()
-        Pos.Query("pos_admin", "delete from kitstat; delete from ordtrans where ordtableno like 'K%'; update tblsetting set s_value = '5' where function_name = 'kit_refresh'")
-        Dim rice As Integer = AddOrder("K2", 1, "ข้าวผัดกุ้ง", "ครัว", 2)
-        Dim tea As Integer = AddOrder("K1", 5, "ชาเย็น", "ครัว", 1)
-        Dim billed As Integer = AddOrder("K3", 2, "ผัดไทย", "บิล", 1)
-        AddKitstat(rice, 3) : AddKitstat(tea, 2) : AddKitstat(billed, 5)
+        Pos.Query("pos_admin", "update tblsetting set s_value = '5' where function_name = 'kit_refresh'")
+        ' The kitchen display on; its kitstat rows are written with the tickets for the print server.
+        ShareValue.Show_Kitchen = "Y" : ShareValue.ActivePrintserver = "Y"
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        ' Table 3 orders Pad Thai and has its bill checked; then tables 2 and 1 order.
+        OrderTests.OrderSent("3", "ผัดไทยx1")
         Ui.Run(Sub()
-                   Pos.LogInAs(Pos.ManagerPin)
+                   Ui.Click(F.Order_frm, "Button7")
+                   Ui.Click(F.Order_Bill, "bt_Bill")
+               End Sub)
+        Threading.Thread.Sleep(1000) ' the kitchen's times are whole seconds
+        OrderTests.OrderSent("2", "ข้าวผัดกุ้งx2")
+        OrderTests.OrderSent("1", "ต้มยำกุ้งx1")
+        For i As Integer = 1 To 50
+            If CInt(Pos.Scalar("select count(*) from kitstat")) = 3 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Dim id As Func(Of String, Integer) = Function(food) CInt(Pos.Scalar("select ordid from ordtrans where ordfname = @p0", food))
+        Dim rice As Integer = id("ข้าวผัดกุ้ง"), soup As Integer = id("ต้มยำกุ้ง"), billed As Integer = id("ผัดไทย")
+        Ui.Run(Sub()
                    F.MainMenu.Show()
                    Ui.Click(F.MainMenu, "Button9")
                    Dim k As Kitchen = F.Kitchen
@@ -135,15 +135,15 @@ Public Class MemberTests
                    Assert.Equal(5000, k.Timer1.Interval)
                    Assert.Equal(3, Tiles(k).Count)
                    Assert.Equal("3", k.Label3.Text)
-                   ' «ชื่ออาหาร» sorts by name, «โต๊ะ» by table, «เวลา» oldest first, «ลำดับการสั่ง» by order.
+                   ' «ชื่ออาหาร» sorts by name, «เวลา» oldest first, «โต๊ะ» by table, «ลำดับการสั่ง» by order.
                    Ui.Click(k, "Button5")
                    Assert.Contains("ข้าวผัดกุ้ง", Tiles(k)(0).Text)
-                   Ui.Click(k, "Button4")
-                   Assert.Contains("ชาเย็น", Tiles(k)(0).Text)
                    Ui.Click(k, "Button6")
                    Assert.Contains("ผัดไทย", Tiles(k)(0).Text)
+                   Ui.Click(k, "Button4")
+                   Assert.Contains("ต้มยำกุ้ง", Tiles(k)(0).Text)
                    Ui.Click(k, "ordid_btn")
-                   Assert.Contains("ข้าวผัดกุ้ง", Tiles(k)(0).Text)
+                   Assert.Contains("ผัดไทย", Tiles(k)(0).Text)
                    ' A tap serves the dish: 'ครัว' → 'ส่ง', or a memo once the bill is out.
                    Tiles(k).First(Function(b) b.Text.Contains("ข้าวผัดกุ้ง")).PerformClick()
                    Tiles(k).First(Function(b) b.Text.Contains("ผัดไทย")).PerformClick()
@@ -165,7 +165,7 @@ Public Class MemberTests
                    F.MainMenu.Hide()
                End Sub)
         Assert.Equal(0, CInt(Pos.Scalar("select count(*) from kitstat")))
-        Assert.Equal("ครัว", Pos.Scalar("select ordstat from ordtrans where ordid = @p0", tea))
+        Assert.Equal("ครัว", Pos.Scalar("select ordstat from ordtrans where ordid = @p0", soup))
         Pos.Query("pos_admin", "update tblsetting set s_value = '8' where function_name = 'kit_refresh'")
     End Sub
 

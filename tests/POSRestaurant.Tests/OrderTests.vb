@@ -312,7 +312,7 @@ Public Class OrderTests
         End Try
     End Sub
     ''' <summary>Orders the foods ("name" or "namexqty" for a quantity on the keypad) on the table through Order_frm and sends them to the kitchen (ส่งก่อน); the order stays open.</summary>
-    Private Shared Sub OrderSent(ByVal table As String, ByVal ParamArray foods() As String)
+    Friend Shared Sub OrderSent(ByVal table As String, ByVal ParamArray foods() As String)
         ClickTable(table)
         For Each food As String In foods
             Dim parts() As String = food.Split("x"c)

@@ -423,7 +423,7 @@ CREATE TABLE ordtrans (
     ordbill int DEFAULT 0,
     ordcclnam int,
     ordccldate datetime,
-    ordid_parent int,
+    ordid_parent int DEFAULT 0,
     memo1 nvarchar(255),
     memo2 nvarchar(255),
     Holdorder nvarchar(255),
