@@ -119,6 +119,26 @@ Public Class ReportTests
     End Function
 
     ''' <summary>
+    ''' MainMenu «รายงาน» → «รายงานขาย วัน/เดือน/ปี» → «พิมพ์ออก POS Printer»; work runs on Report_day
+    ''' (each screen is modal on the one before, so each is answered after its handler returns), which then closes.
+    ''' </summary>
+    Private Shared Sub OnReportDay(ByVal work As Action(Of Report_day))
+        Ui.OnDialog(Of Report_groupby_printer)(Sub(f) f.BeginInvoke(Sub()
+                                                                          Ui.Click(f, "Button1")
+                                                                          Ui.Click(f, "Button2")
+                                                                      End Sub))
+        Ui.OnDialog(Of Report_day)(Sub(f) f.BeginInvoke(Sub()
+                                                              work(f)
+                                                              Ui.Click(f, "Button2")
+                                                          End Sub))
+        Ui.Run(Sub()
+                   POS_Restaurant.My.MyProject.Forms.MainMenu.Show()
+                   Ui.Click(POS_Restaurant.My.MyProject.Forms.MainMenu, "Button2")
+                   Ui.Click(POS_Restaurant.My.MyProject.Forms.Report_frm, "Button2")
+               End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Job 1 and its export: MainMenu «รายงาน» → «รายงานขาย วัน/เดือน/ปี» → «พิมพ์ออก POS Printer» →
     ''' «ยอดขายประจำวัน»: print on the Report printer, then «ดูรายงาน (Excel)» to a file.
     ''' </summary>
@@ -130,26 +150,13 @@ Public Class ReportTests
         Ui.Run(AddressOf Templates)
         Dim before As Integer = Pos.Printed("ReportPrinter").Length
         Dim xls As String = IO.Path.Combine(IO.Path.GetTempPath(), "w19_daily.xls")
-        ' Each screen is modal on the one before, so each is answered after its handler returns.
-        Ui.OnDialog(Of Report_groupby_printer)(Sub(f) f.BeginInvoke(Sub()
-                                                                          Ui.Click(f, "Button1")
-                                                                          Ui.Click(f, "Button2")
-                                                                      End Sub))
-        Ui.OnDialog(Of Report_day)(Sub(f) f.BeginInvoke(Sub()
-                                                              Ui.Click(f, "Button13")
-                                                              Ui.Click(f, "Button2")
-                                                          End Sub))
         Ui.OnDialog(Of daily)(Sub(f) f.BeginInvoke(Sub()
                                                          Ui.Click(f, "Button1")
                                                          SaveAs(f.SaveFileDialog1, xls)
                                                          Ui.Click(f, "Button2")
                                                          f.Close()
                                                      End Sub))
-        Ui.Run(Sub()
-                   POS_Restaurant.My.MyProject.Forms.MainMenu.Show()
-                   Ui.Click(POS_Restaurant.My.MyProject.Forms.MainMenu, "Button2")
-                   Ui.Click(POS_Restaurant.My.MyProject.Forms.Report_frm, "Button2")
-               End Sub)
+        OnReportDay(Sub(f) Ui.Click(f, "Button13"))
         Assert.Equal({"พิมพ์รายงานเรียบร้อย"}, Ui.Messages.ToArray())
         Dim printed As String = Pos.Printed("ReportPrinter").Substring(before)
         ' Paid 170 (cash) + 165 (card); service 15 + 15; table 3's bill and a pad thai cancelled.
@@ -178,25 +185,15 @@ Public Class ReportTests
         Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
         SellToday()
         Dim before As Integer = Pos.Printed("ReportPrinter").Length
-        Ui.OnDialog(Of Report_groupby_printer)(Sub(f) f.BeginInvoke(Sub()
-                                                                          Ui.Click(f, "Button1")
-                                                                          Ui.Click(f, "Button2")
-                                                                      End Sub))
-        Ui.OnDialog(Of Report_day)(Sub(f) f.BeginInvoke(Sub()
-                                                              For Each b As String In {"Button8", "Button3"}
-                                                                  Ui.OnDialog(Of daily)(Sub(d) d.BeginInvoke(Sub()
-                                                                                                                 Ui.Click(d, "Button1")
-                                                                                                                 d.Close()
-                                                                                                             End Sub))
-                                                                  Ui.Click(f, b)
-                                                              Next
-                                                              Ui.Click(f, "Button2")
-                                                          End Sub))
-        Ui.Run(Sub()
-                   POS_Restaurant.My.MyProject.Forms.MainMenu.Show()
-                   Ui.Click(POS_Restaurant.My.MyProject.Forms.MainMenu, "Button2")
-                   Ui.Click(POS_Restaurant.My.MyProject.Forms.Report_frm, "Button2")
-               End Sub)
+        OnReportDay(Sub(f)
+                        For Each b As String In {"Button8", "Button3"}
+                            Ui.OnDialog(Of daily)(Sub(d) d.BeginInvoke(Sub()
+                                                                           Ui.Click(d, "Button1")
+                                                                           d.Close()
+                                                                       End Sub))
+                            Ui.Click(f, b)
+                        Next
+                    End Sub)
         Assert.Equal({"พิมพ์รายงานเรียบร้อย", "พิมพ์รายงานเรียบร้อย"}, Ui.Messages.ToArray())
         Assert.Matches("รายงานขายประจำปี[\s\S]*ยอดรับสุทธิ\s+335\.00", Pos.Printed("ReportPrinter").Substring(before))
     End Sub
