@@ -159,9 +159,6 @@ Public Class EndOfDayTests
         CleanDay()
         OrderOnTable7("จ่าย")
         Pos.Query("PrintServer", "insert into PrintList_lot(tablename, lot, pc_name, number_of_doc) values ('7', 0, 'POS1', 1)")
-        For Each d As String In New String() {"foodprice", "table_seat"}
-            IO.Directory.CreateDirectory(IO.Path.Combine(ShareValue.SavePath, d))
-        Next
         Pos.Query("pos_admin", "update fodmast set fodprice_iamge = ''")
         Pos.Query("pos_admin", "update tblmast set tbl_seat_image = ''")
 
