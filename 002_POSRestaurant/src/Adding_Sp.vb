@@ -37,7 +37,11 @@ Public Class Adding_Sp
         Return number.ToString(CultureInfo.InvariantCulture)
     End Function
 
+    Dim EngClass As New EngClass
     Private Sub Adding_Sp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Adding_Sp()
+        End If
         Me.WindowState = FormWindowState.Maximized
 
         Dim form_effects As New FormFader

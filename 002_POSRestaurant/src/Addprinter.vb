@@ -5,10 +5,14 @@ Imports POS_Restaurant.Manage
 ''' printerid.
 ''' </summary>
 Public Class Addprinter
+    Dim EngClass As New EngClass
     Dim objacc As New ManageCon
     Dim objgen As New General
 
     Private Sub Addprinter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Addprinter()
+        End If
         Dim frm As New FormFader
         frm.SetscreenCenter(Me)
         cbxName.Items.Clear()

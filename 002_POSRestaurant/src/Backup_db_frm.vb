@@ -1,7 +1,11 @@
 Public Class Backup_db_frm
     Dim objacc As New Manage.ManageCon
     Dim objgen As New General
+    Dim EngClass As New EngClass
     Private Sub Backup_db_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Backup_db_frm()
+        End If
         ' By default only the sales copy is ticked, which means the default run also clears sales
         ' data.
         CheckBox1.Checked = True

@@ -1,4 +1,6 @@
 Public Class BillReason
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Private objSQL As New Manage.ManageCon
     Public dt_reason1 As New DataTable
     Public dt_reason2 As New DataTable
@@ -16,6 +18,10 @@ Public Class BillReason
 
 
     Private Sub BillReason_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_BillReason()
+            flag_eng = True
+        End If
 
         If ShareValue.Enable_2_language <> "Y" Then
             reason_name_eng_tbx.Enabled = False

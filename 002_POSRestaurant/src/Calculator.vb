@@ -6,7 +6,11 @@
 Public Class Calculator
     Public type As String = ""
 
+    Dim EngClass As New EngClass
     Private Sub Calculator_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Calculator()
+        End If
         TextBox1.Text = "0"
         ButtonDot.Enabled = (type <> "CreditNo" And type <> "123")
     End Sub

@@ -1,5 +1,6 @@
 Imports System.Timers
 Partial Public Class Casheir
+    Dim EngClass As New EngClass
     Dim m_MessageMonitorThread3 As MessageMonitorThread3
     Dim m_MessageMonitorThread As MessageMonitorThread2
     Dim Prapare_data As New Prepare_data.Prepare_datatoprint
@@ -21,6 +22,9 @@ Partial Public Class Casheir
     ''' bill's VAT into t_vat. When show_invoice is "N", that value would otherwise stay visible.
     ''' </summary>
     Private Sub Cashsheir_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Casheir()
+        End If
         If ShareValue.show_invoice = "N" Then
             Me.t_vat.ReadOnly = False
             Me.t_vat.Enabled = False

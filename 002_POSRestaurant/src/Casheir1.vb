@@ -16,6 +16,7 @@ Public Class Casheir1
   Public min_ord As Integer
   Public max_ord As Integer
   Private credit_name As String
+  Dim EngClass As New EngClass
 #End Region
 
   ''' <summary>
@@ -23,6 +24,9 @@ Public Class Casheir1
   ''' order lines by it.
   ''' </summary>
   Private Sub Cashsheir_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    If ShareValue.POS_language = "English" Then
+      EngClass.CheckLang_Casheir1()
+    End If
 
     If ShareValue.show_invoice = "N" Then
       t_vat.ReadOnly = False

@@ -29,7 +29,11 @@ Public Class Casheir1600
         Return Replace(value, "'", "''")
     End Function
 
+    Dim EngClass As New EngClass
     Private Sub Cashsheir_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Casheir1600()
+        End If
         If ShareValue.show_invoice = "N" Then
             t_vat.ReadOnly = False
             t_vat.Enabled = False

@@ -34,11 +34,15 @@ Public Class Casheir800
         Return Replace(value, "'", "''")
     End Function
 
+    Dim EngClass As New EngClass
     ''' <summary>
     ''' tb_name and lot must be set before the form is shown, since every query here filters on
     ''' them.
     ''' </summary>
     Private Sub Cashsheir_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Casheir800()
+        End If
         If (ShareValue.show_invoice = "N") Then
             t_vat.ReadOnly = False
             t_vat.Enabled = False

@@ -5,6 +5,13 @@
 Public Class Clear_db
     Dim objacc As New Manage.ManageCon
 
+    Dim EngClass As New EngClass
+    Private Sub Clear_db_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Clear_db()
+        End If
+    End Sub
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If Not (CheckBox1.Checked Or CheckBox2.Checked Or CheckBox3.Checked Or CheckBox4.Checked Or CheckBox5.Checked Or CheckBox6.Checked Or CheckBox7.Checked Or CheckBox8.Checked Or CheckBox9.Checked) Then Exit Sub
         If MessageBox.Show("ข้อมูลที่เลือกจะถูกลบออกจากฐานข้อมูลปัจจุบันทันที โดยไม่มีการสำเนา" & vbCrLf & " ยืนยันการดำเนินการหรือไม่?", "คำยืนยัน", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub

@@ -3,10 +3,14 @@ Imports POS_Restaurant.Manage
 Public Class Database_utilities
     Dim ObjAcc As New ManageCon
 
+    Dim EngClass As New EngClass
     ''' <summary>
     ''' The ticks show which database the reports read, as MainMenu's own pair of menu items do.
     ''' </summary>
     Private Sub Database_utilities_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Database_utilities()
+        End If
         If ShareValue.screenWidth <= 1280 And ShareValue.screenHeight < 1024 Then
             ObjAcc.check_environment_Dbmenu()
         End If

@@ -17,7 +17,11 @@ Public Class EmpList
     Dim ObjGen As New General
     Public s_emp_id As Integer = 0
     Public s_emp_name As String = ""
+    Dim EngClass As New EngClass
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Emplist()
+        End If
         page_fg = 0
         total_fg = 0
         ' The name searches at 352 and 370 do not apply this exclusion.

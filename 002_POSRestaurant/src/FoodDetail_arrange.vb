@@ -23,7 +23,11 @@ Public Class FoodDetail_arrange
     Dim source_id As Integer
     Dim destination_id As Integer
 
+    Dim EngClass As New EngClass
     Private Sub FoodGroup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_FoodDetail_arrange()
+        End If
         If screenWidth <= 1280 And screenHeight < 1024 Then
             ObjAcc.check_environment_food_arr()
         End If

@@ -16,7 +16,11 @@ Public Class FoodGroup
     ' grpid and order_id of the first button clicked; 0 while nothing is selected.
     Dim source_id, source_pos As Integer
 
+    Dim EngClass As New EngClass
     Private Sub FoodGroup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_FoodGroup()
+        End If
         If screenWidth <= 1280 And screenHeight < 1024 Then
             ObjAcc.check_environment_food_arr2()
         End If

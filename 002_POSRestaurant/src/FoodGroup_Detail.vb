@@ -8,7 +8,11 @@ Partial Public Class FoodGroup_Detail
     Dim ObjAcc As New Manage.ManageCon
     Dim dt_group As New DataTable
 #Region "EVENT"
+    Dim EngClass As New EngClass
     Private Sub FoodGroup_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_FoodGroup_Detail()
+        End If
         ' In single-language mode the English name box and the copy button are disabled, and the
         ' Thai label is relabelled as the plain group name.
         If ShareValue.Enable_2_language <> "Y" Then

@@ -51,7 +51,11 @@ Public Class FoodDetail
 
     End Sub
 
+    Dim EngClass As New EngClass
     Private Sub FoodDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_FoodDetail()
+        End If
         ' Single-language mode disables the English name. validate_field then copies the Thai name
         ' into it, so fodname_eng is never saved empty.
         If ShareValue.Enable_2_language <> "Y" Then

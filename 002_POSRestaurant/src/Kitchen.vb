@@ -15,12 +15,16 @@ Public Class Kitchen
     Dim ObjAcc As New ManageCon
     Dim ObjGen As New General
     Dim kitstat_g, flag_sort As String
+    Dim EngClass As New EngClass
 
     ''' <summary>
     ''' tb_color is loaded before any tile is built because SetProperties reads it. kt_tb is loaded
     ''' before CreateTableTemp copies its columns.
     ''' </summary>
     Private Sub Kitchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Kitchen()
+        End If
         Cursor = Cursors.WaitCursor
         flag_sort = "kstid"
         Label2.Text = "    0/0"

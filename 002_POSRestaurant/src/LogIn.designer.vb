@@ -295,7 +295,6 @@ Partial Class LogIn
         '
         'Button3
         '
-        Me.Button3.Enabled = False
         Me.Button3.Font = New System.Drawing.Font("Tahoma", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
         Me.Button3.ForeColor = System.Drawing.Color.DarkGreen
         Me.Button3.Image = My.Resources.Resources.english_flag3

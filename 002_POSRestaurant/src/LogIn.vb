@@ -18,6 +18,7 @@ Public Class LogIn
     Private m_MessageMonitorThread As MessageMonitorThread2
     Private m_MessageMonitorThread3 As MessageMonitorThread3
     Dim m_Count As Integer
+    Dim EngClass As New EngClass
 
     ''' <summary>
     ''' The OK button forces Thai. Pressing Enter in the PIN box calls LoginPG without touching
@@ -49,6 +50,9 @@ Public Class LogIn
     ''' Refuses a second copy of the program and centres the login panel.
     ''' </summary>
     Private Sub LogIn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_LogIn()
+        End If
         Dim ProName As String = Process.GetCurrentProcess().ProcessName
         Dim alreadyRunning As Integer
         ' The running process counts itself, so more than one means another copy is already open.
@@ -1134,7 +1138,9 @@ Public Class LogIn
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-
-
+        Me.Cursor = Windows.Forms.Cursors.WaitCursor
+        POS_language = "English"
+        LoginPG()
+        Me.Cursor = Windows.Forms.Cursors.Default
     End Sub
 End Class

@@ -27,11 +27,15 @@ Public Class LogInauthen
     ''' UserAuthen(4).
     ''' </summary>
     Public discount As String = ""
+    Dim EngClass As New EngClass
     Private Sub OK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OK.Click
         LoginPG()
     End Sub
 
     Private Sub LogIn_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_LogInauthen()
+        End If
         Dim fade As FormFader = New FormFader
         fade.SetscreenCenter(Me)
         ' Clears any leftover text so a new attempt starts from an empty password.

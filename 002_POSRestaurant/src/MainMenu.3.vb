@@ -94,6 +94,9 @@ Partial Public Class MainMenu
     Private Sub Button14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button14.Click
         Me.Hide()
         shadow_frm.Show()
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_reprintbill()
+        End If
         re_printbill.ShowDialog()
     End Sub
 

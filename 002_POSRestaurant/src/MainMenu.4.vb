@@ -93,6 +93,9 @@ Partial Public Class MainMenu
             Me.Hide()
             shadow_frm.Show()
             re_printbill.ToolStripButton2.Visible = True
+            If ShareValue.POS_language = "English" Then
+                EngClass.CheckLang_rollback_bill()
+            End If
             re_printbill.ShowDialog()
             re_printbill.ToolStripButton2.Visible = False
         End If

@@ -8,7 +8,11 @@ Public Class ManageGroup
     Dim objgen As New General
     Dim gid As Integer = 0
 
+    Dim EngClass As New EngClass
     Private Sub ManageGroup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_ManageGroup()
+        End If
         Dim frm As New FormFader
         frm.SetscreenCenter(Me)
         ClearAlldata()

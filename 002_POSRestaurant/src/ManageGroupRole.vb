@@ -2,7 +2,11 @@ Public Class ManageGroupRole
     Dim ObjACC As New POS_Restaurant.Manage.ManageCon
     Dim ObjGen As New General
 
+    Dim EngClass As New EngClass
     Private Sub ManageGroupRole_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_ManageGroupRole()
+        End If
         ' Groups must be bound first, because BindRole reads the selected group's text and value.
         BindGroup()
         BindRole()

@@ -61,7 +61,11 @@ Public Class ManagePathDb
         End Try
     End Function
 
+    Dim EngClass As New EngClass
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_ManagePathDb()
+        End If
 
 
         ' Fields are read by position, so this relies on the order the save handler writes: 0 Data

@@ -91,7 +91,11 @@ Public Class ManagePathDb2
         End Try
     End Function
 
+    Dim EngClass As New EngClass
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_ManagePathDb2()
+        End If
 
         Dim ArrString As String()
         Dim Arr_PrintServer As String()

@@ -18,7 +18,13 @@ Public Class ManageUser1
         End If
     End Sub
 
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Private Sub ManageUser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_ManageUser1()
+            flag_eng = True
+        End If
         BindGroup()
         BndData()
         init_value()

@@ -4,6 +4,7 @@ Option Explicit On
 ''' is just the sequence of captions pressed. There is no check on length or format.
 ''' </summary>
 Public Class Member_cal
+    Dim EngClass As New EngClass
 
     Private Sub Button44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button44.Click
         Me.Close()
@@ -17,6 +18,9 @@ Public Class Member_cal
     ''' Clearing here makes the box start empty whenever Load runs.
     ''' </summary>
     Private Sub Member_cal_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Member_cal()
+        End If
         Dim p As New FormFader
         p.SetscreenCenter(Me)
         TextBox1.Text = ""

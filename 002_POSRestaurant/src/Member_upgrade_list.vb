@@ -2,6 +2,7 @@
 ''' Lists every membership type except the member's current one, read from frmMember.txtMem.
 ''' </summary>
 Public Class Member_upgrade_list
+    Dim EngClass As New EngClass
 
     Public [Type] As String
     Dim ObjAcc As New Manage.ManageCon
@@ -11,6 +12,9 @@ Public Class Member_upgrade_list
     Dim type2 As String = "1 ปี"
 
     Private Sub Member_upgrade_list_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Member_upgrade_list()
+        End If
         showdata()
 
     End Sub

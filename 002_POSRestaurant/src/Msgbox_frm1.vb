@@ -7,7 +7,11 @@ Public Class Msgbox_frm1
         Me.Close()
     End Sub
 
+    Dim EngClass As New EngClass
     Private Sub sold_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Msgbox_frm1()
+        End If
         Dim form_me As New FormFader
         form_me.SetscreenCenter(Me)
 

@@ -8,6 +8,9 @@ Partial Public Class Order_Bill
     ''' page from an earlier bill is never carried over.
     ''' </summary>
     Private Sub Order_Bill_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_OrderBill()
+        End If
 
         ' Empties this grid so rows from a previous load do not remain in it.
         DataGrid_none.Rows.Clear()

@@ -94,6 +94,7 @@ Partial Public Class Order_Bill
     Dim ObjAcc As New POS_Restaurant.Manage.ManageCon
     Dim ObjGen As New General
     Dim Prapare_data As New POS_Restaurant.Prepare_data.Prepare_datatoprint
+    Dim EngClass As New EngClass
     Public tbname As String
     ''' <summary>
     ''' All four are zero until set from outside the form.

@@ -6,6 +6,9 @@ Partial Public Class Order_Bill1
     ''' back to "N", so nothing from an earlier bill carries over.
     ''' </summary>
     Private Sub Order_Bill_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_OrderBill1()
+        End If
         DataGrid_none.Rows.Clear()
         t_disper.Text = "0"
         ' The cash discount starts in two-decimal form, while the percentage discount starts as a

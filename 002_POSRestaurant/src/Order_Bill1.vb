@@ -88,6 +88,7 @@ Partial Public Class Order_Bill1
     Private ObjAcc As New ManageCon
     Private ObjGen As New General
     Private Prapare_data As New Prepare_datatoprint
+    Dim EngClass As New EngClass
     Public tbname As String
 
     Public lot As Integer

@@ -13,7 +13,11 @@ Public Class Order_Bill_Cancel
         Order_frm.tb_name = IIf(lot <> 0, tbname & "_" & CStr(lot), tbname)
         Order_frm.Show()
     End Sub
+    Dim EngClass As New EngClass
     Private Sub Order_Bill_Cancel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Order_Bill_Cancel()
+        End If
         FlagClose = False
         BindBill()
         ' Assumes at least one open bill exists, because row 0 is read directly. It must run

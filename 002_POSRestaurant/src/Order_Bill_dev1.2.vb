@@ -1,7 +1,11 @@
 Partial Public Class Order_Bill_dev1
     Inherits System.Windows.Forms.Form
 
+    Dim EngClass As New EngClass
     Private Sub Order_Bill_dev_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Order_Bill_dev1()
+        End If
 
         DataGrid_none.Rows.Clear()
 

@@ -5,7 +5,11 @@ Partial Public Class Order_Bill_dev1024
     Inherits System.Windows.Forms.Form
 
 #Region "event"
+    Dim EngClass As New EngClass
     Private Sub Order_Bill_dev_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Order_Bill_dev1024()
+        End If
 
         DataGrid_none.Rows.Clear()
 

@@ -1,7 +1,11 @@
 Partial Public Class Order_Bill_dev1600
     Inherits System.Windows.Forms.Form
 
+    Dim EngClass As New EngClass
     Private Sub Order_Bill_dev_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Order_Order_Bill_dev1600()
+        End If
         DataGrid_none.Rows.Clear()
         t_disper.Text = "0"
         t_discash.Text = "0.00"

@@ -6,7 +6,11 @@ Imports System.Data.SqlClient
 Partial Public Class Order_Bill_dev800
     Inherits System.Windows.Forms.Form
 
+    Dim EngClass As New EngClass
     Private Sub Order_Bill_dev_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Order_Bill_dev800()
+        End If
         ' clear row index_r
         DataGrid_none.Rows.Clear()
 

@@ -19,7 +19,11 @@ Public Class Order_FoodByPrice
     Dim total_fl As Integer
 
     Dim ObjGen As New General
+    Dim EngClass As New EngClass
     Private Sub Order_FoodByPrice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Order_FoodByPrice()
+        End If
         If screenWidth >= 1280 And screenHeight >= 1024 Then
             Me.Location = New Point(555, 227)
 

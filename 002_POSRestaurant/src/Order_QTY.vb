@@ -6,7 +6,11 @@ Public Class Order_QTY
     Public Max As Integer
     Public selQTY As Integer
 
+    Dim EngClass As New EngClass
     Private Sub Order_QTY_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Order_QTY()
+        End If
         selQTY = 0
         NumericUpDown1.Minimum = 1
         NumericUpDown1.Maximum = IIf(Max < 1, 1, Max)

@@ -8,7 +8,11 @@ Partial Public Class Order_dev
             SearchFood.ShowDialog()
         End If
     End Sub
+    Dim EngClass As New EngClass
     Private Sub Order_frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Order_dev()
+        End If
 
         sel_food_id = 0
         ' The caller must assign button_fg before the form loads, since Load writes its Text.

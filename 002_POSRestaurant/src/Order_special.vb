@@ -14,11 +14,15 @@ Public Class Order_special
 
 
     Public l_arrSP As New ArrayList
+    Dim EngClass As New EngClass
     ''' <summary>
     ''' The window position, and on smaller screens the control sizes, depend on the screen
     ''' resolution. The final branch shrinks the whole layout to 573x578.
     ''' </summary>
     Private Sub Order_special_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Order_special()
+        End If
         ' set form position 
         If ShareValue.screenWidth = 1280 AndAlso ShareValue.screenHeight = 1024 Then
             Me.Location = New System.Drawing.Point(555, 227)

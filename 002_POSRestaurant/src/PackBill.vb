@@ -333,7 +333,11 @@ Public Class PackBill
         Me.Close()
     End Sub
 
+    Dim EngClass As New EngClass
     Private Sub PackBill_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_PackBill()
+        End If
         '-- สร้างตัวแปรขึ้นมา 2 ตัวแปร เพราะตัวแปร Stredit จะเก็บ text บน Order_frm หลังจากคลิกบันทึก ไม่ว่าจะเป็นกรณีปกติ
         '--หรือคลิกตอนแยกมาอาหารถูกโอนไปแล้ว แต่มีอาหาร 1 อย่างถูกทิ้งไว้ ถ้าขึ้นบรรทัดใหม่จำนวน text จะเกินหนึ่งบรรทัด
         Dim strEdit As String = ""

@@ -1,8 +1,12 @@
 Public Class PrintKit_set1
+    Dim EngClass As New EngClass
     Dim objacc As New Manage.ManageCon
     Dim objgen As New General
 
     Private Sub PrintKit_set1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_setting_kit()
+        End If
         Dim frm As New FormFader
         frm.SetscreenCenter(Me)
         TextBox1.Text = CStr(time_inter)

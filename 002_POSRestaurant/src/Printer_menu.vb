@@ -1,9 +1,13 @@
 Imports POS_Restaurant.Manage
 
 Public Class Printer_menu
+    Dim EngClass As New EngClass
     Dim ObjAcc As New ManageCon
 
     Private Sub Printer_menu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Printer_menu()
+        End If
         If ShareValue.screenWidth <= 1280 And ShareValue.screenHeight < 1024 Then
             ObjAcc.check_environment_Printermenu()
         End If

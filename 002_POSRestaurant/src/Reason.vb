@@ -11,8 +11,12 @@ Public Class Reason
     Dim total As Integer
     Dim page As Integer
     Dim ObjGen As New General
+    Dim EngClass As New EngClass
 
     Private Sub Reason_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Reason()
+        End If
         If ShareValue.screenWidth = 1280 AndAlso ShareValue.screenHeight = 1024 Then
             Me.Location = New Point(555, 227)
         ElseIf ShareValue.screenWidth = 1440 AndAlso ShareValue.screenHeight = 900 Then

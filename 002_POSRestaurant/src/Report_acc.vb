@@ -1,4 +1,5 @@
 Public Class Report_acc
+    Dim EngClass As New EngClass
 
     ''' <summary>
     ''' Closes this menu and shadow_frm, then shows Report_frm to return to the main report menu.
@@ -25,6 +26,9 @@ Public Class Report_acc
     End Sub
 
     Private Sub Report_acc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Report_acc()
+        End If
 
     End Sub
 End Class

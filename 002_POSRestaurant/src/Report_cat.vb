@@ -1,4 +1,5 @@
 Public Class Report_cat
+    Dim EngClass As New EngClass
 
     ''' <summary>
     ''' Each report button calls Show, which is modeless, so the report opens beside this menu and
@@ -34,6 +35,9 @@ Public Class Report_cat
     End Sub
 
     Private Sub Report_cat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Report_cat()
+        End If
 
     End Sub
 End Class

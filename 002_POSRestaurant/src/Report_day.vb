@@ -5,6 +5,13 @@
 ''' reads monthly, monthly_detail, year_sum and year_sum_bymonth.
 ''' </summary>
 Public Class Report_day
+    Dim EngClass As New EngClass
+
+    Private Sub Report_day_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Report_day()
+        End If
+    End Sub
 
     Private Sub OpenReport(ByVal frm As Form, ByVal type As String)
         ShareValue.report_type = type

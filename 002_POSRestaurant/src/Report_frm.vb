@@ -7,6 +7,7 @@ Imports CrystalDecisions.ReportSource
 ''' MainMenu.
 ''' </summary>
 Public Class Report_frm
+    Dim EngClass As New EngClass
     Dim from_date1 As String
     Dim to_date1 As String
     Dim Prapare_data As New Prepare_data.Prepare_datatoprint
@@ -18,6 +19,9 @@ Public Class Report_frm
     End Sub
 
     Private Sub Report_frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Report_frm()
+        End If
         ' Runs only when the width is at most 1280 and the height is under 1024, so a 1280x1024
         ' screen skips it.
         If ShareValue.screenWidth <= 1280 And ShareValue.screenHeight < 1024 Then

@@ -1,4 +1,11 @@
 Public Class Report_groupby_printer
+    Dim EngClass As New EngClass
+
+    Private Sub Report_groupby_printer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Report_groupby_printer()
+        End If
+    End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Me.Close()

@@ -13,6 +13,7 @@ Public Class Rpt_cancel_Order
     Private objacc As New ManageCon
     Private ObjExcel As Excel.Application = New Excel.ApplicationClass
     Dim objgen As New General
+    Dim EngClass As New EngClass
     Private Sub Rpt_cancel_Order_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim obj As New CrysCancel_Order
         obj.Close()
@@ -21,6 +22,9 @@ Public Class Rpt_cancel_Order
     End Sub
 
     Private Sub Rpt_cancel_Order_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rpt_cancel_Order()
+        End If
         ' Both pickers start at the current POS date, so the report shown on opening covers that
         ' single day.
         fdate.Text = ShareValue.pos_date

@@ -2,6 +2,8 @@ Imports System.Data.SqlClient
 Imports POS_Restaurant.Manage
 
 Public Class SearchBev
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Dim objSQL As New ManageCon                'คำสั่ง sql
     ''' <summary>
     ''' These fields are filled only when a row is clicked. Callers read them after the dialog
@@ -32,6 +34,10 @@ Public Class SearchBev
     Public type As String
 
     Private Sub SearchFoodDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_SearchBev()
+            flag_eng = True
+        End If
 
         Dim i_formfader As New FormFader
         i_formfader.SetscreenCenter(Me)

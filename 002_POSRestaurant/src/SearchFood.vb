@@ -23,11 +23,17 @@ Public Class SearchFood
     Dim dt9 As New DataTable
     Dim dt8 As New DataTable
     Dim dt10 As New DataTable
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     ''' <summary>
     ''' The group list must be filled before the first search, since the queries read
     ''' foodgroup_tbx.Text.
     ''' </summary>
     Private Sub SearchFoodDetail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_SearchFood()
+            flag_eng = True
+        End If
         Dim f As New FormFader
         f.SetscreenCenter(Me)
         init_sub()

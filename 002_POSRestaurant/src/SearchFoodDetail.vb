@@ -48,7 +48,13 @@ Public Class SearchFoodDetail
     Dim dt10 As New DataTable
 
 
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Private Sub SearchFoodDetail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_SearchFoodDetail()
+            flag_eng = True
+        End If
         init_sub()
         Call clear_grid2()
 

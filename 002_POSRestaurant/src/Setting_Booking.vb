@@ -1,4 +1,5 @@
 Public Class Setting_Booking
+    Dim EngClass As New EngClass
     Dim objgen As New General
 
     ''' <summary>
@@ -9,6 +10,9 @@ Public Class Setting_Booking
     ''' table).
     ''' </summary>
     Private Sub Setting_Booking_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Setting_Booking()
+        End If
         Dim frm As New FormFader
         frm.SetscreenCenter(Me)
         TextBox1.Text = CStr(Define_Time)

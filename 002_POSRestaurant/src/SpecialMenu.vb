@@ -158,7 +158,11 @@ Public Class SpecialMenu
 
     End Function
 
+    Dim EngClass As New EngClass
     Private Sub SpecialMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_SpecialMenu()
+        End If
 
         If (ShareValue.screenWidth >= 1280) AndAlso (ShareValue.screenHeight >= 1024) Then
             Me.Location = New Point(600, 300)

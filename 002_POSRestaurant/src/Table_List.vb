@@ -19,7 +19,11 @@ Public Class Table_List
     Public cur_tbname As String
     Public cur_lotid As Integer
     Public check_module As String
+    Dim EngClass As New EngClass
     Private Sub Table_List_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Table_List()
+        End If
         ' Only these screen sizes get a repositioned or shrunk layout; any other size keeps the
         ' designer layout.
         If ShareValue.screenWidth = 1440 AndAlso ShareValue.screenHeight = 900 Then

@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.Drawing
 Imports System.Drawing.Bitmap
 Public Class Table_Plan
+    Dim EngClass As New EngClass
 #Region "Viriable"
     Dim curr_button As Button = New Button
     Dim tb, tb_tmp, tbOrd As DataTable
@@ -18,6 +19,9 @@ Public Class Table_Plan
     Private sel As String = "select * from tblmast order by tblid"
 #End Region
     Private Sub Table_Plan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Table_Plan()
+        End If
         Dim ObjForm As New FormFader()
         ' In demo mode the page buttons are disabled, so only the first page can be reached.
         If Demo = "Y" Then

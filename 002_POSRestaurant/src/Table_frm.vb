@@ -25,8 +25,12 @@ Public Class Table_frm
     Dim real_color As Color
     Dim tbOrd As New DataTable
     Dim tbOrd_rev As New DataTable
+    Dim EngClass As New EngClass
 
     Private Sub Table_frm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Table_frm()
+        End If
         Label8.Text = pos_date
         Dim sql, strTemp() As String
         ' With Logoff "Y", Button8 returns to the login form, and Level 1 employees see the

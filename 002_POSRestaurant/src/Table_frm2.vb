@@ -22,8 +22,12 @@ Public Class Table_frm2
     Dim source_table As String = ""
     Dim destination_table As String = ""
     Dim real_color As Color
+    Dim EngClass As New EngClass
 
     Private Sub Table_frm2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Table_frm2()
+        End If
         MyBase.WindowState = FormWindowState.Maximized
         Dim oFadeIn As POS_Restaurant.FormFader
 

@@ -12,6 +12,7 @@ Public Class Table_split_frm
     Dim min_spilt As Integer
     Dim max_spilt As Integer
     Dim button_spilt As New Button
+    Dim EngClass As New EngClass
 
     Private Sub b_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
@@ -25,6 +26,9 @@ Public Class Table_split_frm
     ''' Resets paging and the selection so a reused form starts at page 1 with nothing chosen.
     ''' </summary>
     Private Sub Table_split_frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Table_split_frm()
+        End If
         Dim objFader As New FormFader
         objFader.SetscreenCenter(Me)
         total_split = 0

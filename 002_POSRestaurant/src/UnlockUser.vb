@@ -8,7 +8,11 @@ Public Class UnlockUser
     Dim objacc As New ManageCon
     Dim objgen As New General
 
+    Dim EngClass As New EngClass
     Private Sub UnlockUser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_UnlockUser()
+        End If
         Dim frm As New FormFader
         frm.SetscreenCenter(Me)
         ClearAlldata()

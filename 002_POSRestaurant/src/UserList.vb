@@ -7,7 +7,13 @@ Public Class UserList
 
     Dim ObjAcc As New POS_Restaurant.Manage.ManageCon
     Public selID As Integer
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Private Sub UserList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_UserList()
+            flag_eng = True
+        End If
         selID = 0
         Me.Cursor = Cursors.WaitCursor
         ' Runs before init_value fills t_position, so the first list has no sex or position

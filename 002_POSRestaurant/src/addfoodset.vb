@@ -25,7 +25,13 @@ Public Class addfoodset
     Dim dt9 As New DataTable
     Dim dt8 As New DataTable
     Dim dt10 As New DataTable
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Private Sub addfoodset_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_addfoodset()
+            flag_eng = True
+        End If
         Dim f As New FormFader
         f.SetscreenCenter(Me)
         Call init_sub()

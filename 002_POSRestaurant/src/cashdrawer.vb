@@ -1,8 +1,14 @@
 Public Class cashdrawer
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Dim objacc As New Manage.ManageCon
     Dim objgen As New General
 
     Private Sub cashdrawer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_cashdrawer()
+            flag_eng = True
+        End If
         Dim frm As New FormFader
         frm.SetscreenCenter(Me)
         TextBox1.Text = CStr(comport_data)

@@ -7,6 +7,7 @@ Imports System.Globalization
 ''' OK. TextBox1 is read-only, so keys reach the pad through KeyUp, with KeyPreview set.
 ''' </summary>
 Public Class casheir_calculator
+    Dim EngClass As New EngClass
     Dim Value As Double = 0
     Dim MemoryValue As Double = 0
     Dim IsClickedDot As Boolean = False
@@ -648,6 +649,9 @@ Public Class casheir_calculator
 #Region "Keypress"
 
     Private Sub FrmCalc_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_casheir_calculator()
+        End If
         TextBox1.Text = "0"
 
         ' Card numbers take digits only, so the on-screen dot is disabled in "CreditNo" mode.

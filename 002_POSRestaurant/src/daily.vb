@@ -13,6 +13,7 @@ Imports POS_Restaurant.share_sum_printer
 ''' </summary>
 Public Class daily
     Inherits System.Windows.Forms.Form
+    Dim EngClass As New EngClass
     ''' <summary>
     ''' from_date and to_date hold the picker range as dd/MM/yyyy text and are refilled on every
     ''' button press.
@@ -187,6 +188,9 @@ Public Class daily
     ''' the hidden hour, minute and AM/PM lists.
     ''' </summary>
     Private Sub daily_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_daily()
+        End If
         Dim s_title As String = ""
         Panel1.Visible = False
         Panel2.Visible = False

@@ -1,6 +1,7 @@
 Imports POS_Restaurant.Manage
 Imports POS_Restaurant.ShareValue
 Public Class deposit_frm
+    Dim EngClass As New EngClass
     Dim ObjAcc As New ManageCon
     Dim ObjGen As New General
     Dim tb As New DataTable
@@ -69,6 +70,9 @@ Public Class deposit_frm
     End Function
 
     Private Sub deposit_frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_deposit_frm()
+        End If
         init()
         showdata()
     End Sub

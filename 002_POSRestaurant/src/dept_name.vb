@@ -4,7 +4,11 @@
 ''' </summary>
 Public Class dept_name
 
+    Dim EngClass As New EngClass
     Private Sub dept_name_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_dept_name()
+        End If
         TextBox1.Text = ""
         Me.ActiveControl = TextBox1
     End Sub

@@ -17,7 +17,13 @@ Public Class detail_dev
     Dim Prapare_data As New Prepare_datatoprint
     Dim tb_S As New DataTable
     Private ObjGen As General = New General()
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Private Sub detail_dev_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_detail_dev()
+            flag_eng = True
+        End If
         ' These defaults stay on screen when no paid bill row matches.
         TextBox1.Text = "0"
         TextBox2.Text = "0"

@@ -17,7 +17,13 @@ Public Class foodset
     End Sub
 
 
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Private Sub foodset_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_foodset()
+            flag_eng = True
+        End If
         Dim efd As New FormFader
         init_value()
         clear_grid2()

@@ -1,6 +1,7 @@
 Imports System.Globalization
 Imports POS_Restaurant.Manage
 Public Class frmAccounting
+    Dim EngClass As New EngClass
     Public Type As String
     Public OldNum As Double
     Public OldAmount As Double
@@ -14,6 +15,9 @@ Public Class frmAccounting
     Dim MaxSupID As Integer
     Dim ObjGen As New General
     Private Sub frmAccounting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmAccounting()
+        End If
         ' The environment check only runs on screens at most 1280 wide and under 1024 high.
         If ShareValue.screenWidth <= 1280 And ShareValue.screenHeight < 1024 Then
             ObjAcc.check_environment_Accountmenu()

@@ -1,5 +1,6 @@
 Imports POS_Restaurant.Manage
 Public Class frmAlcohol_Deposits
+    Dim EngClass As New EngClass
     Public Type As String
     Private ObjAcc As New ManageCon
     Private dt As New DataTable
@@ -28,6 +29,9 @@ Public Class frmAlcohol_Deposits
     End Sub
 
     Private Sub frmAlcohol_Deposits_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmAlcohol_Deposits()
+        End If
         Dim frmFader As New FormFader
         frmFader.SetscreenCenter(Me)
         txtBrand.Focus()

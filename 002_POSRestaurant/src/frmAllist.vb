@@ -1,4 +1,5 @@
 Public Class frmAllist
+    Dim EngClass As New EngClass
 
     Dim ObjAcc As New Manage.ManageCon
     Dim ds As New DataSet
@@ -8,6 +9,9 @@ Public Class frmAllist
     Dim delid As String
 
     Private Sub frmAllist_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmAllist()
+        End If
         Dim frmface As New FormFader
         frmface.SetscreenCenter(Me)
         ' Zero means no bottle has been chosen; closing resets it the same way.

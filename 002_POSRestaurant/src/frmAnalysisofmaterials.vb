@@ -4,6 +4,7 @@ Imports System.IO
 Imports System.Threading
 Imports System.Data.SqlClient
 Public Class frmAnalysisofmaterials
+    Dim EngClass As New EngClass
     Dim ObjAcc As New ManageCon
     Public from_date As String
     Public to_date As String
@@ -21,6 +22,9 @@ Public Class frmAnalysisofmaterials
     End Sub
 
     Private Sub frmAnalysisofmaterials_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmAnalysisofmaterials()
+        End If
         Me.TabControl1.SelectedTab = Me.TabPage1
     End Sub
 

@@ -6,7 +6,11 @@ Imports POS_Restaurant.Manage
 Public Class frmAuthorizeMenu
     Dim ObjAcc As New ManageCon
 
+    Dim EngClass As New EngClass
     Private Sub frmAuthorizeMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmAuthorizeMenu()
+        End If
 
         If ShareValue.screenWidth <= 1280 And ShareValue.screenHeight < 1024 Then
             ObjAcc.check_environment_Authomenu()

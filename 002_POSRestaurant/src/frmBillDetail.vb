@@ -2,6 +2,8 @@ Imports POS_Restaurant.Manage
 Imports POS_Restaurant.Manage_kitchen
 
 Public Class frmBillDetail
+    Dim EngClass As New EngClass
+
     Private Sub frmBillDetail_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim objRp As New CrysBillDetail
         objRp.Close()
@@ -10,6 +12,9 @@ Public Class frmBillDetail
     End Sub
 
     Private Sub frmBillDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmBillDetail()
+        End If
         fdate.Text = ShareValue.pos_date
         tdate.Text = ShareValue.pos_date
         ' "Y" sends both queries to the history database. The title tells the user which database

@@ -7,7 +7,11 @@ Public Class frmBooking
     Dim Status As String = ""
     Dim Blockdate As Date
     Dim MyDate, ReleaseDate, PreBookDate, DDate As String
+    Dim EngClass As New EngClass
     Private Sub frmBooking_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmBooking()
+        End If
         txtTbName.Focus()
     End Sub
 

@@ -1,4 +1,5 @@
 Public Class frmCash_drawer_open
+    Dim EngClass As New EngClass
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
     Dim ObjExcel As New Excel.Application
@@ -13,6 +14,9 @@ Public Class frmCash_drawer_open
     End Sub
 
     Private Sub frmCash_drawer_open_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmCash_drawer_open()
+        End If
 
         ' Both pickers start on the shared POS date, so the first view covers that one day.
         fdate.Text = ShareValue.pos_date

@@ -11,6 +11,8 @@ Imports System.Globalization
 ''' query through CrysCom_Detail.
 ''' </summary>
 Public Class frmCom_Detail
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
     Dim ObjExcel As New Excel.Application
@@ -32,6 +34,10 @@ Public Class frmCom_Detail
     ''' ShowReport because they branch on the combo texts it sets.
     ''' </summary>
     Private Sub frmCom_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_frmCom_Detail()
+            flag_eng = True
+        End If
         fdate.Text = ShareValue.pos_date
         tdate.Text = ShareValue.pos_date
         EmpID = 0

@@ -4,8 +4,12 @@
 ''' and into the hidden pickers beside them.
 ''' </summary>
 Public Class frmEdit_member_date
+    Dim EngClass As New EngClass
 
     Private Sub frmEdit_member_date_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmEdit_member_date()
+        End If
         DateTimePicker1.Value = ToDate(frmMember.lb_regist.Text)
         DateTimePicker2.Value = ToDate(frmMember.lb_expired.Text)
     End Sub

@@ -8,7 +8,11 @@ Public Class frmFoodformula
     Private sql As String
     Private dt5 As New DataTable
 
+    Dim EngClass As New EngClass
     Private Sub frmFoodformula_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmFoodformula()
+        End If
         Dim fader As New FormFader
         fader.SetscreenCenter(Me)
         init()

@@ -1,10 +1,14 @@
 Public Class frmInitial
+    Dim EngClass As New EngClass
     Public Type As String
     Private ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
     Dim Check_relate As New Check_relationship
 
     Private Sub frmInitial_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmInitial()
+        End If
         txtName.Focus()
         txtName.Text = ""
         showdata()

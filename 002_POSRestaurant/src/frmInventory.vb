@@ -1,5 +1,6 @@
 Imports POS_Restaurant.Manage
 Public Class frmInventory
+    Dim EngClass As New EngClass
     Public Type As String
     Public OldNum As Double
     Public OldAmount As Double
@@ -16,6 +17,9 @@ Public Class frmInventory
     Dim Oldunit As Integer
 
     Private Sub frmInventory1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmInventory()
+        End If
         Dim objf As New FormFader
         objf.SetscreenCenter(Me)
         Call init()

@@ -3,6 +3,7 @@
 ''' lines and adds an ItemwithCost row.
 ''' </summary>
 Public Class frmInventory1
+    Dim EngClass As New EngClass
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
     Dim Num As Integer
@@ -22,6 +23,9 @@ Public Class frmInventory1
     Public OldAmount As Double
     Public OldReal_Qty As Double
     Private Sub frmInventory1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmInventory1()
+        End If
         Dim FromAlert As New FormFader
         FromAlert.SetscreenCenter(Me)
         ' init fills the unit list first. ClearAlldata calls it again to reset the selection to

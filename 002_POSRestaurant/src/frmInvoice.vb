@@ -1,5 +1,6 @@
 Imports POS_Restaurant.Prepare_data
 Public Class frmInvoice
+    Dim EngClass As New EngClass
     Private ObjAcc As New Manage.ManageCon
     Private ObjGen As New General
     Dim MaxInVoice As Integer = 0
@@ -25,6 +26,9 @@ Public Class frmInvoice
     ''' retreivedata fills the shop labels that Validate_field checks.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmInvoice()
+        End If
         If ShareValue.screenWidth >= 1280 Then
             ObjAcc.check_environment_invoice()
         End If

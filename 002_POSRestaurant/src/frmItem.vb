@@ -1,6 +1,7 @@
 Imports POS_Restaurant.Manage
 
 Public Class frmItem
+    Dim EngClass As New EngClass
     Public Type As String
     Private ObjAcc As New ManageCon
     Private dt_item As New DataTable
@@ -15,6 +16,9 @@ Public Class frmItem
     Dim old_unitname As String = ""
 
     Private Sub frmItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmItem()
+        End If
         Dim dlg As New FormFader
         dlg.SetscreenCenter(Me)
         ' Clears the input fields before loading the grid and combos.

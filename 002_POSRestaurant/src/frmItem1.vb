@@ -1,5 +1,7 @@
 Imports System.Data.SqlClient
 Public Class frmItem1
+    Dim EngClass As New EngClass
+
     ''' <summary>
     ''' Holds "ADD" or "EDIT". Each save button sets it before validate_field, because CheckName
     ''' builds a different query for each.
@@ -21,6 +23,9 @@ Public Class frmItem1
     ''' </summary>
     Dim old_unitname As String = ""
     Private Sub frmItem1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmItem1()
+        End If
         Dim fade_center As New FormFader
         fade_center.SetscreenCenter(Me)
         ClearAlldata()

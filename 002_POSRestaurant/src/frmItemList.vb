@@ -5,12 +5,16 @@ Imports POS_Restaurant.Manage
 ''' "Formular_Food" frmFoodformula. Cancel leaves itemID at 0.
 ''' </summary>
 Public Class frmItemList
+    Dim EngClass As New EngClass
     Dim ObjAcc As New ManageCon
     Dim dt As New DataTable
     Public itemID As Integer
     Public type As String = ""
 
     Private Sub frmItemList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmItemList()
+        End If
         Dim f As New FormFader
         f.SetscreenCenter(Me)
         itemID = 0

@@ -1,5 +1,7 @@
 Imports System.Data.SqlClient
 Public Class frmManageUnit
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Public Type As String
     Dim ObjAcc As New POS_Restaurant.Manage.ManageCon
     Dim dt_unit As New DataTable
@@ -7,6 +9,10 @@ Public Class frmManageUnit
     Dim ObjGen As New General
 
     Private Sub frmManageUnit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_frmManageUnit()
+            flag_eng = True
+        End If
         txtName.Focus()
         txtName.Text = ""
         tbx_smallunit.Text = ""

@@ -1,6 +1,8 @@
 Imports POS_Restaurant.Manage
 
 Public Class frmMemberList
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Dim ObjAcc As New ManageCon()
     Public memID As String
     Public Exp As Date
@@ -8,6 +10,10 @@ Public Class frmMemberList
     Dim objgen As New General()
 
     Private Sub frmMemberList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_frmMemberList()
+            flag_eng = True
+        End If
         Dim fader As New FormFader
         fader.SetscreenCenter(Me)
         ' "0" means no member was picked. It stays "0" unless a data row is clicked.

@@ -1,11 +1,17 @@
 Imports POS_Restaurant.Manage
 Public Class frmMemberList2
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Private ObjAcc As New ManageCon
     Public memID As String
     Public Exp As Date
     Private dt As DataTable
     Private objgen As New General
     Private Sub frmMemberList2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_frmMemberList2()
+            flag_eng = True
+        End If
         Dim do_fade As New FormFader
         do_fade.SetscreenCenter(Me)
         ' "0" means no member was chosen; a row click replaces it with that member's ID.

@@ -1,4 +1,5 @@
 Public Class frmPrivilegeMember
+    Dim EngClass As New EngClass
     Public Type As String
     Dim ObjAcc As New POS_Restaurant.Manage.ManageCon
     Private dt As New DataTable
@@ -11,6 +12,9 @@ Public Class frmPrivilegeMember
     ''' on a blank new tier with one year selected.
     ''' </summary>
     Private Sub frmPrivilegeMember_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmPrivilegeMember()
+        End If
         Me.WindowState = FormWindowState.Maximized
         txtName.Focus()
         ClearAllData()

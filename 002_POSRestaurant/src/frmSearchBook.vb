@@ -11,7 +11,11 @@ Public Class frmSearchBook
     Public BookID As Integer
     Public Type As String
 
+    Dim EngClass As New EngClass
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmSearchBook()
+        End If
         BookID = 0
         Me.Cursor = Cursors.WaitCursor
         ShowData()

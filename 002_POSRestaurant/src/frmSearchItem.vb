@@ -2,6 +2,8 @@ Imports System.Data.SqlClient
 Imports System.Globalization.CultureInfo
 Imports System.Windows.Forms
 Public Class frmSearchItem
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Dim ObjAcc As New Manage.ManageCon
     Dim ds As New DataSet
     Public itemID As Integer
@@ -11,6 +13,10 @@ Public Class frmSearchItem
     Dim opJoin As String = ""
     Public dt As New DataTable
     Private Sub frmSearchItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_frmSearchItem()
+            flag_eng = True
+        End If
         Dim f As FormFader = New FormFader()
         f.SetscreenCenter(Me)
         itemID = 0

@@ -11,7 +11,11 @@ Public Class frmShop
     Dim ObjGen As New General
     Dim result As String
     Dim Check_relate As New Check_relationship
+    Dim EngClass As New EngClass
     Private Sub frmShop_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmShop()
+        End If
         ' With one language, the English inputs, their copy buttons and their *** markers are
         ' disabled; validate_field fills the English fields instead.
         If Not ShareValue.Enable_2_language = "Y" Then

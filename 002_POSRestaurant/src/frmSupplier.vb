@@ -3,11 +3,15 @@ Imports POS_Restaurant.Manage
 ''' Supplier records (table Supplier), which the accounting screen picks by SupName.
 ''' </summary>
 Public Class frmSupplier
+    Dim EngClass As New EngClass
     Dim objacc As New ManageCon
     Dim objgen As New General
     Private Check_relate As New Check_relationship
 
     Private Sub frmSupplier_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmSupplier()
+        End If
         If screenWidth <= 1280 And screenHeight < 1024 Then
             objacc.check_environment_Suppliermenu()
         End If

@@ -18,7 +18,11 @@ Public Class frmTableList
     Dim tbOrd_rev As New DataTable
     Dim sql As String
     Dim date_res As Date
+    Dim EngClass As New EngClass
     Private Sub Table_frm3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmTableList()
+        End If
         If Demo = "Y" Then
             Me.Button2.Enabled = False
             Me.Button1.Enabled = False

@@ -1,10 +1,14 @@
 Imports POS_Restaurant.Manage
 Public Class frmZone
+    Dim EngClass As New EngClass
     Public Type As String
     Dim ObjAcc As New ManageCon
     Private dt As New DataTable
     Private Check_relate As New Check_relationship
     Private Sub frmZone_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmZone()
+        End If
         Dim objScreenCenter As New FormFader
         objScreenCenter.SetscreenCenter(Me)
         txtName.Focus()

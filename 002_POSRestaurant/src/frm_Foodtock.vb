@@ -3,6 +3,14 @@
 ''' button shows it again. Its exit closes it, so stock's ShowDialog ends before stock shows again.
 ''' </summary>
 Public Class frm_Foodtock
+    Dim EngClass As New EngClass
+
+    Private Sub frm_Foodtock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frm_Foodtock()
+        End If
+    End Sub
+
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Me.Hide()
         shadow_frm.Hide()

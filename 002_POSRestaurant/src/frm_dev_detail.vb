@@ -7,7 +7,13 @@ Public Class frm_dev_detail
     Public Dev_ID As String = ""
 
 
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Private Sub frm_dev_detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_frm_dev_detail()
+            flag_eng = True
+        End If
         ClearData()
     End Sub
 

@@ -17,11 +17,15 @@ Public Class frm_dev_list
         Me.Close()
     End Sub
 
+    Dim EngClass As New EngClass
     ''' <summary>
     ''' Runs check_stat before Showdata because Showdata calls CheckStatus for every row, and
     ''' CheckStatus reads tbOrd.
     ''' </summary>
     Private Sub frm_dev_list_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frm_dev_list()
+        End If
         Me.WindowState = FormWindowState.Maximized
         Me.mem_id = ""
         check_stat()

@@ -3,6 +3,14 @@
 ''' before opening one.
 ''' </summary>
 Public Class frm_group_arrange
+    Dim EngClass As New EngClass
+
+    Private Sub frm_group_arrange_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frm_group_arrange()
+        End If
+    End Sub
+
     Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         Me.Close()
         shadow_frm.Close()

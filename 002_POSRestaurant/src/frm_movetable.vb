@@ -1,5 +1,6 @@
 Imports System.Data.OleDb
 Public Class frm_movetable
+    Dim EngClass As New EngClass
     Dim objgen As New General
     Dim ObjAcc As New POS_Restaurant.Manage.ManageCon
     Private Sub TbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbClose.Click
@@ -8,6 +9,9 @@ Public Class frm_movetable
     End Sub
 
     Private Sub frm_movetable_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frm_movetable()
+        End If
         If ShareValue.select_database_history = "Y" Then
             Me.Text = " ขณะนี้คุณเลือกใช้ฐานข้อมูล History"
         Else

@@ -9,6 +9,8 @@ Imports System.Windows.Forms
 ''' type, or both.
 ''' </summary>
 Public Class frmaleartProduct
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
     Dim dt2 As New DataTable
@@ -17,6 +19,10 @@ Public Class frmaleartProduct
     Public SitemID As Integer
 
     Private Sub frmaleartProduct_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_frmaleartProduct()
+            flag_eng = True
+        End If
         Me.WindowState = FormWindowState.Maximized
         Dim sForm As New FormFader
         sForm.SetscreenCenter(Me)

@@ -6,6 +6,13 @@
 Public Class frmcheckserial
     ' The path check_serial reads (LogIn.vb).
     Const Licence As String = "C:\WINDOWS\system32\keypos.txt"
+    Dim EngClass As New EngClass
+
+    Private Sub frmcheckserial_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmcheckserial()
+        End If
+    End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If Trim(TextBox1.Text) = "" Then Exit Sub

@@ -1,6 +1,10 @@
 Public Class frmconfig
+    Dim EngClass As New EngClass
 
     Private Sub frmconfig_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmconfig()
+        End If
         Dim frm As New FormFader
         frm.SetscreenCenter(Me)
         NumericUpDown1.Value = Math.Max(1, Math.Min(100, OrderPerPage))

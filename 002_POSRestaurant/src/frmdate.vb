@@ -4,9 +4,13 @@ Imports POS_Restaurant.Manage
 ''' read.
 ''' </summary>
 Public Class frmdate
+    Dim EngClass As New EngClass
     Dim objacc As New ManageCon
     Dim objgen As New General()
     Private Sub frmdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_frmdate()
+        End If
         DateTimePicker1.Text = pos_date
 
     End Sub

@@ -1,5 +1,7 @@
 Imports POS_Restaurant.Manage
 Public Class frmfoodlist
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
 
     Dim ObjAcc As New ManageCon
     Public foodID As Integer
@@ -11,6 +13,10 @@ Public Class frmfoodlist
 
 
     Private Sub frmfoodlist_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_frmfoodlist()
+            flag_eng = True
+        End If
         'ทำให้ฟอร์มแรกอยู่กลางจอ
         Dim ObjAcc As New FormFader
         ObjAcc.SetscreenCenter(Me)

@@ -1,6 +1,9 @@
 Partial Public Class frmMember
     Inherits System.Windows.Forms.Form
 
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
+
     ''' <summary>
     ''' F2 opens the member list as a modal dialog, and a memID of "0" leaves the current form
     ''' contents untouched.
@@ -42,6 +45,10 @@ Partial Public Class frmMember
     ''' is loaded.
     ''' </summary>
     Private Sub frmMember_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_frmMember()
+            flag_eng = True
+        End If
 
         ObjAcc.check_environment_MemberSignup()
 

@@ -1,5 +1,6 @@
 Imports POS_Restaurant.Manage
 Public Class moneyofday
+    Dim EngClass As New EngClass
 
     Dim objAcc As New ManageCon
     Dim objgen As New General
@@ -27,6 +28,9 @@ Public Class moneyofday
     End Sub
 
     Private Sub moneyofday_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_moneyofday()
+        End If
         Dim objFaderx As FormFader = New FormFader
         objFaderx.SetscreenCenter(Me)
         showdata()

@@ -1,4 +1,5 @@
 Public Class monthly
+    Dim EngClass As New EngClass
     ''' <summary>
     ''' Public; these hold the last month range built by a button handler, as day/month/year text.
     ''' </summary>
@@ -149,6 +150,9 @@ Public Class monthly
 
     End Sub
     Private Sub daily_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_monthly()
+        End If
         Dim type_name As String = ""
 
         Panel1.Visible = False

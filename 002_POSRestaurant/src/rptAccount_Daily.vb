@@ -7,6 +7,7 @@ Public Class rptAccount_Daily
     Dim ObjAcc As New POS_Restaurant.Manage.ManageCon
     Dim dt As New DataTable
     Dim objgen As New General
+    Dim EngClass As New EngClass
     ''' <summary>
     ''' Month bounds as day/month/year text, set on load and again on each month-mode click, then
     ''' read by showReport2 through ChgDate.
@@ -39,6 +40,9 @@ Public Class rptAccount_Daily
         rpt = Nothing
     End Sub
     Private Sub rptAccount_Daily_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptAccount_Daily()
+        End If
         fdate.Text = ShareValue.pos_date
         tdate.Text = ShareValue.pos_date
 

@@ -1,6 +1,7 @@
 Public Class rptAnnual_Account
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
+    Dim EngClass As New EngClass
     Private Sub rptAnnual_Account_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim crtableMonthAccount As New CrysAccAnnual
         crtableMonthAccount.Close()
@@ -8,6 +9,9 @@ Public Class rptAnnual_Account
         crtableMonthAccount = Nothing
     End Sub
     Private Sub rptAnnual_Account_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptAnnual_Account()
+        End If
         ' The title tells staff which database the report reads, using the same flag that
         ' showReport checks.
         If ShareValue.select_database_history = "Y" Then

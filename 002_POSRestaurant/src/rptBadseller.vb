@@ -17,6 +17,7 @@ Public Class rptBadseller
     Dim ThirtyDate As Date = Nothing
     Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
     Dim Objgen As New General
+    Dim EngClass As New EngClass
 
 
     Private Sub rptBadseller_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
@@ -32,6 +33,9 @@ Public Class rptBadseller
     ''' the current culture's short date format.
     ''' </summary>
     Private Sub rptBadseller_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptBadseller()
+        End If
         fdate.Text = ShareValue.pos_date
         tdate.Text = ShareValue.pos_date
 

@@ -13,6 +13,7 @@ Public Class rptBestseller
 
     Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
     Dim objgen As New General
+    Dim EngClass As New EngClass
 
     Private Sub rptBestseller_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         Dim report As New CrysBestSeller
@@ -26,6 +27,9 @@ Public Class rptBestseller
     ''' screen always shows that range, which is a single day.
     ''' </summary>
     Private Sub rptBestseller_Load(sender As Object, e As EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptBestseller()
+        End If
         fdate.Text = pos_date
         tdate.Text = pos_date
 

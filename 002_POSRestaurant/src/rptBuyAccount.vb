@@ -6,6 +6,7 @@ Public Class rptBuyAccount
     Dim dt As New DataTable
     Dim ObjExcel As New Excel.Application
     Dim objgen As New General
+    Dim EngClass As New EngClass
     Private Sub rptBuyAccount_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim objrpt As New CrysBuyAccount
 
@@ -15,6 +16,9 @@ Public Class rptBuyAccount
     End Sub
 
     Private Sub rptBuyAccount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptBuyAccount()
+        End If
         fdate.Text = pos_date
         tdate.Text = pos_date
         If select_database_history = "Y" Then

@@ -17,6 +17,8 @@ Public Class rptCredit2
     Dim objgen As New General
     Dim ds As New DataSet
     Dim dt2 As New DataTable
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
 
     Private Sub rptCredit2_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim RptDetail As New CrysCredit
@@ -26,6 +28,10 @@ Public Class rptCredit2
     End Sub
 
     Private Sub rptCredit2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_rptCredit2()
+            flag_eng = True
+        End If
         ' Both pickers start on the current POS date, so the first report covers that single day.
         fdate.Text = ShareValue.pos_date
         tdate.Text = ShareValue.pos_date

@@ -11,6 +11,7 @@ Public Class rptCustomer
     Dim objgen As New General
     Dim ds As New DataSet
     Dim dt2 As New DataTable
+    Dim EngClass As New EngClass
 
     Private Sub rptCustomer_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim rpt As New CrysCustomer
@@ -22,6 +23,9 @@ Public Class rptCustomer
     ''' Both pickers start at pos_date, so the first report covers that one day.
     ''' </summary>
     Private Sub rptCustomer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptCustomer()
+        End If
         fdate.Text = pos_date
         tdate.Text = pos_date
         Call Showdata()

@@ -7,6 +7,7 @@ Public Class rptHour
     Dim dt As New DataTable
     Dim ObjExcel As New Excel.Application
     Dim objgen As New General
+    Dim EngClass As New EngClass
 
 
     Private Sub rptHour_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
@@ -22,6 +23,9 @@ Public Class rptHour
     End Sub
 
     Private Sub rptHour_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptHour()
+        End If
         ' The picker starts on the current business day, pos_date.
         dtpHour.Text = pos_date
 

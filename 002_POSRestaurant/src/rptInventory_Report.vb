@@ -5,6 +5,7 @@ Public Class rptInventory_Report
     Dim ObjAcc As New ManageCon
     Dim dt As New DataTable
     Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
+    Dim EngClass As New EngClass
 
     Private Sub rptInventory_Report_DockChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DockChanged
         Dim _report As New CrysInventory
@@ -14,6 +15,9 @@ Public Class rptInventory_Report
     End Sub
 
     Private Sub rptInventory_Report_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptInventory_Report()
+        End If
         Call showReport()
     End Sub
     Private Sub showReport()

@@ -12,6 +12,7 @@ Public Class rptPayment
     Dim dt2 As New DataTable
     Dim ObjExcel As New Excel.Application
     Dim objgen As New General
+    Dim EngClass As New EngClass
     Private Sub rptPayment_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim rpt As New CrysPayment
         rpt.Close()
@@ -19,6 +20,9 @@ Public Class rptPayment
         rpt = Nothing
     End Sub
     Private Sub rptPayment_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptPayment()
+        End If
 
         ' Both pickers start at the current POS date, so the first report on load covers that
         ' single day.

@@ -19,6 +19,7 @@ Public Class rptRe_Name
     Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
     Dim objgen As New General
     Dim f As Boolean = True
+    Dim EngClass As New EngClass
 
     Private Sub rptRe_Name_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim rpt As New CrysRe_Name
@@ -32,6 +33,9 @@ Public Class rptRe_Name
     ''' report covers every dish for that single day.
     ''' </summary>
     Private Sub rptRe_Name_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptRe_Name()
+        End If
         fdate.Text = ShareValue.pos_date
         tdate.Text = ShareValue.pos_date
         If ShareValue.select_database_history = "Y" Then

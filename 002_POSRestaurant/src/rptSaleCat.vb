@@ -19,6 +19,7 @@ Public Class rptSaleCat
     ''' </summary>
     Public from_date As String
     Public to_date As String
+    Dim EngClass As New EngClass
 
     Private Sub rptSaleCat_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim rpt1 As New CrysSaleCat
@@ -37,6 +38,9 @@ Public Class rptSaleCat
     ''' day.
     ''' </summary>
     Private Sub rptSaleCat_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptSaleCat()
+        End If
         fdate.Text = pos_date
         tdate.Text = pos_date
 

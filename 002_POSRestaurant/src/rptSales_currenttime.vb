@@ -11,6 +11,7 @@ Public Class rptSales_currenttime
     Dim dt3 As New DataTable
     Dim dt4 As New DataTable
     Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
+    Dim EngClass As New EngClass
     Public Enum Monthx
         มกราคม = 1
         กุมภาพันธ์ = 2
@@ -48,6 +49,9 @@ Public Class rptSales_currenttime
     Dim objgen As New General
 #Region "Load"
     Private Sub rptSales_currenttime_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptSales_currenttime()
+        End If
         fdate.Text = ShareValue.pos_date
         tdate.Text = ShareValue.pos_date
         rbDay.Checked = True

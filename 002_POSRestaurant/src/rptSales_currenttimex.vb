@@ -3,6 +3,7 @@ Public Class rptSales_currenttimex
     Dim dt As New DataTable
     Dim ObjExcel As New Excel.Application
     Dim objgen As New General
+    Dim EngClass As New EngClass
 
 
     Private Sub rptSales_currenttimex_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
@@ -13,6 +14,9 @@ Public Class rptSales_currenttimex
     End Sub
 
     Private Sub rptSales_currenttime_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptSales_currenttimex()
+        End If
         If select_database_history = "Y" Then
             Me.Text = "  ขณะนี้คุณเลือกใช้ฐานข้อมูล History ในการพิมพ์รายงาน"
         Else

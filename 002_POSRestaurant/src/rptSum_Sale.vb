@@ -13,6 +13,8 @@ Public Class rptSum_Sale
     Dim objgen As New General
     Dim ds As New DataSet
     Dim dt2 As New DataTable
+    Dim EngClass As New EngClass
+    Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
 
     Private Sub rptSum_Sale_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim rpt As New CrysSum_Sale
@@ -27,6 +29,10 @@ Public Class rptSum_Sale
     ''' filter.
     ''' </summary>
     Private Sub rptSum_Sale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" AndAlso flag_eng = False Then
+            EngClass.CheckLang_rptSum_Sale()
+            flag_eng = True
+        End If
 
         fdate.Text = ShareValue.pos_date
         tdate.Text = ShareValue.pos_date

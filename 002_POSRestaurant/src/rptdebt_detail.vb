@@ -15,12 +15,16 @@ Public Class rptdebt_detail
     Public from_date1 As String
     Public to_date1 As String
     Private objgen As New General
+    Dim EngClass As New EngClass
     Private Sub rptdebt_detail_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim obj As New CrysDebt_owner
         obj.Close()
         obj.Dispose()
     End Sub
     Private Sub rptSales_currenttime_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_rptdebt_detail()
+        End If
 
 
         ' Both pickers start at the POS business date, so the first report covers one day.

@@ -8,7 +8,11 @@ Public Class search_order
     Dim ObjGen As New General
     Dim lotid As Integer
     Public t_name As String
+    Dim EngClass As New EngClass
     Private Sub search_order_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_search_order()
+        End If
         Me.WindowState = FormWindowState.Maximized
         Dim sql, cn_company As String
         ' Smaller screens get the adjusted layout: width up to 1280 or height under 900.

@@ -7,6 +7,13 @@ Imports POS_Restaurant.Manage
 ''' which cannot be undone.
 ''' </summary>
 Public Class setting_admin
+    Dim EngClass As New EngClass
+
+    Private Sub setting_admin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_setting_admin()
+        End If
+    End Sub
 
     Dim objSQL As New ManageCon
     Dim dt8 As DataTable

@@ -1,7 +1,11 @@
 Public Class setting_bill
+    Dim EngClass As New EngClass
     Dim objacc As New Manage.ManageCon
 
     Private Sub setting_bill_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_setting_bill()
+        End If
         Dim frm As New FormFader
         frm.SetscreenCenter(Me)
         TextBox1.Text = foot_bill

@@ -1,7 +1,11 @@
 Public Class setting_credit
+    Dim EngClass As New EngClass
     Dim objgen As New General
 
     Private Sub setting_credit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_setting_credit()
+        End If
         Dim frm As New FormFader
         frm.SetscreenCenter(Me)
         TextBox1.Text = MinimumCredit

@@ -1,6 +1,10 @@
 Public Class setting_dressing
+    Dim EngClass As New EngClass
 
     Private Sub setting_dressing_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_setting_dressing()
+        End If
         Dim frm As New FormFader
         frm.SetscreenCenter(Me)
         RadioButton1.Checked = (Showdressing = "Y")

@@ -1,4 +1,5 @@
 Public Class Setting_password
+    Dim EngClass As New EngClass
 
     ''' <summary>
     ''' KeyPreview is set on this form, so an Enter pressed inside TextBox1 reaches this handler.
@@ -21,6 +22,9 @@ Public Class Setting_password
 
 
     Private Sub Setting_password_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Setting_password()
+        End If
         TextBox1.Text = ""
         TextBox1.Focus()
     End Sub

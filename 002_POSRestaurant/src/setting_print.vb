@@ -2,7 +2,11 @@ Imports POS_Restaurant.Manage
 Public Class Setting_print
     Private objacc As New ManageCon
     Private objgen As New General
+    Dim EngClass As New EngClass
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_Setting_print()
+        End If
         RadioButton1.Text = "1 ชุดรายการอาหาร 1 ตั๋ว"
         RadioButton2.Text = "1 รายการอาหาร 1 ตั๋ว"
         If ShareValue.show_invoice = "N" Then

@@ -1,4 +1,5 @@
 Public Class setting_table
+    Dim EngClass As New EngClass
     Dim objacc As New Manage.ManageCon
     Dim objgen As New General
 
@@ -12,6 +13,9 @@ Public Class setting_table
     End Sub
 
     Private Sub setting_table_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_setting_table()
+        End If
         Dim frm As New FormFader
         frm.SetscreenCenter(Me)
 

@@ -18,7 +18,11 @@ Public Class specialfood_group
         Call MainMenu.Show()
     End Sub
 
+    Dim EngClass As New EngClass
     Private Sub specialfood_group_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_specialfood_group()
+        End If
 
 
         If ShareValue.Enable_2_language <> "Y" Then

@@ -1,4 +1,6 @@
 Public Class stock
+    Dim EngClass As New EngClass
+
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' The menu is hidden, not closed, and nothing here shows it again after ShowDialog
         ' returns, so the opened form decides where the user goes next.
@@ -41,6 +43,9 @@ Public Class stock
     End Sub
 
     Private Sub stock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ShareValue.POS_language = "English" Then
+            EngClass.CheckLang_stock()
+        End If
         Dim fader As New FormFader
         fader.SetscreenCenter(Me)
         ' Only the exact value "Y" enables the food stock button; any other value leaves it

@@ -55,6 +55,35 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub Eng_StopsAtTheLicenceInEnglish_BehindItTheScreensShowEngClassCaptions()
+        Ui.Reset()
+        Ui.Run(Sub()
+                   UserDetail.Clear()
+                   Forms.LogIn.Show()
+                   Ui.Click(Forms.LogIn, "b1")
+                   ' «Eng»: without a licence only the serial form comes up, in English; nobody is logged in.
+                   Ui.Click(Forms.LogIn, "Button3")
+                   Assert.Equal("English", POS_language)
+                   Assert.True(Forms.frmcheckserial.Visible)
+                   Assert.Equal("Register", Forms.frmcheckserial.Button1.Text)
+                   Assert.Equal(0, UserDetail.Count)
+                   Forms.frmcheckserial.Close()
+                   ' Behind the licence.
+                   Pos.LogInAs(Pos.ManagerPin)
+                   Forms.MainMenu.Show()
+                   Assert.Equal("Go to Bill Status", Forms.MainMenu.Button7.Text)
+                   Ui.Click(Forms.MainMenu, "Button18")
+                   Assert.Equal("Shop Detail", Forms.frmShop.Text)
+                   Forms.frmShop.Close()
+                   Forms.MainMenu.Show()
+                   Ui.Click(Forms.MainMenu, "Button6")
+                   Assert.Equal("Move Table", Forms.Table_frm.Button4.Text)
+               End Sub)
+        OrderTests.ClickTable("1")
+        Ui.Run(Sub() Assert.Equal("Send", Forms.Order_frm.btn_PrintKit.Text))
+    End Sub
+
+    <Fact>
     Public Sub CheckAuthen_RefusesWrongOrNonDigitPins_AndMarksTheAccountInUseUnderStrictLogin()
         Dim acc As New Manage.ManageCon
         Dim user As New ArrayList, roles As New ArrayList
