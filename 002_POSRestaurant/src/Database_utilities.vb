@@ -5,6 +5,15 @@ Public Class Database_utilities
 
     Dim EngClass As New EngClass
     ''' <summary>
+    ''' Shown again after a Hide, the screen is maximized as its designer says: under Mono the window
+    ''' manager forgets a hidden window's state. On Windows it is maximized already and nothing is set.
+    ''' </summary>
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        MyBase.SetVisibleCore(value)
+        If value AndAlso Me.WindowState <> FormWindowState.Maximized Then Me.WindowState = FormWindowState.Maximized
+    End Sub
+
+    ''' <summary>
     ''' The ticks show which database the reports read, as MainMenu's own pair of menu items do.
     ''' </summary>
     Private Sub Database_utilities_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

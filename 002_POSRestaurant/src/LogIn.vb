@@ -47,6 +47,15 @@ Public Class LogIn
     End Sub
 
     ''' <summary>
+    ''' Shown again after a Hide, the screen is maximized as its designer says: under Mono the window
+    ''' manager forgets a hidden window's state. On Windows it is maximized already and nothing is set.
+    ''' </summary>
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        MyBase.SetVisibleCore(value)
+        If value AndAlso Me.WindowState <> FormWindowState.Maximized Then Me.WindowState = FormWindowState.Maximized
+    End Sub
+
+    ''' <summary>
     ''' Refuses a second copy of the program and centres the login panel.
     ''' </summary>
     Private Sub LogIn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load

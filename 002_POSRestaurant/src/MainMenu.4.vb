@@ -3,6 +3,15 @@ Partial Public Class MainMenu
 
     Dim EngClass As New EngClass
 
+    ''' <summary>
+    ''' Shown again after a Hide, the screen is maximized as its designer says: under Mono the window
+    ''' manager forgets a hidden window's state. On Windows it is maximized already and nothing is set.
+    ''' </summary>
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        MyBase.SetVisibleCore(value)
+        If value AndAlso Me.WindowState <> FormWindowState.Maximized Then Me.WindowState = FormWindowState.Maximized
+    End Sub
+
     Private Sub MainMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         If ShareValue.POS_language = "English" Then
             EngClass.CheckLang_MainMenu()

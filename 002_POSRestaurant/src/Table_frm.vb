@@ -27,6 +27,15 @@ Public Class Table_frm
     Dim tbOrd_rev As New DataTable
     Dim EngClass As New EngClass
 
+    ''' <summary>
+    ''' Shown again after a Hide, the screen is maximized as its designer says: under Mono the window
+    ''' manager forgets a hidden window's state. On Windows it is maximized already and nothing is set.
+    ''' </summary>
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        MyBase.SetVisibleCore(value)
+        If value AndAlso Me.WindowState <> FormWindowState.Maximized Then Me.WindowState = FormWindowState.Maximized
+    End Sub
+
     Private Sub Table_frm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If ShareValue.POS_language = "English" Then
             EngClass.CheckLang_Table_frm()

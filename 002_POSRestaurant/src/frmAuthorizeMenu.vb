@@ -7,6 +7,15 @@ Public Class frmAuthorizeMenu
     Dim ObjAcc As New ManageCon
 
     Dim EngClass As New EngClass
+    ''' <summary>
+    ''' Shown again after a Hide, the screen is maximized as its designer says: under Mono the window
+    ''' manager forgets a hidden window's state. On Windows it is maximized already and nothing is set.
+    ''' </summary>
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        MyBase.SetVisibleCore(value)
+        If value AndAlso Me.WindowState <> FormWindowState.Maximized Then Me.WindowState = FormWindowState.Maximized
+    End Sub
+
     Private Sub frmAuthorizeMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If ShareValue.POS_language = "English" Then
             EngClass.CheckLang_frmAuthorizeMenu()
