@@ -8,12 +8,12 @@ Public Class AppConfigFileSettings
         ' Reads a fixed path, not the running application's config file that UpdateAppSettings
         ' writes.
         oXML.Load("D:\PPOS\Config\POS Restaurant.exe.config")
-        For Each oXE As XmlElement In oXML.DocumentElement
+        For Each oXE As XmlNode In oXML.DocumentElement
             If oXE.Name = "appSettings" Then
                 For Each [oN] As XmlNode In oXE.ChildNodes
                     ' Assumes each entry's first attribute is the key and its second is the value.
                     ' When no key matches, the result is "".
-                    If [oN].Attributes(0).Value = KeyName Then
+                    If TypeOf [oN] Is XmlElement AndAlso [oN].Attributes(0).Value = KeyName Then
                         oRetValue = [oN].Attributes(1).Value
                         Exit For
                     End If
@@ -26,10 +26,10 @@ Public Class AppConfigFileSettings
         Dim oXML As XmlDocument = New XmlDocument
         oXML.XmlResolver = Nothing
         oXML.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-        For Each oXE As XmlElement In oXML.DocumentElement
+        For Each oXE As XmlNode In oXML.DocumentElement
             If oXE.Name = "appSettings" Then
                 For Each [oN] As XmlNode In oXE.ChildNodes
-                    If [oN].Attributes(0).Value = KeyName Then
+                    If TypeOf [oN] Is XmlElement AndAlso [oN].Attributes(0).Value = KeyName Then
                         [oN].Attributes(1).Value = KeyValue
                         ' Keeps the in-memory shared value in step with the file. Every matching
                         ' entry is updated, not just the first.
