@@ -154,7 +154,8 @@ Public Class ManageCon
                 Try
                     Call OpenSQL()
                     Dim cmd As New SqlClient.SqlCommand(str, Conn)
-                    what = cmd.ExecuteScalar
+                    Dim scalar As Object = cmd.ExecuteScalar
+                    what = If(IsDBNull(scalar), Nothing, scalar)
                     cmd.Dispose()
                     Call CloseSQL()
                     ' A query that returns no row comes back as "0".
@@ -236,7 +237,7 @@ Public Class ManageCon
     Function CheckUseGroup(ByVal gid As Integer) As Boolean
         Dim str As String = "select * from tbUser where GroupID = " & gid
         Dim dt As DataTable = GetDataTable(str, "")
-        If dt.Rows.Count > 0 Then
+        If dt Is Nothing OrElse dt.Rows.Count > 0 Then
             Return True
         End If
         Return False
@@ -245,7 +246,7 @@ Public Class ManageCon
         ' The group's own id is excluded, so saving a group under its current name is not a
         ' duplicate. To check a new name, pass an id that no group has.
         Dim dt As DataTable = GetDataTable("select * from tbGroup where GroupName = @p0 and GroupID <> " & gid, "", gname)
-        If dt.Rows.Count > 0 Then
+        If dt Is Nothing OrElse dt.Rows.Count > 0 Then
             Return True
         End If
         Return False
@@ -255,14 +256,14 @@ Public Class ManageCon
         Return ExecNonquery(str, gname, gdesc)
     End Function
     Function NewGroup(ByVal gname As String, ByVal gdesc As String, ByVal empid As Integer) As Boolean
-        Dim str As String = "insert into tbGroup (GroupName,GroupDesc,CreateDate,CreateUser) values (@p0,@p1,now(),<CreateUser>)"
+        Dim str As String = "insert into tbGroup (GroupName,GroupDesc,CreateDate,CreateUser) values (@p0,@p1,GETDATE(),<CreateUser>)"
         ' The employee id goes into the SQL text directly. The user-supplied text is bound as @p0
         ' and @p1.
         str = str.Replace("<CreateUser>", empid)
         Return ExecNonquery(str, gname, gdesc)
     End Function
     Function NewGroupRole(ByVal gid As Integer, ByVal role As String, ByVal empid As Integer) As Boolean
-        Dim str As String = "insert into tbGroupRole (GroupID,RoleName,CreateDate,CreateUser) values (<GroupID>,@p0,now(),<CreateUser>)"
+        Dim str As String = "insert into tbGroupRole (GroupID,RoleName,CreateDate,CreateUser) values (<GroupID>,@p0,GETDATE(),<CreateUser>)"
         str = str.Replace("<GroupID>", gid)
         str = str.Replace("<CreateUser>", empid)
         Return ExecNonquery(str, role)
@@ -384,7 +385,7 @@ Public Class ManageCon
             sql_dress = "select printername,printerType,pcname,print_version,order_style  from printmast WHERE printdesc = 'Dressing'"
         End If
         Dim dt_dress As DataTable = GetDataTable(sql_dress, "printer", printerid)
-        If dt_dress.Rows.Count > 0 Then
+        If dt_dress IsNot Nothing AndAlso dt_dress.Rows.Count > 0 Then
             printer = IIf(IsDBNull(dt_dress.Rows(0)("printername")), "", dt_dress.Rows(0)("printername"))
             printdesc = IIf(IsDBNull(dt_dress.Rows(0)("printerType")), "", dt_dress.Rows(0)("printerType"))
             print_version = IIf(IsDBNull(dt_dress.Rows(0)("print_version")), "", dt_dress.Rows(0)("print_version"))
@@ -409,7 +410,7 @@ Public Class ManageCon
             Else
                 sql_bill = "select printername,printerType,pcname,print_version, order_style from printmast WHERE printdesc = 'Bill' "
                 Dim dt_bill As DataTable = GetDataTable(sql_bill, "printer")
-                If dt_bill.Rows.Count > 0 Then
+                If dt_bill IsNot Nothing AndAlso dt_bill.Rows.Count > 0 Then
                     printer = IIf(IsDBNull(dt_bill.Rows(0)("printername")), "", dt_bill.Rows(0)("printername"))
                     printdesc = IIf(IsDBNull(dt_bill.Rows(0)("printerType")), "", dt_bill.Rows(0)("printerType"))
                     print_version = IIf(IsDBNull(dt_bill.Rows(0)("print_version")), "", dt_bill.Rows(0)("print_version"))
@@ -439,7 +440,7 @@ Public Class ManageCon
            
             sql_bill = "select printername,printerType,pcname,print_version, order_style from printmast WHERE printdesc = 'Bill' "
             Dim dt_bill As DataTable = GetDataTable(sql_bill, "printer")
-            If dt_bill.Rows.Count > 0 Then
+            If dt_bill IsNot Nothing AndAlso dt_bill.Rows.Count > 0 Then
                 printer = IIf(IsDBNull(dt_bill.Rows(0)("printername")), "", dt_bill.Rows(0)("printername"))
                 printdesc = IIf(IsDBNull(dt_bill.Rows(0)("printerType")), "", dt_bill.Rows(0)("printerType"))
                 print_version = IIf(IsDBNull(dt_bill.Rows(0)("print_version")), "", dt_bill.Rows(0)("print_version"))
@@ -466,8 +467,8 @@ Public Class ManageCon
 
             End If
         End If
-        ' Reached when the Bill query returns no rows. Fields still hold the first row's values,
-        ' or are all empty, giving ";;;".
+        ' Reached when the Bill query returns no rows or fails. Fields still hold the first row's
+        ' values, or are all empty, giving ";;;".
         Return printer & ";" & printdesc & ";" & print_version & ";" & order_style
 
 
