@@ -188,7 +188,7 @@ Public Class ManagePrinter
                     ' written and opened, then whatever did arrive is printed.
                     If tb_print.Rows.Count < num_of_doc Then ' สร้างไฟล์ log ของ pc นั้น โดยสร้างขึ้นมาเพื่อบอกว่าเอกสารบางตัวยิงเข้า pistintlist ไม่ครบ ให้ระบบ POS ทำการลบ doc เก่าทิ้ง
                         chk_str = ""
-                        chk_str = ShareValue.LogfilePath & "Log_" & Format(Now, "ddmmyy hh_mm_ss") & ".txt"
+                        chk_str = ShareValue.LogfilePath & "Log_" & Format(Now, "ddMMyy HH_mm_ss") & ".txt"
                         ' The file name has one-second resolution. A second log in the same second
                         ' overwrites the first.
                         objReader = New StreamWriter(chk_str)
@@ -213,7 +213,7 @@ Public Class ManagePrinter
                     delete_old_rec()
                 Else ' กรณีไม่มีข้อมูลในโต๊ะ printlist บันทึกเข้า log บอกด้วยว่าเคยพิมพ์โต๊ะนี้ไปเมือไหร่ จะได้ไม่ต้องสั่งพิมพ์ใหม่
                     chk_str = ""
-                    chk_str = ShareValue.LogfilePath & "Log_" & Format(Now, "ddmmyy hh_mm_ss") & ".txt"
+                    chk_str = ShareValue.LogfilePath & "Log_" & Format(Now, "ddMMyy HH_mm_ss") & ".txt"
                     objReader = New StreamWriter(chk_str)
                     objReader.Write(CStr(Now) & vbNewLine)
                     objReader.Write("โต๊ะ :" & DtTemp.Rows(0)("tablename") & IIf(DtTemp.Rows(0)("lot") <> 0, "_" & DtTemp.Rows(0)("lot"), "") & " การพิมพ์ตั๋วเข้าครัว มีรายการอาหารตกหล่น" & vbNewLine)
@@ -234,7 +234,7 @@ Public Class ManagePrinter
                 End If
             Else 'พิมพ์เข้าครัวโดยดูจาก printlist_lot ถ้าไม่มีให้สร้าง log
                 Dim chk_str As String = ""
-                chk_str = ShareValue.LogfilePath & "Log_" & Format(Now, "ddmmyy hh_mm_ss") & ".txt"
+                chk_str = ShareValue.LogfilePath & "Log_" & Format(Now, "ddMMyy HH_mm_ss") & ".txt"
                 objReader = New StreamWriter(chk_str)
                 objReader.Write(CStr(Now) & vbNewLine)
                 objReader.Write("โต๊ะ :" & DtTemp.Rows(0)("tablename") & IIf(DtTemp.Rows(0)("lot") <> 0, "_" & DtTemp.Rows(0)("lot"), "") & " การพิมพ์ตั๋วเข้าครัว มีรายการอาหารตกหล่น" & vbNewLine)
@@ -452,7 +452,7 @@ Public Class ManagePrinter
                 ' from the computer the printer is attached to.
                 delete_old_rec()
                 Dim chk_str As String = ""
-                chk_str = ShareValue.LogfilePath & "Log_" & Format(Now, "ddmmyy hh_mm_ss") & ".txt"
+                chk_str = ShareValue.LogfilePath & "Log_" & Format(Now, "ddMMyy HH_mm_ss") & ".txt"
                 objReader = New StreamWriter(chk_str)
                 objReader.Write(CStr(Now) & vbNewLine)
                 objReader.Write(tmp_str & vbNewLine)
