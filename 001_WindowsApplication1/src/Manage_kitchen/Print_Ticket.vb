@@ -68,7 +68,7 @@ Public Class Print_Ticket
         Catch ex As Exception
             Try
                 Dim path As String = ""
-                path = ShareValue.LogfilePath & "Log_" & Format(Now, "ddMMyy hh_mm_ss") & ".txt"
+                path = ShareValue.LogfilePath & "Log_" & Format(Now, "ddMMyy HH_mm_ss") & ".txt"
                 objReader = New StreamWriter(path)
                 'เขียนฟังก์ชั่นแจ้งเตือน
                 objReader.Write("เครื่องพิมพ์ " & Printer_name & " มีปัญหา ไม่สามารถเชื่อมต่อได้ โปรดตรวจสอบ")
@@ -168,11 +168,11 @@ Public Class Print_Ticket
                     If Ticket_language = "T" Then
                         ' At most 16 characters of the order time are kept, so a 19-character
                         ' value like "dd/MM/yyyy HH:mm:ss" stops at the minute.
-                        w32prn.PrintText("เลขตั๋ว : " & str_Ticketno & "       " & IIf(strOrderTime.Length > 16, strOrderTime.Substring(0, 16), strOrderTime))
+                        w32prn.PrintText("เลขตั๋ว : " & str_Ticketno & "       " & If(strOrderTime.Length > 16, strOrderTime.Substring(0, 16), strOrderTime))
                         w32prn.SetDeviceFont(7, printer_font, False, False)
                         w32prn.PrintText("POS Name : " & ComputerName)
                     Else
-                        w32prn.PrintText("Order No : " & str_Ticketno & "       " & IIf(strOrderTime.Length > 16, strOrderTime.Substring(0, 16), strOrderTime))
+                        w32prn.PrintText("Order No : " & str_Ticketno & "       " & If(strOrderTime.Length > 16, strOrderTime.Substring(0, 16), strOrderTime))
                         w32prn.SetDeviceFont(7, printer_font, False, False)
                         w32prn.PrintText("POS Name : " & ComputerName)
                     End If
@@ -213,7 +213,7 @@ Public Class Print_Ticket
             Else
                 If var_emp <> "" Then
                     w32prn.PrintText("------------------------------------------------------")
-                    w32prn.PrintText(" : " & var_emp)
+                    w32prn.PrintText("Server : " & var_emp)
                 End If
             End If
 
@@ -232,7 +232,7 @@ Public Class Print_Ticket
         Catch ex As Exception
             Try
                 Dim path As String = ""
-                path = ShareValue.LogfilePath & "Log_" & Format(Now, "ddMMyy hh_mm_ss") & ".txt"
+                path = ShareValue.LogfilePath & "Log_" & Format(Now, "ddMMyy HH_mm_ss") & ".txt"
                 objReader = New StreamWriter(path)
                 'เขียนฟังก์ชั่นแจ้งเตือน
                 objReader.Write("เครื่องพิมพ์ " & Printer_name & " มีปัญหา ไม่สามารถเชื่อมต่อได้ โปรดตรวจสอบ")
@@ -287,11 +287,11 @@ Public Class Print_Ticket
 
                     w32prn.SetDeviceFont(9, printer_font, False, False)
                     If Ticket_language = "T" Then
-                        w32prn.PrintText("เวลาที่เริ่มสั่งอาหาร : " & IIf(strOrderTime.Length > 16, strOrderTime.Substring(0, 16), strOrderTime))
+                        w32prn.PrintText("เวลาที่เริ่มสั่งอาหาร : " & If(strOrderTime.Length > 16, strOrderTime.Substring(0, 16), strOrderTime))
                         w32prn.SetDeviceFont(7, printer_font, False, False)
                         w32prn.PrintText("POS Name : " & ComputerName)
                     Else
-                        w32prn.PrintText("Order Time : " & IIf(strOrderTime.Length > 16, strOrderTime.Substring(0, 16), strOrderTime))
+                        w32prn.PrintText("Order Time : " & If(strOrderTime.Length > 16, strOrderTime.Substring(0, 16), strOrderTime))
                         w32prn.SetDeviceFont(7, printer_font, False, False)
                         w32prn.PrintText("POS Name : " & ComputerName)
                     End If
@@ -334,7 +334,7 @@ Public Class Print_Ticket
         Catch ex As Exception
             Try
                 Dim path As String = ""
-                path = ShareValue.LogfilePath & "Log_" & Format(Now, "ddMMyy hh_mm_ss") & ".txt"
+                path = ShareValue.LogfilePath & "Log_" & Format(Now, "ddMMyy HH_mm_ss") & ".txt"
                 objReader = New StreamWriter(path)
                 'เขียนฟังก์ชั่นแจ้งเตือน
                 objReader.Write("เครื่องพิมพ์ " & Printer_name & " มีปัญหา ไม่สามารถเชื่อมต่อได้ โปรดตรวจสอบ")
