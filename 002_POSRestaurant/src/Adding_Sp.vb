@@ -17,6 +17,7 @@ Public Class Adding_Sp
     Public special_fodname As String = ""
     Public special_grpname As String = ""
     Public special_grpid As String = ""
+    Dim special_fodname_eng As String = ""
     Public [type] As String = ""
 
     ''' <summary>
@@ -324,6 +325,7 @@ Public Class Adding_Sp
             special_grpname = dgvSpec.Rows(e.RowIndex).Cells("specgrp").Value.ToString
             sp_name_tbx.Text = dgvSpec.Rows(e.RowIndex).Cells("msp_name").Value.ToString
             special_fodname = dgvSpec.Rows(e.RowIndex).Cells("msp_name").Value.ToString
+            special_fodname_eng = dgvSpec.Rows(e.RowIndex).Cells("msp_name_eng").Value.ToString
             sp_price_tbx.Text = dgvSpec.Rows(e.RowIndex).Cells("msp_price").Value.ToString
             sp_id_tbx.Text = dgvSpec.Rows(e.RowIndex).Cells("msp_id").Value.ToString
             sp_grpid_tbx.Text = dgvSpec.Rows(e.RowIndex).Cells("msp_grpid").Value.ToString
@@ -397,11 +399,11 @@ Public Class Adding_Sp
                     ' Rows are matched on special_fodname and special_grpname, which were captured
                     ' when the grid row was clicked. A rename or a group change therefore still
                     ' finds the dish links made under the old names. The English name in this
-                    ' filter is the edited text, not a captured original.
+                    ' filter is also the original captured at the click.
                     upd_sql = "UPDATE special_spec_order SET specprice = " & SqlNumber(sp_price_tbx.Text) & ",sp_background='" & SqlText(t_picture.ImageLocation) & _
                     "',specialdesc = '" & SqlText(sp_name_tbx.Text) & "',specialdesc_eng = '" & SqlText(sp_nameeng_tbx.Text) & "'  , specgrp = '" & SqlText(sp_grp_cmb.Text) & _
-                    "',printbill = '" & printbill & "' where specialdesc = '" & SqlText(special_fodname) & "' and specgrp = '" & SqlText(special_grpname) & _
-                    "' and specialdesc_eng = '" & SqlText(sp_nameeng_tbx.Text) & "'"
+                    "', specgrpid = " & sp_grp_cmb.SelectedValue & ",printbill = '" & printbill & "' where specialdesc = '" & SqlText(special_fodname) & "' and specgrp = '" & SqlText(special_grpname) & _
+                    "' and specialdesc_eng = '" & SqlText(special_fodname_eng) & "'"
                     If objSQL.ExecNonquery(upd_sql) = True Then
                         allfoodx()
                         MessageBox.Show("แก้ไขข้อมูลเรียบร้อยแล้ว!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -732,7 +734,7 @@ Public Class Adding_Sp
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Dim sql As String
         Dim upd_sql As String
-        If sp_id_tbx.Text = "" Then
+        If sp_id_tbx.Text = "" Or sp_id_tbx.Text = "0" Then
             MessageBox.Show("รายการพิเศษดังกล่าวไม่มีอยู่แล้วในฐานข้อมูล ไม่สามารถลบได้ " & vbCrLf & _
                           "กรุณา Click เลือก record ที่ต้องการลบข้อมูลก่อน!!", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             sp_grp_cmb.Focus()
@@ -782,9 +784,11 @@ Public Class Adding_Sp
             img = Image.FromFile(OpenFileDialog1.FileName)
             ' 90 x 65 is the size of t_picture, matching the on-screen size hint.
             If img.Height > 65 Or img.Width > 90 Then
+                img.Dispose()
                 MessageBox.Show("ไฟล์รูปภาพที่ใช้ต้องมีขนาดความกว้างไม่เกิน 90 pixel และความยาวไม่เกิน 65 pixel!!", "ข้อผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
+            img.Dispose()
             t_picture.ImageLocation = OpenFileDialog1.FileName
         ElseIf OpenFileDialog1.FileName = "" Then
             Exit Sub
