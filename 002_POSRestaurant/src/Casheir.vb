@@ -191,10 +191,10 @@ Partial Public Class Casheir
                     DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_Index").Value = rc
                     rc = rc + 1
                     ' Items from another table or lot are labelled "item < table", with "_lot"
-                    ' added unless ordbillto_lotid is 0.
+                    ' added unless ordlot is 0.
                     If tb_o.Rows(i)("ordtableno") <> tb_name OrElse tb_o.Rows(i)("ordlot") <> lot Then
                         DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = _
-                                    tb_o.Rows(i)("ordfnamesp") & " < " & tb_o.Rows(i)("ordtableno") & IIf(tb_o.Rows(i)("ordbillto_lotid") = 0, "", "_" & tb_o.Rows(i)("ordlot"))
+                                    tb_o.Rows(i)("ordfnamesp") & " < " & tb_o.Rows(i)("ordtableno") & IIf(tb_o.Rows(i)("ordlot") = 0, "", "_" & tb_o.Rows(i)("ordlot"))
                     ElseIf tb_o.Rows(i)("ordtableno") = tb_name AndAlso tb_o.Rows(i)("ordlot") = lot Then
                         DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = _
                                     tb_o.Rows(i)("ordfnamesp")
@@ -227,9 +227,9 @@ Partial Public Class Casheir
         End Try
     End Sub
     ''' <summary>
-    ''' Besides the tenders, this also resets the member id, member discount, VAT and service charge
-    ''' boxes. Debt, deposit and debtor name are not reset, so they remain in the next SumMoney
-    ''' total.
+    ''' Besides the tenders, with debt, deposit, debtor name and card name, this also resets the
+    ''' member id, member discount, VAT and service charge boxes. SetValue fills those four again
+    ''' from the bill, and B_Clear puts them back.
     ''' </summary>
     Sub ClearRecieve()
         Me.t_rcash.Text = "0"
@@ -242,6 +242,10 @@ Partial Public Class Casheir
         Me.T_memid.Text = "00000"
         Me.t_vat.Text = "0"
         Me.t_sv.Text = "0"
+        Me.debt_tbx1.Text = "0"
+        Me.dep_tbx1.Text = "0"
+        Me.TextBox1.Text = ""
+        credit_name = ""
     End Sub
     Sub SetValue(ByVal idx As Integer)
         Call ClearRecieve()
@@ -264,7 +268,15 @@ Partial Public Class Casheir
         Me.t_dispm_amt.Text = Me.DataGrid_Bill.Rows(idx).Cells("bildiscountpm_amount").Value
     End Sub
     Private Sub B_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Clear.Click
+        Dim keepDispm As String = Me.t_dispm.Text
+        Dim keepMemid As String = Me.T_memid.Text
+        Dim keepVat As String = Me.t_vat.Text
+        Dim keepSv As String = Me.t_sv.Text
         Call ClearRecieve()
+        Me.t_dispm.Text = keepDispm
+        Me.T_memid.Text = keepMemid
+        Me.t_vat.Text = keepVat
+        Me.t_sv.Text = keepSv
     End Sub
     Function SumMoney() As Boolean
         ' This is the sum of all five tenders. For example, with cash of 1,000.00 and a total of
@@ -403,12 +415,12 @@ Partial Public Class Casheir
             If tbParent.Rows.Count > 0 Then
                 For i As Integer = 0 To tbParent.Rows.Count - 1
                     If i = 0 Then
-                        ' Each key is ID, child table and child lot, with the lot omitted when it
-                        ' is 0. For example, ID 7, table "A5", lot 0 gives '7A5'. This key has to
+                        ' Each key is ID, child table and child lot as "_lot", with the lot omitted
+                        ' when it is 0. For example, ID 7, table "A5", lot 0 gives '7A5'. This key has to
                         ' match the expression built in strParent.
-                        strTbParent = "'" & tbParent.Rows(i)("ID") & tbParent.Rows(i)("tableno_child") & IIf((tbParent.Rows(i)("tablelot_child")) = 0, "", tbParent.Rows(i)("tablelot_child")) & "'"
+                        strTbParent = "'" & tbParent.Rows(i)("ID") & tbParent.Rows(i)("tableno_child") & IIf((tbParent.Rows(i)("tablelot_child")) = 0, "", "_" & tbParent.Rows(i)("tablelot_child")) & "'"
                     Else
-                        strTbParent = strTbParent & ",'" & tbParent.Rows(i)("ID") & tbParent.Rows(i)("tableno_child") & IIf((tbParent.Rows(i)("tablelot_child")) = 0, "", tbParent.Rows(i)("tablelot_child")) & "'"
+                        strTbParent = strTbParent & ",'" & tbParent.Rows(i)("ID") & tbParent.Rows(i)("tableno_child") & IIf((tbParent.Rows(i)("tablelot_child")) = 0, "", "_" & tbParent.Rows(i)("tablelot_child")) & "'"
                     End If
                 Next
             End If
