@@ -225,10 +225,10 @@ Public Class Casheir1
           i = i + 1
 
           ' A line that came from another table or lot is shown as "item < table". "_lot" is
-          ' appended when ordbillto_lotid is not 0.
+          ' appended when ordlot is not 0.
           If tb_o.Rows(j)("ordtableno") <> tb_name OrElse tb_o.Rows(j)("ordlot") <> lot Then
 
-            DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(j)("ordfnamesp") & " < " & tb_o.Rows(j)("ordtableno") & IIf(tb_o.Rows(j)("ordbillto_lotid") = 0, "", "_" & tb_o.Rows(j)("ordlot"))
+            DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(j)("ordfnamesp") & " < " & tb_o.Rows(j)("ordtableno") & IIf(tb_o.Rows(j)("ordlot") = 0, "", "_" & tb_o.Rows(j)("ordlot"))
           ElseIf tb_o.Rows(j)("ordtableno") = tb_name AndAlso tb_o.Rows(j)("ordlot") = lot Then
 
             DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(j)("ordfnamesp")
@@ -272,7 +272,7 @@ Public Class Casheir1
   End Function
 
   ''' <summary>
-  ''' Debt, deposit and the debtor name are not reset, so SumMoney keeps counting them.
+  ''' Debt, deposit, the debtor name and the card name are reset with the tenders.
   ''' </summary>
   Public Sub ClearRecieve()
     t_rcash.Text = "0"
@@ -285,6 +285,10 @@ Public Class Casheir1
     T_memid.Text = "00000"
     t_vat.Text = "0"
     t_sv.Text = "0"
+    debt_tbx1.Text = "0"
+    dep_tbx1.Text = "0"
+    TextBox1.Text = ""
+    credit_name = ""
   End Sub
 
   ''' <summary>
@@ -312,8 +316,15 @@ Public Class Casheir1
   End Sub
 
   Private Sub B_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Clear.Click
-
+    Dim keepDispm As String = t_dispm.Text
+    Dim keepMemid As String = T_memid.Text
+    Dim keepVat As String = t_vat.Text
+    Dim keepSv As String = t_sv.Text
     Call ClearRecieve()
+    t_dispm.Text = keepDispm
+    T_memid.Text = keepMemid
+    t_vat.Text = keepVat
+    t_sv.Text = keepSv
   End Sub
 
   ''' <summary>
@@ -456,9 +467,9 @@ Public Class Casheir1
               ' Each child becomes one quoted entry in a comma-separated list for the IN clause
               ' below. The entry is the ID, the child table, then the lot, with the lot left out
               ' when it is 0.
-              strSql2 = "'" & tb_chk.Rows(j)("ID") & tb_chk.Rows(j)("tableno_child") & IIf(tb_chk.Rows(j)("tablelot_child") = 0, "", tb_chk.Rows(j)("tablelot_child")) & "'"
+              strSql2 = "'" & tb_chk.Rows(j)("ID") & tb_chk.Rows(j)("tableno_child") & IIf(tb_chk.Rows(j)("tablelot_child") = 0, "", "_" & tb_chk.Rows(j)("tablelot_child")) & "'"
             Else
-              strSql2 = strSql2 & ",'" & tb_chk.Rows(j)("ID") & tb_chk.Rows(j)("tableno_child") & IIf(tb_chk.Rows(j)("tablelot_child") = 0, "", tb_chk.Rows(j)("tablelot_child")) & "'"
+              strSql2 = strSql2 & ",'" & tb_chk.Rows(j)("ID") & tb_chk.Rows(j)("tableno_child") & IIf(tb_chk.Rows(j)("tablelot_child") = 0, "", "_" & tb_chk.Rows(j)("tablelot_child")) & "'"
             End If
           Next
 
