@@ -186,10 +186,10 @@ Public Class Casheir1366
                     DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_Index").Value = Idx
                     Idx = Idx + 1
                     ' Lines ordered at another table or lot are marked with " < " and their table.
-                    ' The lot suffix is added only when ordbillto_lotid is not 0.
+                    ' The lot suffix is added only when ordlot is not 0.
                     If tb_o.Rows(i)("ordtableno") <> tb_name OrElse tb_o.Rows(i)("ordlot") <> lot Then
                         DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(i)("ordfnamesp") & " < " & tb_o.Rows(i)("ordtableno") & _
-                        IIf(tb_o.Rows(i)("ordbillto_lotid") = 0, "", "_" & tb_o.Rows(i)("ordlot"))
+                        IIf(tb_o.Rows(i)("ordlot") = 0, "", "_" & tb_o.Rows(i)("ordlot"))
                     Else
                         If tb_o.Rows(i)("ordtableno") = tb_name AndAlso tb_o.Rows(i)("ordlot") = lot Then
                             DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(i)("ordfnamesp")
@@ -223,9 +223,9 @@ Public Class Casheir1366
 
     End Sub
     ''' <summary>
-    ''' The debt and deposit amounts, the debtor name and credit_name are not reset here, and
-    ''' SumMoney still adds debt and deposit. The bill fields reset here (member, VAT, service,
-    ''' member discount) are refilled only by SetValue.
+    ''' The debt and deposit amounts, the debtor name and credit_name are reset with the tenders.
+    ''' The bill fields reset here (member, VAT, service, member discount) are refilled by
+    ''' SetValue, and B_Clear puts them back.
     ''' </summary>
     Sub ClearRecieve()
         t_rcash.Text = "0"
@@ -238,6 +238,10 @@ Public Class Casheir1366
         T_memid.Text = "00000"
         t_vat.Text = "0"
         t_sv.Text = "0"
+        debt_tbx1.Text = "0"
+        dep_tbx1.Text = "0"
+        TextBox1.Text = ""
+        credit_name = ""
 
     End Sub
     ''' <summary>
@@ -262,7 +266,15 @@ Public Class Casheir1366
     End Sub
 
     Private Sub B_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Clear.Click
+        Dim keepDispm As String = t_dispm.Text
+        Dim keepMemid As String = T_memid.Text
+        Dim keepVat As String = t_vat.Text
+        Dim keepSv As String = t_sv.Text
         ClearRecieve()
+        t_dispm.Text = keepDispm
+        T_memid.Text = keepMemid
+        t_vat.Text = keepVat
+        t_sv.Text = keepSv
 
     End Sub
     Function SumMoney() As Boolean
@@ -394,9 +406,9 @@ Public Class Casheir1366
                                 ' IN list of the count below. The lot is left off the key when it
                                 ' is 0.
                                 If i = 0 Then
-                                    txt_in = "'" & tb.Rows(i)("ID") & tb.Rows(i)("tableno_child") & IIf(tb.Rows(i)("tablelot_child") = 0, "", tb.Rows(i)("tablelot_child")) & "'"
+                                    txt_in = "'" & tb.Rows(i)("ID") & tb.Rows(i)("tableno_child") & IIf(tb.Rows(i)("tablelot_child") = 0, "", "_" & tb.Rows(i)("tablelot_child")) & "'"
                                 Else
-                                    txt_in = txt_in + ",'" & tb.Rows(i)("ID") & tb.Rows(i)("tableno_child") & IIf(tb.Rows(i)("tablelot_child") = 0, "", tb.Rows(i)("tablelot_child")) & "'"
+                                    txt_in = txt_in + ",'" & tb.Rows(i)("ID") & tb.Rows(i)("tableno_child") & IIf(tb.Rows(i)("tablelot_child") = 0, "", "_" & tb.Rows(i)("tablelot_child")) & "'"
                                 End If
                             Next
                         End If
