@@ -189,9 +189,9 @@ Public Class Casheir1440
                     DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_Index").Value = rowcount
                     rowcount = rowcount + 1
                     ' Items ordered at another table or lot get " < " and that table name
-                    ' appended. "_" and the lot are added when ordbillto_lotid is non-zero.
+                    ' appended. "_" and the lot are added when ordlot is non-zero.
                     If tb_o.Rows(i).Item("ordtableno") <> tb_name OrElse tb_o.Rows(i).Item("ordlot") <> lot Then
-                        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(i).Item("ordfnamesp") & " < " & tb_o.Rows(i).Item("ordtableno") & IIf(tb_o.Rows(i).Item("ordbillto_lotid") = 0, "", "_" & tb_o.Rows(i).Item("ordlot"))
+                        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(i).Item("ordfnamesp") & " < " & tb_o.Rows(i).Item("ordtableno") & IIf(tb_o.Rows(i).Item("ordlot") = 0, "", "_" & tb_o.Rows(i).Item("ordlot"))
                     ElseIf tb_o.Rows(i).Item("ordtableno") = tb_name AndAlso tb_o.Rows(i).Item("ordlot") = lot Then
                         DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(i).Item("ordfnamesp")
                     ElseIf tb_o.Rows(i).Item("ordtableno") = tb_o.Rows(i).Item("ordbillto") AndAlso tb_o.Rows(i).Item("ordlot") = tb_o.Rows(i).Item("ordbillto_lotid") Then
@@ -227,6 +227,10 @@ Public Class Casheir1440
         T_memid.Text = "00000"
         t_vat.Text = "0"
         t_sv.Text = "0"
+        debt_tbx1.Text = "0"
+        dep_tbx1.Text = "0"
+        TextBox1.Text = ""
+        credit_name = ""
 
 
     End Sub
@@ -249,7 +253,15 @@ Public Class Casheir1440
     End Sub
 
     Private Sub B_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Clear.Click
+        Dim keepDispm As String = t_dispm.Text
+        Dim keepMemid As String = T_memid.Text
+        Dim keepVat As String = t_vat.Text
+        Dim keepSv As String = t_sv.Text
         ClearRecieve()
+        t_dispm.Text = keepDispm
+        T_memid.Text = keepMemid
+        t_vat.Text = keepVat
+        t_sv.Text = keepSv
     End Sub
     
     ''' <summary>
@@ -378,15 +390,15 @@ Public Class Casheir1440
             Dim lotpartent As String = ""
             tb_partent = ObjAcc.GetDataTable(sqlincbill, "")
             ' Builds a quoted, comma-separated list for the SQL IN clause, with one entry per
-            ' child. Each entry is the IncludeBill ID, the child table name, then the child lot
-            ' when it is not 0.
+            ' child. Each entry is the IncludeBill ID, the child table name, then "_" and the
+            ' child lot when it is not 0.
             If tb_partent.Rows.Count > 0 Then
                 Dim i As Integer
                 For i = 0 To tb_partent.Rows.Count - 1
                     If i = 0 Then
-                        lotpartent = "'" & tb_partent.Rows(i).Item("ID") & tb_partent.Rows(i).Item("tableno_child") & IIf(tb_partent.Rows(i).Item("tablelot_child") = 0, "", tb_partent.Rows(i).Item("tablelot_child")) & "'"
+                        lotpartent = "'" & tb_partent.Rows(i).Item("ID") & tb_partent.Rows(i).Item("tableno_child") & IIf(tb_partent.Rows(i).Item("tablelot_child") = 0, "", "_" & tb_partent.Rows(i).Item("tablelot_child")) & "'"
                     Else
-                        lotpartent = lotpartent + ",'" & tb_partent.Rows(i).Item("ID") & tb_partent.Rows(i).Item("tableno_child") & IIf(tb_partent.Rows(i).Item("tablelot_child") = 0, "", tb_partent.Rows(i).Item("tablelot_child")) & "'"
+                        lotpartent = lotpartent + ",'" & tb_partent.Rows(i).Item("ID") & tb_partent.Rows(i).Item("tableno_child") & IIf(tb_partent.Rows(i).Item("tablelot_child") = 0, "", "_" & tb_partent.Rows(i).Item("tablelot_child")) & "'"
                     End If
                 Next
             End If
