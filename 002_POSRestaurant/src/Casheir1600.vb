@@ -224,10 +224,9 @@ Public Class Casheir1600
                     DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_Index").Value = index
                     index = index + 1
                     ' Orders from another table or lot get " < table" added. The lot suffix
-                    ' appears only when ordbillto_lotid is not zero, and the number shown is
-                    ' ordlot.
+                    ' appears only when ordlot is not zero.
                     If tb_o.Rows(i)("ordtableno") <> tb_name OrElse (tb_o.Rows(i)("ordlot") <> lot) Then
-                        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(i)("ordfnamesp") & " < " & tb_o.Rows(i)("ordtableno") & IIf(tb_o.Rows(i)("ordbillto_lotid") = 0, "", "_" & tb_o.Rows(i)("ordlot"))
+                        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(i)("ordfnamesp") & " < " & tb_o.Rows(i)("ordtableno") & IIf(tb_o.Rows(i)("ordlot") = 0, "", "_" & tb_o.Rows(i)("ordlot"))
                     ElseIf (tb_o.Rows(i)("ordtableno") = tb_name AndAlso (tb_o.Rows(i)("ordlot") = lot)) Then
                         DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(i)("ordfnamesp")
                     ElseIf tb_o.Rows(i)("ordtableno") = tb_o.Rows(i)("ordbillto") AndAlso tb_o.Rows(i)("ordlot") = tb_o.Rows(i)("ordbillto_lotid") Then
@@ -260,8 +259,8 @@ Public Class Casheir1600
 
 
     ''' <summary>
-    ''' Leaves debt_tbx1, dep_tbx1, TextBox1 and credit_name as they are, so Clear does not remove
-    ''' debt, deposit or the debtor name.
+    ''' Also resets debt_tbx1, dep_tbx1, TextBox1 and credit_name, so Clear removes debt, deposit
+    ''' and the debtor name too.
     ''' </summary>
     Public Sub ClearRecieve()
 
@@ -275,6 +274,10 @@ Public Class Casheir1600
         T_memid.Text = "00000"
         t_vat.Text = "0"
         t_sv.Text = "0"
+        debt_tbx1.Text = "0"
+        dep_tbx1.Text = "0"
+        TextBox1.Text = ""
+        credit_name = ""
     End Sub
 
     ''' <summary>
@@ -306,7 +309,15 @@ Public Class Casheir1600
     End Sub
 
     Private Sub B_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Clear.Click
+        Dim keepDispm As String = t_dispm.Text
+        Dim keepMemid As String = T_memid.Text
+        Dim keepVat As String = t_vat.Text
+        Dim keepSv As String = t_sv.Text
         ClearRecieve()
+        t_dispm.Text = keepDispm
+        T_memid.Text = keepMemid
+        t_vat.Text = keepVat
+        t_sv.Text = keepSv
     End Sub
     ''' <summary>
     ''' Received = cash + card + voucher + debt + deposit; change = received - bill. Bill 350 with
@@ -468,9 +479,9 @@ Public Class Casheir1600
                         ' quoted and joined with commas into an IN list. For example ID 7, table
                         ' "B2", lot 0 gives '7B2', the same text the CASE expression in the count
                         ' builds.
-                        str_incid = "'" & SqlText(tb_tmp2.Rows(i)("ID") & tb_tmp2.Rows(i)("tableno_child") & IIf(tb_tmp2.Rows(i)("tablelot_child") = 0, "", tb_tmp2.Rows(i)("tablelot_child"))) & "'"
+                        str_incid = "'" & SqlText(tb_tmp2.Rows(i)("ID") & tb_tmp2.Rows(i)("tableno_child") & IIf(tb_tmp2.Rows(i)("tablelot_child") = 0, "", "_" & tb_tmp2.Rows(i)("tablelot_child"))) & "'"
                     Else
-                        str_incid = str_incid & ",'" & SqlText(tb_tmp2.Rows(i)("ID") & tb_tmp2.Rows(i)("tableno_child") & IIf(tb_tmp2.Rows(i)("tablelot_child") = 0, "", tb_tmp2.Rows(i)("tablelot_child"))) & "'"
+                        str_incid = str_incid & ",'" & SqlText(tb_tmp2.Rows(i)("ID") & tb_tmp2.Rows(i)("tableno_child") & IIf(tb_tmp2.Rows(i)("tablelot_child") = 0, "", "_" & tb_tmp2.Rows(i)("tablelot_child"))) & "'"
                     End If
                 Next
             End If
