@@ -242,7 +242,7 @@ Public Class Casheir800
                     ' Items that belong to another table or lot are labelled with " < " and that
                     ' table.
                     If tb_o.Rows(i)("ordtableno") <> tb_name OrElse tb_o.Rows(i)("ordlot") <> lot Then
-                        DataGridView1.Rows.Item(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(i)("ordfnamesp") & " < " & tb_o.Rows(i)("ordtableno") & IIf(tb_o.Rows(i)("ordbillto_lotid") = 0, "", "_" & tb_o.Rows(i)("ordlot"))
+                        DataGridView1.Rows.Item(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(i)("ordfnamesp") & " < " & tb_o.Rows(i)("ordtableno") & IIf(tb_o.Rows(i)("ordlot") = 0, "", "_" & tb_o.Rows(i)("ordlot"))
                     ElseIf tb_o.Rows(i)("ordtableno") = tb_name AndAlso tb_o.Rows(i)("ordlot") = lot Then
                         DataGridView1.Rows.Item(DataGridView1.Rows.Count - 1).Cells("g_list").Value = tb_o.Rows(i)("ordfnamesp")
                     ElseIf tb_o.Rows(i)("ordtableno") = tb_o.Rows(i)("ordbillto") AndAlso tb_o.Rows(i)("ordlot") = tb_o.Rows(i)("ordbillto_lotid") Then
@@ -279,20 +279,23 @@ Public Class Casheir800
     ''' </summary>
     ''' <remarks>Amount for ลดค่า display ที่เป็น ค่าพื้นฐานของรับเงิน</remarks>
     Public Sub ClearRecieve() '' เคลียร์ค่าระบบรับเงิน
-        ' This does not reset debt_tbx1, dep_tbx1, credit_name or the debtor name, and SumMoney
-        ' still adds debt and deposit.
+        ' This also resets debt_tbx1, dep_tbx1, credit_name and the debtor name.
         t_rcash.Text = "0"
         t_rcreditcash.Text = "0"
         t_rcreditno.Text = ""
         t_rgif.Text = "0"
         t_rnet.Text = "0"
         t_rtotal.Text = "0"
-        ' Discount, member, VAT and service charge also reset here even though SetValue filled
-        ' them from the bill. They stay reset until a bill row is clicked again.
+        ' Discount, member, VAT and service charge also reset here. SetValue fills them again
+        ' from the bill, and B_Clear puts them back.
         t_dispm.Text = "0"
         T_memid.Text = "00000"
         t_vat.Text = "0"
         t_sv.Text = "0"
+        debt_tbx1.Text = "0"
+        dep_tbx1.Text = "0"
+        TextBox1.Text = ""
+        credit_name = ""
     End Sub
 
     Public Sub SetValue(ByVal idx As Integer)
@@ -313,7 +316,15 @@ Public Class Casheir800
         t_dispm_amt.Text = DataGrid_Bill.Rows(idx).Cells("bildiscountpm_amount").Value
     End Sub
     Private Sub B_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Clear.Click
+        Dim keepDispm As String = t_dispm.Text
+        Dim keepMemid As String = T_memid.Text
+        Dim keepVat As String = t_vat.Text
+        Dim keepSv As String = t_sv.Text
         Call ClearRecieve()
+        t_dispm.Text = keepDispm
+        T_memid.Text = keepMemid
+        t_vat.Text = keepVat
+        t_sv.Text = keepSv
     End Sub
 
     Public Function SumMoney() As Boolean
@@ -446,9 +457,9 @@ Public Class Casheir800
                     If i = 0 Then
                         ' Builds the quoted, comma-separated list for the IN clause of the count
                         ' below. A zero child lot adds nothing to its key.
-                        sqlchild = "'" & tbIn.Rows(i)("ID") & tbIn.Rows(i)("tableno_child") & IIf(tbIn.Rows(i)("tablelot_child") = 0, "", tbIn.Rows(i)("tablelot_child")) & "'"
+                        sqlchild = "'" & tbIn.Rows(i)("ID") & tbIn.Rows(i)("tableno_child") & IIf(tbIn.Rows(i)("tablelot_child") = 0, "", "_" & tbIn.Rows(i)("tablelot_child")) & "'"
                     Else
-                        sqlchild = sqlchild & ",'" & tbIn.Rows(i)("ID") & tbIn.Rows(i)("tableno_child") & IIf(tbIn.Rows(i)("tablelot_child") = 0, "", tbIn.Rows(i)("tablelot_child")) & "'"
+                        sqlchild = sqlchild & ",'" & tbIn.Rows(i)("ID") & tbIn.Rows(i)("tableno_child") & IIf(tbIn.Rows(i)("tablelot_child") = 0, "", "_" & tbIn.Rows(i)("tablelot_child")) & "'"
                     End If
                 Next
             End If
