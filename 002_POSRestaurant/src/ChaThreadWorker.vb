@@ -53,12 +53,12 @@ Public Class ChaThreadWorker
                 ' Set-menu rows share one lot per printer.
                 If ObjGen.CheckNull(WorkItem.datatab.Rows(g).Item("order_style"), "") = "1 ตั๋ว/1 ชุดรายการอาหาร" Then
                     ' A new lot opens only when printername differs from the one that opened the
-                    ' previous set-menu lot. Rows for one printer must therefore be adjacent:
-                    ' printers A, B, A open three lots.
+                    ' previous set-menu lot, or a single-dish lot came in between. Rows for one
+                    ' printer must therefore be adjacent: printers A, B, A open three lots.
                     If purnname <> WorkItem.datatab.Rows(g).Item("printername") Then
-                        ' number_of_doc counts every row in the table with this printer name,
-                        ' whatever its sendtoprint or order_style. Two rows for printer A give 2.
-                        tmpnumdoc = WorkItem.datatab.Select("printername = '" & SqlText(WorkItem.datatab.Rows(g).Item("printername")) & "'").Length
+                        ' number_of_doc counts the set-menu rows marked for print in the table with
+                        ' this printer name. Two such rows for printer A give 2.
+                        tmpnumdoc = WorkItem.datatab.Select("printername = '" & SqlText(WorkItem.datatab.Rows(g).Item("printername")) & "' AND sendtoprint = 'Y' AND order_style = '1 ตั๋ว/1 ชุดรายการอาหาร'").Length
 
                         ' A null printerid is sent as 0.
                         qq = objacc.checkPrinter_print(IIf(IsDBNull(WorkItem.datatab.Rows(g).Item("printerid")) = True, 0, WorkItem.datatab.Rows(g).Item("printerid")), "1 ตั๋ว/1 ชุดรายการอาหาร")
@@ -129,6 +129,7 @@ Public Class ChaThreadWorker
                 Else
                     ' Each other row always gets its own lot of one document.
                     tmpnumdoc = 1
+                    purnname = ""
                     qq = objacc.checkPrinter_print(IIf(IsDBNull(WorkItem.datatab.Rows(g).Item("printerid")) = True, 0, WorkItem.datatab.Rows(g).Item("printerid")), "1 ตั๋ว/1 รายการอาหาร")
                     If qq <> "" AndAlso Trim(qq) <> ";;;" Then
 
