@@ -188,7 +188,7 @@ Partial Public Class EngClass
         MainMenu.Button33.Text = "                   Employee Rights Management    "
         MainMenu.Button31.Text = "Information Management Group Specials"
         MainMenu.Button32.Text = "            Management reasons"
-        MainMenu.Button23.Text = "                 Printer Management&Tax invoice   "
+        MainMenu.Button23.Text = "                 Printer Management&&Tax invoice   "
         MainMenu.Button24.Text = "                Map Table Management    "
         MainMenu.Button19.Text = "              Detailed set of food management"
         MainMenu.Button20.Text = "                  Manage special items"
