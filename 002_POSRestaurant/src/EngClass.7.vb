@@ -341,7 +341,7 @@ Partial Public Class EngClass
         deposit_frm.Label3.Text = "pledge :"
         deposit_frm.Label2.Text = "Surname :"
         deposit_frm.Label1.Text = "Name :"
-        deposit_frm.Text = "วางเงินมัดจำ"
+        deposit_frm.Text = "Deposit"
     End Sub
 
     ''' <summary>
