@@ -167,9 +167,9 @@ Public Class FullReceipt_ThreadWorker : Inherits ThreadWorker(Of ThreadParms_Inv
                 For r1 = 0 To dt.Rows.Count - 1
                     ' Extras are read only when the specials field splits into more than one
                     ' part. A value without ';' adds no extras and subtracts nothing.
+                    Full_receipt_arraylist2.Clear()
                     If ObjGen.CheckNull(dt.Rows(r1).Item("ordfnamesp"), "") <> "" Then
                         before_food = ""
-                        Full_receipt_arraylist2.Clear()
                         Dim oneData_s_special As Array = ObjGen.CheckNull(dt.Rows(r1).Item("ordfnamesp"), "").ToString.Split(";")
                         If oneData_s_special.Length > 1 Then
                             For i = 0 To oneData_s_special.Length - 1
@@ -251,13 +251,13 @@ Public Class FullReceipt_ThreadWorker : Inherits ThreadWorker(Of ThreadParms_Inv
                     M_total += ObjGen.CheckNull(dt.Rows(r1).Item("ordprice2"), "")
                 Next
             End If
-            ' With VAT included, the VAT line is the floor of vat_percent of total_before_vat.
-            ' The food line is the rest, so the two lines add back to total_before_vat. For
-            ' 1000 at 7%, that is 930.00 and 70.00.
+            ' With VAT included, the VAT line is the floor of vat_percent/(100+vat_percent) of
+            ' total_before_vat. The food line is the rest, so the two lines add back to
+            ' total_before_vat. For 1070 at 7%, that is 1,000.00 and 70.00.
             If vat_type = "I" AndAlso vat_percent <> 0 Then
                 str_devicename &= "3" & ";"
                 str_devicename &= IIf(Receipt_lang = "T", "ค่าอาหาร-เครื่องดื่ม", "Food-Beverage") & ";"
-                str_devicename &= Format(total_before_vat - Math.Floor((total_before_vat * vat_percent) / 100), "#,##0.00") & ";"
+                str_devicename &= Format(total_before_vat - Math.Floor((total_before_vat * vat_percent) / (100 + vat_percent)), "#,##0.00") & ";"
                 str_devicename &= IIf(Receipt_lang = "T", "บาท", "฿") & ";"
                 Full_receipt_arraylist.Add(str_devicename)
                 str_devicename = ""
@@ -265,7 +265,7 @@ Public Class FullReceipt_ThreadWorker : Inherits ThreadWorker(Of ThreadParms_Inv
 
                 str_devicename &= "3" & ";"
                 str_devicename &= IIf(Receipt_lang = "T", "ภาษีมูลค่าเพิ่ม", "Vat Included") & ";"
-                str_devicename &= Format(Math.Floor((total_before_vat * vat_percent) / 100), "#,##0.00") & ";"
+                str_devicename &= Format(Math.Floor((total_before_vat * vat_percent) / (100 + vat_percent)), "#,##0.00") & ";"
                 str_devicename &= IIf(Receipt_lang = "T", "บาท", "฿") & ";"
                 Full_receipt_arraylist.Add(str_devicename)
                 str_devicename = ""
