@@ -7,7 +7,7 @@ Public Class General
     Public Function CheckNull(ByVal value As Object, Optional ByVal DefaultValue As String = "") As String
         'return -> Default Value if true
 
-        If value.ToString Is Nothing Then
+        If value Is Nothing Then
             Return DefaultValue
         End If
 
@@ -16,7 +16,7 @@ Public Class General
             Return DefaultValue
         End If
 
-        Return IIf(IsDBNull(value.ToString), DefaultValue, value.ToString)
+        Return IIf(IsDBNull(value), DefaultValue, value.ToString)
     End Function
 
     ''' <summary>
@@ -337,13 +337,15 @@ Public Class GetPrinterAllJob
     Public Function GetPrintJobsCollection(ByVal printerName As String) As Boolean
         Dim printJobsList As New ArrayList
         Dim m_mopath1 As Management.ManagementObjectCollection.ManagementObjectEnumerator
+        Dim managementERPS As Management.ManagementObjectSearcher = Nothing
+        Dim managementMOC As Management.ManagementObjectCollection = Nothing
         Try
             Dim queryString As String = "SELECT * FROM Win32_PrintJob"
-            Dim managementERPS As New Management.ManagementObjectSearcher(queryString)
-            Dim managementMOC As Management.ManagementObjectCollection = managementERPS.Get
+            managementERPS = New Management.ManagementObjectSearcher(queryString)
+            managementMOC = managementERPS.Get
             m_mopath1 = managementMOC.GetEnumerator()
             Do While m_mopath1.MoveNext()
-                Dim currentObject As Management.ManagementObject = m_mopath1.Current
+                Using currentObject As Management.ManagementObject = m_mopath1.Current
                 Dim str_name As String = currentObject.Properties("Name").Value.ToString()
                 ' Win32_PrintJob names take the form "printer, job id", so the part before the
                 ' first comma is the printer name.
@@ -355,6 +357,7 @@ Public Class GetPrinterAllJob
                     printJobsList.Add(jid)
                     Return False
                 End If
+                End Using
             Loop
         Catch ex As Exception
 
@@ -363,6 +366,12 @@ Public Class GetPrinterAllJob
             ' exception.
             If m_mopath1 IsNot Nothing Then
                 m_mopath1.Dispose()
+            End If
+            If managementMOC IsNot Nothing Then
+                managementMOC.Dispose()
+            End If
+            If managementERPS IsNot Nothing Then
+                managementERPS.Dispose()
             End If
         End Try
         Return True
