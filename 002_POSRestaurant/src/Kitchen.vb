@@ -298,8 +298,8 @@ Public Class Kitchen
 
     ''' <summary>
     ''' Re-queries with the current sort but keeps the current row window. If that window is now
-    ''' empty, it steps back one page. page_kt goes from 0 to 1 when rows appear after an empty
-    ''' screen.
+    ''' empty, it moves to the last page that has rows. page_kt goes from 0 to 1 when rows appear
+    ''' after an empty screen.
     ''' </summary>
     Sub RefreshForm()
         kitstat_g = "select * FROM (kitstat INNER JOIN ordtrans ON kitstat.kstordid = ordtrans.ordid) " & _
@@ -312,7 +312,16 @@ Public Class Kitchen
         Label3.Text = total_kt
 
         If kt_tmp.Rows.Count = 0 Then
-            BindFood("Back")
+            page_kt = CInt(Math.Ceiling(total_kt / ShareValue.Maxkitdisplay))
+            min_kt = Math.Max(page_kt - 1, 0) * ShareValue.Maxkitdisplay
+            max_kt = CInt(min_kt) + ShareValue.Maxkitdisplay - 1
+            GetData(CInt(min_kt), CInt(max_kt))
+            If kt_tmp.Rows.Count = 0 Then
+                ClearTable()
+                Label2.Text = "    0/0"
+            Else
+                Createkit_list()
+            End If
         Else
             If page_kt = 0 Then
                 page_kt = 1
@@ -338,7 +347,16 @@ Public Class Kitchen
     End Sub
 
     Sub ClearTable()
-        Me.Controls("GroupBox1").Controls.Clear()
+        Dim ctls As Control.ControlCollection = Me.Controls("GroupBox1").Controls
+        For i As Integer = ctls.Count - 1 To 0 Step -1
+            Dim c As Control = ctls(i)
+            Dim f As Font = c.Font
+            c.Dispose()
+            If Not f Is GroupBox1.Font Then
+                f.Dispose()
+            End If
+        Next
+        ctls.Clear()
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
@@ -442,7 +460,7 @@ Public Class Kitchen
             strSQL = "delete from kitstat"
             status = ObjAcc.ExecNonquery(strSQL)
             If status = True Then
-                GroupBox1.Controls.Clear()
+                ClearTable()
                 RefreshForm()
             End If
         End If
