@@ -76,7 +76,7 @@ Partial Public Class MainMenu
         If programSavePath <> SavePath Then
             If MessageBox.Show("โปรดรอซักครู่ โปรแกรมกำลังทำการคัดลอกไฟล์รูปภาพจากเครื่อง server", "ผลการทำงาน", _
                MessageBoxButtons.OK) = DialogResult.OK Then
-                Me.Cursor = Cursors.Arrow
+                Me.Cursor = Cursors.WaitCursor
                 objSQL.CopyDirectory(programSavePath, SavePath, False)
                 If Not objSQL.update_appconfig Then
                     MsgBox("ไม่พบตำแหน่ง File Config ของเครื่อง Server ที่คุณระบุ")
