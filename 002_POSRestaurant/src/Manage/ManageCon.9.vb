@@ -268,8 +268,9 @@ Partial Public Class ManageCon
                 End If
             End If
         End If
-        ' Reached only when no 'Bill' row exists. After a failed first lookup this still returns
-        ' the first row's fields without the \\pc prefix; with no rows at all it returns ";;;".
+        ' Reached only when no 'Bill' row exists. After a failed first lookup this returns
+        ' " ;;;"; with no rows at all it returns ";;;".
+        If myDT.Rows.Count > 0 Then Return " ;;;"
         Return printer_bill & ";" & checkprinter & ";" & print_version & ";" & orderstyles
     End Function
 
