@@ -294,9 +294,9 @@ Partial Public Class ManageCon
                 Try
                     Call OpenSQL()
                     Dim cmd As New SqlCommand(str, Conn)
-                    ' No row gives Nothing, which comes back as "0". A NULL value makes CStr
-                    ' throw, and that error goes to the Catch.
-                    Result = CStr(cmd.ExecuteScalar())
+                    ' No row or a NULL value gives Nothing, which comes back as "0".
+                    Dim scalar As Object = cmd.ExecuteScalar()
+                    Result = If(IsDBNull(scalar), Nothing, CStr(scalar))
                     cmd.Dispose()
                     Call CloseSQL()
                     ' The caller cannot tell a real "0" from a failed call, since every failure
