@@ -125,7 +125,7 @@ Public Class ManagePathDb2
         ' These are the values as loaded. check_changing compares the textboxes against them to
         ' decide whether anything is saved.
         Server_name = ArrString(0).Replace("Data Source=", "")
-        User_name = ArrString(3).Replace("User ID=", "")
+        User_name = Trim(ArrString(3).Replace("User ID=", ""))
         Pass_w = ArrString(4).Replace("Password=", "")
         DBName = ArrString(1).Replace("Initial Catalog=", "")
         DBName_PrintServer = Arr_PrintServer(1).Replace("Initial Catalog=", "")
@@ -315,7 +315,7 @@ Public Class ManagePathDb2
         Dim dialog = New OpenFileDialog()
         dialog.InitialDirectory = "D:\"
         dialog.FileName = ""
-        OpenFileDialog1.Filter = ".MDB Files (*.mdb)|*.mdb"
+        dialog.Filter = "Config Files (*.config)|*.config"
         Dim sr As DialogResult = dialog.ShowDialog()
         ' Cancel leaves the textbox unchanged.
         If sr = DialogResult.Cancel Then
