@@ -123,6 +123,7 @@ Public Class ManageUser
                     node.Checked = True
                     CheckChildren(node)
                 Next
+                TreeView1.Enabled = True
             Else
                 TreeView1.Enabled = True
             End If
@@ -232,6 +233,9 @@ Public Class ManageUser
     Function CopyPicture() As Boolean
         If System.IO.Directory.Exists(ShareValue.SavePath & t_empid.Text) = False Then
             System.IO.Directory.CreateDirectory(ShareValue.SavePath & t_empid.Text)
+        End If
+        If t_picture.ImageLocation = t_picture.Tag Then
+            Return True
         End If
         If t_picture.ImageLocation <> t_picture.Tag Then
 
@@ -348,13 +352,12 @@ Public Class ManageUser
                 Return True
             Else
                 'Error Save Role
-                ObjACC.ExecNonquery("delete from tbUser where Emp_ID = " & t_empid.Text)
+                ObjACC.ExecNonquery("delete from empmast where Emp_ID = " & t_empid.Text)
                 Me.Cursor = Cursors.Default
                 Return False
             End If
         Else
             'Error Save User
-            ObjACC.ExecNonquery("delete from empmast where Emp_ID = " & t_empid.Text)
             Me.Cursor = Cursors.Default
             Return False
         End If
@@ -465,6 +468,9 @@ Public Class ManageUser
                     Next
                 Next
 
+            Else
+                Me.Cursor = Cursors.Default
+                Return False
             End If
             Me.Cursor = Cursors.Default
             Return True
@@ -641,8 +647,9 @@ Public Class ManageUser
         If OpenFileDialog1.FileName.ToUpper.IndexOf(".JPG") >= 0 Then
 
             Dim Im As Image = Image.FromFile(OpenFileDialog1.FileName)
-
-            If (Im.Height > 160) Or (Im.Width > 140) Then
+            Dim tooBig As Boolean = (Im.Height > 160) Or (Im.Width > 140)
+            Im.Dispose()
+            If tooBig Then
 
                 MessageBox.Show("ไฟล์รูปภาพที่ใช้ต้องมีขนาดความกว้างไม่เกิน 160 pixel และความยาวไม่เกิน 140 pixel!!", "ข้อผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
