@@ -101,6 +101,7 @@ Public Class ManageUser1
             Next
             TreeView1.Enabled = False
         Else
+            TreeView1.Enabled = True
             If checkemp() = 0 Then
                 For Each currentNode As TreeNode In TreeView1.Nodes
                     currentNode.Checked = True
@@ -211,6 +212,7 @@ Public Class ManageUser1
         If Not System.IO.Directory.Exists(ShareValue.SavePath & t_empid.Text) Then
             System.IO.Directory.CreateDirectory(ShareValue.SavePath & t_empid.Text)
         End If
+        If t_picture.ImageLocation = t_picture.Tag Then Return True
         If t_picture.ImageLocation <> t_picture.Tag Then
             System.IO.File.Copy(t_picture.ImageLocation, ShareValue.SavePath & t_empid.Text & "\" & t_empid.Text & t_picture.ImageLocation.Substring(t_picture.ImageLocation.LastIndexOf(".")), True)
             t_picture.ImageLocation = ShareValue.SavePath & t_empid.Text & "\" & t_empid.Text & t_picture.ImageLocation.Substring(t_picture.ImageLocation.LastIndexOf("."))
@@ -229,7 +231,7 @@ Public Class ManageUser1
                 Return False
             End If
         Next
-        Return True
+        Return If(value, "").Trim("."c) <> ""
     End Function
     Function SaveUser() As Boolean
         Me.Cursor = Cursors.WaitCursor
@@ -360,12 +362,11 @@ Public Class ManageUser1
                 Return True
 
             Else
-                ObjACC.ExecNonquery("delete from tbUser where Emp_ID = " & t_empid.Text)
+                ObjACC.ExecNonquery("delete from empmast where Emp_ID = " & t_empid.Text)
                 Me.Cursor = Cursors.Default
                 Return False
             End If
         Else
-            ObjACC.ExecNonquery("delete from empmast where Emp_ID = " & t_empid.Text)
             Me.Cursor = Cursors.Default
             Return False
         End If
@@ -464,6 +465,9 @@ Public Class ManageUser1
                         End If
                     Next
                 Next
+            Else
+                Me.Cursor = Cursors.Default
+                Return False
             End If
             Me.Cursor = Cursors.Default
             Return True
@@ -840,7 +844,9 @@ Public Class ManageUser1
             Dim img As Image
 
             img = Image.FromFile(OpenFileDialog1.FileName)
-            If img.Height > 160 Or img.Width > 140 Then
+            Dim tooLarge As Boolean = img.Height > 160 Or img.Width > 140
+            img.Dispose()
+            If tooLarge Then
                 MessageBox.Show("ไฟล์รูปภาพที่ใช้ต้องมีขนาดความกว้างไม่เกิน 160 pixel และความยาวไม่เกิน 140 pixel!!", "ข้อผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
