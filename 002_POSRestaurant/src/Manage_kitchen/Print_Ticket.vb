@@ -99,7 +99,7 @@ Public Class Print_Ticket
             ' handler only sees failures outside them: the queue poll, SetPrinterName, the first
             ' SetDeviceFont or the printmast lookup.
             Try
-                Dim fileName As String = "Log_" & Format(Now, "ddmmyy hh_mm_ss") & ".txt"
+                Dim fileName As String = "Log_" & Format(Now, "ddMMyy HH_mm_ss") & ".txt"
                 Dim Path As String = ""
                 Path = ShareValue.LogfilePath & fileName
                 ' LogfilePath is joined without a separator, so it must end with one. The name has
@@ -367,11 +367,11 @@ Public Class Print_Ticket
 
                     b = ""
                     ' Names within pCharinLine counted characters print whole. Longer ones print
-                    ' their first 25 characters, counted by Length.
+                    ' at most their first 25 characters, counted by Length.
                     If CountThai(fooddetail.ToString()) <= CInt(pCharinLine) Then
                         stringprint = fooddetail
                     Else
-                        stringprint = fooddetail.Substring(0, 25)
+                        stringprint = fooddetail.Substring(0, Math.Min(25, fooddetail.Length))
                     End If
                     w32prn.SetDeviceFont(16, printer_font, False)
                     w32prn.PrintText(stringprint)
@@ -456,7 +456,7 @@ Public Class Print_Ticket
                     If CountThai(fooddetail.ToString()) <= CInt(pCharinLine) Then
                         stringprint = fooddetail
                     Else
-                        stringprint = fooddetail.Substring(0, 25)
+                        stringprint = fooddetail.Substring(0, Math.Min(25, fooddetail.Length))
                     End If
                     w32prn.SetDeviceFont(16, printer_font, False)
                     w32prn.PrintText(stringprint)
@@ -699,9 +699,9 @@ Public Class Print_Ticket
                     ' example, "1" gives "1 " plus 14 spaces plus 2, while "1250.00" gives 8
                     ' spaces and no extras. A value longer than 15 characters makes PadRight
                     ' throw.
-                    w32prn.PrintText("ยอดรวมสุทธิ" & vbTab & ":   " & IIf(allsumtotal.Length = 1, allsumtotal & " ", allsumtotal) & fill_str.PadRight(15 - (allsumtotal.Length)) & "  " & vbTab & "บาท")
+                    w32prn.PrintText("ยอดรวมสุทธิ" & vbTab & ":   " & IIf(totalpriceincludevat.Length = 1, totalpriceincludevat & " ", totalpriceincludevat) & fill_str.PadRight(15 - (totalpriceincludevat.Length)) & "  " & vbTab & "บาท")
                 Else
-                    w32prn.PrintText("ยอดรวมสุทธิ" & vbTab & ":   " & allsumtotal & fill_str.PadRight(15 - (allsumtotal.Length)) & vbTab & "บาท")
+                    w32prn.PrintText("ยอดรวมสุทธิ" & vbTab & ":   " & totalpriceincludevat & fill_str.PadRight(15 - (totalpriceincludevat.Length)) & vbTab & "บาท")
                 End If
 
 
@@ -995,9 +995,9 @@ Public Class Print_Ticket
             If Not (sumtotal = totalpriceincludevat OrElse sumnet <> "0.00" OrElse sumcash <> "0" OrElse billdiscount <> "0" OrElse Vat_Type <> "N") Then
                 w32prn.SetDeviceFont(9, printer_font, True)
                 If totalpriceincludevat.Length <= 5 Then
-                    w32prn.PrintText("Net Total Amt" & vbTab & ":   " & IIf(sumtotal.Length = 1, sumtotal & " ", sumtotal) & fill_str.PadRight(15 - (sumtotal.Length)) & "  " & vbTab & "บาท")
+                    w32prn.PrintText("Net Total Amt" & vbTab & ":   " & IIf(totalpriceincludevat.Length = 1, totalpriceincludevat & " ", totalpriceincludevat) & fill_str.PadRight(15 - (totalpriceincludevat.Length)) & "  " & vbTab & "บาท")
                 Else
-                    w32prn.PrintText("Net Total Amt" & vbTab & ":   " & sumtotal & fill_str.PadRight(15 - (sumtotal.Length)) & vbTab & "บาท")
+                    w32prn.PrintText("Net Total Amt" & vbTab & ":   " & totalpriceincludevat & fill_str.PadRight(15 - (totalpriceincludevat.Length)) & vbTab & "บาท")
                 End If
 
             Else
@@ -1364,8 +1364,8 @@ Public Class Print_Ticket
                     If Not Trim(road & subdistrict & district) = "" Then
                         w32prn.PrintText((road & IIf(Not road = "", "," & subdistrict, subdistrict) & IIf(Not subdistrict = "", "," & district, district)))
                     End If
-                    If Not Trim(road & subdistrict & district) = "" Then
-                        w32prn.PrintText((district & IIf(Not district = "", "," & province, province) & IIf(Not province = "", "," & postcode, postcode)))
+                    If Not Trim(province & postcode) = "" Then
+                        w32prn.PrintText((province & IIf(Not province = "", "," & postcode, postcode)))
                     End If
 
                     If Not custphone = "" Then
@@ -2009,7 +2009,9 @@ Public Class Print_Ticket
                         If Full_Receipt_language = "T" Then
                             ' The customer phone uses the "00-000-000" pattern here, unlike the
                             ' delivery slip.
-                            w32prn.PrintText("โทรศัพท์ :0" & Format(CDec(custphone), "00-000-000"))
+                            If Not custphone = "" Then
+                                w32prn.PrintText("โทรศัพท์ :0" & Format(CDec(custphone), "00-000-000"))
+                            End If
                             w32prn.PrintText("  ")
                             w32prn.PrintText("โต๊ะ : " & sumnet1 & IIf(sumnet1.Length > 1, vbTab & vbTab, vbTab & vbTab & vbTab) & "ใบเสร็จเลขที่: " & eightlanguage)
                             w32prn.PrintText("                                  " & Now)
@@ -2018,7 +2020,9 @@ Public Class Print_Ticket
                             w32prn.PrintText("_________________________________________________________________________________________________________________________")
 
                         Else
-                            w32prn.PrintText("Tel#:0" & Format(CDec(custphone), "00-000-000"))
+                            If Not custphone = "" Then
+                                w32prn.PrintText("Tel#:0" & Format(CDec(custphone), "00-000-000"))
+                            End If
                             w32prn.PrintText("  ")
                             w32prn.PrintText("Table#: " & sumnet1 & vbTab & vbTab & "Receipt No: " & eightlanguage)
                             w32prn.PrintText("                                  " & Now)
