@@ -14,14 +14,15 @@ Module MathFunction
     Sub Calculate()
         ' Conversion errors raise nothing; execution continues at the next statement.
         On Error Resume Next
-        ' The first matching operator in the order + - * / wins. Only the first two parts are
+        ' The first matching operator in the order + - * / wins, but - is skipped when * or /
+        ' is present, so a minus sign there marks a negative operand. Only the first two parts are
         ' used, so "2+3+4" gives 5.
         If expression.Contains("+") = True Then
             parts = expression.Split("+")
             sum = CDbl(parts(0).Trim) + CDbl(parts(1).Trim)
             calculateMath = True
         Else
-            If expression.Contains("-") = True Then
+            If expression.Contains("-") = True AndAlso Not expression.Contains("*") AndAlso Not expression.Contains("/") Then
                 parts = expression.Split("-")
                 sum = CDbl(parts(0).Trim) - CDbl(parts(1).Trim)
                 calculateMath = True
@@ -43,6 +44,7 @@ Module MathFunction
                 End If
             End If
         End If
+        If Err.Number <> 0 Then calculateMath = False
         If calculateMath = True Then calculatedSum = sum.ToString
     End Sub
 
