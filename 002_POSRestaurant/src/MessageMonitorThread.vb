@@ -93,9 +93,10 @@ Public Class MessageMonitorThread
                 If dtAll.Rows.Count > 0 Then
                     Dim logFileDir As String = ""
                     ' hh is the 12-hour clock, so the name carries no AM/PM part.
-                    logFileDir = ShareValue.LogfilePath & "NotPrintKit_" & Format(Now, "ddMMyy hh_mm_ss") & ".txt"
+                    logFileDir = ShareValue.LogfilePath & "NotPrintKit_" & Format(Now, "ddMMyy HH_mm_ss") & ".txt"
                     objReader = New System.IO.StreamWriter(logFileDir)
 
+                    Try
                     For i = 0 To dtAll.Rows.Count - 1
                         If i = 0 Then
                             objReader.Write("รายการต่อไปนี้ยังไม่ถูกพิมพ์ครัวหลังจากสั่งไปแล้วเกิน " & ShareValue.Time_NotPrintKit & " นาที โปรดจดชื่อรายการไว้ และสั่งพิมพ์ซ้ำทันที" + vbNewLine)
@@ -112,9 +113,11 @@ Public Class MessageMonitorThread
                         objacc.ExecNonquery_PrintServer(del_lot)
                         objacc.ExecNonquery_PrintServer(del)
                     Next
+                    Finally
                     ' Closing flushes and releases the file before the associated program opens
                     ' it.
                     objReader.Close()
+                    End Try
 
                     Try
                         Dim prc As New System.Diagnostics.Process
@@ -132,8 +135,10 @@ Public Class MessageMonitorThread
         Catch ThreadAbort As System.Threading.ThreadAbortException
             MessageBox.Show("ThreadAbortException: " & ThreadAbort.Message, "ThreadTutorial")
         Catch ex As Exception
-            ' Any other exception ends the thread after this message. m_ThreadAlive stays True, so
-            ' Start will not begin a new thread.
+            ' Any other exception ends the thread after this message. m_ThreadAlive is cleared, so
+            ' Start can begin a new thread.
+            m_ThreadAlive = False
+            System.Threading.Thread.MemoryBarrier()
             MessageBox.Show("Exception: " & ex.Message, "ThreadTutorial")
         End Try
     End Sub
