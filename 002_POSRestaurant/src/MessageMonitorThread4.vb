@@ -64,6 +64,7 @@ Public Class MessageMonitorThread4
             ' As a foreground thread it keeps the process running until Abort ends the loop.
             m_QueueListener.IsBackground = False
 
+            Me.IsRunning = True
             m_QueueListener.Start()
         End If
 
@@ -89,8 +90,10 @@ Public Class MessageMonitorThread4
 #Region "ENQUEUE"
     Public Sub Enqueue(ByVal p_DataToWriteToDB As ThreadParms_EasyReceipt)
 
-        m_Queue.Enqueue(p_DataToWriteToDB)
-        m_Count += 1
+        SyncLock m_Queue
+            m_Queue.Enqueue(p_DataToWriteToDB)
+            m_Count += 1
+        End SyncLock
     End Sub
 #End Region
 
@@ -99,7 +102,6 @@ Public Class MessageMonitorThread4
         Dim workerThread As EasyReceipt_ThreadWorker
         Dim parms As ThreadParms_EasyReceipt
 
-        Me.IsRunning = True
         Do While (Me.IsRunning)
 
             parms = Nothing
