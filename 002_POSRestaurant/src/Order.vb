@@ -276,10 +276,10 @@ Public Class AppConfigFileSettings
         Dim configDoc As New Xml.XmlDocument
         configDoc.XmlResolver = Nothing
         configDoc.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-        For Each xmlElement As Xml.XmlElement In configDoc.DocumentElement
+        For Each xmlElement As Xml.XmlNode In configDoc.DocumentElement
             If xmlElement.Name = "appSettings" Then
                 For Each xmlConfigElement As Xml.XmlNode In xmlElement.ChildNodes
-                    If xmlConfigElement.Attributes(0).Value = KeyName Then
+                    If xmlConfigElement.NodeType = Xml.XmlNodeType.Element AndAlso xmlConfigElement.Attributes(0).Value = KeyName Then
                         xmlConfigElement.Attributes(1).Value = KeyValue
                     End If
                 Next
@@ -321,10 +321,10 @@ Public Class AppConfigFileSettings
         Dim configDoc As New Xml.XmlDocument
         configDoc.XmlResolver = Nothing
         configDoc.Load("D:\PPOS\Config\Print_Server\ManagePrint.exe.config")
-        For Each xmlElement As Xml.XmlElement In configDoc.DocumentElement
+        For Each xmlElement As Xml.XmlNode In configDoc.DocumentElement
             If xmlElement.Name = "appSettings" Then
                 For Each xmlConfigElement As Xml.XmlNode In xmlElement.ChildNodes
-                    If xmlConfigElement.Attributes(0).Value = KeyName Then
+                    If xmlConfigElement.NodeType = Xml.XmlNodeType.Element AndAlso xmlConfigElement.Attributes(0).Value = KeyName Then
                         xmlConfigElement.Attributes(1).Value = KeyValue
                     End If
                 Next
