@@ -15,7 +15,7 @@ Partial Public Class Order_Bill
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordid_l").Value = tb.Rows(i).Item("ordid")
                 '-- show table after รวมบิล
                 If tb.Rows(i).Item("ordtableno") <> tbname OrElse tb.Rows(i).Item("ordlot") <> lot Then
-                    DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i).Item("ordfnamesp") & " < " & tb.Rows(i).Item("ordtableno") & IIf(tb.Rows(i).Item("ordbillto_lotid") = 0, "", "_" & tb.Rows(i).Item("ordlot"))
+                    DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i).Item("ordfnamesp") & " < " & tb.Rows(i).Item("ordtableno") & IIf(tb.Rows(i).Item("ordlot") = 0, "", "_" & tb.Rows(i).Item("ordlot"))
 
                 ElseIf tb.Rows(i).Item("ordtableno") = tbname AndAlso tb.Rows(i).Item("ordlot") = lot Then
                     DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i).Item("ordfnamesp")
@@ -31,7 +31,7 @@ Partial Public Class Order_Bill
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordprice_l").Value = IIf(ObjGen.CheckNull(tb.Rows(i)("ordprice"), "") = "", 0.0, ObjGen.CheckNull(tb.Rows(i)("ordprice"), ""))
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordstat_l").Value = tb.Rows(i).Item("ordstat")
                 ' An empty discount flag is shown as "Y".
-                DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fdiscount_l").Value = IIf(ObjGen.CheckNull(Trim(tb.Rows(i).Item("fdiscount")), "") = "", "Y", Trim(tb.Rows(i).Item("fdiscount")))
+                DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fdiscount_l").Value = IIf(Trim(ObjGen.CheckNull(tb.Rows(i).Item("fdiscount"), "")) = "", "Y", Trim(ObjGen.CheckNull(tb.Rows(i).Item("fdiscount"), "")))
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fodsusales_l").Value = ObjGen.CheckNull(tb.Rows(i).Item("fodsusales"), "")
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfood_l").Value = tb.Rows(i).Item("ordfood")
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fodprom_l").Value = tb.Rows(i).Item("fodprom")
@@ -248,9 +248,9 @@ Partial Public Class Order_Bill
         For i As Integer = 0 To tb_l.Rows.Count - 1
             ' ordprice is added as it is, with no multiplication by ordqty. The text boxes hold
             ' the running sums.
-            t_total.Text = CDec(t_total.Text) + tb_l.Rows(i).Item("ordprice")
-            If tb_l.Rows(i).Item("fdiscount") = "Y" Then
-                t_discount.Text = CDec(t_discount.Text) + tb_l.Rows(i).Item("ordprice")
+            t_total.Text = CDec(t_total.Text) + IIf(IsDBNull(tb_l.Rows(i).Item("ordprice")), 0, tb_l.Rows(i).Item("ordprice"))
+            If ObjGen.CheckNull(tb_l.Rows(i).Item("fdiscount"), "") = "Y" Then
+                t_discount.Text = CDec(t_discount.Text) + IIf(IsDBNull(tb_l.Rows(i).Item("ordprice")), 0, tb_l.Rows(i).Item("ordprice"))
             End If
         Next
         ' For example, 1234.5 is shown as "1,234.50".
