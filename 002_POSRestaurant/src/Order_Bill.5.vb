@@ -78,7 +78,7 @@ Partial Public Class Order_Bill
         ' SumAmount runs first so t_total and t_net are current before charges are derived from
         ' them.
         SumAmount()
-        Dim servicecharge As Integer = 0
+        Dim servicecharge As Decimal = 0
         Dim Vat_amount As Integer = 0
         Dim SV_amount As Integer = 0
         Dim vat As Integer
@@ -200,6 +200,7 @@ Partial Public Class Order_Bill
     ''' </summary>
     Public Function SpiltOrder() As Boolean
         Dim allid As New ArrayList
+        Dim kitrows As New ArrayList
 
         For r As Integer = 0 To tb_r.Rows.Count - 1
 
@@ -210,8 +211,12 @@ Partial Public Class Order_Bill
                     ' Undoes only the copies made earlier in this call. The copy that just failed
                     ' was never added to allid.
                     For i As Integer = 0 To allid.Count - 1
+                        ObjAcc.ExecNonquery("delete from kitstat where kstordid = @p0", allid(i))
                         ObjAcc.ExecNonquery("delete from ordtrans_sp where ordid = " & allid(i))
                         ObjAcc.ExecNonquery("delete from ordtrans where ordid = " & allid(i))
+                    Next
+                    For Each k As Integer In kitrows
+                        ObjAcc.ExecNonquery("Update kitstat  set  kstqty = kstqty + @p0 WHERE kstordid = @p1", tb_r.Rows(k)("ordqty"), tb_r.Rows(k)("ordid"))
                     Next
                     Return False
                 ElseIf tb_r.Rows(r)("ordstat") = "ครัว" Then
@@ -223,6 +228,7 @@ Partial Public Class Order_Bill
                         ' kitchen record is inserted for the new order id j.
                         sql = "Update kitstat  set  kstqty = kstqty - " & tb_r.Rows(r)("ordqty") & " WHERE kstordid = " & tb_r.Rows(r)("ordid")
                         ObjAcc.ExecNonquery(sql)
+                        kitrows.Add(r)
 
                         ' Ordinary items use ordfnamesp as the kitchen name. Set items (fodgrp
                         ' 'อาหารชุด') are excluded here and inserted below with fodsetname.
