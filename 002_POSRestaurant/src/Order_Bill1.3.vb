@@ -15,7 +15,7 @@ Partial Public Class Order_Bill1
                 ' Orders from another table or lot get their source table appended to the name so
                 ' that merged items can be told apart.
                 If tb.Rows(i).Item("ordtableno") <> tbname Or tb.Rows(i).Item("ordlot") <> lot Then
-                    Me.DataGrid_bill.Rows(Me.DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i).Item("ordfnamesp") & " < " & tb.Rows(i).Item("ordtableno") & IIf(tb.Rows(i).Item("ordbillto_lotid") = 0, "", "_" & tb.Rows(i).Item("ordlot"))
+                    Me.DataGrid_bill.Rows(Me.DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i).Item("ordfnamesp") & " < " & tb.Rows(i).Item("ordtableno") & IIf(tb.Rows(i).Item("ordlot") = 0, "", "_" & tb.Rows(i).Item("ordlot"))
                 ElseIf tb.Rows(i).Item("ordtableno") = tbname And tb.Rows(i).Item("ordlot") = lot Then
                     Me.DataGrid_bill.Rows(Me.DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i).Item("ordfnamesp")
                 ElseIf tb.Rows(i).Item("ordtableno") = tb.Rows(i).Item("ordbillto") And tb.Rows(i).Item("ordlot") = tb.Rows(i).Item("ordbillto_lotid") Then
@@ -28,7 +28,7 @@ Partial Public Class Order_Bill1
                 Me.DataGrid_bill.Rows(Me.DataGrid_bill.Rows.Count - 1).Cells("ordprice_l").Value = IIf(ObjGen.CheckNull(tb.Rows(i).Item("ordprice"), "") = "", 0.0, ObjGen.CheckNull(tb.Rows(i).Item("ordprice"), ""))
                 Me.DataGrid_bill.Rows(Me.DataGrid_bill.Rows.Count - 1).Cells("ordstat_l").Value = tb.Rows(i).Item("ordstat")
                 ' An empty discount flag is shown as "Y", which marks the item as discountable.
-                Me.DataGrid_bill.Rows(Me.DataGrid_bill.Rows.Count - 1).Cells("fdiscount_l").Value = IIf(ObjGen.CheckNull(Trim(tb.Rows(i).Item("fdiscount")), "") = "", "Y", Trim(tb.Rows(i).Item("fdiscount")))
+                Me.DataGrid_bill.Rows(Me.DataGrid_bill.Rows.Count - 1).Cells("fdiscount_l").Value = IIf(Trim(ObjGen.CheckNull(tb.Rows(i).Item("fdiscount"), "")) = "", "Y", Trim(ObjGen.CheckNull(tb.Rows(i).Item("fdiscount"), "")))
                 Me.DataGrid_bill.Rows(Me.DataGrid_bill.Rows.Count - 1).Cells("fodsusales_l").Value = ObjGen.CheckNull(tb.Rows(i).Item("fodsusales"), "")
                 Me.DataGrid_bill.Rows(Me.DataGrid_bill.Rows.Count - 1).Cells("ordfood_l").Value = tb.Rows(i).Item("ordfood")
                 Me.DataGrid_bill.Rows(Me.DataGrid_bill.Rows.Count - 1).Cells("fodprom_l").Value = tb.Rows(i).Item("fodprom")
@@ -224,9 +224,9 @@ Partial Public Class Order_Bill1
         ' Totals cover every row of tb_l, not just the page shown.
         For idx = 0 To tb_l.Rows.Count - 1
             ' The text boxes serve as running totals and are re-read with CDec on each pass.
-            Me.t_total.Text = CDec(Me.t_total.Text) + tb_l.Rows(idx).Item("ordprice")
-            If tb_l.Rows(idx).Item("fdiscount") = "Y" Then
-                Me.t_discount.Text = CDec(Me.t_discount.Text) + tb_l.Rows(idx).Item("ordprice")
+            Me.t_total.Text = CDec(Me.t_total.Text) + IIf(IsDBNull(tb_l.Rows(idx).Item("ordprice")), 0, tb_l.Rows(idx).Item("ordprice"))
+            If ObjGen.CheckNull(tb_l.Rows(idx).Item("fdiscount"), "") = "Y" Then
+                Me.t_discount.Text = CDec(Me.t_discount.Text) + IIf(IsDBNull(tb_l.Rows(idx).Item("ordprice")), 0, tb_l.Rows(idx).Item("ordprice"))
             End If
         Next
         ' "0,0.00" adds group separators and two decimals. For example, 1234.5 becomes "1,234.50".
