@@ -32,9 +32,18 @@ Partial Public Class Order_Bill1
         Dim idxnone As Integer
         idxnone = CheckIndex(DataGrid_none, "ordid_r", Me.DataGrid_bill.Rows(idx).Cells("ordid_l").Value)
         If all Or (DataGrid_bill.Rows(idx).Cells("fodsusales_l").Value = "Y") Or (Me.DataGrid_bill.Rows(idx).Cells("ordqty_l").Value = 1 And idxnone = -1) Then
-            AddNewNone(idx, Me.DataGrid_bill.Rows(idx).Cells("ordqty_l").Value, Me.DataGrid_bill.Rows(idx).Cells("ordprice_l").Value)
-            ' RemoveFrom_L reads ordid from the row, so it has to run before RemoveAt.
-            Me.RemoveFrom_L(Me.DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "Remove", 0, 0, 0, 0)
+            If Not (idxnone = -1) Then
+                ' The held side already has part of this line, so the whole line joins it.
+                _price_new = DataGrid_none.Rows(idxnone).Cells("ordprice_r").Value + Me.DataGrid_bill.Rows(idx).Cells("ordprice_l").Value
+                _qty_new = DataGrid_none.Rows(idxnone).Cells("ordqty_r").Value + Me.DataGrid_bill.Rows(idx).Cells("ordqty_l").Value
+                DataGrid_none.Rows(idxnone).Cells("ordprice_r").Value = _price_new
+                DataGrid_none.Rows(idxnone).Cells("ordqty_r").Value = _qty_new
+                Me.RemoveFrom_L(Me.DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "AddRemove", _qty_new, _price_new, 0, 0)
+            Else
+                AddNewNone(idx, Me.DataGrid_bill.Rows(idx).Cells("ordqty_l").Value, Me.DataGrid_bill.Rows(idx).Cells("ordprice_l").Value)
+                ' RemoveFrom_L reads ordid from the row, so it has to run before RemoveAt.
+                Me.RemoveFrom_L(Me.DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "Remove", 0, 0, 0, 0)
+            End If
             Me.DataGrid_bill.Rows.RemoveAt(idx)
         ElseIf Not (idxnone = -1) Then
             ' The unit price is taken from the bill row before that row is reduced. Example: a
@@ -127,8 +136,17 @@ Partial Public Class Order_Bill1
         Dim idxnone As Integer
         idxnone = CheckIndex(DataGrid_bill, "ordid_l", Me.DataGrid_none.Rows(idx).Cells("ordid_r").Value)
         If all Or (DataGrid_none.Rows(idx).Cells("fodsusales_r").Value = "Y") Or (Me.DataGrid_none.Rows(idx).Cells("ordqty_r").Value = 1 And idxnone = -1) Then
-            AddNewBill(idx, Me.DataGrid_none.Rows(idx).Cells("ordqty_r").Value, Me.DataGrid_none.Rows(idx).Cells("ordprice_r").Value)
-            Me.RemoveFrom_R(Me.DataGrid_none.Rows(idx).Cells("ordid_r").Value, "Remove", 0, 0, 0, 0)
+            If Not (idxnone = -1) Then
+                ' The bill side already has part of this line, so the whole line joins it.
+                _price_new = DataGrid_bill.Rows(idxnone).Cells("ordprice_l").Value + Me.DataGrid_none.Rows(idx).Cells("ordprice_r").Value
+                _qty_new = DataGrid_bill.Rows(idxnone).Cells("ordqty_l").Value + Me.DataGrid_none.Rows(idx).Cells("ordqty_r").Value
+                DataGrid_bill.Rows(idxnone).Cells("ordprice_l").Value = _price_new
+                DataGrid_bill.Rows(idxnone).Cells("ordqty_l").Value = _qty_new
+                Me.RemoveFrom_R(Me.DataGrid_none.Rows(idx).Cells("ordid_r").Value, "AddRemove", 0, 0, _qty_new, _price_new)
+            Else
+                AddNewBill(idx, Me.DataGrid_none.Rows(idx).Cells("ordqty_r").Value, Me.DataGrid_none.Rows(idx).Cells("ordprice_r").Value)
+                Me.RemoveFrom_R(Me.DataGrid_none.Rows(idx).Cells("ordid_r").Value, "Remove", 0, 0, 0, 0)
+            End If
             Me.DataGrid_none.Rows.RemoveAt(idx)
         ElseIf Not (idxnone = -1) Then
             _price_new = DataGrid_bill.Rows(idxnone).Cells("ordprice_l").Value + (Me.DataGrid_none.Rows(idx).Cells("ordprice_r").Value / Me.DataGrid_none.Rows(idx).Cells("ordqty_r").Value)
@@ -224,9 +242,8 @@ Partial Public Class Order_Bill1
                                 _disper1 = _disper1 + ((tb_l.Rows(i).Item("fodprom") / 100) * tb_l.Rows(i).Item("ordprice"))
                                 _disper = _disper + 0
                             ElseIf CInt(Me.Label5.Text) < tb_l.Rows(i).Item("fodprom") Then
-                                ' Math.Ceiling rounds the running Label5 total up, not only this
-                                ' item's share.
-                                _disper1 = Math.Ceiling(_disper1 + ((CDec(Me.Label5.Text) / 100) * tb_l.Rows(i).Item("ordprice")))
+                                ' This item's Label5 share is added to the running Label5 total.
+                                _disper1 = _disper1 + ((CDec(Me.Label5.Text) / 100) * tb_l.Rows(i).Item("ordprice"))
                                 If CDec(Me.t_disper.Text) >= (tb_l.Rows(i).Item("fodprom") - CInt(Me.Label5.Text)) Then
                                     _disper = _disper + (((tb_l.Rows(i).Item("fodprom") - CInt(Me.Label5.Text)) / 100) * tb_l.Rows(i).Item("ordprice"))
                                 ElseIf CDec(Me.t_disper.Text) < (tb_l.Rows(i).Item("fodprom") - CInt(Me.Label5.Text)) Then
@@ -252,13 +269,15 @@ Partial Public Class Order_Bill1
         ' The percentage sum is rounded up once before the cash discount is added. Example: 39.2
         ' becomes 40, and adding a cash discount of 10 gives 50.
         _discash = Math.Ceiling(_discash) + CDec(Me.t_discash.Text)
-        ' When the discount exceeds the total, net goes back to the total and both discount boxes
-        ' are cleared. TextBox1 and TextBox2 keep their earlier values.
-        If _discash > CDec(Me.t_total.Text) Then
+        ' When the discount exceeds the total on a bill that is not free, net goes back to the
+        ' total and both discount boxes are cleared, and so are TextBox1 and TextBox2.
+        If _discash > CDec(Me.t_total.Text) AndAlso flag_free <> "Y" Then
             MsgBox("ส่วนลดเงินสด+ส่วนลดเปอร์เซ็นต์ ที่ท่านระบุเกินราคาอาหารจริง")
             Me.t_net.Text = Me.t_total.Text
             Me.t_discash.Text = 0
             Me.t_disper.Text = 0
+            Me.TextBox1.Text = 0
+            Me.TextBox2.Text = 0
         Else
             If flag_free = "Y" Then
                 Me.t_net.Text = "0"
