@@ -147,7 +147,7 @@ Public Class Order_Bill_Cancel
                 ' A dish from another table or lot gets " < table" appended to its name, so the
                 ' bill shows where each item came from.
                 If tbo.Rows(x).Item("ordtableno") <> tbname OrElse tbo.Rows(x).Item("ordlot") <> lot Then
-                    DataGrid_list.Rows(DataGrid_list.Rows.Count - 1).Cells("ordfnamesp").Value = tbo.Rows(x).Item("ordfnamesp") & " < " & tbo.Rows(x).Item("ordtableno") & IIf(tbo.Rows(x).Item("ordbillto_lotid") = 0, "", "_" & tbo.Rows(x).Item("ordlot"))
+                    DataGrid_list.Rows(DataGrid_list.Rows.Count - 1).Cells("ordfnamesp").Value = tbo.Rows(x).Item("ordfnamesp") & " < " & tbo.Rows(x).Item("ordtableno") & IIf(tbo.Rows(x).Item("ordlot") = 0, "", "_" & tbo.Rows(x).Item("ordlot"))
                 Else
                     If tbo.Rows(x).Item("ordtableno") = tbname AndAlso tbo.Rows(x).Item("ordlot") = lot Then
                         DataGrid_list.Rows(DataGrid_list.Rows.Count - 1).Cells("ordfnamesp").Value = tbo.Rows(x).Item("ordfnamesp")
