@@ -72,7 +72,7 @@ Partial Public Class Order_Bill_dev1
                 ' Orders from a merged table are marked with their source table, so staff can see
                 ' where each line came from.
                 If tb.Rows(i)("ordtableno") <> tbname OrElse tb.Rows(i)("ordlot") <> lot Then
-                    DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i)("ordfnamesp") & " < " & tb.Rows(i)("ordtableno") & IIf(tb.Rows(i)("ordbillto_lotid") = 0, "", "_" & tb.Rows(i)("ordlot"))
+                    DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i)("ordfnamesp") & " < " & tb.Rows(i)("ordtableno") & IIf(tb.Rows(i)("ordlot") = 0, "", "_" & tb.Rows(i)("ordlot"))
 
                 ElseIf tb.Rows(i)("ordtableno") = tbname AndAlso tb.Rows(i)("ordlot") = lot Then
                     DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i)("ordfnamesp")
@@ -92,7 +92,7 @@ Partial Public Class Order_Bill_dev1
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordstat_l").Value = tb.Rows(i)("ordstat")
                 ' A blank discount flag counts as "Y" in the grid, so the item shows as
                 ' discountable.
-                DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fdiscount_l").Value = IIf(ObjGen.CheckNull(Trim(tb.Rows(i)("fdiscount")), "") = "", "Y", Trim(tb.Rows(i)("fdiscount")))
+                DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fdiscount_l").Value = IIf(Trim(ObjGen.CheckNull(tb.Rows(i)("fdiscount"), "")) = "", "Y", Trim(ObjGen.CheckNull(tb.Rows(i)("fdiscount"), "")))
 
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fodsusales_l").Value = ObjGen.CheckNull(tb.Rows(i)("fodsusales"), "")
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfood_l").Value = tb.Rows(i)("ordfood")
@@ -319,12 +319,13 @@ Partial Public Class Order_Bill_dev1
         ' Totals run over every loaded order, not just the visible page, so the totals do not
         ' change when paging.
         For i As Integer = 0 To tb_l.Rows.Count - 1
-            t_total.Text = CDec(t_total.Text) + tb_l.Rows(i)("ordprice")
+            Dim price As Decimal = CDec(IIf(ObjGen.CheckNull(tb_l.Rows(i)("ordprice"), "") = "", 0, tb_l.Rows(i)("ordprice")))
+            t_total.Text = CDec(t_total.Text) + price
 
             ' t_discount collects only the discountable part of the bill. CalDiscount works from
             ' it after formatting.
-            If tb_l.Rows(i)("fdiscount") = "Y" Then
-                t_discount.Text = CDec(t_discount.Text) + tb_l.Rows(i)("ordprice")
+            If ObjGen.CheckNull(tb_l.Rows(i)("fdiscount"), "") = "Y" Then
+                t_discount.Text = CDec(t_discount.Text) + price
             End If
         Next
         ' "0,0.00" adds thousands separators and two decimals, e.g. 1234.5 becomes "1,234.50".
