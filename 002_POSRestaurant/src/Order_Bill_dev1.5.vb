@@ -67,15 +67,15 @@ Partial Public Class Order_Bill_dev1
             If tb_chk.Rows.Count > 0 Then
                 For i = 0 To tb_chk.Rows.Count - 1
                     If i = 0 Then
-                        ' Each key is link ID, then child table name, then child lot, with the lot
-                        ' dropped when it is 0. For example, ID 12, table "T5", lot 0 gives
+                        ' Each key is link ID, then child table name, then "_" and child lot, with
+                        ' the lot dropped when it is 0. For example, ID 12, table "T5", lot 0 gives
                         ' '12T5'. The query below also drops a zero packbill_id and a zero lot
                         ' when it builds the value it compares.
                         strsql = "'" & SqlText(tb_chk.Rows(i).Item("ID") & tb_chk.Rows(i).Item("tableno_child") & _
-                                IIf(tb_chk.Rows(i).Item("tablelot_child") = 0, "", tb_chk.Rows(i).Item("tablelot_child"))) & "'"
+                                IIf(tb_chk.Rows(i).Item("tablelot_child") = 0, "", "_" & tb_chk.Rows(i).Item("tablelot_child"))) & "'"
                     Else
                         strsql = strsql & ",'" & SqlText(tb_chk.Rows(i).Item("ID") & tb_chk.Rows(i).Item("tableno_child") & _
-                                IIf(tb_chk.Rows(i).Item("tablelot_child") = 0, "", tb_chk.Rows(i).Item("tablelot_child"))) & "'"
+                                IIf(tb_chk.Rows(i).Item("tablelot_child") = 0, "", "_" & tb_chk.Rows(i).Item("tablelot_child"))) & "'"
                     End If
 
                 Next
@@ -150,6 +150,7 @@ Partial Public Class Order_Bill_dev1
         Dim indexfound As Integer
         Dim newid As Integer
         Dim arr_id As New ArrayList
+        Dim kitrows As New ArrayList
         Dim i As Integer
         Dim j As Integer
         Dim str As String
@@ -168,8 +169,12 @@ Partial Public Class Order_Bill_dev1
                     ' A failed copy deletes every order this call has already created, from
                     ' ordtrans_sp and ordtrans, and then returns False.
                     For j = 0 To arr_id.Count - 1
+                        ObjAcc.ExecNonquery("delete from kitstat where kstordid = @p0", arr_id.Item(j))
                         ObjAcc.ExecNonquery("delete from ordtrans_sp where ordid = " & arr_id.Item(j))
                         ObjAcc.ExecNonquery("delete from ordtrans where ordid = " & arr_id.Item(j))
+                    Next
+                    For Each k As Integer In kitrows
+                        ObjAcc.ExecNonquery("Update kitstat  set  kstqty = kstqty + @p0 WHERE kstordid = @p1", tb_r.Rows(k).Item("ordqty"), tb_r.Rows(k).Item("ordid"))
                     Next
                     Return False
                 End If
@@ -180,6 +185,7 @@ Partial Public Class Order_Bill_dev1
                         ' new order gets its own ticket.
                         str = "Update kitstat  set  kstqty = kstqty - " & tb_r.Rows(i).Item("ordqty") & " WHERE kstordid = " & tb_r.Rows(i).Item("ordid")
                         ObjAcc.ExecNonquery(str)
+                        kitrows.Add(i)
 
                         str_kit = "INSERT INTO kitstat ( kstordid, ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype,parent_id) " & _
                                     " SELECT ordid, ordbillto, ordbillto_lotid,ordfood, ordfnamesp, ordprn,'ปกติ', ordqty, ordtype,ordid_parent " & _
@@ -283,7 +289,7 @@ Partial Public Class Order_Bill_dev1
             ' Billed rows get this bill number and the paid status. The status test leaves rows
             ' that are already paid unchanged.
             ObjAcc.ExecNonquery("Update ordtrans set ordbill = " & nBill & " , ordqty = " & tb_l.Rows(i).Item("ordqty") & _
-                                ", ordprice = " & tb_l.Rows(i).Item("ordprice") & " , ordstat = 'จ่าย' where ordstat <> 'จ่าย' and ordid = " & tb_l.Rows(i).Item("ordid"))
+                                ", ordprice = " & tb_l.Rows(i).Item("ordprice") & " , ordstat = 'จ่าย' where ordstat not in ('จ่าย','ครัว') and ordid = " & tb_l.Rows(i).Item("ordid"))
             ObjAcc.ExecNonquery("Update ordtrans set ordbill = " & nBill & " , ordqty = " & tb_l.Rows(i).Item("ordqty") & _
                                 ", ordprice = " & tb_l.Rows(i).Item("ordprice") & " , ordstat = 'จ่าย' ,memo1 = 'สั่งเช็คบิลก่อนออกของ'" & _
                                 " where ordstat <> 'จ่าย' and ordid = " & tb_l.Rows(i).Item("ordid"))
