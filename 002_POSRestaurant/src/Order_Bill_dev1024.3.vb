@@ -145,6 +145,16 @@ Partial Public Class Order_Bill_dev1024
         ' last unit and the other side has no row with this ordid. Only otherwise is a single unit
         ' split off. A tickind of -1 is treated as no matching row.
         If all = True Or DataGrid_bill.Rows(idx).Cells("fodsusales_l").Value = "Y" Or (DataGrid_bill.Rows(idx).Cells("ordqty_l").Value = 1 And tickind = -1) Then
+            If Not tickind = -1 Then
+                ' The other side already holds part of this line, so the whole line is merged into it.
+                Dim pricem As Decimal = DataGrid_none.Rows(tickind).Cells("ordprice_r").Value + DataGrid_bill.Rows(idx).Cells("ordprice_l").Value
+                Dim qtym As Integer = DataGrid_none.Rows(tickind).Cells("ordqty_r").Value + DataGrid_bill.Rows(idx).Cells("ordqty_l").Value
+                DataGrid_none.Rows(tickind).Cells("ordprice_r").Value = pricem
+                DataGrid_none.Rows(tickind).Cells("ordqty_r").Value = qtym
+                RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "AddRemove", qtym, pricem, 0, 0)
+                DataGrid_bill.Rows.RemoveAt(idx)
+                Exit Sub
+            End If
             AddNewNone(idx, DataGrid_bill.Rows(idx).Cells("ordqty_l").Value, DataGrid_bill.Rows(idx).Cells("ordprice_l").Value)
             ' This has to run before the grid row is removed, because the ordid is read from that
             ' same grid row. After RemoveAt, idx would point at the next row.
@@ -221,6 +231,16 @@ Partial Public Class Order_Bill_dev1024
     Public Sub MovetoBill(ByVal idx As Integer, ByVal all As Boolean)
         Dim tickind As Integer = CheckIndex(DataGrid_bill, "ordid_l", DataGrid_none.Rows(idx).Cells("ordid_r").Value)
         If all = True Or DataGrid_none.Rows(idx).Cells("fodsusales_r").Value = "Y" Or (DataGrid_none.Rows(idx).Cells("ordqty_r").Value = 1 And tickind = -1) Then
+            If Not tickind = -1 Then
+                ' The bill side already holds part of this line, so the whole line is merged into it.
+                Dim pricem As Decimal = DataGrid_bill.Rows(tickind).Cells("ordprice_l").Value + DataGrid_none.Rows(idx).Cells("ordprice_r").Value
+                Dim qtym As Integer = DataGrid_bill.Rows(tickind).Cells("ordqty_l").Value + DataGrid_none.Rows(idx).Cells("ordqty_r").Value
+                DataGrid_bill.Rows(tickind).Cells("ordprice_l").Value = pricem
+                DataGrid_bill.Rows(tickind).Cells("ordqty_l").Value = qtym
+                RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "AddRemove", 0, 0, qtym, pricem)
+                DataGrid_none.Rows.RemoveAt(idx)
+                Exit Sub
+            End If
             AddNewBill(idx, DataGrid_none.Rows(idx).Cells("ordqty_r").Value, DataGrid_none.Rows(idx).Cells("ordprice_r").Value)
             RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "Remove", 0, 0, 0, 0)
             DataGrid_none.Rows.RemoveAt(idx)
