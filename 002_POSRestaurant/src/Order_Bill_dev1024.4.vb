@@ -78,12 +78,14 @@ Partial Public Class Order_Bill_dev1024
         Sum_discount = Ceiling(Sum_discount) + CDec(t_discash.Text)
 
         ' If discounts exceed the total, both discount entries are zeroed and net goes back to the
-        ' total. TextBox1 and TextBox2 keep their previous values.
-        If Sum_discount > CDec(t_total.Text) Then
+        ' total, and TextBox1 and TextBox2 are cleared.
+        If Sum_discount > CDec(t_total.Text) AndAlso flag_free <> "Y" Then
             MsgBox("ส่วนลดเงินสด+ส่วนลดเปอร์เซ็นต์ ที่ท่านระบุเกินราคาสินค้าจริง")
             t_net.Text = t_total.Text
             t_discash.Text = 0   'กรณีก่อนหน้าอนุมัติ กดซ้ำ
             t_disper.Text = 0   'กรณีก่อนหน้าอนุมัติ กดซ้ำ
+            TextBox1.Text = 0
+            TextBox2.Text = 0
         Else
 
             If flag_free = "Y" Then
@@ -198,14 +200,14 @@ Partial Public Class Order_Bill_dev1024
         End If
 
         ' Card, voucher, deposit and debt amounts give no change, so together they may not exceed
-        ' the total.
-        If CDec(t_rcreditcash.Text) + CDec(t_rgif.Text) + CDec(dep_tbx1.Text) + CDec(debt_tbx1.Text) > CDec(t_total.Text) Then
+        ' the net.
+        If CDec(t_rcreditcash.Text) + CDec(t_rgif.Text) + CDec(dep_tbx1.Text) + CDec(debt_tbx1.Text) > CDec(t_net.Text) Then
             MessageBox.Show("กรุณากำหนดยอดเงินรับมา ไม่ให้เกิดยอดเงินสุทธิที่ต้องจ่าย เนื่องจากไม่มีเงินทอนสำหรับ บัตรเครดิต  , Voucher", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
 
         End If
 
-        Dim i_net2, i_service1, i_vat1, i_vat2 As Integer
+        Dim i_net2 As Decimal, i_service1, i_vat1, i_vat2 As Integer
 
         If Not CDec(t_net.Text) > 0 Then
             i_net2 = "0.00"
