@@ -42,9 +42,9 @@ Partial Public Class Order_Bill_dev1024
                 If i = 0 Then
                     ' Each child is keyed by its IncludeBill ID, child table and lot, with a zero
                     ' lot left out, for example ID 7, table A1, lot 0 gives '7A1'.
-                    strid = "'" & Replace(CStr(tb_tmp1.Rows(i).Item("ID") & tb_tmp1.Rows(i).Item("tableno_child") & IIf(tb_tmp1.Rows(i).Item("tablelot_child") = 0, "", tb_tmp1.Rows(i).Item("tablelot_child"))), "'", "''") & "'"
+                    strid = "'" & Replace(CStr(tb_tmp1.Rows(i).Item("ID") & tb_tmp1.Rows(i).Item("tableno_child") & IIf(tb_tmp1.Rows(i).Item("tablelot_child") = 0, "", "_" & tb_tmp1.Rows(i).Item("tablelot_child"))), "'", "''") & "'"
                 Else
-                    strid &= ",'" & Replace(CStr(tb_tmp1.Rows(i).Item("ID") & tb_tmp1.Rows(i).Item("tableno_child") & IIf(tb_tmp1.Rows(i).Item("tablelot_child") = 0, "", tb_tmp1.Rows(i).Item("tablelot_child"))), "'", "''") & "'"
+                    strid &= ",'" & Replace(CStr(tb_tmp1.Rows(i).Item("ID") & tb_tmp1.Rows(i).Item("tableno_child") & IIf(tb_tmp1.Rows(i).Item("tablelot_child") = 0, "", "_" & tb_tmp1.Rows(i).Item("tablelot_child"))), "'", "''") & "'"
                 End If
             Next
         End If
@@ -99,6 +99,7 @@ Partial Public Class Order_Bill_dev1024
         Dim iparent, inew As Integer
         Dim sqlstt1, sqlstt2 As String
         Dim alparent As New ArrayList
+        Dim kitrows As New ArrayList
         For i As Integer = 0 To tb_r.Rows.Count - 1
             iparent = CheckIndex(tb_l, "ordid", tb_r.Rows(i).Item("ordid"))
             ' Only rows present on both sides with fodsusales "N" are split into a new order
@@ -110,8 +111,12 @@ Partial Public Class Order_Bill_dev1024
                     ' On failure, the orders already created in this run are deleted and the split
                     ' reports False.
                     For ia As Integer = 0 To alparent.Count - 1
+                        ObjAcc.ExecNonquery("delete from kitstat where kstordid = @p0", alparent(ia))
                         ObjAcc.ExecNonquery("delete from ordtrans_sp where ordid = " & alparent(ia))
                         ObjAcc.ExecNonquery("delete from ordtrans where ordid = " & alparent(ia))
+                    Next
+                    For Each k As Integer In kitrows
+                        ObjAcc.ExecNonquery("Update kitstat  set  kstqty = kstqty + @p0 WHERE kstordid = @p1", tb_r.Rows(k).Item("ordqty"), tb_r.Rows(k).Item("ordid"))
                     Next
                     Return False
                 End If
@@ -122,6 +127,7 @@ Partial Public Class Order_Bill_dev1024
                                 ' name from ordfnamesp and set-menu foods from fodsetname.
                                 sqlstt1 = "Update kit" & "stat " & " set  kstqty = kstqty - " & tb_r.Rows(i).Item("ordqty") & " WHERE kstordid = " & tb_r.Rows(i).Item("ordid")
                                 ObjAcc.ExecNonquery(sqlstt1)
+                                kitrows.Add(i)
                                 sqlstt2 = "INSERT INTO kit" & "stat ( kstordid, ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype,parent_id)  SELECT ordid, ordbillto, ordbillto_lotid,ordfood, ordfnamesp, ordprn,'ปกติ', ordqty, ordtype,ordid_parent  FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid  WHERE ordid = <ordid> and ordtrans.ordstat = 'ครัว'  and fodmast.fodgrp <> 'อาหารชุด' "
                                 sqlstt2 = sqlstt2.Replace("<ordid>", inew)
                                 ObjAcc.ExecNonquery(sqlstt2)
@@ -207,7 +213,7 @@ Partial Public Class Order_Bill_dev1024
             ObjAcc.ExecNonquery("Update ordtrans set Real_commission = " & com & " , dis_percent = " & nDiscount & ", dis_member = " & mDiscount & "  where ordstat in ('ส่ง','ครัว') and ordid = " & tb_l.Rows(i).Item("ordid"))
             ' The ordstat <> 'จ่าย' filter leaves rows already paid under an earlier bill
             ' untouched.
-            ObjAcc.ExecNonquery("Update ordtrans set ordbill = " & nBill & " , ordqty = " & tb_l.Rows(i).Item("ordqty") & ", ordprice = " & tb_l.Rows(i).Item("ordprice") & " , ordstat = 'จ่าย' where ordstat <> 'จ่าย' and ordid = " & tb_l.Rows(i).Item("ordid"))
+            ObjAcc.ExecNonquery("Update ordtrans set ordbill = " & nBill & " , ordqty = " & tb_l.Rows(i).Item("ordqty") & ", ordprice = " & tb_l.Rows(i).Item("ordprice") & " , ordstat = 'จ่าย' where ordstat not in ('จ่าย','ครัว') and ordid = " & tb_l.Rows(i).Item("ordid"))
             ObjAcc.ExecNonquery("Update ordtrans set ordbill = " & nBill & " , ordqty = " & tb_l.Rows(i).Item("ordqty") & ", ordprice = " & tb_l.Rows(i).Item("ordprice") & " , ordstat = 'จ่าย' ,memo1 = 'สั่งเช็คบิลก่อนออกของ' where ordstat <> 'จ่าย' and ordid = " & tb_l.Rows(i).Item("ordid"))
         Next
         Return True
