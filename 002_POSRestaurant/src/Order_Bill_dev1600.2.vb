@@ -55,7 +55,7 @@ Partial Public Class Order_Bill_dev1600
                 j += 1
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordid_l").Value = tb.Rows(i)("ordid")
                 If tb.Rows(i)("ordtableno") <> tbname OrElse tb.Rows(i)("ordlot") <> lot Then
-                    DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i)("ordfnamesp") & " < " & tb.Rows(i)("ordtableno") & IIf(tb.Rows(i)("ordbillto_lotid") = 0, "", "_" & tb.Rows(i)("ordlot"))
+                    DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i)("ordfnamesp") & " < " & tb.Rows(i)("ordtableno") & IIf(tb.Rows(i)("ordlot") = 0, "", "_" & tb.Rows(i)("ordlot"))
                 ElseIf tb.Rows(i)("ordtableno") = tbname AndAlso tb.Rows(i)("ordlot") = lot Then
                     DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i)("ordfnamesp")
                 ElseIf tb.Rows(i)("ordtableno") = tb.Rows(i)("ordbillto") AndAlso tb.Rows(i)("ordlot") = tb.Rows(i)("ordbillto_lotid") Then
@@ -68,7 +68,7 @@ Partial Public Class Order_Bill_dev1600
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordprice_l").Value = IIf(ObjGen.CheckNull(tb.Rows(i)("ordprice"), "") = "", 0.0, ObjGen.CheckNull(tb.Rows(i)("ordprice"), ""))
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordstat_l").Value = tb.Rows(i)("ordstat")
                 ' A blank fdiscount is shown as Y, which makes the item discountable by default.
-                DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fdiscount_l").Value = IIf(ObjGen.CheckNull(Trim(tb.Rows(i)("fdiscount")), "") = "", "Y", Trim(tb.Rows(i)("fdiscount")))
+                DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fdiscount_l").Value = IIf(Trim(ObjGen.CheckNull(tb.Rows(i)("fdiscount"), "")) = "", "Y", Trim(ObjGen.CheckNull(tb.Rows(i)("fdiscount"), "")))
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fodsusales_l").Value = ObjGen.CheckNull(tb.Rows(i)("fodsusales"), "")
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfood_l").Value = tb.Rows(i)("ordfood")
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fodprom_l").Value = tb.Rows(i)("fodprom")
@@ -258,9 +258,9 @@ Partial Public Class Order_Bill_dev1600
         ' Totals run over every loaded row in tb_l, not just the page on screen. The discountable
         ' sum counts only rows whose fdiscount is exactly Y.
         For i = 0 To tb_l.Rows.Count - 1
-            t_total.Text = CDec(t_total.Text) + tb_l.Rows(i)("ordprice")
-            If tb_l.Rows(i)("fdiscount") = "Y" Then
-                t_discount.Text = CDec(t_discount.Text) + tb_l.Rows(i)("ordprice")
+            t_total.Text = CDec(t_total.Text) + IIf(IsDBNull(tb_l.Rows(i)("ordprice")), 0, tb_l.Rows(i)("ordprice"))
+            If ObjGen.CheckNull(tb_l.Rows(i)("fdiscount"), "") = "Y" Then
+                t_discount.Text = CDec(t_discount.Text) + IIf(IsDBNull(tb_l.Rows(i)("ordprice")), 0, tb_l.Rows(i)("ordprice"))
             End If
         Next
         ' The format adds thousands separators, so 1234.5 becomes 1,234.50.
