@@ -150,8 +150,17 @@ Partial Public Class Order_Bill_dev1600
 
             ' AddNewNone and RemoveFrom_L both read bill row idx, so the grid row is removed only
             ' after they run.
-            AddNewNone(idx, DataGrid_bill.Rows(idx).Cells("ordqty_l").Value, DataGrid_bill.Rows(idx).Cells("ordprice_l").Value)
-            RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "Remove", 0, 0, 0, 0)
+            If (idx2 <> -1) Then
+                ' The whole line joins the matching line on the other side.
+                Dim r_price As Decimal = DataGrid_none.Rows(idx2).Cells("ordprice_r").Value + DataGrid_bill.Rows(idx).Cells("ordprice_l").Value
+                Dim r_qty As Integer = DataGrid_none.Rows(idx2).Cells("ordqty_r").Value + DataGrid_bill.Rows(idx).Cells("ordqty_l").Value
+                DataGrid_none.Rows(idx2).Cells("ordprice_r").Value = r_price
+                DataGrid_none.Rows(idx2).Cells("ordqty_r").Value = r_qty
+                RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "AddRemove", r_qty, r_price, 0, 0)
+            Else
+                AddNewNone(idx, DataGrid_bill.Rows(idx).Cells("ordqty_l").Value, DataGrid_bill.Rows(idx).Cells("ordprice_l").Value)
+                RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "Remove", 0, 0, 0, 0)
+            End If
             DataGrid_bill.Rows.RemoveAt(idx)
 
         Else
@@ -230,8 +239,17 @@ Partial Public Class Order_Bill_dev1600
         Dim idx2 = CheckIndex(Me.DataGrid_bill, "ordid_l", Me.DataGrid_none.Rows(idx).Cells("ordid_r").Value)
         If all Or DataGrid_none.Rows(idx).Cells("fodsusales_r").Value = "Y" Or ((DataGrid_none.Rows(idx).Cells("ordqty_r").Value = 1) And (idx2 = -1)) Then
 
-            AddNewBill(idx, DataGrid_none.Rows(idx).Cells("ordqty_r").Value, DataGrid_none.Rows(idx).Cells("ordprice_r").Value)
-            RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "Remove", 0, 0, 0, 0)
+            If (idx2 <> -1) Then
+                ' The whole line joins the matching line on the bill side.
+                Dim l_price As Decimal = DataGrid_bill.Rows(idx2).Cells("ordprice_l").Value + DataGrid_none.Rows(idx).Cells("ordprice_r").Value
+                Dim l_qty As Integer = DataGrid_bill.Rows(idx2).Cells("ordqty_l").Value + DataGrid_none.Rows(idx).Cells("ordqty_r").Value
+                DataGrid_bill.Rows(idx2).Cells("ordprice_l").Value = l_price
+                DataGrid_bill.Rows(idx2).Cells("ordqty_l").Value = l_qty
+                RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "AddRemove", 0, 0, l_qty, l_price)
+            Else
+                AddNewBill(idx, DataGrid_none.Rows(idx).Cells("ordqty_r").Value, DataGrid_none.Rows(idx).Cells("ordprice_r").Value)
+                RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "Remove", 0, 0, 0, 0)
+            End If
             DataGrid_none.Rows.RemoveAt(idx)
 
         Else
