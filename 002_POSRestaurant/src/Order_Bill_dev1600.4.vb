@@ -57,11 +57,13 @@ Partial Public Class Order_Bill_dev1600
 
 
         d = Math.Ceiling(d) + CDec(t_discash.Text)
-        If d > CDec(t_total.Text) Then
+        If d > CDec(t_total.Text) AndAlso flag_free <> "Y" Then
             MsgBox("ส่วนลดเงินสด+ส่วนลดเปอร์เซ็นต์ ที่ท่านระบุเกินราคาสินค้าจริง")
             t_net.Text = t_total.Text
             t_discash.Text = 0
             t_disper.Text = 0
+            TextBox1.Text = 0
+            TextBox2.Text = 0
         Else
             If flag_free = "Y" Then
                 t_net.Text = "0"
@@ -166,11 +168,11 @@ Partial Public Class Order_Bill_dev1600
         ElseIf CDec(t_rnet.Text) < 0 Then
             MessageBox.Show("ยอดเงินรับมา ไม่พอชำระค่าสินค้า!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
-        ElseIf CDec(t_rcreditcash.Text) + CDec(t_rgif.Text) + CDec(dep_tbx1.Text) + CDec(debt_tbx1.Text) > CDec(t_total.Text) Then
+        ElseIf CDec(t_rcreditcash.Text) + CDec(t_rgif.Text) + CDec(dep_tbx1.Text) + CDec(debt_tbx1.Text) > CDec(t_net.Text) Then
             MessageBox.Show("กรุณากำหนดยอดเงินรับมา ไม่ให้เกิดยอดเงินสุทธิที่ต้องจ่าย เนื่องจากไม่มีเงินทอนสำหรับ บัตรเครดิต  , Voucher", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         Else
-            Dim net As Integer
+            Dim net As Decimal
             Dim paperbill As Integer
             net = 0
             vatcharge = 0
