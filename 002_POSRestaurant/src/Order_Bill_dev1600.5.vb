@@ -119,6 +119,7 @@ Partial Public Class Order_Bill_dev1600
     End Function
     Public Function SpiltOrder() As Boolean
         Dim OBJID As New ArrayList
+        Dim kitrows As New ArrayList
         Dim i As Integer
         Dim j As Integer
         Dim ck_index As Integer
@@ -133,8 +134,12 @@ Partial Public Class Order_Bill_dev1600
                 ' one never reaches OBJID.
                 If ObjAcc.NewOrder_ByOLDid(ordbil, tb_r.Rows(i).Item("ordid"), CDec(tb_r.Rows(i).Item("ordqty")), CDec(tb_r.Rows(i).Item("ordprice"))) = False Then
                     For j = 0 To OBJID.Count - 1
+                        ObjAcc.ExecNonquery("delete from kitstat where kstordid = @p0", OBJID.Item(j))
                         ObjAcc.ExecNonquery("delete from ordtrans_sp where ordid = " & OBJID.Item(j))
                         ObjAcc.ExecNonquery("delete from ordtrans where ordid = " & OBJID.Item(j))
+                    Next
+                    For Each k As Integer In kitrows
+                        ObjAcc.ExecNonquery("Update kitstat  set  kstqty = kstqty + @p0 WHERE kstordid = @p1", tb_r.Rows(k).Item("ordqty"), tb_r.Rows(k).Item("ordid"))
                     Next
                     Return False
                 End If
@@ -145,6 +150,7 @@ Partial Public Class Order_Bill_dev1600
                         ' new order gets its own kitchen rows.
                         state = "Update kitstat  set  kstqty = kstqty - " & tb_r.Rows(i).Item("ordqty") & " WHERE kstordid = " & tb_r.Rows(i).Item("ordid")
                         ObjAcc.ExecNonquery(state)
+                        kitrows.Add(i)
 
                         Dim stateD As String
                         ' Non-set items and set items (fodgrp 'อาหารชุด') need different
@@ -251,9 +257,9 @@ Partial Public Class Order_Bill_dev1600
                 End If
             End If
             ' This must run before the next update: it only matches rows still in 'ส่ง' or
-            ' 'ครัว', and the next statement sets them to 'จ่าย'.
+            ' 'ครัว', and the next two statements set them to 'จ่าย'.
             ObjAcc.ExecNonquery("Update ordtrans set Real_commission = " & res_com & " , dis_percent = " & Discountman & ", dis_member = " & VatDiscount & "  where ordstat in ('ส่ง','ครัว') and ordid = " & tb_l.Rows(i).Item("ordid"))
-            ObjAcc.ExecNonquery("Update ordtrans set ordbill = " & nBill & " , ordqty = " & tb_l.Rows(i).Item("ordqty") & ", ordprice = " & tb_l.Rows(i).Item("ordprice") & " , ordstat = 'จ่าย' where ordstat <> 'จ่าย' and ordid = " & tb_l.Rows(i).Item("ordid") & "")
+            ObjAcc.ExecNonquery("Update ordtrans set ordbill = " & nBill & " , ordqty = " & tb_l.Rows(i).Item("ordqty") & ", ordprice = " & tb_l.Rows(i).Item("ordprice") & " , ordstat = 'จ่าย' where ordstat not in ('จ่าย','ครัว') and ordid = " & tb_l.Rows(i).Item("ordid") & "")
             ObjAcc.ExecNonquery("Update ordtrans set ordbill = " & nBill & " , ordqty = " & tb_l.Rows(i).Item("ordqty") & ", ordprice = " & tb_l.Rows(i).Item("ordprice") & " , ordstat = 'จ่าย' ,memo1 = 'สั่งเช็คบิลก่อนออกของ' where ordstat <> 'จ่าย' and ordid = " & tb_l.Rows(i).Item("ordid") & "")
         Next
         Return True
