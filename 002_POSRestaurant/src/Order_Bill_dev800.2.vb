@@ -72,7 +72,7 @@ Partial Public Class Order_Bill_dev800
 
                 If (tb.Rows(i).Item("ordtableno") <> tbname) OrElse (tb.Rows(i).Item("ordlot") <> lot) Then
                     DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i).Item("ordfnamesp") & " < " & tb.Rows(i).Item("ordtableno") & _
-                                        IIf(tb.Rows(i).Item("ordbillto_lotid") = 0, "", "_" & tb.Rows(i).Item("ordlot"))
+                                        IIf(tb.Rows(i).Item("ordlot") = 0, "", "_" & tb.Rows(i).Item("ordlot"))
 
                 ElseIf tb.Rows(i).Item("ordtableno") = tbname AndAlso tb.Rows(i).Item("ordlot") = lot Then
                     DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfnamesp_l").Value = tb.Rows(i).Item("ordfnamesp")
@@ -85,7 +85,7 @@ Partial Public Class Order_Bill_dev800
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordqty_l").Value = tb.Rows(i).Item("ordqty")
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordprice_l").Value = IIf(ObjGen.CheckNull(tb.Rows(i).Item("ordprice"), "") = "", 0.0, ObjGen.CheckNull(tb.Rows(i).Item("ordprice"), ""))
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordstat_l").Value = tb.Rows(i).Item("ordstat")
-                DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fdiscount_l").Value = IIf(ObjGen.CheckNull(Trim(tb.Rows(i).Item("fdiscount")), "") = "", "Y", Trim(tb.Rows(i).Item("fdiscount")))
+                DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fdiscount_l").Value = IIf(Trim(ObjGen.CheckNull(tb.Rows(i).Item("fdiscount"), "")) = "", "Y", Trim(ObjGen.CheckNull(tb.Rows(i).Item("fdiscount"), "")))
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fodsusales_l").Value = ObjGen.CheckNull(tb.Rows(i).Item("fodsusales"), "")
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("ordfood_l").Value = tb.Rows(i).Item("ordfood")
                 DataGrid_bill.Rows(DataGrid_bill.Rows.Count - 1).Cells("fodprom_l").Value = tb.Rows(i).Item("fodprom")
@@ -295,9 +295,10 @@ Partial Public Class Order_Bill_dev800
         t_discount.Text = "0"
 
         For i = 0 To tb_l.Rows.Count - 1
-            t_total.Text = CDec(t_total.Text) + tb_l.Rows(i).Item("ordprice")
+            Dim price As Decimal = CDec(IIf(IsDBNull(tb_l.Rows(i).Item("ordprice")), 0D, tb_l.Rows(i).Item("ordprice")))
+            t_total.Text = CDec(t_total.Text) + price
             ' Only rows whose fdiscount is exactly "Y" count toward the discountable amount.
-            If tb_l.Rows(i).Item("fdiscount") = "Y" Then t_discount.Text = CDec(t_discount.Text) + tb_l.Rows(i).Item("ordprice")
+            If ObjGen.CheckNull(tb_l.Rows(i).Item("fdiscount"), "") = "Y" Then t_discount.Text = CDec(t_discount.Text) + price
         Next
         ' The format adds group separators, so 1234.5 shows as "1,234.50".
         t_total.Text = Format(CDec(t_total.Text), "0,0.00")
