@@ -147,8 +147,16 @@ Partial Public Class Order_Bill_dev800
         If all Or DataGrid_bill.Rows(idx).Cells("fodsusales_l").Value = "Y" Or (DataGrid_bill.Rows(idx).Cells("ordqty_l").Value = 1 And chkIndex = -1) Then 'ถ้ากดย้ายทั้งหมด
             ' This must run before RemoveAt, because AddNewNone and the ordid passed to
             ' RemoveFrom_L both read the bill row at idx.
-            AddNewNone(idx, DataGrid_bill.Rows(idx).Cells("ordqty_l").Value, DataGrid_bill.Rows(idx).Cells("ordprice_l").Value)
-            RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "Remove", Nothing, Nothing, Nothing, Nothing)
+            If chkIndex <> -1 Then
+                Dim New_r_price As Decimal = DataGrid_none.Rows(chkIndex).Cells("ordprice_r").Value + DataGrid_bill.Rows(idx).Cells("ordprice_l").Value
+                Dim New_r_QTY As Integer = DataGrid_none.Rows(chkIndex).Cells("ordqty_r").Value + DataGrid_bill.Rows(idx).Cells("ordqty_l").Value
+                DataGrid_none.Rows(chkIndex).Cells("ordprice_r").Value = New_r_price
+                DataGrid_none.Rows(chkIndex).Cells("ordqty_r").Value = New_r_QTY
+                RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "AddRemove", New_r_QTY, New_r_price, Nothing, Nothing)
+            Else
+                AddNewNone(idx, DataGrid_bill.Rows(idx).Cells("ordqty_l").Value, DataGrid_bill.Rows(idx).Cells("ordprice_l").Value)
+                RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "Remove", Nothing, Nothing, Nothing, Nothing)
+            End If
             DataGrid_bill.Rows.RemoveAt(idx) 'ลบรายการฝั่งถูกย้าย
         ElseIf chkIndex <> -1 Then
             ' The unit price is the left total divided by the left quantity. Example: left 300 for
@@ -223,8 +231,16 @@ Partial Public Class Order_Bill_dev800
         If all Or DataGrid_none.Rows(idx).Cells("fodsusales_r").Value = "Y" Or (DataGrid_none.Rows(idx).Cells("ordqty_r").Value = 1 And chkIndex = -1) Then 'ถ้ากดย้ายทั้งหมด
             ' This must run before RemoveAt, because AddNewBill and the ordid passed to
             ' RemoveFrom_R both read the row at idx.
-            AddNewBill(idx, DataGrid_none.Rows(idx).Cells("ordqty_r").Value, DataGrid_none.Rows(idx).Cells("ordprice_r").Value)
-            RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "Remove", Nothing, Nothing, Nothing, Nothing)
+            If chkIndex <> -1 Then
+                Dim New_l_price As Decimal = DataGrid_bill.Rows(chkIndex).Cells("ordprice_l").Value + DataGrid_none.Rows(idx).Cells("ordprice_r").Value
+                Dim New_l_QTY As Integer = DataGrid_bill.Rows(chkIndex).Cells("ordqty_l").Value + DataGrid_none.Rows(idx).Cells("ordqty_r").Value
+                DataGrid_bill.Rows(chkIndex).Cells("ordprice_l").Value = New_l_price
+                DataGrid_bill.Rows(chkIndex).Cells("ordqty_l").Value = New_l_QTY
+                RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "AddRemove", Nothing, Nothing, New_l_QTY, New_l_price)
+            Else
+                AddNewBill(idx, DataGrid_none.Rows(idx).Cells("ordqty_r").Value, DataGrid_none.Rows(idx).Cells("ordprice_r").Value)
+                RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "Remove", Nothing, Nothing, Nothing, Nothing)
+            End If
             DataGrid_none.Rows.RemoveAt(idx) 'ลบรายการฝั่งถูกย้าย
         ElseIf chkIndex <> -1 Then
             ' Example: right 300 for 3 and left 100 for 1 become left 200 for 2 and right 200 for
