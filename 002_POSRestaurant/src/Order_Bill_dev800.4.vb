@@ -69,11 +69,13 @@ Partial Public Class Order_Bill_dev800
         sumDiscount = Math.Ceiling(sumDiscount) + CDec(t_discash.Text)
         ' When the discounts exceed the total, the net goes back to the total and both the cash
         ' and percent discounts are cleared.
-        If sumDiscount > CDec(t_total.Text) Then
+        If sumDiscount > CDec(t_total.Text) AndAlso flag_free <> "Y" Then
             MsgBox("ส่วนลดเงินสด+ส่วนลดเปอร์เซ็นต์ ที่ท่านระบุเกินราคาสินค้าจริง", MsgBoxStyle.OkOnly)
             t_net.Text = t_total.Text
             t_discash.Text = 0
             t_disper.Text = 0
+            TextBox1.Text = 0
+            TextBox2.Text = 0
         Else
             If flag_free = "Y" Then
                 t_net.Text = "0"
@@ -164,9 +166,10 @@ Partial Public Class Order_Bill_dev800
     Private Sub bt_Bill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_Bill.Click
         ' SumAmount runs first because the checks below read t_rtotal and t_rnet.
         SumAmount()
-        ' These amounts are whole numbers. VAT and service charge are floored, so 7% of 1,234.00
-        ' is 86.
-        Dim svAmount, vatAmount, netAmount, vatPercent As Integer
+        ' VAT and service charge are whole numbers, floored, so 7% of 1,234.00 is 86. The net
+        ' keeps its satang.
+        Dim svAmount, vatAmount, vatPercent As Integer
+        Dim netAmount As Decimal
         Dim billId As Integer
 
         ' "00.00" is zero in the "0,0.00" format, so a zero-total bill can close with nothing
@@ -175,7 +178,7 @@ Partial Public Class Order_Bill_dev800
             MessageBox.Show("ท่านยังไม่ระบุยอดเงินรับมา โปรดตรวจสอบ!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         ElseIf CDec(t_rnet.Text) < 0 Then
             MessageBox.Show("ยอดเงินรับมา ไม่พอชำระค่าสินค้า!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
-        ElseIf CDec(t_rcreditcash.Text) + CDec(t_rgif.Text) + CDec(dep_tbx1.Text) + CDec(debt_tbx1.Text) > CDec(t_total.Text) Then
+        ElseIf CDec(t_rcreditcash.Text) + CDec(t_rgif.Text) + CDec(dep_tbx1.Text) + CDec(debt_tbx1.Text) > CDec(t_net.Text) Then
             MessageBox.Show("กรุณากำหนดยอดเงินรับมา ไม่ให้เกิดยอดเงินสุทธิที่ต้องจ่าย เนื่องจากไม่มีเงินทอนสำหรับ บัตรเครดิต  , Voucher", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         Else
             netAmount = 0
@@ -189,18 +192,17 @@ Partial Public Class Order_Bill_dev800
                     If ShareValue.Vat_Type = "E" AndAlso ShareValue.show_invoice = "Y" Then
                         vatAmount = Math.Floor(IIf(ShareValue.Vat_cal = "D", t_net.Text, t_total.Text) * ShareValue.Vat_Percent / 100)
                         svAmount = Math.Floor(IIf(ShareValue.SV_cal = "D", t_net.Text, t_total.Text) * ShareValue.SV_Percent / 100)
-                        ' CInt rounds halves to even, so a net of 100.50 stores 100.
-                        netAmount = CInt(CDbl(t_net.Text) + vatAmount + svAmount)
+                        netAmount = CDec(t_net.Text) + vatAmount + svAmount
                     Else
                         svAmount = Math.Floor(IIf(ShareValue.SV_cal = "D", t_net.Text, t_total.Text) * ShareValue.SV_Percent / 100)
-                        netAmount = CInt(CDbl(t_net.Text) + svAmount)
+                        netAmount = CDec(t_net.Text) + svAmount
                     End If
                 Else
                     If ShareValue.Vat_Type = "E" AndAlso ShareValue.show_invoice = "Y" Then
                         vatAmount = Math.Floor(IIf(ShareValue.Vat_cal = "D", t_net.Text, t_total.Text) * ShareValue.Vat_Percent / 100)
-                        netAmount = CInt(CDbl(t_net.Text) + vatAmount)
+                        netAmount = CDec(t_net.Text) + vatAmount
                     Else
-                        netAmount = CInt(t_net.Text)
+                        netAmount = CDec(t_net.Text)
                     End If
                 End If
             Else
