@@ -43,10 +43,10 @@ Partial Public Class Order_Bill_dev800
             For i = 0 To tbx.Rows.Count - 1
                 If i = 0 Then
                     ' Each key is ID, child table and child lot, with the lot left off when it is
-                    ' 0. For example, ID 5, table "T1" and lot 0 give '5T1'.
-                    valueinclude = QuoteText(tbx.Rows(i)("ID") & tbx.Rows(i)("tableno_child") & IIf((tbx.Rows(i)("tablelot_child") = 0), "", tbx.Rows(i)("tablelot_child")))
+                    ' 0. For example, ID 5, table "T1" and lot 0 give '5T1', and lot 2 gives '5T1_2'.
+                    valueinclude = QuoteText(tbx.Rows(i)("ID") & tbx.Rows(i)("tableno_child") & IIf((tbx.Rows(i)("tablelot_child") = 0), "", "_" & tbx.Rows(i)("tablelot_child")))
                 Else
-                    valueinclude = valueinclude & "," & QuoteText(tbx.Rows(i)("ID") & tbx.Rows(i)("tableno_child") & IIf((tbx.Rows(i)("tablelot_child") = 0), "", tbx.Rows(i)("tablelot_child")))
+                    valueinclude = valueinclude & "," & QuoteText(tbx.Rows(i)("ID") & tbx.Rows(i)("tableno_child") & IIf((tbx.Rows(i)("tablelot_child") = 0), "", "_" & tbx.Rows(i)("tablelot_child")))
                 End If
             Next
         End If
@@ -100,6 +100,7 @@ Partial Public Class Order_Bill_dev800
     'แยกรายการอาหาร กรณีที่เปิดบิล 2 บิลในโต๊ะเดียวกัน---------------------------------------------------------
     Function SpiltOrder() As Boolean
         Dim AryOrder As New ArrayList
+        Dim kitrows As New ArrayList
         Dim idnew As Integer
         Dim index As Integer
         Dim i As Integer = 0
@@ -113,8 +114,12 @@ Partial Public Class Order_Bill_dev800
                 If ObjAcc.NewOrder_ByOLDid(idnew, tb_r.Rows(i)("ordid"), tb_r.Rows(i)("ordqty"), tb_r.Rows(i)("ordprice")) = False Then
                     Dim n As Integer
                     For n = 0 To AryOrder.Count - 1
+                        ObjAcc.ExecNonquery("delete from kitstat where kstordid = @p0", AryOrder(n))
                         ObjAcc.ExecNonquery("delete from ordtrans_sp where ordid = " & AryOrder(n))
                         ObjAcc.ExecNonquery("delete from ordtrans where ordid = " & AryOrder(n))
+                    Next
+                    For Each k As Integer In kitrows
+                        ObjAcc.ExecNonquery("Update kitstat  set  kstqty = kstqty + @p0 WHERE kstordid = @p1", tb_r.Rows(k)("ordqty"), tb_r.Rows(k)("ordid"))
                     Next
                     Return False
                 Else
@@ -127,6 +132,7 @@ Partial Public Class Order_Bill_dev800
                             ' both match.
                             Dim sbstr As String = "Update kitstat  set  kstqty = kstqty - " & tb_r.Rows(i)("ordqty") & " WHERE kstordid = " & tb_r.Rows(i)("ordid")
                             ObjAcc.ExecNonquery(sbstr)
+                            kitrows.Add(i)
                             Dim sBsql As String = "INSERT INTO kitstat ( kstordid, ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype,parent_id)  SELECT ordid, ordbillto, ordbillto_lotid,ordfood, ordfnamesp, ordprn,'ปกติ', " _
                                            & "ordqty, ordtype,ordid_parent " _
                                                & " FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid " _
@@ -221,7 +227,7 @@ Partial Public Class Order_Bill_dev800
             ' matching nothing.
             ObjAcc.ExecNonquery("Update ordtrans set Real_commission = " & Com & " , dis_percent = " & Disper & ", dis_member = " & Dismember & "  where ordstat in ('ส่ง','ครัว') and ordid = " & tb_l.Rows(i)("ordid"))
             ' Orders already 'จ่าย' keep their bill number, quantity and price.
-            ObjAcc.ExecNonquery("Update ordtrans set ordbill = " & nBill & " , ordqty = " & tb_l.Rows(i)("ordqty") & ", ordprice = " & tb_l.Rows(i)("ordprice") & " , ordstat = 'จ่าย' where ordstat <> 'จ่าย' and ordid = " & tb_l.Rows(i)("ordid"))
+            ObjAcc.ExecNonquery("Update ordtrans set ordbill = " & nBill & " , ordqty = " & tb_l.Rows(i)("ordqty") & ", ordprice = " & tb_l.Rows(i)("ordprice") & " , ordstat = 'จ่าย' where ordstat not in ('จ่าย','ครัว') and ordid = " & tb_l.Rows(i)("ordid"))
             ObjAcc.ExecNonquery("Update ordtrans set ordbill = " & nBill & " , ordqty = " & tb_l.Rows(i)("ordqty") & ", ordprice = " & tb_l.Rows(i)("ordprice") & " , ordstat = 'จ่าย' ,memo1 = 'สั่งเช็คบิลก่อนออกของ' where ordstat <> 'จ่าย' and ordid = " & tb_l.Rows(i)("ordid"))
         Next
         Return True
