@@ -83,7 +83,7 @@ Partial Public Class Order_dev
                         min = min + ShareValue.OrderPerPage
                     End While
                     min_ord = min
-                    max_ord = min + ShareValue.OrderPerPage
+                    max_ord = min + ShareValue.OrderPerPage - 1
                     GetDataOrder(min_ord, max_ord)
                 End If
 
@@ -298,10 +298,15 @@ Partial Public Class Order_dev
         Dim i, y, Left, Top As Integer
         Left = 3
         Top = 0
+        Dim old_fg(p_Gfood_dis.Controls.Count - 1) As Control
+        p_Gfood_dis.Controls.CopyTo(old_fg, 0)
         p_Gfood_dis.Controls.Clear()
+        For Each c As Control In old_fg
+            c.Dispose()
+        Next
         l_Gfood.Text = page_fg & "/" & CInt(Math.Ceiling(total_fg / ShareValue.MaxFoodgroup))
         If tb_fg_tmp.Rows.Count <= ShareValue.MaxFoodgroup / 2 Then
-            y = tb_fg_tmp.Rows.Count + (ShareValue.MaxFoodgroup / 2)
+            y = tb_fg_tmp.Rows.Count
 
         Else
             y = tb_fg_tmp.Rows.Count
@@ -350,7 +355,7 @@ Partial Public Class Order_dev
         page_fl = 0
         ClearOrder()
         GroupBox3.Text = "รายการอาหารประเภท " & button_fg_sp.Text
-        GroupBox3.Controls.Clear()
+        ClearFoodButtons()
         ' The check comes after the selection and the food panel are cleared. In a trial copy the
         ' panel is left empty and the dialog never opens.
         If ShareValue.Demo = "Y" Then
@@ -374,7 +379,7 @@ Partial Public Class Order_dev
             b_Lnext.Visible = True
         End If
         GroupBox3.Text = "รายการอาหารประเภท " & button_fg.Text
-        GroupBox3.Controls.Clear()
+        ClearFoodButtons()
         ' This group returns one row per distinct fodname (its lowest fodid), with the id column
         ' named fodids. It has no price, unit or printer columns.
         If button_fg.Text = "ตามราคา" Then
