@@ -216,6 +216,7 @@ Partial Public Class Order_dev
             End If
         ElseIf qty = 1 And res = "N" Then
             MoveOrder(oid, Table_List.tbname, Table_List.lotid, reason)
+            ObjAcc.manage_kit(oid, "update2", 0, Table_List.tbname, Table_List.lotid)
             Prapare_data.gendata(oid, IIf(Ticket_language = "T", "ย้ายโต๊ะ", "Move"), "ครัว", 0, IIf(Table_List.lotid <> 0, Table_List.tbname & "_" & Table_List.lotid, Table_List.tbname), "", 1, Ticket_language, oid)
 
 
@@ -285,10 +286,10 @@ Partial Public Class Order_dev
             If ObjAcc.MoveOrder(ordid, tbname, lot, reason) Then
                 BindOrder("Load", page_ord)
             Else
-
+                Throw New Exception("ย้ายรายการไม่สำเร็จ")
             End If
         Catch ex As Exception
-
+            Throw
         End Try
 
 
