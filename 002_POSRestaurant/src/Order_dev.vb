@@ -136,17 +136,18 @@ Partial Public Class Order_dev
 
             If dt_chill.Rows.Count > 0 Then
                 Me.Text = text_ord & "  - (รวมบิล) จ่ายให้โต๊ะ "
+                Dim hdr_len As Integer = Me.Text.Length
                 For i = 0 To dt_chill.Rows.Count - 1
                     If i = 0 Then
                         ' A child name already present in the title is skipped, so duplicate link
                         ' rows do not repeat it. The first name follows a space and later ones
                         ' follow a comma.
-                        If Me.Text.IndexOf(IIf(dt_chill.Rows(i).Item("tablelot_child") = 0, dt_chill.Rows(i).Item("tableno_child"), dt_chill.Rows(i).Item("tableno_child") & "_" & dt_chill.Rows(i).Item("tablelot_child"))) < 0 Then
+                        If ("," & Me.Text.Substring(hdr_len).Trim() & ",").IndexOf("," & IIf(dt_chill.Rows(i).Item("tablelot_child") = 0, dt_chill.Rows(i).Item("tableno_child"), dt_chill.Rows(i).Item("tableno_child") & "_" & dt_chill.Rows(i).Item("tablelot_child")) & ",") < 0 Then
                             Me.Text = Me.Text & " " & IIf(dt_chill.Rows(i).Item("tablelot_child") = 0, dt_chill.Rows(i).Item("tableno_child"), dt_chill.Rows(i).Item("tableno_child") & "_" & dt_chill.Rows(i).Item("tablelot_child"))
 
                         End If
                     Else
-                        If Me.Text.IndexOf(IIf(dt_chill.Rows(i).Item("tablelot_child") = 0, dt_chill.Rows(i).Item("tableno_child"), dt_chill.Rows(i).Item("tableno_child") & "_" & dt_chill.Rows(i).Item("tablelot_child"))) < 0 Then
+                        If ("," & Me.Text.Substring(hdr_len).Trim() & ",").IndexOf("," & IIf(dt_chill.Rows(i).Item("tablelot_child") = 0, dt_chill.Rows(i).Item("tableno_child"), dt_chill.Rows(i).Item("tableno_child") & "_" & dt_chill.Rows(i).Item("tablelot_child")) & ",") < 0 Then
                             Me.Text = Me.Text & "," & IIf(dt_chill.Rows(i).Item("tablelot_child") = 0, dt_chill.Rows(i).Item("tableno_child"), dt_chill.Rows(i).Item("tableno_child") & "_" & dt_chill.Rows(i).Item("tablelot_child"))
                         End If
                     End If
@@ -183,11 +184,11 @@ Partial Public Class Order_dev
                 For i = 0 To dt_chill.Rows.Count - 1
                     If i = 0 Then
                         ' Each key joins the IncludeBill ID, the child table name and the child
-                        ' lot, leaving the lot out when it is 0. For example, ID 7, table "B3" and
-                        ' lot 0 give '7B3'.
-                        str_join_bill = "'" & dt_chill.Rows(i).Item("ID") & dt_chill.Rows(i).Item("tableno_child") & IIf(dt_chill.Rows(i).Item("tablelot_child") = 0, "", dt_chill.Rows(i).Item("tablelot_child")) & "'"
+                        ' lot after an underscore, leaving the lot out when it is 0. For example,
+                        ' ID 7, table "B3" and lot 0 give '7B3'.
+                        str_join_bill = "'" & dt_chill.Rows(i).Item("ID") & dt_chill.Rows(i).Item("tableno_child") & IIf(dt_chill.Rows(i).Item("tablelot_child") = 0, "", "_" & dt_chill.Rows(i).Item("tablelot_child")) & "'"
                     Else
-                        str_join_bill = str_join_bill & ",'" & dt_chill.Rows(i).Item("ID") & dt_chill.Rows(i).Item("tableno_child") & IIf(dt_chill.Rows(i).Item("tablelot_child") = 0, "", dt_chill.Rows(i).Item("tablelot_child")) & "'"
+                        str_join_bill = str_join_bill & ",'" & dt_chill.Rows(i).Item("ID") & dt_chill.Rows(i).Item("tableno_child") & IIf(dt_chill.Rows(i).Item("tablelot_child") = 0, "", "_" & dt_chill.Rows(i).Item("tablelot_child")) & "'"
                     End If
                 Next
             End If
