@@ -144,15 +144,16 @@ Partial Public Class Order_frm
             dt2 = ObjAcc.GetDataTable(sqlo, "")
             If dt2.Rows.Count > 0 Then
                 Me.Text = tb_h & "  - (รวมบิล) จ่ายให้โต๊ะ "
+                Dim hdr_len As Integer = Me.Text.Length
                 For i As Integer = 0 To dt2.Rows.Count - 1
                     ' The first child is added after a space and later ones after commas. The
                     ' IndexOf check keeps a name already in the caption from being added again.
                     If i = 0 Then
-                        If Me.Text.IndexOf(IIf(dt2.Rows(i).Item("tablelot_child") = 0, dt2.Rows(i).Item("tableno_child"), dt2.Rows(i).Item("tableno_child") & "_" & dt2.Rows(i).Item("tablelot_child"))) < 0 Then
+                        If ("," & Me.Text.Substring(hdr_len).Trim() & ",").IndexOf("," & IIf(dt2.Rows(i).Item("tablelot_child") = 0, dt2.Rows(i).Item("tableno_child"), dt2.Rows(i).Item("tableno_child") & "_" & dt2.Rows(i).Item("tablelot_child")) & ",") < 0 Then
                             Me.Text = Me.Text & " " & IIf(dt2.Rows(i).Item("tablelot_child") = 0, dt2.Rows(i).Item("tableno_child"), dt2.Rows(i).Item("tableno_child") & "_" & dt2.Rows(i).Item("tablelot_child"))
                         End If
                     Else
-                        If Me.Text.IndexOf(IIf(dt2.Rows(i).Item("tablelot_child") = 0, dt2.Rows(i).Item("tableno_child"), dt2.Rows(i).Item("tableno_child") & "_" & dt2.Rows(i).Item("tablelot_child"))) < 0 Then
+                        If ("," & Me.Text.Substring(hdr_len).Trim() & ",").IndexOf("," & IIf(dt2.Rows(i).Item("tablelot_child") = 0, dt2.Rows(i).Item("tableno_child"), dt2.Rows(i).Item("tableno_child") & "_" & dt2.Rows(i).Item("tablelot_child")) & ",") < 0 Then
                             Me.Text = Me.Text & "," & IIf(dt2.Rows(i).Item("tablelot_child") = 0, dt2.Rows(i).Item("tableno_child"), dt2.Rows(i).Item("tableno_child") & "_" & dt2.Rows(i).Item("tablelot_child"))
                         End If
                     End If
@@ -183,11 +184,11 @@ Partial Public Class Order_frm
             If dt.Rows.Count > 0 Then
                 For i As Integer = 0 To dt.Rows.Count - 1
                     If i = 0 Then
-                        ' Builds the key as ID & child name & lot, with lot 0 adding nothing, e.g.
+                        ' Builds the key as ID & child name & "_" & lot, with lot 0 adding nothing, e.g.
                         ' ID 7 and child "B3" give '7B3'.
-                        clause_idbill = "'" & dt.Rows(i).Item("ID") & dt.Rows(i).Item("tableno_child") & IIf(dt.Rows(i).Item("tablelot_child") = 0, "", dt.Rows(i).Item("tablelot_child")) & "'"
+                        clause_idbill = "'" & dt.Rows(i).Item("ID") & dt.Rows(i).Item("tableno_child") & IIf(dt.Rows(i).Item("tablelot_child") = 0, "", "_" & dt.Rows(i).Item("tablelot_child")) & "'"
                     Else
-                        clause_idbill = clause_idbill & ",'" & dt.Rows(i).Item("ID") & dt.Rows(i).Item("tableno_child") & IIf(dt.Rows(i).Item("tablelot_child") = 0, "", dt.Rows(i).Item("tablelot_child")) & "'"
+                        clause_idbill = clause_idbill & ",'" & dt.Rows(i).Item("ID") & dt.Rows(i).Item("tableno_child") & IIf(dt.Rows(i).Item("tablelot_child") = 0, "", "_" & dt.Rows(i).Item("tablelot_child")) & "'"
                     End If
 
                 Next
