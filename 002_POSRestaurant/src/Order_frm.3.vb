@@ -80,14 +80,14 @@ Partial Public Class Order_frm
                 Else
                     ' Steps one page at a time from page 2 until cur_page is reached or the next
                     ' page start would pass the last row. For example, with 25 rows and 10 per
-                    ' page, cur_page 3 stops at 20, and GetDataOrder clamps the end of 30 to row
+                    ' page, cur_page 3 stops at 20, and GetDataOrder clamps the end of 29 to row
                     ' 24.
                     While DEFAULT_RECORD + ShareValue.OrderPerPage <= tb_ord.Rows.Count - 1
                         If vloop = cur_page Then Exit While
                         vloop += 1
                         DEFAULT_RECORD += ShareValue.OrderPerPage
                     End While
-                    min_ord = DEFAULT_RECORD : max_ord = DEFAULT_RECORD + ShareValue.OrderPerPage
+                    min_ord = DEFAULT_RECORD : max_ord = DEFAULT_RECORD + ShareValue.OrderPerPage - 1
                     GetDataOrder(min_ord, max_ord)
                 End If
 
@@ -317,6 +317,9 @@ Partial Public Class Order_frm
 
         Dim next_h As Integer = 0
 
+        For i As Integer = p_Gfood_dis.Controls.Count - 1 To 0 Step -1
+            p_Gfood_dis.Controls(i).Dispose()
+        Next
         p_Gfood_dis.Controls.Clear()
 
         ' Shows "page/total". For example, 23 groups at 10 per page shows "x/3". VB's "/" divides
@@ -324,7 +327,7 @@ Partial Public Class Order_frm
         l_Gfood.Text = page_fg & "/" & CInt(Math.Ceiling(total_fg / ShareValue.MaxFoodgroup))
 
         If tb_fg_tmp.Rows.Count <= ShareValue.MaxFoodgroup / 2 Then
-            count = tb_fg_tmp.Rows.Count + ShareValue.MaxFoodgroup / 2
+            count = tb_fg_tmp.Rows.Count
         Else
             count = tb_fg_tmp.Rows.Count
         End If
@@ -390,7 +393,7 @@ Partial Public Class Order_frm
             If order_empid = 0 Then Exit Sub
             ClearOrder()
             GroupBox3.Text = "รายการอาหารประเภท " & button_fg_sp.Text
-            GroupBox3.Controls.Clear()
+            ClearFoodButtons()
             ' In demo mode off-menu entry is refused, but the order view has already been cleared.
             If ShareValue.Demo = "Y" Then
                 MsgBox("เวอร์ชั่นทดลองไม่อนุญาตให้ใช้งานฟังก์ชั่นอาหารนอกเมนู")
@@ -400,7 +403,7 @@ Partial Public Class Order_frm
         Else
             ClearOrder()
             GroupBox3.Text = "รายการอาหารประเภท " & button_fg_sp.Text
-            GroupBox3.Controls.Clear()
+            ClearFoodButtons()
             If ShareValue.Demo = "Y" Then
                 MsgBox("เวอร์ชั่นทดลองไม่อนุญาตให้ใช้งานฟังก์ชั่นอาหารนอกเมนู")
             Else
