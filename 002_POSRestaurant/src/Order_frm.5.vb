@@ -24,6 +24,18 @@ Partial Public Class Order_frm
 
         Try
 
+            Do While GroupBox7.Controls.Count > 0
+                Dim old_ctl As Control = GroupBox7.Controls(0)
+                Dim old_font As Font = old_ctl.Font
+                Dim old_btn As Button = TryCast(old_ctl, Button)
+                Dim old_img As System.Drawing.Image = Nothing
+                If old_btn IsNot Nothing Then old_img = old_btn.Image
+                Dim is_own_font As Boolean = old_font IsNot GroupBox7.Font
+                GroupBox7.Controls.RemoveAt(0)
+                old_ctl.Dispose()
+                If old_img IsNot Nothing Then old_img.Dispose()
+                If is_own_font Then old_font.Dispose()
+            Loop
             GroupBox7.Controls.Clear()
 
             If Type = "Load" Then
@@ -41,7 +53,7 @@ Partial Public Class Order_frm
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
 
         End Try
 
@@ -250,7 +262,7 @@ Partial Public Class Order_frm
 
                 Dim Sp_qty As Object = IIf(spj Is Nothing, 0, spj)
                 If tmp_fd.Rows(0).Item("fodsusales") = "Y" Then
-                    total_price = CInt(((qty * CDec(tmp_fd.Rows(0).Item("fodprice"))) / CDec(tmp_fd.Rows(0).Item("fodunit"))) + spj)
+                    total_price = ((qty * CDec(tmp_fd.Rows(0).Item("fodprice"))) / CDec(tmp_fd.Rows(0).Item("fodunit"))) + spj
                     ObjAcc.ExecNonquery("Update ordtrans set ordqty = " & qty & ", ordprice = " & total_price & " where ordid = " & oid)
                 Else
 
