@@ -179,6 +179,7 @@ Partial Public Class Order_frm
                 Else
                     If qty = 1 And k_status = "N" Then
                         Call MoveOrder(ordid, Table_List.tbname, Table_List.lotid, reason)
+                        ObjAcc.manage_kit(ordid, "update2", 0, Table_List.tbname, Table_List.lotid)
                         Prapare_data.gendata(ordid, IIf(Ticket_language = "T", "ย้ายโต๊ะ", "Move"), "ครัว", 0, IIf(Table_List.lotid <> 0, Table_List.tbname & "_" & Table_List.lotid, Table_List.tbname), "", 1, Ticket_language, ordid)
 
                     End If
@@ -243,11 +244,11 @@ Partial Public Class Order_frm
             If ObjAcc.MoveOrder(ordid, tbname, lot, reason) Then
                 BindOrder("Load", page_ord)
             Else
-
+                Throw New Exception("ย้ายรายการไม่สำเร็จ")
             End If
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
