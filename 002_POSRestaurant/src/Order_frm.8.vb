@@ -208,7 +208,7 @@ Partial Public Class Order_frm
                         If ShareValue.screenWidth >= 1280 AndAlso ShareValue.screenHeight > 800 Then
                             Casheir.tb_name = t_name
                             Casheir.lot = lotid
-                            Casheir.empid = ShareValue.UserDetail(0)
+                            Casheir.empid = LogInauthen.UserAuthen(0)
                             Casheir.Show()
                             Me.Close()
                             If Casheir.FlagClose = True Then
@@ -218,7 +218,7 @@ Partial Public Class Order_frm
                         ElseIf ShareValue.screenWidth = 1280 AndAlso ShareValue.screenHeight = 800 Then
                             Casheir800.tb_name = t_name
                             Casheir800.lot = lotid
-                            Casheir800.empid = ShareValue.UserDetail(0)
+                            Casheir800.empid = LogInauthen.UserAuthen(0)
                             Casheir800.Show()
                             Me.Close()
                             If Casheir800.FlagClose = True Then
@@ -228,7 +228,7 @@ Partial Public Class Order_frm
                         ElseIf ShareValue.screenWidth < 1024 OrElse ShareValue.screenHeight <= 800 Then
                             Casheir1.tb_name = t_name
                             Casheir1.lot = lotid
-                            Casheir1.empid = ShareValue.UserDetail(0)
+                            Casheir1.empid = LogInauthen.UserAuthen(0)
                             Casheir1.Show()
                             Me.Close()
                             If Casheir1.FlagClose = True Then
@@ -238,7 +238,7 @@ Partial Public Class Order_frm
                         Else
                             Casheir.tb_name = t_name
                             Casheir.lot = lotid
-                            Casheir.empid = ShareValue.UserDetail(0)
+                            Casheir.empid = LogInauthen.UserAuthen(0)
                             Casheir.Show()
                             Me.Close()
                             If Casheir.FlagClose = True Then
