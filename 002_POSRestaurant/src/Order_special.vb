@@ -124,7 +124,7 @@ Public Class Order_special
         l_Gfood.Text = "1/1"
         max_fg = 0
         min_fg = 0
-        GroupBox1.Controls.Clear()
+        ClearSP()
         TextBox1.Text = ""
         TextBox1_eng.Text = ""
         TextBox2.Text = "0"
@@ -181,13 +181,14 @@ Public Class Order_special
                 End If
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
     Sub CreateSP()
         Dim X As Integer = 17 'left start
         Dim Y As Integer = 17 'top start
-        GroupBox1.Controls.Clear()
+        ClearSP()
         ' The page count is the total rounded up. For example, 25 options with MaxSP 10 gives 3
         ' pages.
         l_Gfood.Text = page_fg & "/" & CInt(Math.Ceiling(total_fg / ShareValue.MaxSP))
@@ -221,9 +222,11 @@ Public Class Order_special
                 End If
                 b.TextAlign = ContentAlignment.BottomCenter
                 b.Font = fon2
+                fon1.Dispose()
             Else
                 b.TextAlign = ContentAlignment.MiddleCenter
                 b.Font = fon1
+                fon2.Dispose()
             End If
 
             ' After every PerPageSP buttons, the next button starts a new row at the left. Buttons
@@ -337,6 +340,18 @@ Public Class Order_special
         Me.Close()
     End Sub
 
+    Private Sub ClearSP()
+        For i As Integer = GroupBox1.Controls.Count - 1 To 0 Step -1
+            Dim c As Control = GroupBox1.Controls(i)
+            If TypeOf c Is Button AndAlso c.Name.StartsWith("bg") Then
+                If c.BackgroundImage IsNot Nothing Then c.BackgroundImage.Dispose()
+                c.Font.Dispose()
+                c.Dispose()
+            End If
+        Next
+        GroupBox1.Controls.Clear()
+    End Sub
+
     Sub SetProperties(ByVal b As Button)
         b.BackColor = Color.FromArgb(230, 255, 220)
         b.ForeColor = Color.Black
@@ -389,7 +404,7 @@ Public Class Order_special
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         page_fg = 0
-        GroupBox1.Controls.Clear()
+        ClearSP()
         TextBox1.Text = ""
         TextBox1_eng.Text = ""
         TextBox2.Text = "0"
