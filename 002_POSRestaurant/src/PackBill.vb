@@ -39,9 +39,10 @@ Public Class PackBill
                                  "values('" & dt.Rows(0).Item("tableno_parent") & "'," & dt.Rows(0).Item("tablelot_parent") & _
                                 ",'" & Order_frm.t_name & "'," & Order_frm.lotid & ",'A')"
                         If ObjAcc.ExecNonquery(sqlchk) = True Then
-                            Dim sql1 = "select isnull(max(ID),0) from IncludeBill  "
+                            Dim sql1 = "select isnull(max(ID),0) from IncludeBill  " & _
+                                       " where tableno_child = @p0 and tablelot_child = @p1 and status ='A'"
                             Dim IncludeID As Integer = 0
-                            IncludeID = ObjAcc.ExecScalar(sql1)
+                            IncludeID = ObjAcc.ExecScalar(sql1, Order_frm.t_name, Order_frm.lotid)
 
                             Dim sqlBilltrans As String = "update ordtrans set packbill_id = " & IncludeID & _
                                         " where ordbillto = '" & Order_frm.t_name & "'" & _
@@ -69,9 +70,10 @@ Public Class PackBill
                     If ObjAcc.ExecNonquery(sqlchk) = True Then
                         'ตรงนี้ต้อง Update Packbill_id เป็น Idc ที่ได้บันทึกลงตาราง PackBill Control ไปแล้ว เพื่อใช้ในการอ้างแยกถึงบิล
                         'ที่ดำเนินการผิดพลาดไม่สามารถตัดบิลได้ให้ ทำการล้างบิลที่ แสดงเลขที่บิลเป็น 'บิล' ออกไปด้วย
-                        Dim sql1 = "select isnull(max(ID),0) from IncludeBill  "
+                        Dim sql1 = "select isnull(max(ID),0) from IncludeBill  " & _
+                                   " where tableno_child = @p0 and tablelot_child = @p1 and status ='A'"
                         Dim IncludeID As Integer = 0
-                        IncludeID = ObjAcc.ExecScalar(sql1)
+                        IncludeID = ObjAcc.ExecScalar(sql1, Order_frm.t_name, Order_frm.lotid)
 
                         Dim sqlBilltrans As String = "update ordtrans set packbill_id = " & IncludeID & _
                                                 " where ordbillto = '" & Order_frm.t_name & "'" & _

@@ -25,5 +25,27 @@ Partial Public Class ManageCon
             Return False
         End Try
     End Function
+
+    ''' <summary>
+    ''' Same as ExecScalar(str), with the values sent as parameters @p0, @p1, ... as in
+    ''' ExecNonquery above. No row or a NULL gives "0"; a failure shows a box and gives "0".
+    ''' </summary>
+    Public Function ExecScalar(ByVal str As String, ByVal ParamArray values() As Object) As String
+        Try
+            Call OpenSQL()
+            Dim cmd As New SqlCommand(str, Conn)
+            For n As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & n, If(values(n), ""))
+            Next
+            Dim scalar As Object = cmd.ExecuteScalar()
+            cmd.Dispose()
+            Call CloseSQL()
+            Return If(scalar Is Nothing OrElse IsDBNull(scalar), "0", CStr(scalar))
+        Catch ex As System.Exception
+            MsgBox(ex.Message)
+            Call CloseSQL()
+            Return "0"
+        End Try
+    End Function
 End Class
 End Namespace
