@@ -170,9 +170,9 @@ Partial Public Class Prepare_datatoprint
                     If ObjGen.CheckNull(dt.Rows(0)("SumOfbilbeforetotal"), "") <> "" And _
                                         ObjGen.CheckNull(dt.Rows(0)("SumOfbilbeforetotal"), "") <> "0" Then
 
-                        ' VAT here is Vat_Percent of the gross. For example, a gross of 10,000 at
-                        ' 7 gives 700.00.
-                        temp_str = temp_str & Format(CDbl(dt.Rows(0)("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / 100, "#,###.00") & ";"
+                        ' VAT here is the share Vat_Percent / (100 + Vat_Percent) of the gross. For
+                        ' example, a gross of 10,700 at 7 gives 700.00.
+                        temp_str = temp_str & Format(CDbl(dt.Rows(0)("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / (100 + CDbl(ShareValue.Vat_Percent)), "#,###.00") & ";"
                     Else
                         temp_str = temp_str & "0.00;"
                     End If
@@ -340,7 +340,7 @@ Partial Public Class Prepare_datatoprint
                 report_arraylist.Add(temp_str)
                 temp_str = ""
                 ' Under inclusive VAT, net sales is the gross less the VAT worked out above:
-                ' 10,000 at 7 gives 9,300.00. If Vat_Percent is 0 or below, no net sales row is
+                ' 10,700 at 7 gives 10,000.00. If Vat_Percent is 0 or below, no net sales row is
                 ' printed at all. Other VAT types print the gross unchanged.
                 If ShareValue.Vat_Type = "I" Then
 
@@ -351,7 +351,7 @@ Partial Public Class Prepare_datatoprint
                         If ObjGen.CheckNull(dt.Rows(0)("SumOfbilbeforetotal"), "") <> "" And _
                                                 ObjGen.CheckNull(dt.Rows(0)("SumOfbilbeforetotal"), "") <> "0" Then
 
-                            temp_str = temp_str & Format(CDbl(dt.Rows(0)("SumOfbilbeforetotal")) - CDbl(dt.Rows(0)("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / 100, "#,###.00") & ";"
+                            temp_str = temp_str & Format(CDbl(dt.Rows(0)("SumOfbilbeforetotal")) - CDbl(dt.Rows(0)("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / (100 + CDbl(ShareValue.Vat_Percent)), "#,###.00") & ";"
                         Else
                             temp_str = temp_str & "0.00;"
                         End If
