@@ -19,7 +19,7 @@ Namespace Prepare_data
             Dim sql As String
             Dim sql_isfree As String
             Dim sql_isnotfree As String
-            Dim money_right As Integer
+            Dim money_right As Double
             Dim datarow As Integer
             Dim count_mon As Integer = 0
             Dim count_bill As String
@@ -106,14 +106,14 @@ Namespace Prepare_data
                     End If
 
                     ' With inclusive VAT, the VAT line is computed from the gross, not read from
-                    ' the bills. For example, 10,700 × 7 / 100 = 749.00.
+                    ' the bills. For example, 10,700 × 7 / 107 = 700.00.
                     If ShareValue.Vat_Type = "I" Then
                         data += "1;"
                         data += "ภาษีมูลค่าเพิ่ม;"
                         If ObjGen.CheckNull(dt.Rows(0).Item("SumOfbilbeforetotal"), "") = "" OrElse ObjGen.CheckNull(dt.Rows(0).Item("SumOfbilbeforetotal"), "") = "0" Then
                             data += "0.00" + ";"
                         Else
-                            data = data + Format(CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / 100, "#,###.00") + ";"
+                            data = data + Format(CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / (100 + CDbl(ShareValue.Vat_Percent)), "#,###.00") + ";"
 
                         End If
 
@@ -262,8 +262,8 @@ Namespace Prepare_data
                     report_arraylist.Add(data)
                     data = ""
 
-                    ' With inclusive VAT, net sales is the gross less that same percentage, for
-                    ' example 10,700 − 749 = 9,951.00. When Vat_Percent is 0, no net-sales line is
+                    ' With inclusive VAT, net sales is the gross less that same VAT amount, for
+                    ' example 10,700 − 700 = 10,000.00. When Vat_Percent is 0, no net-sales line is
                     ' printed at all.
                     If ShareValue.Vat_Type = "I" Then
                         If ShareValue.Vat_Percent > 0 Then
@@ -272,7 +272,7 @@ Namespace Prepare_data
                             If ObjGen.CheckNull(dt.Rows(0).Item("SumOfbilbeforetotal"), "") = "" OrElse ObjGen.CheckNull(dt.Rows(0).Item("SumOfbilbeforetotal"), "") = "0" Then
                                 data += "0.00" + ";"
                             Else
-                                data = data + Format(CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) - (CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / 100), "#,###.00") + ";"
+                                data = data + Format(CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) - (CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / (100 + CDbl(ShareValue.Vat_Percent))), "#,###.00") + ";"
                             End If
 
                             data += "บาท;"
