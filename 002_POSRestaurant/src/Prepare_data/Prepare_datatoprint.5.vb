@@ -151,7 +151,7 @@ Namespace Prepare_data
                     ' Rows are sorted by ordcancreason so each reason heading appears once.
                     ' Because ordcancreason starts as "", leading rows with an empty reason get no
                     ' heading.
-                    If ordcancreason <> tb.Rows(i)("ordcancreason") Then
+                    If ordcancreason <> ObjGen.CheckNull(tb.Rows(i)("ordcancreason"), "") Then
 
                         ' This blank separator is skipped before the first reason heading.
                         If ordcancreason <> "" Then
@@ -181,7 +181,7 @@ Namespace Prepare_data
                         report_arraylist.Add(msglist)
                         msglist = ""
 
-                        ordcancreason = tb.Rows(i)("ordcancreason")
+                        ordcancreason = ObjGen.CheckNull(tb.Rows(i)("ordcancreason"), "")
 
                     End If
 
