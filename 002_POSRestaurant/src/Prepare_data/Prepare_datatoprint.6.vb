@@ -114,12 +114,12 @@ Partial Public Class Prepare_datatoprint
                 End If
 
                 ' For inclusive VAT the tax is worked out from the summed total rather than read
-                ' from Vat_Value. Example: 10,700 at Vat_Percent 7 gives 749.00.
+                ' from Vat_Value. Example: 10,700 at Vat_Percent 7 gives 700.00.
                 If Vat_Type = "I" Then
                     print_Str = print_Str & "1;"
                     print_Str = print_Str & "ภาษีมูลค่าเพิ่ม;"
                     If ObjGen.CheckNull(returndbtable1.Rows(0)("SumOfbilbeforetotal"), "") <> "" AndAlso ObjGen.CheckNull(returndbtable1.Rows(0)("SumOfbilbeforetotal"), "") <> "0" Then
-                        print_Str = print_Str & Format(((CDbl(returndbtable1.Rows(0)("SumOfbilbeforetotal")) * Vat_Percent) / 100), "#,###.00") & ";"
+                        print_Str = print_Str & Format(((CDbl(returndbtable1.Rows(0)("SumOfbilbeforetotal")) * Vat_Percent) / (100 + Vat_Percent)), "#,###.00") & ";"
                     Else
                         print_Str = print_Str & "0.00" & ";"
                     End If
@@ -245,7 +245,7 @@ Partial Public Class Prepare_datatoprint
                 print_Str = ""
 
 
-                ' Net sales is the same sum minus that computed tax, so 10,700 becomes 9,951.00.
+                ' Net sales is the same sum minus that computed tax, so 10,700 becomes 10,000.00.
                 ' With Vat_Percent 0 no net sales line is printed at all. Any other Vat_Type
                 ' prints the sum unchanged.
                 If Vat_Type = "I" Then
@@ -254,7 +254,7 @@ Partial Public Class Prepare_datatoprint
                         print_Str = print_Str & "ยอดขายสุทธิ;"
 
                         If ObjGen.CheckNull(returndbtable1.Rows(0)("SumOfbilbeforetotal"), "") <> "" AndAlso ObjGen.CheckNull(returndbtable1.Rows(0)("SumOfbilbeforetotal"), "") <> "0" Then
-                            print_Str = print_Str & Format((CDbl(returndbtable1.Rows(0)("SumOfbilbeforetotal")) - ((CDbl(returndbtable1.Rows(0)("SumOfbilbeforetotal")) * Vat_Percent) / 100)), "#,###.00") & ";"
+                            print_Str = print_Str & Format((CDbl(returndbtable1.Rows(0)("SumOfbilbeforetotal")) - ((CDbl(returndbtable1.Rows(0)("SumOfbilbeforetotal")) * Vat_Percent) / (100 + Vat_Percent))), "#,###.00") & ";"
                         Else
                             print_Str = print_Str & "0.00" & ";"
                         End If
