@@ -110,16 +110,16 @@ Namespace Prepare_data
                             tmp = ""
                         End If
 
-                        ' With inclusive VAT, the VAT is taken as Vat_Percent of
-                        ' SumOfbilbeforetotal rather than read from Vat_Value. For example, 10,700
-                        ' at 7 gives 749.00.
+                        ' With inclusive VAT, the VAT is taken as the Vat_Percent share of the
+                        ' VAT-inclusive SumOfbilbeforetotal rather than read from Vat_Value. For
+                        ' example, 10,700 at 7 gives 700.00.
                         If ShareValue.Vat_Type = "I" Then
                             tmp = tmp & "1;"
                             tmp = tmp & "ภาษีมูลค่าเพิ่ม;"
                             If ObjGen.CheckNull(tbrep.Rows(j)("SumOfbilbeforetotal"), "") = "" OrElse ObjGen.CheckNull(tbrep.Rows(j)("SumOfbilbeforetotal"), "") = "0" Then
                                 tmp = tmp & "0.00;"
                             Else
-                                tmp = tmp & Format(CDbl(tbrep.Rows(j)("SumOfbilbeforetotal")) * ShareValue.Vat_Percent / 100, "#,###.00") & ";"
+                                tmp = tmp & Format(CDbl(tbrep.Rows(j)("SumOfbilbeforetotal")) * ShareValue.Vat_Percent / (100 + ShareValue.Vat_Percent), "#,###.00") & ";"
                             End If
                             tmp = tmp & "บาท;"
                             report_arraylist.Add(tmp)
@@ -228,7 +228,7 @@ Namespace Prepare_data
                         tmp = ""
 
                         ' With inclusive VAT, net sales is the gross less the VAT worked out as
-                        ' above, so 10,700 at 7 gives 9,951.00. When Vat_Percent is 0, no net
+                        ' above, so 10,700 at 7 gives 10,000.00. When Vat_Percent is 0, no net
                         ' sales line is written at all.
                         If ShareValue.Vat_Type = "I" Then
                             If ShareValue.Vat_Percent > 0 Then
@@ -237,7 +237,7 @@ Namespace Prepare_data
                                 If ObjGen.CheckNull(tbrep.Rows(j)("SumOfbilbeforetotal"), "") = "" OrElse ObjGen.CheckNull(tbrep.Rows(j)("SumOfbilbeforetotal"), "") = "0" Then
                                     tmp = tmp & "0.00;"
                                 Else
-                                    tmp = tmp & Format(CDbl(tbrep.Rows(j)("SumOfbilbeforetotal")) - CDbl(tbrep.Rows(j)("SumOfbilbeforetotal")) * ShareValue.Vat_Percent / 100, "#,###.00") & ";"
+                                    tmp = tmp & Format(CDbl(tbrep.Rows(j)("SumOfbilbeforetotal")) - CDbl(tbrep.Rows(j)("SumOfbilbeforetotal")) * ShareValue.Vat_Percent / (100 + ShareValue.Vat_Percent), "#,###.00") & ";"
                                 End If
                                 tmp = tmp & "บาท;"
                                 report_arraylist.Add(tmp)
