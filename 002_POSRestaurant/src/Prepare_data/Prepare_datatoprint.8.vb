@@ -11,7 +11,8 @@ Partial Public Class Prepare_datatoprint
     Public Function genreport_year_bymonth(ByVal fdate As String, ByVal tdate As String, Optional ByVal viewreport As String = "", Optional ByVal rpt As String = "") As Boolean
         Dim strSQL, strtbname, strPrinter, tmp, subtemp As String
         Dim printerid As Integer
-        Dim rows, month_n, number, i As Integer
+        Dim rows, month_n, i As Integer
+        Dim number As Double
         Dim show_cst As Boolean
         Dim dt2, dt1 As DataTable
         strPrinter = ""
@@ -108,9 +109,9 @@ Partial Public Class Prepare_datatoprint
                         subtemp = subtemp & "1;"
                         subtemp = subtemp & "ภาษีมูลค่าเพิ่ม;"
                         If ObjGen.CheckNull(dt1.Rows(month_n)("SumOfbilbeforetotal"), "") <> "" AndAlso ObjGen.CheckNull(dt1.Rows(month_n)("SumOfbilbeforetotal"), "") <> "0" Then
-                            ' Inclusive tax is taken as a plain percentage of the summed amount:
-                            ' 10,700 × 7 / 100 gives 749.00.
-                            subtemp = subtemp & Format(CDbl(dt1.Rows(month_n)("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / 100, "#,###.00") & ";"
+                            ' Inclusive tax is the share Vat_Percent / (100 + Vat_Percent) of the
+                            ' summed amount: 10,700 × 7 / 107 gives 700.00.
+                            subtemp = subtemp & Format(CDbl(dt1.Rows(month_n)("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / (100 + CDbl(ShareValue.Vat_Percent)), "#,###.00") & ";"
                         Else
                             subtemp = subtemp & "0.00;"
                         End If
@@ -220,9 +221,9 @@ Partial Public Class Prepare_datatoprint
                             subtemp = subtemp & "1;"
                             subtemp = subtemp & "ยอดขายสุทธิ;"
                             If ObjGen.CheckNull(dt1.Rows(month_n)("SumOfbilbeforetotal"), "") <> "" AndAlso ObjGen.CheckNull(dt1.Rows(month_n)("SumOfbilbeforetotal"), "") <> "0" Then
-                                ' Net sales subtract that same figure: 10,700 − 749 gives
-                                ' 9,951.00.
-                                subtemp = subtemp & Format(((CDbl(dt1.Rows(month_n)("SumOfbilbeforetotal")) - (CDbl(dt1.Rows(month_n)("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / 100))), "#,###.00") & ";"
+                                ' Net sales subtract that same figure: 10,700 − 700 gives
+                                ' 10,000.00.
+                                subtemp = subtemp & Format(((CDbl(dt1.Rows(month_n)("SumOfbilbeforetotal")) - (CDbl(dt1.Rows(month_n)("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / (100 + CDbl(ShareValue.Vat_Percent))))), "#,###.00") & ";"
                             Else
                                 subtemp = subtemp & "0.00;"
                             End If
