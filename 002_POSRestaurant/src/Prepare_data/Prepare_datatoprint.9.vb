@@ -99,14 +99,14 @@ Partial Public Class Prepare_datatoprint
                 End If
 
                 ' With VAT type I, VAT is not summed from the bills. It is derived from the gross
-                ' total, for example 10,700 × 7 / 100 = 749.00.
+                ' total, for example 10,700 × 7 / 107 = 700.00.
                 If ShareValue.Vat_Type = "I" Then
                     temp &= 1 & ";"
                     temp &= "ภาษีมูลค่าเพิ่ม;"
                     If ObjGen.CheckNull(dt.Rows(0).Item("SumOfbilbeforetotal"), "") = "" OrElse ObjGen.CheckNull(dt.Rows(0).Item("SumOfbilbeforetotal"), "") = "0" Then
                         temp &= "0.00;"
                     Else
-                        temp &= Format(CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / 100, "#,###.00") & ";"
+                        temp &= Format(CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / (100 + CDbl(ShareValue.Vat_Percent)), "#,###.00") & ";"
                     End If
                     temp &= "บาท;"
 
@@ -244,7 +244,7 @@ Partial Public Class Prepare_datatoprint
                 temp = ""
 
                 ' For type I, net sales is the gross total less the derived VAT, for example
-                ' 10,700 − 749 = 9,951.00. With a zero VAT percent, no net-sales row is added at
+                ' 10,700 − 700 = 10,000.00. With a zero VAT percent, no net-sales row is added at
                 ' all.
                 If ShareValue.Vat_Type = "I" Then
                     If CDbl(ShareValue.Vat_Percent) > 0 Then
@@ -253,7 +253,7 @@ Partial Public Class Prepare_datatoprint
                         If ObjGen.CheckNull(dt.Rows(0).Item("SumOfbilbeforetotal"), "") = "" OrElse ObjGen.CheckNull(dt.Rows(0).Item("SumOfbilbeforetotal"), "") = "0" Then
                             temp &= "0.00;"
                         Else
-                            temp &= Format(CDbl(CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) - (CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / 100)), "#,###.00") & ";"
+                            temp &= Format(CDbl(CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) - (CDbl(dt.Rows(0).Item("SumOfbilbeforetotal")) * CDbl(ShareValue.Vat_Percent) / (100 + CDbl(ShareValue.Vat_Percent)))), "#,###.00") & ";"
                         End If
                         temp &= "บาท;"
 
