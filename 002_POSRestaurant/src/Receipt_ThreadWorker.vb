@@ -106,10 +106,10 @@ Public Class Receipt_ThreadWorker
         If vat_type = "I" And vat_per <> 0 Then
             printdata = printdata & "3" & ";"
             printdata = printdata & IIf(v_shopname = "T", "ค่าอาหาร-เครื่องดื่ม", "Food-Beverage") & ";"
-            ' With VAT included, the VAT share is taken as a whole-baht floor of vat_per percent
-            ' of the bill, and the food line is the remainder. Example: 1070 at 7% gives
-            ' floor(74.9) = 74 VAT and 996 food.
-            printdata = printdata & Format((t_bilbeforetotal - Math.Floor((t_bilbeforetotal * vat_per) / 100)), "#,##0.00") & ";"
+            ' With VAT included, the VAT share is taken as a whole-baht floor of
+            ' vat_per/(100+vat_per) of the bill, and the food line is the remainder. Example: 1070
+            ' at 7% gives floor(70) = 70 VAT and 1000 food.
+            printdata = printdata & Format((t_bilbeforetotal - Math.Floor((t_bilbeforetotal * vat_per) / (100 + vat_per))), "#,##0.00") & ";"
             printdata = printdata & IIf(v_shopname = "T", "บาท", "฿") & ";"
 
             receipt_arraylist.Add(printdata)
@@ -117,7 +117,7 @@ Public Class Receipt_ThreadWorker
 
             printdata = printdata & "3" & ";"
             printdata = printdata & IIf(v_shopname = "T", "ภาษีมูลค่าเพิ่ม", "Vat Included") & ";"
-            printdata = printdata & Format((Math.Floor((t_bilbeforetotal * vat_per) / 100)), "#,##0.00") & ";"
+            printdata = printdata & Format((Math.Floor((t_bilbeforetotal * vat_per) / (100 + vat_per))), "#,##0.00") & ";"
             printdata = printdata & IIf(v_shopname = "T", "บาท", "฿") & ";"
 
             receipt_arraylist.Add(printdata)
