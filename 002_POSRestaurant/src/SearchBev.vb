@@ -71,8 +71,8 @@ Public Class SearchBev
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click               'กรณีเลือก and หรือ
         Dim subsql, subsql_Or, subsql_And, subsql_Not, subsql_All As String
         Dim gropid As String
-        ' An empty gropid stands for every category. Only the no-operator branch drops the fodgrp
-        ' filter for it.
+        ' An empty gropid stands for every category. The 'and' and no-operator branches drop the
+        ' fodgrp filter for it.
         If foodgroup_tbx.Text = "ทุกหมวด" Then
             gropid = ""
         Else
@@ -95,7 +95,7 @@ Public Class SearchBev
         If op_tbx.Text = "และ" Then
             subsql_And = "SELECT fodcdate,fodname,fodgrp,fodcat,fodprice,fodset,fdiscount,fodprom,fodsusales,outofstock, printername, fodmemo1, fodmemo2, fodmemo3, diagram, fodid ,fod_image,flag_hide,grpid,fodname_eng FROM fodmast left JOIN printmast ON fodmast.fodprinter =printmast.printerid" & _
 " where (fodname like '%" & Replace(Foodname_tbx.Text, "'", "''") & "%' or fodname_eng like '%" & Replace(Foodname_tbx.Text, "'", "''") & "%') " & _
-" and fodgrp = '" & gropid & "'"
+IIf(gropid <> "" And foodgroup_tbx.Text <> "ไม่ระบุ", " and fodgrp = '" & gropid & "'", "")
             dt8 = objSQL.GetDataTable(subsql_And, "tb1")
             If Not dt8 Is Nothing Then dvgFood.DataSource = dt8
         End If
@@ -207,7 +207,7 @@ Public Class SearchBev
             If op_tbx.Text = "และ" Then
                 subsql_And = "SELECT fodcdate,fodname,fodgrp,fodcat,fodprice,fodset,fdiscount,fodprom,fodsusales,outofstock, printername, fodmemo1, fodmemo2, fodmemo3, diagram, fodid ,fod_image,flag_hide,grpid,fodname_eng FROM fodmast left JOIN printmast ON fodmast.fodprinter =printmast.printerid" & _
                " where (fodname like '%" & Replace(Foodname_tbx.Text, "'", "''") & "%' or fodname_eng like '%" & Replace(Foodname_tbx.Text, "'", "''") & "%') " & _
-                                " and fodgrp = '" & gropid & "'"
+                                IIf(gropid <> "" And foodgroup_tbx.Text <> "ไม่ระบุ", " and fodgrp = '" & gropid & "'", "")
                 dt8 = objSQL.GetDataTable(subsql_And, "tb1")
                 If Not dt8 Is Nothing Then dvgFood.DataSource = dt8
             End If
