@@ -97,12 +97,11 @@ Public Class SearchFood
                     dvgFood.DataSource = dt8
                 End If
             End If
-            ' With "ทุกหมวด" selected, g_str is empty, so this matches only dishes whose fodgrp is
-            ' an empty string.
+            ' With "ทุกหมวด" or "ไม่ระบุ" selected, the fodgrp filter is left out.
             If op_tbx.Text = "และ" Then
                 gy_str = "SELECT top 20 fodcdate,fodname,fodgrp,fodcat,fodprice,fodset,fdiscount,fodprom,fodsusales,outofstock, printername, fodmemo1, fodmemo2, fodmemo3, diagram, fodid ,fod_image,flag_hide,grpid,fodname_eng,fodprinter,old_fodid FROM fodmast left JOIN printmast ON fodmast.fodprinter =printmast.printerid " & _
                 "where (fodname like '%" & food_txt & "%' or fodname_eng like '%" & food_txt & "%' or old_fodid like '%" & food_txt & "%') " & _
-                " and fodgrp = '" & g_str & "' " & _
+                IIf(g_str <> "" And foodgroup_tbx.Text <> "ไม่ระบุ", " and fodgrp = '" & g_str & "' ", "") & _
                 " order by fodid"
                 dt8 = objSQL.GetDataTable(gy_str, "tb1")
                 If Not dt8 Is Nothing Then
@@ -153,7 +152,7 @@ Public Class SearchFood
             If op_tbx.Text = "และ" Then
                 gy_str = "SELECT fodcdate,fodname,fodgrp,fodcat,fodprice,fodset,fdiscount,fodprom,fodsusales,outofstock, printername, fodmemo1, fodmemo2, fodmemo3, diagram, fodid ,fod_image,flag_hide,grpid,fodname_eng,fodprinter,old_fodid FROM fodmast left JOIN printmast ON fodmast.fodprinter =printmast.printerid " & _
                 "where (fodname like '%" & food_txt & "%' or fodname_eng like '%" & food_txt & "%' or old_fodid like '%" & food_txt & "%') " & _
-                " and fodgrp = '" & g_str & "' " & _
+                IIf(g_str <> "" And foodgroup_tbx.Text <> "ไม่ระบุ", " and fodgrp = '" & g_str & "' ", "") & _
                 " order by fodid"
                 dt8 = objSQL.GetDataTable(gy_str, "tb1")
                 If Not dt8 Is Nothing Then
@@ -331,7 +330,7 @@ Public Class SearchFood
             If op_tbx.Text = "และ" Then
                 gy_str = "SELECT fodcdate,fodname,fodgrp,fodcat,fodprice,fodset,fdiscount,fodprom,fodsusales,outofstock, printername, fodmemo1, fodmemo2, fodmemo3, diagram, fodid ,fod_image,flag_hide,grpid,fodname_eng,fodprinter,old_fodid FROM fodmast left JOIN printmast ON fodmast.fodprinter =printmast.printerid " & _
                 "where (fodname like '%" & food_txt & "%' or fodname_eng like '%" & food_txt & "%' or old_fodid like '%" & food_txt & "%') " & _
-                " and fodgrp = '" & g_str & "' " & _
+                IIf(g_str <> "" And foodgroup_tbx.Text <> "ไม่ระบุ", " and fodgrp = '" & g_str & "' ", "") & _
                 " order by fodid"
                 dt8 = objSQL.GetDataTable(gy_str, "tb1")
                 If Not dt8 Is Nothing Then
