@@ -40,8 +40,8 @@ Public Class SpecialMenu
             fodid = find_fod_id()
             If Order_frm.DataGridView1.Rows.Count <> 0 Then
                 ' The quantity is only raised when the last order line is the same food with
-                ' status "ปกติ"; in any other case a new line is saved.
-                If Order_frm.DataGridView1.Rows(Order_frm.DataGridView1.Rows.Count - 1).Cells("g_ordfood").Value = fodid.ToString And Order_frm.DataGridView1.Rows(Order_frm.DataGridView1.Rows.Count - 1).Cells("g_stat").Value = "ปกติ" Then
+                ' status "ปกติ" and no extras are listed; in any other case a new line is saved.
+                If Order_frm.DataGridView1.Rows(Order_frm.DataGridView1.Rows.Count - 1).Cells("g_ordfood").Value = fodid.ToString And Order_frm.DataGridView1.Rows(Order_frm.DataGridView1.Rows.Count - 1).Cells("g_stat").Value = "ปกติ" And DataGridView1.Rows.Count <= 1 Then
                     Order_frm.sel_ordid = Order_frm.DataGridView1.Rows(Order_frm.DataGridView1.Rows.Count - 1).Cells("g_ordid").Value
                     Order_frm.UpdateOrderQTY(foodqty_sp)
                     Order_frm.BindOrder("Load", 0)
@@ -55,14 +55,13 @@ Public Class SpecialMenu
             Order_frm.sel_food_qty = foodqty_sp
             Order_frm.sel_food_type = "N"
             Order_frm.sel_food_printer = printsp_id
+            Order_frm.sel_food_name_eng = foodname_sp
+            Order_frm.sel_food_name_eng_sp = foodname_sp
             ' This must run before sel_food_price is built, because it is what adds the extras
             ' into sp_price, and after sel_food_name is set, because it appends to that value.
             Order_frm.l_arrSP = find_special_item()
             Order_frm.special_type = "OutofMenu"
 
-
-            Order_frm.sel_food_name_eng = foodname_sp
-            Order_frm.sel_food_name_eng_sp = foodname_sp
             ' The price is the line total for all plates including extras. With 80.00 per plate,
             ' extras 10 + 5 and quantity 2: 80*2 + 15*2 = 190, shown as "190.00".
             Order_frm.sel_food_price = Format((CDec(foodprice_sp) * foodqty_sp) + (sp_price * foodqty_sp), "0,0.00")
@@ -241,6 +240,7 @@ Public Class SpecialMenu
         If (DataGridView1.CurrentCell.ColumnIndex = 1) Then
             f = True
             Dim tb As TextBox = CType(e.Control, TextBox)
+            RemoveHandler tb.KeyPress, AddressOf Me.TextKeyPress
             AddHandler tb.KeyPress, AddressOf Me.TextKeyPress
         Else
             'set the flag to false to allow the grid handle the keyboard
