@@ -79,11 +79,10 @@ Public Class Table_List
         If check_module = "move" Then
             ' Lists each open table/lot once, leaving out the current bill (either the name or the
             ' lot differs), rows with the memo2 marker, and child bills held in IncludeBill with
-            ' status H. The child match joins name and lot as text, so table "A1" with lot 2
-            ' compares as "A12".
-            str = "SELECT A.ordbillto, A.ordbillto_lotid,tblid  FROM ordtrans  A INNER JOIN tblmast ON A.ordbillto = tblmast.tblname  WHERE (ordbillto <> '" & Replace(cur_tbname, "'", "''") & "' or ordbillto_lotid <> " & cur_lotid & ")AND  A.ordstat  Not In ('จ่าย','ยกเลิก') and  isnull(memo2,'') <> 'รวมบิลกลับก่อน' AND cast(ordbillto as varchar)  + cast(ordbillto_lotid as varchar)  not In (select tableno_child + cast(tablelot_child as varchar) from IncludeBill where status in ( 'H'))  GROUP BY A.ordbillto, A.ordbillto_lotid,tblid order by tblid"
+            ' status H. The child match compares the name and the lot as separate columns.
+            str = "SELECT A.ordbillto, A.ordbillto_lotid,tblid  FROM ordtrans  A INNER JOIN tblmast ON A.ordbillto = tblmast.tblname  WHERE (ordbillto <> '" & Replace(cur_tbname, "'", "''") & "' or ordbillto_lotid <> " & cur_lotid & ")AND  A.ordstat  Not In ('จ่าย','ยกเลิก') and  isnull(memo2,'') <> 'รวมบิลกลับก่อน' AND NOT EXISTS (select 1 from IncludeBill where status in ( 'H') and IncludeBill.tableno_child = A.ordbillto and IncludeBill.tablelot_child = A.ordbillto_lotid)  GROUP BY A.ordbillto, A.ordbillto_lotid,tblid order by tblid"
         ElseIf check_module = "includebill" Then
-            str = "SELECT A.ordbillto, A.ordbillto_lotid,tblid  FROM ordtrans  A INNER JOIN tblmast ON A.ordbillto = tblmast.tblname  WHERE (ordbillto <> '" & Replace(cur_tbname, "'", "''") & "' or ordbillto_lotid <> " & cur_lotid & ")AND  A.ordstat  Not In ('จ่าย','ยกเลิก') and  isnull(memo2,'') <> 'รวมบิลกลับก่อน' AND cast(ordbillto as varchar)  + cast(ordbillto_lotid as varchar)  not In (select tableno_child + cast(tablelot_child as varchar)  from IncludeBill where status in ( 'H'))  GROUP BY A.ordbillto, A.ordbillto_lotid,tblid order by tblid"
+            str = "SELECT A.ordbillto, A.ordbillto_lotid,tblid  FROM ordtrans  A INNER JOIN tblmast ON A.ordbillto = tblmast.tblname  WHERE (ordbillto <> '" & Replace(cur_tbname, "'", "''") & "' or ordbillto_lotid <> " & cur_lotid & ")AND  A.ordstat  Not In ('จ่าย','ยกเลิก') and  isnull(memo2,'') <> 'รวมบิลกลับก่อน' AND NOT EXISTS (select 1 from IncludeBill where status in ( 'H') and IncludeBill.tableno_child = A.ordbillto and IncludeBill.tablelot_child = A.ordbillto_lotid)  GROUP BY A.ordbillto, A.ordbillto_lotid,tblid order by tblid"
 
 
         End If
@@ -127,7 +126,7 @@ Public Class Table_List
                 min = max + 1
                 max = max + ShareValue.Maxtblsplit
             Else
-                Panel1.Controls.Clear()
+                If total = 0 Then Panel1.Controls.Clear()
                 Exit Sub
 
             End If
@@ -139,13 +138,14 @@ Public Class Table_List
                 max = max - ShareValue.Maxtblsplit
                 min = max - ShareValue.Maxtblsplit + 1
             Else
-                Panel1.Controls.Clear()
+                If total = 0 Then Panel1.Controls.Clear()
                 Exit Sub
             End If
         End If
 
         l_tblsplit.Text = page & "/" & CInt(Math.Ceiling(total / ShareValue.Maxtblsplit))
 
+        DisposePanelButtons()
         Panel1.Controls.Clear()
         ' x is 0-based, and on the last page max can pass the row count, so the check below skips
         ' the missing rows.
@@ -249,6 +249,15 @@ Public Class Table_List
 
     Private Sub back_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles back_btn.Click
         Bindtblspilt("Back")
+    End Sub
+
+    Private Sub DisposePanelButtons()
+        For i As Integer = Panel1.Controls.Count - 1 To 0 Step -1
+            Dim c As Control = Panel1.Controls(i)
+            Dim f As Font = c.Font
+            c.Dispose()
+            If f IsNot Panel1.Font Then f.Dispose()
+        Next
     End Sub
 
 End Class
