@@ -37,10 +37,9 @@ Public Class Table_Plan
         Me.Cursor = Cursors.WaitCursor
         t_job.Text = MaxTable
         page = 0
-        ' Read once at load. The left join gives order rows only for the first MaxTable tables by
-        ' tblid, and the union adds orders merged into a parent table so the parent table shows
-        ' their status.
-        Dim mySql As String = "select * from  (select top " & MaxTable & " * from tblmast order by tblid ) " & _
+        ' Read once at load. The left join gives order rows for every table, and the union adds
+        ' orders merged into a parent table so the parent table shows their status.
+        Dim mySql As String = "select * from  (select * from tblmast ) " & _
                                     " A left join ( SELECT  ordtrans.ordbillto, ordtrans.ordbillto_lotid ,ordstat " & _
                                     " FROM ordtrans where ordstat  Not In ('ยกเลิก','จ่าย') " & _
                                     " and isnull(memo2,'') <> 'รวมบิลกลับก่อน' " & _
@@ -152,11 +151,21 @@ Public Class Table_Plan
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Sub ClearTable()
+        Dim oldCtrls(GroupBox1.Controls.Count - 1) As Control
+        GroupBox1.Controls.CopyTo(oldCtrls, 0)
         GroupBox1.Controls.Clear()
+        For Each c As Control In oldCtrls
+            Dim b As Button = TryCast(c, Button)
+            If b IsNot Nothing AndAlso b.Image IsNot Nothing Then
+                b.Image.Dispose()
+                b.Image = Nothing
+            End If
+            c.Dispose()
+        Next
     End Sub
     Public Sub CreateTable()
         ClearTable()
@@ -302,8 +311,8 @@ Public Class Table_Plan
     End Sub
     Public Function NewTable() As Boolean
         Dim dlg As New NewTable
-        dlg.ShowDialog()
         dlg.StartPosition = FormStartPosition.CenterParent
+        dlg.ShowDialog()
         If dlg.tblid <> 0 Then
             NewBlankTable(dlg.tblid, dlg.t_name.Text, Convert.ToInt32(dlg.t_seat.Value))
             dlg.Dispose()
@@ -382,7 +391,7 @@ Public Class Table_Plan
 
             End If
         Else ' เปิดหน้าใหม่
-            page = 1
+            page = CInt(min) \ MaxTable + 1
             newpage()
 
             RefreshForm()
