@@ -25,6 +25,7 @@ Public Class Table_frm
     Dim real_color As Color
     Dim tbOrd As New DataTable
     Dim tbOrd_rev As New DataTable
+    Dim open_terminal As String = ""
     Dim EngClass As New EngClass
 
     ''' <summary>
@@ -141,7 +142,24 @@ Public Class Table_frm
         t_r.Text = ObjAcc.GetTotalR("")
     End Sub
     Public Sub ClearTable()
+        Dim grp As Control = Me.Controls.Item("GroupBox1")
+        Dim old(grp.Controls.Count - 1) As Control
+        grp.Controls.CopyTo(old, 0)
         Me.Controls.Item("GroupBox1").Controls.Clear()
+        For Each c As Control In old
+            Dim ob As Button = TryCast(c, Button)
+            If ob IsNot Nothing Then
+                Dim img As System.Drawing.Image = ob.Image
+                Dim bg As System.Drawing.Image = ob.BackgroundImage
+                Dim fnt As Font = ob.Font
+                ob.Dispose()
+                If img IsNot Nothing Then img.Dispose()
+                If bg IsNot Nothing Then bg.Dispose()
+                fnt.Dispose()
+            Else
+                c.Dispose()
+            End If
+        Next
     End Sub
 
     Public Sub CreateTable()
@@ -179,6 +197,7 @@ Public Class Table_frm
                 End If
                 btn.TextAlign = ContentAlignment.TopCenter
                 btn.Font = font_dat_font
+                font_tbl.Dispose()
             Else
                 If ObjGen.CheckNull(tb.Rows(icount).Item("tbl_seat_image"), "") <> "" Then
                     Dim b As New FileInfo(SavePath & tb.Rows(icount).Item("tbl_seat_image"))
@@ -188,6 +207,7 @@ Public Class Table_frm
                 End If
                 btn.TextAlign = ContentAlignment.MiddleCenter
                 btn.Font = font_tbl
+                font_dat_font.Dispose()
             End If
             CheckStatus(btn, IIf(IsDBNull(tb.Rows(icount).Item("tblname")) = True, "", tb.Rows(icount).Item("tblname")))
             btn.SetBounds(tb.Rows(icount).Item("POS_X"), tb.Rows(icount).Item("POS_Y"), W, H)
@@ -196,6 +216,11 @@ Public Class Table_frm
             ' plan.
             If ObjGen.CheckNull(tb.Rows(icount).Item("flag_hide"), "") <> "Y" Then
                 GroupBox1.Controls.Add(btn)
+            Else
+                If btn.Image IsNot Nothing Then btn.Image.Dispose()
+                If btn.BackgroundImage IsNot Nothing Then btn.BackgroundImage.Dispose()
+                btn.Font.Dispose()
+                btn.Dispose()
             End If
             AddHandler btn.Click, AddressOf Me.ButtonClick
         Next
@@ -298,7 +323,7 @@ Public Class Table_frm
                     Button5.Enabled = True
                 End If
             Else
-                MessageBox.Show("เครื่อง " & curr_button.Name & " กำลังเปิดใช้งานโต๊ะนี้อยู่ ไม่สามารถทำรายการซ้ำซ้อนกันได้", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("เครื่อง " & open_terminal & " กำลังเปิดใช้งานโต๊ะนี้อยู่ ไม่สามารถทำรายการซ้ำซ้อนกันได้", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Me.flag_spilt_table = ""
                 GroupBox1.BackColor = Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
                 GroupBox1.ForeColor = Color.Black
@@ -308,7 +333,7 @@ Public Class Table_frm
             If check_before_move(curr_button.Name) Or Network_version = "N" Then
                 checksource_table()
             Else
-                MessageBox.Show("เครื่อง " & curr_button.Name & " กำลังเปิดใช้งานโต๊ะนี้อยู่ ไม่สามารถทำรายการซ้ำซ้อนกันได้", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("เครื่อง " & open_terminal & " กำลังเปิดใช้งานโต๊ะนี้อยู่ ไม่สามารถทำรายการซ้ำซ้อนกันได้", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 clear_sparate_table()
             End If
         ElseIf flag_move_table = "Y" And Me.count_table_select = 2 And Me.source_table <> "" And destination_table = "" Then
@@ -316,7 +341,7 @@ Public Class Table_frm
                 checkdes_table()
             Else
                 clear_sparate_table()
-                MessageBox.Show("เครื่อง " & curr_button.Name & " กำลังเปิดใช้งานโต๊ะนี้อยู่ ไม่สามารถทำรายการซ้ำซ้อนกันได้", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("เครื่อง " & open_terminal & " กำลังเปิดใช้งานโต๊ะนี้อยู่ ไม่สามารถทำรายการซ้ำซ้อนกันได้", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         Else
             ' These comparisons rely on Color equality, which also compares the named-colour
@@ -373,7 +398,8 @@ Public Class Table_frm
         End If
     End Sub
     ''' <summary>
-    ''' Returns True when no terminal holds the table Open in trn_open_table.
+    ''' Returns True when no terminal holds the table Open in trn_open_table. Otherwise
+    ''' open_terminal is left holding that terminal's name.
     ''' </summary>
     Private Function check_before_move(ByVal tableno As String) As Boolean
         Dim s As String
@@ -381,6 +407,7 @@ Public Class Table_frm
         Dim dt1 As New DataTable
         dt1 = ObjAcc.GetDataTable(s, "")
         If dt1.Rows.Count > 0 Then
+            open_terminal = ObjGen.CheckNull(dt1.Rows(0).Item("Terminal"), "")
             Return False
         Else
             Return True
@@ -425,7 +452,7 @@ Public Class Table_frm
         If Not Max_id = "" Then
             s_sql = "select * from  (select top " & MaxTable & " * from tblmast where tblid > " & Max_id & " order by tblid )  A left join ( SELECT  ordtrans.ordbillto, ordtrans.ordbillto_lotid ,ordstat  FROM ordtrans where ordstat  Not In ('ยกเลิก','จ่าย')  and isnull(memo2,'') <> 'รวมบิลกลับก่อน'   union  SELECT   IncludeBill.tableno_parent, IncludeBill.tablelot_parent ,ordstat  FROM IncludeBill INNER JOIN ordtrans ON (IncludeBill.tablelot_child = ordtrans.ordbillto_lotid)  AND (IncludeBill.ID = ordtrans.packbill_id) AND (IncludeBill.tableno_child = ordtrans.ordbillto)  where  IncludeBill.status in ('A','H') and ordstat  Not In ('ยกเลิก','จ่าย')) B on A.tblname = B.ordbillto"
             tbOrd = ObjAcc.GetDataTable(s_sql, "")
-            sel = "select top " & MaxTable & " * from tblmast where  tblid > " & Max_id
+            sel = "select top " & MaxTable & " * from tblmast where  tblid > " & Max_id & " order by tblid"
             tb = ObjAcc.GetDataTable(sel, "tblmast")
             If tb.Rows.Count > 0 Then
                 page = page + 1
@@ -580,6 +607,7 @@ Public Class Table_frm
 
         Else
             destination_table = curr_button.Name
+            Table_split_frm.s_status = ""
         End If
         ' Picking the source itself is rejected and keeps destination_table empty, so the next
         ' click picks a destination again. A cancelled lot dialog also leaves it empty and does
@@ -738,7 +766,11 @@ Public Class Table_frm
                         End If
                     End If
 
+                Else
+                    destination_table = ""
                 End If
+            Else
+                destination_table = ""
             End If
         End If
     End Sub
