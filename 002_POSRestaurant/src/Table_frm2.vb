@@ -210,8 +210,30 @@ Public Class Table_frm2
     End Sub
 
     Public Sub ClearTable()
+        Dim oldControls(Me.Controls.Item("GroupBox1").Controls.Count - 1) As Control
+        Me.Controls.Item("GroupBox1").Controls.CopyTo(oldControls, 0)
         Me.Controls.Item("GroupBox1").Controls.Clear()
+        For Each c As Control In oldControls
+            ReleaseButton(c)
+        Next
 
+    End Sub
+
+    Private Sub ReleaseButton(ByVal c As Control)
+        Dim b As Button = TryCast(c, Button)
+        If b IsNot Nothing Then
+            If b.Image IsNot Nothing Then
+                b.Image.Dispose()
+                b.Image = Nothing
+            End If
+            If b.BackgroundImage IsNot Nothing Then
+                b.BackgroundImage.Dispose()
+                b.BackgroundImage = Nothing
+            End If
+        End If
+        Dim fnt As Font = c.Font
+        c.Dispose()
+        fnt.Dispose()
     End Sub
 
     Public Sub CreateTable()
@@ -258,6 +280,7 @@ Public Class Table_frm2
                 End If
                 bt.TextAlign = ContentAlignment.TopCenter
                 bt.Font = fnt2
+                fnt1.Dispose()
             Else
                 If ObjGen.CheckNull(tb.Rows(n)("tbl_seat_image"), "") <> "" Then
                     Dim ptr As New System.IO.FileInfo(ShareValue.SavePath & tb.Rows(n)("tbl_seat_image"))
@@ -267,6 +290,7 @@ Public Class Table_frm2
                 End If
                 bt.TextAlign = ContentAlignment.MiddleCenter
                 bt.Font = fnt1
+                fnt2.Dispose()
             End If
 
             CheckStatus(bt, IIf(IsDBNull(tb.Rows(n)("tblname")), "", tb.Rows(n)("tblname")))
@@ -280,6 +304,8 @@ Public Class Table_frm2
             ' updates run; they just get no button on the plan.
             If ObjGen.CheckNull(tb.Rows(n)("flag_hide"), "") <> "Y" Then
                 GroupBox1.Controls.Add(bt)
+            Else
+                ReleaseButton(bt)
             End If
 
             AddHandler bt.Click, AddressOf ButtonClick
@@ -488,7 +514,7 @@ Public Class Table_frm2
 
             tbOrd = ObjAcc.GetDataTable(sql, "")
 
-            sel = "select top " & ShareValue.MaxTable & " * from tblmast where  tblid > " & ShareValue.Max_id
+            sel = "select top " & ShareValue.MaxTable & " * from tblmast where  tblid > " & ShareValue.Max_id & " order by tblid"
 
 
             tb = ObjAcc.GetDataTable(sel, "tblmast")
