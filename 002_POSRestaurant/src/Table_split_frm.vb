@@ -100,7 +100,7 @@ Public Class Table_split_frm
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
@@ -109,6 +109,9 @@ Public Class Table_split_frm
         Dim table_location_y As Integer = 35
         Dim visiablenumtableRowState As DataViewRowState = DataViewRowState.CurrentRows
         Dim new_button As Button
+        While Panel2.Controls.Count > 0
+            Panel2.Controls(0).Dispose()
+        End While
         Panel2.Controls.Clear()
 
         ' Page count is rounded up: 23 sub-tables at 10 per page gives "1/3".
@@ -187,6 +190,8 @@ Public Class Table_split_frm
         ' Free is read back from the colour set in SetProperties, so the two must stay in step.
         If button_spilt.BackColor = Color.WhiteSmoke Then
             s_status = "free"
+        Else
+            s_status = ""
         End If
 
         ' The trn_open_table key is the sub-table label, table name plus "_" plus lot number.
