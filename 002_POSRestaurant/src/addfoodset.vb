@@ -68,8 +68,8 @@ Public Class addfoodset
         Dim ssql2 As String
         Dim ssql3 As String
         Dim foodgroup As String
-        ' An empty group removes the group filter only in the blank-name query below. The and/or
-        ' queries compare fodgrp with the empty value as given.
+        ' An empty group removes the group filter in the blank-name and the 'and' queries below. The
+        ' 'or' query compares fodgrp with the empty value as given.
         If foodgroup_tbx.Text = "ทุกหมวด" Then
             foodgroup = ""
         Else
@@ -88,7 +88,7 @@ Public Class addfoodset
         End If
 
         If op_tbx.Text = "และ" Then
-            ssql2 = "SELECT fodcdate,fodname,fodgrp,fodcat,fodprice,fodset,fdiscount,fodprom,fodsusales,outofstock, printername, fodmemo1, fodmemo2, fodmemo3, diagram, fodid ,fod_image,flag_hide,grpid ,fodunit,fodname_eng FROM fodmast left JOIN printmast ON fodmast.fodprinter =printmast.printerid where fodname like '%" + Replace(Foodname_tbx.Text, "'", "''") + "%' and fodgrp = '" + foodgroup + "'"
+            ssql2 = "SELECT fodcdate,fodname,fodgrp,fodcat,fodprice,fodset,fdiscount,fodprom,fodsusales,outofstock, printername, fodmemo1, fodmemo2, fodmemo3, diagram, fodid ,fod_image,flag_hide,grpid ,fodunit,fodname_eng FROM fodmast left JOIN printmast ON fodmast.fodprinter =printmast.printerid where fodname like '%" + Replace(Foodname_tbx.Text, "'", "''") + "%'" & IIf(foodgroup <> "", " and fodgrp = '" + foodgroup + "'", "")
             dt8 = objSQL.GetDataTable(ssql2, "tb1")
             If Not dt8 Is Nothing Then
                 dvgFood.DataSource = dt8
@@ -167,12 +167,12 @@ Public Class addfoodset
             foodset.Dvg_foodset.Rows(foodset.Dvg_foodset.Rows.Count - 1).Cells(5).Value = FoodSetfodunit
 
 
-            ' The running total is an Integer, so both the label text and the sum are rounded to
-            ' whole numbers. For example, "120.00" plus "45.50" gives CInt(165.5) = 166 (halves
-            ' round to even), which displays as "166.00".
-            Anount_foodset = CInt(CInt(foodset.T_Anount_foodset.Text) + CDbl(FoodSetPrice))
+            ' The label keeps the cents of the sum, while the Integer field holds it rounded to a
+            ' whole number (halves round to even).
+            Dim totalWithCents As Double = CDbl(foodset.T_Anount_foodset.Text) + CDbl(FoodSetPrice)
+            Anount_foodset = CInt(totalWithCents)
             ' A zero total formats as ".00" with this pattern.
-            foodset.T_Anount_foodset.Text = Format(Anount_foodset, "#,###.00")
+            foodset.T_Anount_foodset.Text = Format(totalWithCents, "#,###.00")
         End If
 
 
