@@ -179,7 +179,7 @@ Partial Class casheir_calculator
         '
         Me.ButtonFour.Font = New System.Drawing.Font("Tahoma", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ButtonFour.ForeColor = System.Drawing.Color.Black
-        Me.ButtonFour.Location = New System.Drawing.Point(215, 161)
+        Me.ButtonFour.Location = New System.Drawing.Point(21, 161)
         Me.ButtonFour.Name = "ButtonFour"
         Me.ButtonFour.Size = New System.Drawing.Size(93, 80)
         Me.ButtonFour.TabIndex = 15
@@ -276,7 +276,7 @@ Partial Class casheir_calculator
         '
         Me.ButtonSix.Font = New System.Drawing.Font("Tahoma", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ButtonSix.ForeColor = System.Drawing.Color.Black
-        Me.ButtonSix.Location = New System.Drawing.Point(21, 161)
+        Me.ButtonSix.Location = New System.Drawing.Point(215, 161)
         Me.ButtonSix.Name = "ButtonSix"
         Me.ButtonSix.Size = New System.Drawing.Size(93, 80)
         Me.ButtonSix.TabIndex = 17
