@@ -74,9 +74,10 @@ Public Class casheir_calculator
                 TmpValue = Convert.ToDouble(TextBox1.Text)
             End If
         Else
-            ' Combines only when the display differs from Value, which EqualData sets to the
-            ' result. Example: 5 + 3 = 8, with TmpValue 5 plus display 3.
-            If Value <> Convert.ToDouble(TextBox1.Text) Then
+            ' Combines when the display differs from Value, which EqualData sets to the result,
+            ' or when a total is pending and Value is 0. Example: 5 + 3 = 8, with TmpValue 5
+            ' plus display 3.
+            If Value <> Convert.ToDouble(TextBox1.Text) Or (Value = 0 And TmpValue <> 0) Then
                 Value = TmpValue
                 Value = Value + Convert.ToDouble(TextBox1.Text)
                 TextBox1.Text = Value.ToString("G", Cinfo)
@@ -101,7 +102,7 @@ Public Class casheir_calculator
                 TmpValue = Convert.ToDouble(TextBox1.Text)
             End If
         Else
-            If Value <> Convert.ToDouble(TextBox1.Text) Then
+            If Value <> Convert.ToDouble(TextBox1.Text) Or (Value = 0 And TmpValue <> 0) Then
                 Value = TmpValue
                 Value = Value - Convert.ToDouble(TextBox1.Text)
                 TextBox1.Text = Value.ToString("G", Cinfo)
@@ -126,7 +127,7 @@ Public Class casheir_calculator
                 TmpValue = Convert.ToDouble(TextBox1.Text)
             End If
         Else
-            If Value <> Convert.ToDouble(TextBox1.Text) Then
+            If Value <> Convert.ToDouble(TextBox1.Text) Or (Value = 0 And TmpValue <> 0) Then
                 Value = TmpValue
                 Value = Value * Convert.ToDouble(TextBox1.Text)
                 TextBox1.Text = Value.ToString("G", Cinfo)
@@ -153,7 +154,7 @@ Public Class casheir_calculator
                 TmpValue = Convert.ToDouble(TextBox1.Text)
             End If
         Else
-            If Value <> Convert.ToDouble(TextBox1.Text) Then
+            If Value <> Convert.ToDouble(TextBox1.Text) Or (Value = 0 And TmpValue <> 0) Then
                 Value = TmpValue
                 Value = Value / Convert.ToDouble(TextBox1.Text)
                 TextBox1.Text = Value.ToString("G", Cinfo)
@@ -236,6 +237,7 @@ Public Class casheir_calculator
                     IsOperatorClick = False
                     EqualClicked = False
                     IsClear = True
+                    IsClickedDot = False
                     TextBox1.ResetText()
                     TextBox1.Refresh()
                     TextBox1.Text += Passvalue
@@ -307,20 +309,20 @@ Public Class casheir_calculator
         End If
         IsOperatorClick = False
         EqualClicked = False
-        If IsInMinus = False Then
+        If Not TextBox1.Text.StartsWith("-") Then
             TextBox1.Text = TextBox1.Text.Insert(0, "-")
             IsInMinus = True
         Else
-            ' Removes the first character, which holds only while the display still starts with
-            ' the "-" inserted above.
+            ' Removes the leading "-".
             TextBox1.Text = TextBox1.Text.Remove(0, 1)
             IsInMinus = False
         End If
     End Sub
 
     Private Sub DotData()
-        ' IsClickedDot is cleared only in ClearAll, so one dot is accepted per clear. The dot is
-        ' not counted in TextLenght and does not drop a leading "0", so "0" becomes "0.".
+        ' IsClickedDot is cleared in ClearAll and when the first digit of a new operand is keyed,
+        ' so one dot is accepted per operand. The dot is not counted in TextLenght and does not
+        ' drop a leading "0", so "0" becomes "0.".
         If IsClickedDot = True Then Exit Sub
         IsOperatorClick = False
         EqualClicked = False
@@ -354,11 +356,7 @@ Public Class casheir_calculator
             Exit Sub
         End If
         If IsOperatorClick = True And EqualClicked = False Then Exit Sub
-        If Value = 0 Then
-            MemoryValue = TextBox1.Text
-        Else
-            Value = MemoryValue
-        End If
+        MemoryValue = TextBox1.Text
         LabelMemoryDisplay.Text = "M"
     End Sub
 
