@@ -32,9 +32,9 @@ Public Class daily
     ''' </summary>
     Public myarray As New ArrayList
     ''' <summary>
-    ''' Created when the form is constructed. Each export replaces it with a new Excel.Application.
+    ''' Nothing until the first export. Each export replaces it with a new Excel.Application.
     ''' </summary>
-    Private ObjExcel As New Excel.Application
+    Private ObjExcel As Excel.Application
 
     'เดือนภาษาไทย
     Public Enum Monthx
@@ -92,10 +92,11 @@ Public Class daily
 
                 Dim chk As String = ""
                 ' CInt reads the month number from the Monthx item. chk is the last day used for
-                ' the range end: 30 for months 4, 6, 9 and 11, 29 for month 2, and 31 for the
-                ' rest. Example: month 4 gives a range from day 01 to day 30.
+                ' the range end: 30 for months 4, 6, 9 and 11, 28 or 29 for month 2 depending on
+                ' the current year, and 31 for the rest. Example: month 4 gives a range from day
+                ' 01 to day 30.
                 If CInt(ComboBox1.SelectedItem) = 2 Then
-                    chk = "29"
+                    chk = CStr(Date.DaysInMonth(Now.Year, 2))
                 ElseIf CInt(ComboBox1.SelectedItem) = 4 OrElse CInt(ComboBox1.SelectedItem) = 6 OrElse CInt(ComboBox1.SelectedItem) = 9 OrElse CInt(ComboBox1.SelectedItem) = 11 Then
                     chk = "30"
                 Else
@@ -128,7 +129,12 @@ Public Class daily
             Else
 
                 ' Any other report type lands here, including year_sum, which shows the year panel
-                ' in Load. It uses the fdate and tdate range.
+                ' in Load. year_sum uses the year chosen there; the others use the fdate and tdate
+                ' range.
+                If ShareValue.report_type = "year_sum" Then
+                    from_date = "01/01/" & ComboBox2.Text
+                    to_date = "31/12/" & ComboBox2.Text
+                End If
                 Me.Cursor = Cursors.WaitCursor
 
                 If Prapare_data.genreporttoprint2(from_date, to_date, "", "") = True Then
@@ -140,6 +146,7 @@ Public Class daily
                 Me.Cursor = Cursors.Default
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -380,7 +387,7 @@ Public Class daily
 
                 Dim chk As String = ""
                 If CInt(ComboBox1.SelectedItem) = 2 Then
-                    chk = "29"
+                    chk = CStr(Date.DaysInMonth(Now.Year, 2))
                 ElseIf CInt(ComboBox1.SelectedItem) = 4 OrElse CInt(ComboBox1.SelectedItem) = 6 OrElse CInt(ComboBox1.SelectedItem) = 9 OrElse CInt(ComboBox1.SelectedItem) = 11 Then
                     chk = "30"
                 Else
@@ -409,6 +416,10 @@ Public Class daily
                 Me.Cursor = Cursors.Default
             Else
 
+                If ShareValue.report_type = "year_sum" Then
+                    from_date = "01/01/" & ComboBox2.Text
+                    to_date = "31/12/" & ComboBox2.Text
+                End If
                 Me.Cursor = Cursors.WaitCursor
 
                 If Prapare_data.genreporttoprint2(from_date, to_date, "", "") = True Then
@@ -420,6 +431,7 @@ Public Class daily
                 Me.Cursor = Cursors.Default
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -463,7 +475,7 @@ Public Class daily
 
             Dim chk As String = ""
             If CInt(ComboBox1.SelectedItem) = 2 Then
-                chk = "29"
+                chk = CStr(Date.DaysInMonth(Now.Year, 2))
             ElseIf CInt(ComboBox1.SelectedItem) = 4 OrElse CInt(ComboBox1.SelectedItem) = 6 OrElse CInt(ComboBox1.SelectedItem) = 9 OrElse CInt(ComboBox1.SelectedItem) = 11 Then
                 chk = "30"
             Else
@@ -489,6 +501,10 @@ Public Class daily
             End If
             Me.Cursor = Cursors.Default
         Else
+            If ShareValue.report_type = "year_sum" Then
+                from_date = "01/01/" & ComboBox2.Text
+                to_date = "31/12/" & ComboBox2.Text
+            End If
             Me.Cursor = Cursors.WaitCursor
             If Prapare_data.genreporttoprint2(from_date, to_date, "Y", "D") = True Then
                 previewdata2()
@@ -509,9 +525,10 @@ Public Class daily
             Dim myDocument As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            ' An empty FileName means no file was chosen, and nothing is exported.
-            If SaveFileDialog1.FileName <> "" Then
+            Dim dlg_result As Windows.Forms.DialogResult = SaveFileDialog1.ShowDialog()
+            ' A cancelled dialog or an empty FileName means no file was chosen, and nothing is
+            ' exported.
+            If dlg_result = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
                 Try
 
@@ -524,6 +541,7 @@ Public Class daily
                     ' block must restore th-TH as well, or later Format and CDate calls on this
                     ' thread will run under en-US.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                    ObjExcel = Nothing
                     ObjExcel = New Excel.Application
                     ' The template is copied over the chosen path with overwrite on, so any
                     ' existing file there is replaced and the template itself is never edited. A
@@ -579,6 +597,12 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Workbooks.Close()
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -596,8 +620,7 @@ Public Class daily
             Dim myDocument As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
                 Try
 
@@ -605,6 +628,7 @@ Public Class daily
                     Dim arr() As String
                     Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                    ObjExcel = Nothing
                     ObjExcel = New Excel.Application
                     System.IO.File.Copy(Application.StartupPath & "\Template\monthly_time_report.xls", myDocument, True)
                     Dim ObjWorkBook As Excel.Workbook = ObjExcel.Workbooks.Open(myDocument)
@@ -629,6 +653,12 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Workbooks.Close()
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -646,8 +676,7 @@ Public Class daily
             Dim myDocument As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
                 Try
 
@@ -655,6 +684,7 @@ Public Class daily
                     Dim arr() As String
                     Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                    ObjExcel = Nothing
                     ObjExcel = New Excel.Application
                     System.IO.File.Copy(Application.StartupPath & "\Template\monthly_time_report2.xls", myDocument, True)
                     Dim ObjWorkBook As Excel.Workbook = ObjExcel.Workbooks.Open(myDocument)
@@ -700,6 +730,12 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Workbooks.Close()
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -717,8 +753,7 @@ Public Class daily
             Dim myDocument As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
                 Try
 
@@ -726,6 +761,7 @@ Public Class daily
                     Dim arr() As String
                     Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                    ObjExcel = Nothing
                     ObjExcel = New Excel.Application
                     System.IO.File.Copy(Application.StartupPath & "\Template\daily2.xls", myDocument, True)
                     Dim ObjWorkBook As Excel.Workbook = ObjExcel.Workbooks.Open(myDocument)
@@ -769,6 +805,12 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Workbooks.Close()
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -785,8 +827,7 @@ Public Class daily
             Dim myDocument As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
                 Try
 
@@ -794,6 +835,7 @@ Public Class daily
                     Dim arr() As String
                     Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                    ObjExcel = Nothing
                     ObjExcel = New Excel.Application
                     System.IO.File.Copy(Application.StartupPath & "\Template\monthly_D.xls", myDocument, True)
                     Dim ObjWorkBook As Excel.Workbook = ObjExcel.Workbooks.Open(myDocument)
@@ -837,6 +879,12 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Workbooks.Close()
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -853,8 +901,7 @@ Public Class daily
             Dim myDocument As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
                 Try
 
@@ -862,6 +909,7 @@ Public Class daily
                     Dim arr() As String
                     Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                    ObjExcel = Nothing
                     ObjExcel = New Excel.Application
                     System.IO.File.Copy(Application.StartupPath & "\Template\year_detail_report2.xls", myDocument, True)
                     Dim ObjWorkBook As Excel.Workbook = ObjExcel.Workbooks.Open(myDocument)
@@ -896,6 +944,12 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Workbooks.Close()
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -939,7 +993,7 @@ Public Class daily
 
             Dim chk As String = ""
             If CInt(ComboBox1.SelectedItem) = 2 Then
-                chk = "29"
+                chk = CStr(Date.DaysInMonth(Now.Year, 2))
             ElseIf CInt(ComboBox1.SelectedItem) = 4 OrElse CInt(ComboBox1.SelectedItem) = 6 OrElse CInt(ComboBox1.SelectedItem) = 9 OrElse CInt(ComboBox1.SelectedItem) = 11 Then
                 chk = "30"
             Else
@@ -965,6 +1019,10 @@ Public Class daily
             End If
             Me.Cursor = Cursors.Default
         Else
+            If ShareValue.report_type = "year_sum" Then
+                from_date = "01/01/" & ComboBox2.Text
+                to_date = "31/12/" & ComboBox2.Text
+            End If
             Me.Cursor = Cursors.WaitCursor
             If Prapare_data.genreporttoprint2(from_date, to_date, "Y", "D") = True Then
                 previewdata2()

@@ -28,6 +28,12 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         Public Property Visible As Boolean
+        Public Property DisplayAlerts As Boolean = True
+
+        ' Closes the open workbooks without saving; there is no process to end.
+        Public Sub Quit()
+            Workbooks.Close()
+        End Sub
     End Class
 
     Public Class ApplicationClass
@@ -50,6 +56,11 @@ Namespace Microsoft.Office.Interop.Excel
             _app.ActiveWorkbook = New Workbook(Filename)
             Return _app.ActiveWorkbook
         End Function
+
+        ' Drops the open workbook without saving it; the file was read whole when it was opened.
+        Public Sub Close()
+            _app.ActiveWorkbook = Nothing
+        End Sub
     End Class
 
     Public Class Workbook
