@@ -123,7 +123,7 @@ Public Class deposit_frm
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
-        If validate_data() Then
+        If t_depid.Text <> "" AndAlso validate_data() Then
             If update_data() Then
                 init()
                 showdata()
@@ -133,10 +133,10 @@ Public Class deposit_frm
     Function update_data() As Boolean
 
         Dim sql As String
-        ' CInt rounds the amount to a whole number, e.g. "1500.5" becomes 1500, and it throws on
-        ' text that is not a number. The where clause needs a depid, which is set only by clicking
-        ' a grid row and is cleared by init.
-        sql = "update tbl_dep set dep_name = '" & Replace(t_name.Text, "'", "''") & "' ,dep_surname = '" & Replace(t_surname.Text, "'", "''") & "', dep_amount = " & CInt(t_amount.Text) & ", dep_tel = '" & Replace(t_tel.Text, "'", "''") & "', dep_fax = '" & Replace(t_fax.Text, "'", "''") & "',remark = '" & Replace(t_remark.Text, "'", "''") & "',dep_date = '" & ObjGen.ChgDate(t_date.Text, 0) & "' where depid = " & t_depid.Text
+        ' Val reads only leading numeric text and Str always uses a period as the decimal point,
+        ' so a fractional amount is kept. The where clause needs a depid, which is set only by
+        ' clicking a grid row and is cleared by init.
+        sql = "update tbl_dep set dep_name = '" & Replace(t_name.Text, "'", "''") & "' ,dep_surname = '" & Replace(t_surname.Text, "'", "''") & "', dep_amount = " & Str(Val(t_amount.Text)) & ", dep_tel = '" & Replace(t_tel.Text, "'", "''") & "', dep_fax = '" & Replace(t_fax.Text, "'", "''") & "',remark = '" & Replace(t_remark.Text, "'", "''") & "',dep_date = '" & ObjGen.ChgDate(t_date.Text, 0) & "' where depid = " & t_depid.Text
         Return ObjAcc.ExecNonquery(sql)
 
     End Function
