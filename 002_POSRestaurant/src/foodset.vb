@@ -71,6 +71,7 @@ Public Class foodset
         Try
 
             dt9 = objSQL.GetDataTable(sql_str_pos34ko, "tb1")
+            foodgroup_tbx.Items.Clear()
             foodgroup_tbx.Items.Add("ไม่ระบุ")
             foodgroup_tbx.Items.Add("ทุกหมวด")
             For i = 0 To dt9.Rows.Count - 1
@@ -131,7 +132,7 @@ Public Class foodset
             fodprice_tbx.Text = 0
         End If
         Dim sql_str7 As Object = "SELECT fodid, fodname, fodprice, fodmemo1, printername  " & _
-                                 "FROM fodmast INNER JOIN printmast ON fodmast.fodprinter = printmast.printerid " & _
+                                 "FROM fodmast left JOIN printmast ON fodmast.fodprinter = printmast.printerid " & _
                                  "where fodgrp = 'อาหารชุด' " & _
                                  " and fodname = '" & arr(0).ToString.Replace("'", "''") & "' and fodprice = " & fodprice_tbx.Text & " "
         Try
@@ -167,11 +168,11 @@ Public Class foodset
                                        "printmast.printername ,  set2.fodmemo1,fodsetname_eng from " & _
                                           " (SELECT foodsetold_id, fodsetmast.fodsetname, fodsetprice, fodprinter, " & _
                                           " fodmast.fodmemo1,fodsetmast.fodsetname_eng FROM fodmast  " & _
-                                          " left JOIN fodsetmast ON fodmast.fodid = fodsetmast.fodid  " & _
+                                          " INNER JOIN fodsetmast ON fodmast.fodid = fodsetmast.fodid  " & _
                                           " WHERE fodgrp ='อาหารชุด'  and fodname =  '" & arr(0).ToString.Replace("'", "''") & "'" & _
                                           " and fodprice =  " & fodprice_tbx.Text & ") set1 " & _
                                           " left join fodmast set2 on set1.foodsetold_id = set2.fodid" & _
-                                          " INNER JOIN printmast " & _
+                                          " left JOIN printmast " & _
                                           " ON set2.fodprinter = printmast.printerid"
 
                 dt7 = objSQL.GetDataTable(sql_str, "tb1")
@@ -290,6 +291,7 @@ Public Class foodset
             Dim fodsetname As String
             Dim fodsetname_eng As String
             Dim fodsetprice As Double
+            Dim ok As Boolean = True
             For i = 0 To Dvg_foodset.Rows.Count - 1
                 foodid = Dvg_foodset.Rows(i).Cells("fodid").Value
                 foodsetold_id = ObjGen.CheckNull(Dvg_foodset.Rows(i).Cells("fodname").Value, "")
@@ -298,10 +300,11 @@ Public Class foodset
 
                 sql_str = "insert into fodsetmast (fodid,foodsetold_id,fodsetname,fodsetprice,CreateName,CreateDate,fodsetname_eng) values  (" & T_fodid.Text & "," & foodid & ",'" & foodsetold_id.Replace("'", "''") & "'," & fodsetprice & ", " & ShareValue.UserDetail(0) & ",'" & ObjGen.ChgDate(Now, 0) & "','" & fodsetname_eng.Replace("'", "''") & "') "
 
-                objSQL.ExecNonquery(sql_str)
+                If objSQL.ExecNonquery(sql_str) <> True Then ok = False
 
             Next
-            Return True
+            If Not ok Then MessageBox.Show("บันทึกข้อมูลไม่สำเร็จ!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return ok
         Catch ex As Exception
             Return False
         End Try
@@ -345,7 +348,7 @@ Public Class foodset
                               "where (fodname like '%" & foodname & "%' " & _
                               "or fodname_eng like '%" & foodname & "%' " & _
                               "or old_fodid like '%" & foodname & "%') " & _
-                              " and fodgrp = '" & foodgroup & "'"
+                              IIf(foodgroup <> "", " and fodgrp = '" & foodgroup & "'", "")
             dt8 = objSQL.GetDataTable(sql_str2, "tb1")
             If dt8 IsNot Nothing Then dvgFood.DataSource = dt8
         End If
@@ -435,7 +438,7 @@ Public Class foodset
                                    "where (fodname like '%" & foodname & "%' " & _
                                    "or fodname_eng like '%" & foodname & "%' " & _
                                    "or old_fodid like '%" & foodname & "%') " & _
-                                   " and fodgrp = '" & foodgroup & "'"
+                                   IIf(foodgroup <> "", " and fodgrp = '" & foodgroup & "'", "")
                 dt8 = objSQL.GetDataTable(sql_str2, "tb1")
                 If dt8 IsNot Nothing Then dvgFood.DataSource = dt8
             End If
