@@ -194,6 +194,11 @@ Public Class frmAccounting
             txtCost.Focus()
             Return False
         End If
+        If Not IsNumeric(txtQuanlity.Text) Then
+            MessageBox.Show("กรุณาระบุจำนวน!!", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            txtQuanlity.Focus()
+            Return False
+        End If
         ' The demo limit counts every row in Accounting, including voided C and D rows. Saving
         ' stops once the count is above 20.
         If ShareValue.Demo = "Y" Then
@@ -223,8 +228,8 @@ Public Class frmAccounting
         ' inserted unquoted.
         sql = sql.Replace("<ItemName>", cbxItem.Text.Replace("'", "''"))
         sql = sql.Replace("<CatID>", MaxCat)
-        ' CDbl throws on empty or non-numeric text. validate_field checks the price text but not
-        ' the quantity.
+        ' CDbl throws on empty or non-numeric text. validate_field checks the price text and that
+        ' the quantity is numeric.
         Dim quantity As Double = CDbl(txtQuanlity.Text)
         Dim amount As Double = CDbl(txtCost.Text)
         ' Invariant culture keeps the decimal point as "." inside the SQL text, whatever the
@@ -235,7 +240,7 @@ Public Class frmAccounting
         ' AvgCost is amount divided by quantity with at least two integer digits. For example, 150
         ' / 4 gives 37.50 and 45 / 10 gives 04.50. A quantity of zero or less stores 0 to avoid
         ' dividing by zero.
-        sql = sql.Replace("<AvgCost>", IIf(quantity > 0, Format(amount / quantity, "00.00"), 0))
+        sql = sql.Replace("<AvgCost>", IIf(quantity > 0, (amount / quantity).ToString("00.00", CultureInfo.InvariantCulture), 0))
         sql = sql.Replace("<Remark>", txtRemark.Text.Replace("'", "''"))
         sql = sql.Replace("<CreateUser>", ShareValue.UserDetail(2))
         sql = sql.Replace("<SupID>", MaxSupID)
