@@ -246,7 +246,7 @@ Public Class frmAlcohol_Deposits
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Dim chk As Integer = 0
         Dim StrSql As String = "select count(*) from Alcohol where AlcoholID = " & txtID.Text
-        chk = ObjAcc.ExecScalar(StrSql)
+        If txtID.Text <> "" Then chk = ObjAcc.ExecScalar(StrSql)
 
         If chk > 0 And txtID.Text <> "" Then
             If DeleteAl() Then
