@@ -10,14 +10,16 @@ Public Class frmAnalysisofmaterials
     Public to_date As String
     Dim dt As New DataTable
     Dim objsql As New ManageCon
-    Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
+    Dim ObjExcel As Excel.Application
     Dim ds As New DataSet
     Dim objgen As New General
 
     Private Sub frmAnalysisofmaterials_Disposed(sender As Object, e As System.EventArgs) Handles Me.Disposed
-        Dim re As New CrysChart
-        re.Close()
-        re.Dispose()
+        Dim re As CrysChart = TryCast(Me.CrystalReportViewer1.ReportSource, CrysChart)
+        If re IsNot Nothing Then
+            re.Close()
+            re.Dispose()
+        End If
         re = Nothing
     End Sub
 
@@ -75,8 +77,7 @@ Public Class frmAnalysisofmaterials
             Dim stpath As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName = "" Then
+            If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK OrElse SaveFileDialog1.FileName = "" Then
                 Exit Sub
             Else
 
@@ -115,6 +116,11 @@ Public Class frmAnalysisofmaterials
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -126,6 +132,7 @@ Public Class frmAnalysisofmaterials
     End Sub
 
     Private Sub showReport()
+        Dim old As CrysChart = TryCast(Me.CrystalReportViewer1.ReportSource, CrysChart)
         Dim re As New CrysChart
         Dim dt As New DataTable
         ' This must match the query in Prepare, or the chart and grid show different items.
@@ -143,6 +150,10 @@ Public Class frmAnalysisofmaterials
         Else
             re.SetDataSource(dt)
             Me.CrystalReportViewer1.ReportSource = re
+        End If
+        If old IsNot Nothing Then
+            old.Close()
+            old.Dispose()
         End If
 
     End Sub

@@ -22,8 +22,14 @@ Namespace CrystalDecisions.Windows.Forms
             Controls.Add(grid)
         End Sub
 
-        Public WriteOnly Property ReportSource As Object
+        Private _reportSource As Object
+
+        Public Property ReportSource As Object
+            Get
+                Return _reportSource
+            End Get
             Set(ByVal value As Object)
+                _reportSource = value
                 grid.DataSource = CType(value, ReportDocument).Table
                 grid.AutoResizeColumns()
             End Set
