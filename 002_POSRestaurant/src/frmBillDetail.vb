@@ -5,10 +5,13 @@ Public Class frmBillDetail
     Dim EngClass As New EngClass
 
     Private Sub frmBillDetail_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim objRp As New CrysBillDetail
-        objRp.Close()
-        objRp.Dispose()
+        Dim objRp As CrysBillDetail = objReport
+        If objRp IsNot Nothing Then
+            objRp.Close()
+            objRp.Dispose()
+        End If
         objRp = Nothing
+        objReport = Nothing
     End Sub
 
     Private Sub frmBillDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -108,6 +111,11 @@ Public Class frmBillDetail
             objRp.SetDataSource(dt)
             crvBill.ReportSource = objRp
         End If
+        If objReport IsNot Nothing Then
+            objReport.Close()
+            objReport.Dispose()
+        End If
+        objReport = objRp
     End Sub
 
     Private Sub tbExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbExport.Click
@@ -115,8 +123,7 @@ Public Class frmBillDetail
             Dim pathName As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 pathName = SaveFileDialog1.FileName
                 Try
                     Dim objculture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
@@ -153,6 +160,11 @@ Public Class frmBillDetail
                     Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -219,10 +231,9 @@ Public Class frmBillDetail
                 'แสดงรายการบิลแต่ละวัน
 
                 sdata = sdata & "3" & ";"
-                ' The total adds biltotal, but each printed line shows bilbeforetotal. With
-                ' discounts, the printed total is lower than the sum of the printed lines.
+                ' The total adds biltotal, the same amount each printed line shows.
                 totalvt += dt.Rows(dti).Item("biltotal").ToString
-                sdata = sdata & "เลขบิล " & dt.Rows(dti).Item("billid").ToString & " โต๊ะ:" & dt.Rows(dti).Item("biltblnm").ToString & " ยอด " & Format(CDbl(dt.Rows(dti).Item("bilbeforetotal").ToString), "#,###.00") & ";"
+                sdata = sdata & "เลขบิล " & dt.Rows(dti).Item("billid").ToString & " โต๊ะ:" & dt.Rows(dti).Item("biltblnm").ToString & " ยอด " & Format(CDbl(dt.Rows(dti).Item("biltotal").ToString), "#,###.00") & ";"
                 M_print.Add(sdata)
                 sdata = ""
             Next
@@ -271,7 +282,8 @@ Public Class frmBillDetail
     ''' gets printed.
     ''' </summary>
     Private dt As New DataTable
-    Private ObjExcel As New Excel.Application
+    Private ObjExcel As Excel.Application
     Private objgen As New General
+    Private objReport As CrysBillDetail
     Private objprint As New Manage_kitchen.Print_Ticket
 End Class
