@@ -2,15 +2,19 @@ Public Class frmCash_drawer_open
     Dim EngClass As New EngClass
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
-    Dim ObjExcel As New Excel.Application
+    Dim ObjExcel As Excel.Application
+    Dim objReport As CrysCash_drawe
     Dim objgen As New General
 
     Private Sub frmCash_drawer_open_Disposed(ByVal sender As Object, _
       ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim Report As New CrysCash_drawe
-        Report.Close()
-        Report.Dispose()
+        Dim Report As CrysCash_drawe = objReport
+        If Not Report Is Nothing Then
+            Report.Close()
+            Report.Dispose()
+        End If
         Report = Nothing
+        objReport = Nothing
     End Sub
 
     Private Sub frmCash_drawer_open_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -89,7 +93,7 @@ Public Class frmCash_drawer_open
             " union  SELECT CONVERT(VARCHAR(10),opncashdrawer.pos_date,103) as pos_date,CONVERT(VARCHAR(10),opncashdrawer.createdate,103) +' '+ convert(varchar(8),opncashdrawer.createdate,108)  as bilcdate, opncashdrawer.amount, empmast.Emp_Name, 0 ,reason AS A " & _
              " FROM  opncashdrawer INNER JOIN empmast ON opncashdrawer.byuser = empmast.Emp_ID" & _
              " WHERE convert(varchar(30),opncashdrawer.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
-             " and  convert(varchar(30),opncashdrawer.createdate,112)   <= '" & objgen.ChgDate(tdate.Text, 2) & "'"
+             " and  convert(varchar(30),opncashdrawer.pos_date,112)   <= '" & objgen.ChgDate(tdate.Text, 2) & "'"
 
         If select_database_history = "Y" Then
             dt = ObjAcc.GetDataTableHis(sql, "")
@@ -97,12 +101,22 @@ Public Class frmCash_drawer_open
             dt = ObjAcc.GetDataTable(sql, "")
         End If
 
-        If dt.Rows.Count > 0 Then
-            Report.SetDataSource(dt)
-            crvCash.ReportSource = Report
+        If Not dt Is Nothing Then
+            If dt.Rows.Count > 0 Then
+                Report.SetDataSource(dt)
+                crvCash.ReportSource = Report
+            Else
+                Report.SetDataSource(dt)
+                crvCash.ReportSource = Report
+            End If
+            If Not objReport Is Nothing Then
+                objReport.Close()
+                objReport.Dispose()
+            End If
+            objReport = Report
         Else
-            Report.SetDataSource(dt)
-            crvCash.ReportSource = Report
+            Report.Close()
+            Report.Dispose()
         End If
 
     End Sub
@@ -123,8 +137,8 @@ Public Class frmCash_drawer_open
             Dim filexls As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName <> "" Then
+            Dim dlgResult As Windows.Forms.DialogResult = SaveFileDialog1.ShowDialog()
+            If dlgResult = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 filexls = SaveFileDialog1.FileName
                 Try
                     Dim ci As System.Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
@@ -132,6 +146,7 @@ Public Class frmCash_drawer_open
                     ' the culture to th-TH afterwards.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
+                    ObjExcel = Nothing
                     ObjExcel = New Excel.ApplicationClass
                     ' The template is copied over the chosen path, replacing any file already
                     ' there, so the template itself is never opened for writing.
@@ -164,6 +179,11 @@ Public Class frmCash_drawer_open
 
                 Catch ex As Exception
                     Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    If Not ObjExcel Is Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     MsgBox(ex.Message)
                 End Try
             End If
