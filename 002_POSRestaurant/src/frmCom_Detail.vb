@@ -15,7 +15,8 @@ Public Class frmCom_Detail
     Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
-    Dim ObjExcel As New Excel.Application
+    Dim ObjExcel As Excel.Application
+    Dim shownRpt As CrysCom_Detail
     Dim objgen As New General
     Dim ds As New DataSet
     Public EmpID As Integer
@@ -23,9 +24,12 @@ Public Class frmCom_Detail
     Public SEmpID_for As Integer
 
     Private Sub frmCom_Detail_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim rpt As New CrysCom_Detail
-        rpt.Close()
-        rpt.Dispose()
+        Dim rpt As CrysCom_Detail = shownRpt
+        If rpt IsNot Nothing Then
+            rpt.Close()
+            rpt.Dispose()
+        End If
+        shownRpt = Nothing
         rpt = Nothing
     End Sub
 
@@ -412,6 +416,16 @@ Public Class frmCom_Detail
             End If
         End If
       
+        If crvCom.ReportSource Is rpt Then
+            If shownRpt IsNot Nothing AndAlso shownRpt IsNot rpt Then
+                shownRpt.Close()
+                shownRpt.Dispose()
+            End If
+            shownRpt = rpt
+        Else
+            rpt.Close()
+            rpt.Dispose()
+        End If
     End Sub
     ''' <summary>
     ''' ShowData runs first so the export grid and the report are refreshed from the same filter
@@ -431,7 +445,7 @@ Public Class frmCom_Detail
 
         SaveFileDialog1.Title = "Save an Excel file"
 
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' An empty file name ends the export before Excel is touched.
         If SaveFileDialog1.FileName <> "" Then
             MyFileXls = SaveFileDialog1.FileName
@@ -446,10 +460,10 @@ Public Class frmCom_Detail
         If dgvcom.Rows.Count = 0 Then
             Exit Sub
         End If
+        Dim culture As CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
 
         Try
 
-            Dim culture As CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
             ' Excel interop calls are made under en-US because they can fail under a non-English
             ' thread culture.
             System.Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
@@ -480,15 +494,22 @@ Public Class frmCom_Detail
             MyBook.Save()
 
             ' The workbook is saved and Excel is left open and visible for the user; this code
-            ' never quits it.
+            ' does not quit it after a successful save.
             ObjExcel.Visible = True
 
             MyBook = Nothing
 
             Cursor.Current = Cursors.Default
 
-            System.Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
+            System.Threading.Thread.CurrentThread.CurrentCulture = culture
         Catch ex As Exception
+            If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                ObjExcel.DisplayAlerts = False
+                ObjExcel.Quit()
+            End If
+            MessageBox.Show(ex.Message & vbNewLine & ex.StackTrace, "Error")
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = culture
 
         End Try
 
