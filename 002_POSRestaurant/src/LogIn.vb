@@ -774,7 +774,7 @@ Public Class LogIn
                             Dim ans As DialogResult
                             ans = MessageBox.Show("โปรดรอซักครู่ โปรแกรมกำลังทำการคัดลอกไฟล์รูปภาพจากเครื่อง server", "ผลการทำงาน", MessageBoxButtons.OK)
                             If ans = System.Windows.Forms.DialogResult.OK Then
-                                Me.Cursor = Cursors.Arrow
+                                Me.Cursor = Cursors.WaitCursor
                                 objAcc.CopyDirectory(programSavePath, SavePath, False)
                                 If objAcc.update_appconfig() Then
                                 Else
@@ -816,7 +816,7 @@ Public Class LogIn
                                 Dim ans As DialogResult
                                 ans = MessageBox.Show("โปรดรอซักครู่ โปรแกรมกำลังทำการคัดลอกไฟล์รูปภาพจากเครื่อง server", "ผลการทำงาน", MessageBoxButtons.OK)
                                 If ans = System.Windows.Forms.DialogResult.OK Then
-                                    Me.Cursor = Cursors.Arrow
+                                    Me.Cursor = Cursors.WaitCursor
                                     objAcc.CopyDirectory(programSavePath, SavePath, False)
 
                                     If objAcc.update_appconfig() Then
@@ -855,7 +855,7 @@ Public Class LogIn
                             Dim ans As DialogResult
                             ans = MessageBox.Show("โปรดรอซักครู่ โปรแกรมกำลังทำการคัดลอกไฟล์รูปภาพจากเครื่อง server", "ผลการทำงาน", MessageBoxButtons.OK)
                             If ans = System.Windows.Forms.DialogResult.OK Then
-                                Me.Cursor = Cursors.Arrow
+                                Me.Cursor = Cursors.WaitCursor
                                 objAcc.CopyDirectory(programSavePath, SavePath, False)
 
                                 If objAcc.update_appconfig() Then
