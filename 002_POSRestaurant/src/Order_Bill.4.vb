@@ -37,10 +37,19 @@ Partial Public Class Order_Bill
         ' The whole row moves when moving all, when fodsusales is "Y", or when it holds a single
         ' unit and has no matching unbilled row to merge into. Otherwise only one unit moves.
         If (all = True Or (DataGrid_bill.Rows(idx).Cells("fodsusales_l").Value = "Y") Or (DataGrid_bill.Rows(idx).Cells("ordqty_l").Value = 1 And idx_n = -1)) Then
-            AddNewNone(idx, DataGrid_bill.Rows(idx).Cells("ordqty_l").Value, DataGrid_bill.Rows(idx).Cells("ordprice_l").Value)
-            ' This runs before RemoveAt because it reads the order id from the row that is about
-            ' to go.
-            RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "Remove", 0, 0, 0, 0)
+            If idx_n <> -1 Then
+                ' The unbilled side already holds part of this line, so the whole line joins it.
+                p_price = DataGrid_none.Rows(idx_n).Cells("ordprice_r").Value + DataGrid_bill.Rows(idx).Cells("ordprice_l").Value
+                p_qty = DataGrid_none.Rows(idx_n).Cells("ordqty_r").Value + DataGrid_bill.Rows(idx).Cells("ordqty_l").Value
+                DataGrid_none.Rows(idx_n).Cells("ordprice_r").Value = p_price
+                DataGrid_none.Rows(idx_n).Cells("ordqty_r").Value = p_qty
+                RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "AddRemove", p_qty, p_price, 0, 0)
+            Else
+                AddNewNone(idx, DataGrid_bill.Rows(idx).Cells("ordqty_l").Value, DataGrid_bill.Rows(idx).Cells("ordprice_l").Value)
+                ' This runs before RemoveAt because it reads the order id from the row that is about
+                ' to go.
+                RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "Remove", 0, 0, 0, 0)
+            End If
             DataGrid_bill.Rows.RemoveAt(idx)
             Exit Sub
         End If
@@ -143,8 +152,17 @@ Partial Public Class Order_Bill
         Dim cur_nprice As Decimal
         idx_b = CheckIndex(DataGrid_bill, "ordid_l", DataGrid_none.Rows(idx).Cells("ordid_r").Value)
         If (all = True Or (DataGrid_none.Rows(idx).Cells("fodsusales_r").Value = "Y") Or (DataGrid_none.Rows(idx).Cells("ordqty_r").Value = 1 And idx_b = -1)) Then
-            AddNewBill(idx, DataGrid_none.Rows(idx).Cells("ordqty_r").Value, DataGrid_none.Rows(idx).Cells("ordprice_r").Value)
-            RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "Remove", 0, 0, 0, 0)
+            If idx_b <> -1 Then
+                ' The billed side already holds part of this line, so the whole line joins it.
+                cur_price = DataGrid_bill.Rows(idx_b).Cells("ordprice_l").Value + DataGrid_none.Rows(idx).Cells("ordprice_r").Value
+                cur_qty = DataGrid_bill.Rows(idx_b).Cells("ordqty_l").Value + DataGrid_none.Rows(idx).Cells("ordqty_r").Value
+                DataGrid_bill.Rows(idx_b).Cells("ordprice_l").Value = cur_price
+                DataGrid_bill.Rows(idx_b).Cells("ordqty_l").Value = cur_qty
+                RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "AddRemove", 0, 0, cur_qty, cur_price)
+            Else
+                AddNewBill(idx, DataGrid_none.Rows(idx).Cells("ordqty_r").Value, DataGrid_none.Rows(idx).Cells("ordprice_r").Value)
+                RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "Remove", 0, 0, 0, 0)
+            End If
             DataGrid_none.Rows.RemoveAt(idx)
             Exit Sub
         End If
@@ -256,7 +274,7 @@ Partial Public Class Order_Bill
                                 v_cash = v_cash + ((tb_l.Rows(i)("fodprom") / 100) * tb_l.Rows(i)("ordprice"))
                                 v_persent = v_persent + 0
                             ElseIf (CInt(Label5.Text) < tb_l.Rows(i)("fodprom")) Then
-                                v_cash = Math.Ceiling(v_cash + ((CDec(Label5.Text) / 100) * tb_l.Rows(i)("ordprice"))) 'Calcurate Money Discount
+                                v_cash = v_cash + ((CDec(Label5.Text) / 100) * tb_l.Rows(i)("ordprice")) 'Calcurate Money Discount
                                 If (CDec(t_disper.Text) >= tb_l.Rows(i)("fodprom") - CInt(Label5.Text)) Then
                                     v_persent = v_persent + (((tb_l.Rows(i)("fodprom") - CInt(Label5.Text)) / 100) * tb_l.Rows(i)("ordprice"))
                                 ElseIf (CDec(t_disper.Text) < tb_l.Rows(i)("fodprom") - CInt(Label5.Text)) Then
@@ -285,11 +303,13 @@ Partial Public Class Order_Bill
         ' added. The result is then checked against the food total.
         v_price = System.Math.Ceiling(v_price) + CDec(t_discash.Text)
         ' On overrun the net falls back to the total and both discount fields are cleared.
-        If (v_price > CDec(t_total.Text)) Then
+        If (v_price > CDec(t_total.Text)) AndAlso flag_free <> "Y" Then
             MsgBox("ส่วนลดเงินสด+ส่วนลดเปอร์เซ็นต์ ที่ท่านระบุเกินราคาอาหารจริง")
             t_net.Text = t_total.Text
             t_discash.Text = 0
             t_disper.Text = 0
+            TextBox1.Text = 0
+            TextBox2.Text = 0
         Else
             If flag_free = "Y" Then
                 t_net.Text = "0"

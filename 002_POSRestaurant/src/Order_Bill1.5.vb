@@ -78,7 +78,7 @@ Partial Public Class Order_Bill1
         Dim billid As Integer
         Dim vatamt As Integer = 0
         Dim Chargeamt As Integer = 0
-        Dim netamt As Integer
+        Dim netamt As Decimal
         If CDec(t_net.Text) > 0 Then
             If ShareValue.SV_Charge = "Y" Then
                 If ShareValue.Vat_Type = "E" And ShareValue.show_invoice = "Y" Then
@@ -87,18 +87,17 @@ Partial Public Class Order_Bill1
                     ' t_total 1000, t_net 950, SV_Percent 10 gives 95 with "D" and 100 otherwise.
                     vatamt = Math.Floor(IIf(ShareValue.Vat_cal = "D", t_net.Text, t_total.Text) * ShareValue.Vat_Percent / 100)
                     Chargeamt = Math.Floor(IIf(ShareValue.SV_cal = "D", t_net.Text, t_total.Text) * ShareValue.SV_Percent / 100)
-                    ' CInt rounds halves to even, so a net of 950.5 becomes 950.
-                    netamt = CInt(t_net.Text + vatamt + Chargeamt)
+                    netamt = CDec(t_net.Text) + vatamt + Chargeamt
                 Else
                     Chargeamt = Math.Floor(IIf(ShareValue.SV_cal = "D", t_net.Text, t_total.Text) * ShareValue.SV_Percent / 100)
-                    netamt = CInt(t_net.Text + Chargeamt)
+                    netamt = CDec(t_net.Text) + Chargeamt
                 End If
             Else
                 If ShareValue.Vat_Type = "E" And ShareValue.show_invoice = "Y" Then
                     vatamt = Math.Floor(IIf(ShareValue.Vat_cal = "D", t_net.Text, t_total.Text) * ShareValue.Vat_Percent / 100)
-                    netamt = CInt(t_net.Text + vatamt)
+                    netamt = CDec(t_net.Text) + vatamt
                 Else
-                    netamt = CInt(t_net.Text)
+                    netamt = CDec(t_net.Text)
                 End If
             End If
         Else
@@ -182,6 +181,7 @@ Partial Public Class Order_Bill1
         Dim j_delete As Integer
         Dim sql As String
         Dim sql_kit, sql_kit_set As String
+        Dim kitrows As New ArrayList
         For i = 0 To tb_r.Rows.Count - 1 Step 1
             ' CheckIndex returns -1 when the ordid is not in tb_l. Only rows present in both
             ' tables with fodsusales "N" are moved into new orders.
@@ -193,8 +193,12 @@ Partial Public Class Order_Bill1
                     ' and ordtrans. The order that just failed was never added to arr. Returning
                     ' False stops billing before any bill is made.
                     For j_delete = 0 To arr.Count - 1 Step 1
+                        ObjAcc.ExecNonquery("delete from kitstat where kstordid = @p0", arr.Item(j_delete))
                         ObjAcc.ExecNonquery("delete from ordtrans_sp where ordid = " & arr.Item(j_delete))
                         ObjAcc.ExecNonquery("delete from ordtrans where ordid = " & arr.Item(j_delete))
+                    Next
+                    For Each k As Integer In kitrows
+                        ObjAcc.ExecNonquery("Update kitstat  set  kstqty = kstqty + @p0 WHERE kstordid = @p1", tb_r.Rows(k).Item("ordqty"), tb_r.Rows(k).Item("ordid"))
                     Next
 
                     Return False
@@ -207,6 +211,7 @@ Partial Public Class Order_Bill1
                             ' would count the same items twice.
                             sql = "Update kitstat  set  kstqty = kstqty - " & tb_r.Rows(i).Item("ordqty") & " WHERE kstordid = " & tb_r.Rows(i).Item("ordid")
                             ObjAcc.ExecNonquery(sql)
+                            kitrows.Add(i)
 
                             sql_kit = "INSERT INTO kitstat " & _
                                         "( kstordid, ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype,parent_id) " & _

@@ -156,10 +156,19 @@ Partial Public Class Order_Bill_dev1
         ' Or, not OrElse, so every cell here is read even when all is True.
         If all = True Or DataGrid_bill.Rows(idx).Cells("fodsusales_l").Value = "Y" Or (DataGrid_bill.Rows(idx).Cells("ordqty_l").Value = 1 And IDX_R = -1) Then
             'MOVE ทั้งหมด
-            AddNewNone(idx, DataGrid_bill.Rows(idx).Cells("ordqty_l").Value, DataGrid_bill.Rows(idx).Cells("ordprice_l").Value)
-            ' The table is updated before the grid row goes, because the ordid is read from row
-            ' idx.
-            RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "Remove", 0, 0, 0, 0)
+            If IDX_R <> -1 Then
+                ' The right side already holds part of this line, so the whole line joins it.
+                price_r = DataGrid_none.Rows(IDX_R).Cells("ordprice_r").Value + DataGrid_bill.Rows(idx).Cells("ordprice_l").Value
+                qty_r = DataGrid_none.Rows(IDX_R).Cells("ordqty_r").Value + DataGrid_bill.Rows(idx).Cells("ordqty_l").Value
+                DataGrid_none.Rows(IDX_R).Cells("ordprice_r").Value = price_r
+                DataGrid_none.Rows(IDX_R).Cells("ordqty_r").Value = qty_r
+                RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "AddRemove", qty_r, price_r, 0, 0)
+            Else
+                AddNewNone(idx, DataGrid_bill.Rows(idx).Cells("ordqty_l").Value, DataGrid_bill.Rows(idx).Cells("ordprice_l").Value)
+                ' The table is updated before the grid row goes, because the ordid is read from row
+                ' idx.
+                RemoveFrom_L(DataGrid_bill.Rows(idx).Cells("ordid_l").Value, "Remove", 0, 0, 0, 0)
+            End If
             DataGrid_bill.Rows.RemoveAt(idx)
         Else
             ' The item is already on the right, so one unit is merged into that row. Example:
@@ -249,8 +258,17 @@ Partial Public Class Order_Bill_dev1
         Dim per_qty_r, qty_r As Integer
         Dim IDX_L As Integer = CheckIndex(DataGrid_bill, "ordid_l", DataGrid_none.Rows(idx).Cells("ordid_r").Value)
         If all = True Or DataGrid_none.Rows(idx).Cells("fodsusales_r").Value = "Y" Or (DataGrid_none.Rows(idx).Cells("ordqty_r").Value = 1 And IDX_L = -1) Then
-            AddNewBill(idx, DataGrid_none.Rows(idx).Cells("ordqty_r").Value, DataGrid_none.Rows(idx).Cells("ordprice_r").Value)
-            RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "Remove", 0, 0, 0, 0)
+            If IDX_L <> -1 Then
+                ' The bill side already holds part of this line, so the whole line joins it.
+                price_r = DataGrid_bill.Rows(IDX_L).Cells("ordprice_l").Value + DataGrid_none.Rows(idx).Cells("ordprice_r").Value
+                qty_r = DataGrid_bill.Rows(IDX_L).Cells("ordqty_l").Value + DataGrid_none.Rows(idx).Cells("ordqty_r").Value
+                DataGrid_bill.Rows(IDX_L).Cells("ordprice_l").Value = price_r
+                DataGrid_bill.Rows(IDX_L).Cells("ordqty_l").Value = qty_r
+                RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "AddRemove", 0, 0, qty_r, price_r)
+            Else
+                AddNewBill(idx, DataGrid_none.Rows(idx).Cells("ordqty_r").Value, DataGrid_none.Rows(idx).Cells("ordprice_r").Value)
+                RemoveFrom_R(DataGrid_none.Rows(idx).Cells("ordid_r").Value, "Remove", 0, 0, 0, 0)
+            End If
             DataGrid_none.Rows.RemoveAt(idx)
         Else
             If IDX_L <> -1 Then

@@ -62,12 +62,14 @@ Partial Public Class Order_Bill_dev1
         End If
 
         SumDis = System.Math.Ceiling(SumDis) + CDec(t_discash.Text)
-        If CDec(SumDis) > CDec(t_total.Text) Then
+        If CDec(SumDis) > CDec(t_total.Text) AndAlso flag_free <> "Y" Then
 
             MsgBox("ส่วนลดเงินสด+ส่วนลดเปอร์เซ็นต์ ที่ท่านระบุเกินราคาสินค้าจริง")
             t_net.Text = t_total.Text
             t_discash.Text = 0
             t_disper.Text = 0
+            TextBox1.Text = 0
+            TextBox2.Text = 0
 
         Else
             If flag_free = "Y" Then
@@ -176,7 +178,7 @@ Partial Public Class Order_Bill_dev1
             MessageBox.Show("ยอดเงินรับมา ไม่พอชำระค่าสินค้า!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
 
-        ElseIf CDec(t_rcreditcash.Text) + CDec(t_rgif.Text) + CDec(dep_tbx1.Text) + CDec(debt_tbx1.Text) > CDec(t_total.Text) Then
+        ElseIf CDec(t_rcreditcash.Text) + CDec(t_rgif.Text) + CDec(dep_tbx1.Text) + CDec(debt_tbx1.Text) > CDec(t_net.Text) Then
             MessageBox.Show("กรุณากำหนดยอดเงินรับมา ไม่ให้เกิดยอดเงินสุทธิที่ต้องจ่าย เนื่องจากไม่มีเงินทอนสำหรับ บัตรเครดิต  , Voucher", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Else
@@ -186,7 +188,7 @@ Partial Public Class Order_Bill_dev1
             Dim VatStatus As Integer = 0
             Dim vat As Integer = 0
             Dim amt_plus As Integer = 0
-            Dim amt_plus_vat As Integer = 0
+            Dim amt_plus_vat As Decimal = 0
 
             If CDec(t_net.Text) > 0 Then
                 If ShareValue.SV_Charge = "Y" Then

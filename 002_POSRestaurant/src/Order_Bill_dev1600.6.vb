@@ -96,7 +96,7 @@ Partial Public Class Order_Bill_dev1600
     End Sub
 
     Public Function SumMoney() As Boolean
-        t_rtotal.Text = Format(CDec(t_rcash.Text) + CDec(t_rcreditcash.Text) + CDec(t_rgif.Text), "0,0.00")
+        t_rtotal.Text = Format(CDec(t_rcash.Text) + CDec(t_rcreditcash.Text) + CDec(t_rgif.Text) + CDec(debt_tbx1.Text) + CDec(dep_tbx1.Text), "0,0.00")
         t_rnet.Text = CStr(CDec(t_rtotal.Text) - CDec(t_net.Text))
         Return (Nothing)
     End Function
