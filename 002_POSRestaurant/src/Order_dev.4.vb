@@ -145,9 +145,8 @@ Partial Public Class Order_dev
                 IIf(fodprice_sp Is Nothing, 0, fodprice_sp)
 
                 If dt.Rows(0).Item("fodsusales") = "Y" Then
-                    ' The surcharge is added once, not per unit. CInt rounds the total to a whole
-                    ' number.
-                    fodprice = CInt(((qty * CDec(dt.Rows(0).Item("fodprice"))) / CDec(dt.Rows(0).Item("fodunit"))) + fodprice_sp)
+                    ' The surcharge is added once, not per unit.
+                    fodprice = ((qty * CDec(dt.Rows(0).Item("fodprice"))) / CDec(dt.Rows(0).Item("fodunit"))) + fodprice_sp
                     ObjAcc.ExecNonquery("Update ordtrans set ordqty = " & qty & ", ordprice = " & fodprice & " where ordid = " & oid)
                 Else
                     ' The surcharge is charged per unit. For example, price 50, surcharge 10 and

@@ -213,7 +213,7 @@ Partial Public Class Order_dev
                         If screenWidth >= 1280 AndAlso screenHeight > 800 Then
                             Casheir.tb_name = t_name
                             Casheir.lot = lotid
-                            Casheir.empid = UserDetail(0)
+                            Casheir.empid = LogInauthen.UserAuthen(0)
                             Casheir.Show()
                             Me.Close()
                             If Casheir.FlagClose = True Then
@@ -223,7 +223,7 @@ Partial Public Class Order_dev
                         ElseIf screenWidth = 1280 AndAlso screenHeight = 800 Then
                             Casheir800.tb_name = t_name
                             Casheir800.lot = lotid
-                            Casheir800.empid = UserDetail(0)
+                            Casheir800.empid = LogInauthen.UserAuthen(0)
                             Casheir800.Show()
                             Me.Close()
                             If Casheir800.FlagClose = True Then
@@ -233,7 +233,7 @@ Partial Public Class Order_dev
                         ElseIf screenWidth < 1024 OrElse screenHeight <= 800 Then
                             Casheir1.tb_name = t_name
                             Casheir1.lot = lotid
-                            Casheir1.empid = UserDetail(0)
+                            Casheir1.empid = LogInauthen.UserAuthen(0)
                             Casheir1.Show()
                             Me.Close()
                             If Casheir1.FlagClose = True Then
@@ -243,7 +243,7 @@ Partial Public Class Order_dev
                         Else
                             Casheir.tb_name = t_name
                             Casheir.lot = lotid
-                            Casheir.empid = UserDetail(0)
+                            Casheir.empid = LogInauthen.UserAuthen(0)
                             Casheir.Show()
                             Me.Close()
                             If Casheir.FlagClose = True Then

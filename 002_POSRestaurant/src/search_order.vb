@@ -52,15 +52,16 @@ Public Class search_order
             dtC = ObjAcc.GetDataTable(sql2, "")
             If dtC.Rows.Count > 0 Then
                 Me.Text = cn_company & "  - (รวมบิล) จ่ายให้โต๊ะ "
+                Dim hdr_len As Integer = Me.Text.Length
                 For i As Integer = 0 To dtC.Rows.Count - 1
                     ' The first child name follows a space and later ones a comma; names already
                     ' in the title are skipped.
                     If i = 0 Then
-                        If Me.Text.IndexOf(IIf(dtC.Rows(i)("tablelot_child") = 0, dtC.Rows(i)("tableno_child"), dtC.Rows(i)("tableno_child") & "_" & dtC.Rows(i)("tablelot_child"))) < 0 Then
+                        If ("," & Me.Text.Substring(hdr_len).Trim() & ",").IndexOf("," & IIf(dtC.Rows(i)("tablelot_child") = 0, dtC.Rows(i)("tableno_child"), dtC.Rows(i)("tableno_child") & "_" & dtC.Rows(i)("tablelot_child")) & ",") < 0 Then
                             Me.Text &= " " & IIf(dtC.Rows(i)("tablelot_child") = 0, dtC.Rows(i)("tableno_child"), dtC.Rows(i)("tableno_child") & "_" & dtC.Rows(i)("tablelot_child"))
                         End If
                     Else
-                        If Me.Text.IndexOf(IIf(dtC.Rows(i)("tablelot_child") = 0, dtC.Rows(i)("tableno_child"), dtC.Rows(i)("tableno_child") & "_" & dtC.Rows(i)("tablelot_child"))) < 0 Then
+                        If ("," & Me.Text.Substring(hdr_len).Trim() & ",").IndexOf("," & IIf(dtC.Rows(i)("tablelot_child") = 0, dtC.Rows(i)("tableno_child"), dtC.Rows(i)("tableno_child") & "_" & dtC.Rows(i)("tablelot_child")) & ",") < 0 Then
                             Me.Text &= "," & IIf(dtC.Rows(i)("tablelot_child") = 0, dtC.Rows(i)("tableno_child"), dtC.Rows(i)("tableno_child") & "_" & dtC.Rows(i)("tablelot_child"))
                         End If
                     End If
@@ -91,9 +92,9 @@ Public Class search_order
             If dtC.Rows.Count > 0 Then
                 For i As Integer = 0 To dtC.Rows.Count - 1
                     If i = 0 Then
-                        strppid_check = "'" & dtC.Rows(i)("ID") & dtC.Rows(i)("tableno_child").ToString.Replace("'", "''") & IIf(dtC.Rows(i)("tablelot_child") = 0, "", dtC.Rows(i)("tablelot_child")) & "'"
+                        strppid_check = "'" & dtC.Rows(i)("ID") & dtC.Rows(i)("tableno_child").ToString.Replace("'", "''") & IIf(dtC.Rows(i)("tablelot_child") = 0, "", "_" & dtC.Rows(i)("tablelot_child")) & "'"
                     Else
-                        strppid_check &= ",'" & dtC.Rows(i)("ID") & dtC.Rows(i)("tableno_child").ToString.Replace("'", "''") & IIf(dtC.Rows(i)("tablelot_child") = 0, "", dtC.Rows(i)("tablelot_child")) & "'"
+                        strppid_check &= ",'" & dtC.Rows(i)("ID") & dtC.Rows(i)("tableno_child").ToString.Replace("'", "''") & IIf(dtC.Rows(i)("tablelot_child") = 0, "", "_" & dtC.Rows(i)("tablelot_child")) & "'"
                     End If
                 Next
             End If
