@@ -39,8 +39,8 @@ Public Class Report_day
     End Sub
 
     ''' <summary>
-    ''' daily shows the year list for year_sum, but its print and Excel buttons take that type
-    ''' through their last branch, which uses the date pickers (daily.vb).
+    ''' daily shows the year list for year_sum, and its print and Excel buttons take that type
+    ''' through their last branch, over the whole chosen year (daily.vb).
     ''' </summary>
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         OpenReport(daily, "year_sum")

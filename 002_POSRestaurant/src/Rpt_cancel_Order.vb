@@ -11,7 +11,7 @@ Imports POS_Restaurant.Manage
 
 Public Class Rpt_cancel_Order
     Private objacc As New ManageCon
-    Private ObjExcel As Excel.Application = New Excel.ApplicationClass
+    Private ObjExcel As Excel.Application
     Dim objgen As New General
     Dim EngClass As New EngClass
     Private Sub Rpt_cancel_Order_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
@@ -110,9 +110,8 @@ Public Class Rpt_cancel_Order
 
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
 
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 sourcefile = SaveFileDialog1.FileName
                 Try
                     Dim ct As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
@@ -148,6 +147,11 @@ Public Class Rpt_cancel_Order
                     Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try

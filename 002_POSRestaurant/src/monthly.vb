@@ -12,10 +12,11 @@ Public Class monthly
     ''' </summary>
     Public myarray As New ArrayList
     ''' <summary>
-    ''' Replaced by a new Excel instance on every export. Earlier instances are never closed by this
+    ''' Nothing until the first export. Replaced by a new Excel instance on every export. A failed
+    ''' export quits the instance it started; instances shown to the user are never closed by this
     ''' form.
     ''' </summary>
-    Private ObjExcel As New Excel.Application
+    Private ObjExcel As Excel.Application
     Enum Month
         มกราคม = 1
         กุมภาพันธ์ = 2
@@ -399,9 +400,8 @@ Public Class monthly
             Dim fileName As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
 
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 fileName = SaveFileDialog1.FileName
                 Try
                     Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
@@ -455,6 +455,11 @@ Public Class monthly
                     System.Windows.Forms.Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -474,9 +479,8 @@ Public Class monthly
             Dim fileName As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
 
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 fileName = SaveFileDialog1.FileName
                 Try
                     Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
@@ -536,6 +540,11 @@ Public Class monthly
                     System.Windows.Forms.Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -555,9 +564,8 @@ Public Class monthly
             Dim fileName As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
 
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 fileName = SaveFileDialog1.FileName
                 Try
                     Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
@@ -612,6 +620,11 @@ Public Class monthly
                     System.Windows.Forms.Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -631,9 +644,8 @@ Public Class monthly
             Dim fileName As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
 
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 fileName = SaveFileDialog1.FileName
                 Try
                     Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
@@ -688,6 +700,11 @@ Public Class monthly
                     System.Windows.Forms.Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try

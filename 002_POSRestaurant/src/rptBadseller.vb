@@ -15,7 +15,7 @@ Public Class rptBadseller
     Dim YtdDate As Date = Nothing
     Dim SevenDate As Date = Nothing
     Dim ThirtyDate As Date = Nothing
-    Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
+    Dim ObjExcel As Excel.Application
     Dim Objgen As New General
     Dim EngClass As New EngClass
 
@@ -528,9 +528,8 @@ Public Class rptBadseller
 
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            ' If the file name is not an empty string open it for saving.
-            If SaveFileDialog1.FileName <> "" Then
+            ' If the dialog is accepted and the file name is not an empty string open it for saving.
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 FileEx = SaveFileDialog1.FileName
                 Try
                     Dim objCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
@@ -566,6 +565,11 @@ Public Class rptBadseller
                     Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                     Exit Sub

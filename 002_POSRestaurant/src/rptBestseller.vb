@@ -11,7 +11,7 @@ Public Class rptBestseller
     Private N As Integer
     Private NowDate, YtdDate, SevenDate, ThirtyDate As Date
 
-    Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
+    Dim ObjExcel As Excel.Application
     Dim objgen As New General
     Dim EngClass As New EngClass
 
@@ -531,10 +531,8 @@ Public Class rptBestseller
             Dim filename As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            ' The result of ShowDialog is not checked. An empty FileName is the only sign that no
-            ' file was chosen.
-            If SaveFileDialog1.FileName <> "" Then
+            ' A cancelled dialog or an empty FileName means no file was chosen.
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 filename = SaveFileDialog1.FileName
                 'Copy ไฟล์จาก Template
                 Try
@@ -575,6 +573,11 @@ Public Class rptBestseller
                     ' Both the success path and the error path set the culture to th-TH.
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try

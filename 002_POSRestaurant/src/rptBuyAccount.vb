@@ -4,7 +4,7 @@ Imports System.Globalization
 Public Class rptBuyAccount
     Dim ObjAcc As New ManageCon
     Dim dt As New DataTable
-    Dim ObjExcel As New Excel.Application
+    Dim ObjExcel As Excel.Application
     Dim objgen As New General
     Dim EngClass As New EngClass
     Private Sub rptBuyAccount_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
@@ -111,13 +111,12 @@ Public Class rptBuyAccount
         If dgvBuy.Rows.Count > 0 Then
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
 
-            ' When the dialog is cancelled, filename stays empty and the copy below throws, which
-            ' ends in the message box in the catch.
-            If SaveFileDialog1.FileName <> "" Then
-                filename = SaveFileDialog1.FileName
+            ' A cancelled dialog or an empty file name ends the export here.
+            If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK OrElse SaveFileDialog1.FileName = "" Then
+                Exit Sub
             End If
+            filename = SaveFileDialog1.FileName
 
             Try
                 Dim oldCI As CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
@@ -155,6 +154,11 @@ Public Class rptBuyAccount
                 System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
 
             Catch ex As Exception
+                If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                    ObjExcel.DisplayAlerts = False
+                    ObjExcel.Quit()
+                    ObjExcel = Nothing
+                End If
                 System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
 
                 MsgBox(ex.Message)

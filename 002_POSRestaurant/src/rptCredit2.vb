@@ -10,10 +10,9 @@ Public Class rptCredit2
     Dim ObjAcc As New ManageCon
     Dim dt As New DataTable
     ''' <summary>
-    ''' This Excel instance starts when the form is constructed; each export replaces it with a new
-    ''' one.
+    ''' Nothing until the first export; each export replaces it with a new one.
     ''' </summary>
-    Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
+    Dim ObjExcel As Excel.Application
     Dim objgen As New General
     Dim ds As New DataSet
     Dim dt2 As New DataTable
@@ -226,8 +225,7 @@ Public Class rptCredit2
             Excel_path = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 Excel_path = SaveFileDialog1.FileName
             End If
             If Excel_path = "" Then
@@ -274,6 +272,11 @@ Public Class rptCredit2
                 System.Windows.Forms.Cursor.Current = Cursors.Default
                 System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
             Catch ex As Exception
+                If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                    ObjExcel.DisplayAlerts = False
+                    ObjExcel.Quit()
+                    ObjExcel = Nothing
+                End If
                 Dim ErrMsg As String
                 ErrMsg = ex.Message
                 MsgBox(ErrMsg.ToString)

@@ -7,7 +7,7 @@ Imports System.Runtime.InteropServices
 Public Class rptCustomer
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
-    Dim ObjExcel As Excel.Application = New Excel.Application
+    Dim ObjExcel As Excel.Application
     Dim objgen As New General
     Dim ds As New DataSet
     Dim dt2 As New DataTable
@@ -86,11 +86,10 @@ Public Class rptCustomer
         Dim str_file As String = ""
         SaveFileDialog1.Filter = "All Excel files|*.xls"
         SaveFileDialog1.Title = "Save an Excel file"
-        SaveFileDialog1.ShowDialog()
-        If SaveFileDialog1.FileName <> "" Then
+        If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
             str_file = SaveFileDialog1.FileName
         End If
-        If dgvCustomer.Rows.Count = 0 Then Exit Sub
+        If dgvCustomer.Rows.Count = 0 OrElse str_file = "" Then Exit Sub
         Try
 
             Dim oCurCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
@@ -119,6 +118,11 @@ Public Class rptCustomer
             System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
 
         Catch ex As Exception
+            If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                ObjExcel.DisplayAlerts = False
+                ObjExcel.Quit()
+                ObjExcel = Nothing
+            End If
 
         End Try
     End Sub

@@ -4,7 +4,7 @@ Imports System.Globalization
 Public Class rptInventory_Report
     Dim ObjAcc As New ManageCon
     Dim dt As New DataTable
-    Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
+    Dim ObjExcel As Excel.Application
     Dim EngClass As New EngClass
 
     Private Sub rptInventory_Report_DockChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DockChanged
@@ -50,8 +50,7 @@ Public Class rptInventory_Report
             Dim strFileName As String = ""
             Me.SaveFileDialog1.Filter = "All Excel files|*.xls"
             Me.SaveFileDialog1.Title = "Save an Excel file"
-            Me.SaveFileDialog1.ShowDialog()
-            If Me.SaveFileDialog1.FileName <> "" Then
+            If Me.SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso Me.SaveFileDialog1.FileName <> "" Then
                 strFileName = Me.SaveFileDialog1.FileName
                 Try
                     Dim sc As System.Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
@@ -83,6 +82,11 @@ Public Class rptInventory_Report
                     Cursor.Current = Cursors.Default
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
                     MsgBox(ex.Message)
                     Return

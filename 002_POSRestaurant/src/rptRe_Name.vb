@@ -16,7 +16,7 @@ Public Class rptRe_Name
     Dim objprint As New Print_Ticket
     Dim dt As New DataTable
     Dim dt2 As New DataTable
-    Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
+    Dim ObjExcel As Excel.Application
     Dim objgen As New General
     Dim f As Boolean = True
     Dim EngClass As New EngClass
@@ -269,8 +269,7 @@ Public Class rptRe_Name
             Dim FileName As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 FileName = SaveFileDialog1.FileName
                 Try
                     Dim PreviousCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
@@ -322,6 +321,11 @@ Public Class rptRe_Name
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
 
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
 

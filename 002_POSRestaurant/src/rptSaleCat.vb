@@ -8,10 +8,10 @@ Public Class rptSaleCat
     Dim N As Integer
     Dim NowDate, YtdDate, SevenDate, ThirtyDate As New Date
     ''' <summary>
-    ''' Creating this field starts an Excel instance when the form is constructed. tbExport_Click
-    ''' replaces it with a new instance on each export.
+    ''' Nothing until the first export. tbExport_Click replaces it with a new instance on each
+    ''' export.
     ''' </summary>
-    Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
+    Dim ObjExcel As Excel.Application
     Dim objgen As New General
     ''' <summary>
     ''' Public, and set only when the date-range option is chosen. Otherwise they keep whatever
@@ -818,9 +818,8 @@ Public Class rptSaleCat
             Dim NameFile As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            ' Export continues only when FileName is not empty. The DialogResult is not read.
-            If SaveFileDialog1.FileName <> "" Then
+            ' Export continues only when the dialog is accepted and FileName is not empty.
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 NameFile = SaveFileDialog1.FileName
                 Try
                     Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
@@ -862,6 +861,11 @@ Public Class rptSaleCat
                     ' not the one put back.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     MsgBox(ex.Message)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 End Try

@@ -10,7 +10,7 @@ Public Class rptSales_currenttime
     Dim dt2 As New DataTable
     Dim dt3 As New DataTable
     Dim dt4 As New DataTable
-    Dim ObjExcel As Excel.Application = New Excel.ApplicationClass
+    Dim ObjExcel As Excel.Application
     Dim EngClass As New EngClass
     Public Enum Monthx
         มกราคม = 1
@@ -399,10 +399,10 @@ Public Class rptSales_currenttime
             Dim namepath As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
 
-            ' An empty FileName means no file was chosen, and nothing is written.
-            If SaveFileDialog1.FileName <> "" Then
+            ' A cancelled dialog or an empty FileName means no file was chosen, and nothing is
+            ' written.
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 namepath = SaveFileDialog1.FileName
                 Try
                     ' The Excel interop calls run under en-US culture. Afterwards the thread
@@ -444,6 +444,11 @@ Public Class rptSales_currenttime
                     System.Threading.Thread.CurrentThread.CurrentCulture = _
                         New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = _
                     New System.Globalization.CultureInfo("th-TH")
                     ' Display the error that occurred.

@@ -1,7 +1,7 @@
 Public Class rptSales_currenttimex
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
-    Dim ObjExcel As New Excel.Application
+    Dim ObjExcel As Excel.Application
     Dim objgen As New General
     Dim EngClass As New EngClass
 
@@ -119,8 +119,7 @@ Public Class rptSales_currenttimex
 
             SaveFileDialog1.Title = "Save an Excel file"
 
-            SaveFileDialog1.ShowDialog()
-            If SaveFileDialog1.FileName <> "" Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 filename = SaveFileDialog1.FileName
                 Try
 
@@ -164,6 +163,11 @@ Public Class rptSales_currenttimex
                     Cursor.Current = Cursors.Default
                     Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
 

@@ -7,9 +7,9 @@ Public Class rptSum_Sale
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
     ''' <summary>
-    ''' Constructing this field creates an Excel COM instance as soon as the form is created.
+    ''' Nothing until the first export creates an Excel COM instance.
     ''' </summary>
-    Dim ObjExcel As New Excel.Application
+    Dim ObjExcel As Excel.Application
     Dim objgen As New General
     Dim ds As New DataSet
     Dim dt2 As New DataTable
@@ -561,14 +561,13 @@ Public Class rptSum_Sale
 
         SaveFileDialog1.Filter = "All Excel files|*.xls"
         SaveFileDialog1.Title = "Save an Excel file"
-        SaveFileDialog1.ShowDialog()
-        If SaveFileDialog1.FileName <> "" Then
+        If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
             strFileName = SaveFileDialog1.FileName
         End If
 
-        ' An empty grid ends the export before the template is copied or Excel is touched, so no
-        ' file is written.
-        If dgvcom.Rows.Count = 0 Then
+        ' An empty grid or a cancelled dialog ends the export before the template is copied or
+        ' Excel is touched, so no file is written.
+        If dgvcom.Rows.Count = 0 OrElse strFileName = "" Then
             Exit Sub
         End If
 
@@ -582,8 +581,8 @@ Public Class rptSum_Sale
         Try
             Dim i, j As Integer
 
-            ' A fresh Excel instance is created for each export and replaces the one made when the
-            ' form was constructed.
+            ' A fresh Excel instance is created for each export and replaces the one made by the
+            ' last export.
             ObjExcel = New Excel.ApplicationClass
 
             Dim xlBook As Excel.Workbook
@@ -631,6 +630,11 @@ Public Class rptSum_Sale
             System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
 
         Catch ex As Exception
+            If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                ObjExcel.DisplayAlerts = False
+                ObjExcel.Quit()
+                ObjExcel = Nothing
+            End If
             MsgBox(ex.Message)
             System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
         End Try

@@ -6,7 +6,7 @@ Public Class rptdebt_detail
     Private dt2 As New DataTable
     Private dt3 As New DataTable
     Private dt4 As New DataTable
-    Private ObjExcel As Excel.Application = New Excel.Application
+    Private ObjExcel As Excel.Application
     Dim var_day As String = ""
     ''' <summary>
     ''' Only TbReport_Click sets these, for month and year modes. They are read as dd/MM/yyyy style
@@ -315,9 +315,8 @@ Public Class rptdebt_detail
             Dim save_file As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
             SaveFileDialog1.Title = "Save an Excel file"
-            SaveFileDialog1.ShowDialog()
-            ' Only FileName is tested, and an empty name skips the export.
-            If SaveFileDialog1.FileName <> "" Then
+            ' A cancelled dialog or an empty name skips the export.
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 save_file = SaveFileDialog1.FileName
                 Try
 
@@ -354,6 +353,11 @@ Public Class rptdebt_detail
                     Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
+                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                        ObjExcel.DisplayAlerts = False
+                        ObjExcel.Quit()
+                        ObjExcel = Nothing
+                    End If
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
 

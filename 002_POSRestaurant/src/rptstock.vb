@@ -2,7 +2,7 @@ Imports POS_Restaurant.Manage
 Public Class rptStock
     Dim ObjAcc As New ManageCon
     Dim dt As New DataTable
-    Dim ObjExcel As New Excel.Application
+    Dim ObjExcel As Excel.Application
     Private Sub rptStock_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Dim rpt As New CrysStock
         rpt.Close()
@@ -88,8 +88,7 @@ Public Class rptStock
         Dim filename As String = ""
         SaveFileDialog1.Filter = "All Excel files|*.xls"
         SaveFileDialog1.Title = "Save an Excel file"
-        SaveFileDialog1.ShowDialog()
-        If SaveFileDialog1.FileName <> "" Then
+        If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
 
             filename = SaveFileDialog1.FileName
         End If
@@ -131,6 +130,11 @@ Public Class rptStock
             Cursor.Current = Cursors.Default
             System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
         Catch ex As Exception
+            If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
+                ObjExcel.DisplayAlerts = False
+                ObjExcel.Quit()
+                ObjExcel = Nothing
+            End If
         End Try
     End Sub
 End Class
