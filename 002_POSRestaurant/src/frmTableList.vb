@@ -83,7 +83,15 @@ Public Class frmTableList
         Me.Cursor = Cursors.Default
     End Sub
     Sub ClearTable()
+        Dim old(Me.Controls("GroupBox1").Controls.Count - 1) As Control
+        Me.Controls("GroupBox1").Controls.CopyTo(old, 0)
         Me.Controls("GroupBox1").Controls.Clear()
+        For Each c As Control In old
+            Dim b As Button = TryCast(c, Button)
+            If b IsNot Nothing AndAlso b.Image IsNot Nothing Then b.Image.Dispose() : b.Image = Nothing
+            If b IsNot Nothing AndAlso b.BackgroundImage IsNot Nothing Then b.BackgroundImage.Dispose() : b.BackgroundImage = Nothing
+            c.Dispose()
+        Next
     End Sub
     Sub CreateTable()
         ClearTable()
