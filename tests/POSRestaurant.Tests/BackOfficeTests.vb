@@ -215,6 +215,31 @@ Public Class BackOfficeTests
     End Sub
 
     <Fact>
+    Public Sub SetMenus_SetAndItemWithoutPrinter_AreShownForEditing()
+        Start()
+        Pos.Query("pos_admin", "delete from fodsetmast where fodid in (select fodid from fodmast where fodname = 'BO ชุด')")
+        Pos.Query("pos_admin", "delete from fodmast where fodname in ('BO ชุด', 'BO น้ำแข็ง')")
+        ' Neither the set nor its item has a printer.
+        Pos.Query("pos_admin", "insert into fodmast (fodname, fodname_eng, fodprice, fodgrp, grpid, flag_hide, order_id) values ('BO ชุด', 'BO set', 99, 'อาหารชุด', 1, 'N', 99), ('BO น้ำแข็ง', 'BO ice', 5, 'เครื่องดื่ม', 2, 'N', 98)")
+        Dim setid As Integer = CInt(Pos.Scalar("select fodid from fodmast where fodname = 'BO ชุด'"))
+        Pos.Query("pos_admin", "insert into fodsetmast (fodid, foodsetold_id, fodsetname, fodsetprice) select @p0, fodid, fodname, fodprice from fodmast where fodname = 'BO น้ำแข็ง'", setid)
+        Try
+            Ui.Run(Sub()
+                       Ui.Click(Forms.MainMenu, "Button19")
+                       Dim f As foodset = Forms.foodset
+                       f.foodsetname_tbx.SelectedItem = "BO ชุด|BO set"
+                       ' A save would replace the items of the set in T_fodid.
+                       Assert.Equal(CStr(setid), f.T_fodid.Text)
+                       Assert.Equal(1, f.Dvg_foodset.Rows.Count)
+                       Assert.Equal(5D, CDec(f.T_Anount_foodset.Text))
+                       Ui.Click(f, "ToolStripButton12")
+                   End Sub)
+        Finally
+            Pos.Query("pos_admin", "delete from fodsetmast where fodid = @p0; delete from fodmast where fodname in ('BO ชุด', 'BO น้ำแข็ง')", setid)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SpecialItems_NewInAGroup_AndGroupRenamed()
         Start()
         Pos.Query("pos_admin", "delete from master_special where msp_name like 'BO %'")

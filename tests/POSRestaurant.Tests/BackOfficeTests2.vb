@@ -179,6 +179,38 @@ Public Class BackOfficeTests2
     End Sub
 
     <Fact>
+    Public Sub Staff_EditedWithoutANewPhoto_KeepsTheStoredPhoto()
+        Start()
+        Const Emp As Integer = 52990
+        Pos.Query("pos_admin", "delete from tbUserRole where Emp_ID = @p0; delete from tbUser where Emp_ID = @p0; delete from empmast where Emp_ID = @p0", Emp)
+        Pos.Query("pos_admin", "insert into empmast (Emp_ID, Emp_Title, Emp_Name, Emp_SName, Emp_Status, Positions, Emp_IDCard, Dis_Cash, dis_percent, HourlyPayRate, Emp_JoinDate, Emp_Photo) values (@p0, N'นาย', 'BOรูป', N'ทดสอบ', N'ทำงาน', 'Level 1 - Employee', '1100100100101', 0, 0, 0, '2024-01-01', @p1); " &
+                  "insert into tbUser (Emp_ID, Emp_Password, GroupID, status, CreateUser) values (@p0, 97999, 2, 'D', '52001')", Emp, Emp & "\" & Emp & ".jpg")
+        Dim photo As String = IO.Path.Combine(ShareValue.SavePath, CStr(Emp), Emp & ".jpg")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(photo))
+        Using b As New Drawing.Bitmap(10, 10)
+            b.Save(photo, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Try
+            ' ManageUser: the employee picked from UserList and saved with its photo untouched.
+            OnModal(Of frmAuthorizeMenu)(Sub(m)
+                                             Ui.Click(m, "Button1")
+                                             Dim u As ManageUser = Forms.ManageUser
+                                             Ui.OnDialog(Of UserList)(Sub(l) l.BeginInvoke(Sub() Handler(l, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, RowOf(l.DataGridView1, "Emp_ID", CStr(Emp))))))
+                                             Ui.Click(u, "B_Search")
+                                             Ui.Click(u, "B_Save")
+                                             Ui.Click(u, "B_Exit")
+                                             Ui.Click(m, "Button28")
+                                         End Sub)
+            Ui.Run(Sub() Ui.Click(Forms.MainMenu, "Button33"))
+            Check()
+            Assert.Contains("ปรับปรุงข้อมูลพนักงานเรียบร้อย", Ui.Messages)
+            Assert.Equal(Emp & "\" & Emp & ".jpg", Pos.Scalar("select Emp_Photo from empmast where Emp_ID = @p0", Emp))
+        Finally
+            Pos.Query("pos_admin", "delete from tbUserRole where Emp_ID = @p0; delete from tbUser where Emp_ID = @p0; delete from empmast where Emp_ID = @p0", Emp)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UnlockUser_ReleasesALoginLeftInUse()
         Start()
         Dim old As String = ShareValue.Strict_login
@@ -539,5 +571,30 @@ Public Class BackOfficeTests2
         Dim sale As DataRow = Pos.Query("pos_admin", "select Acc_type, Status, AvgCost from Accounting where ItemName = 'BO ขายขวด'").Rows(0)
         Assert.Equal({"I", "D"}, {CStr(sale(0)), CStr(sale(1))})
         Assert.Equal(4.5D, CDec(sale(2)))
+    End Sub
+
+    <Fact>
+    Public Sub Ledger_EditWithQuantityCleared_RefusedAndEntryKept()
+        Start()
+        Pos.Query("pos_admin", "delete from Accounting where ItemName like 'BO %'; delete from AccItemCategory where CatName like 'BO %'; delete from Unit where UnitName like 'BO %'; delete from Supplier where SupName like 'BO %'")
+        Ui.Run(Sub()
+                   Ui.Click(Forms.MainMenu, "Button1")
+                   Dim f As frmAccounting = Forms.frmAccounting
+                   f.cbxItem.Text = "BO ค่าแก๊ส"
+                   f.CbEx.Checked = True
+                   f.cbxType.Text = "BO วัตถุดิบ" : f.txtDis.Text = "BO ถัง" : f.cbxSup.Text = "BO แก๊สหุงต้ม"
+                   f.txtQuanlity.Text = "2" : f.txtCost.Text = "300"
+                   Ui.Click(f, "ToolStripButton4")
+                   ' Edit it, clear the quantity box and save: refused before the entry is voided.
+                   Handler(f, "dgvRe_CellClick", New DataGridViewCellEventArgs(0, RowOf(f.dgvRe, "ItemName", "BO ค่าแก๊ส")))
+                   f.txtQuanlity.Text = ""
+                   Ui.Click(f, "ToolStripButton5")
+                   Ui.Click(f, "ToolStripButton3")
+               End Sub)
+        Assert.Contains("กรุณาระบุจำนวน!!", Ui.Messages)
+        Dim dt As DataTable = Pos.Query("pos_admin", "select Status, Amount from Accounting where ItemName = 'BO ค่าแก๊ส'")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.NotEqual("C", dt.Rows(0)("Status").ToString())
+        Assert.Equal(300D, CDec(dt.Rows(0)("Amount")))
     End Sub
 End Class

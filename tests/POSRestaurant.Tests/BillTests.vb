@@ -187,6 +187,28 @@ Public Class BillTests
             Pos.Query("pos_admin", "update tblsetting set s_value2 = 'N' where function_name = 'port'")
         End Try
     End Sub
+    ''' <summary>Paying table 7 keeps its link to a combined child lot (table 9 lot 2) whose line is still unpaid.</summary>
+    <Fact>
+    Public Sub TakePayment_ChildLotStillOpen_KeepsTheCombinedBillLink()
+        Ui.Reset()
+        SeedTable("ข้าวผัดกุ้ง", 1, 120)
+        Pos.Query("pos_admin", "delete from ordtrans where ordtableno = '9'; delete from IncludeBill where tableno_child = '9'")
+        Try
+            Ui.Run(Sub()
+                       Pos.LogInAs(Pos.ManagerPin)
+                       CheckBill()
+                   End Sub)
+            Pos.Query("pos_admin", "insert into IncludeBill (tableno_parent, tablelot_parent, tableno_child, tablelot_child, status) values (@p0, 0, '9', 2, 'A')", Tbl)
+            Dim id As Integer = CInt(Pos.Scalar("select ID from IncludeBill where tableno_child = '9' and status = 'A'"))
+            Pos.Query("pos_admin", "insert into ordtrans (ordtableno, ordfood, ordfname, ordfnamesp, ordkit, ordstat, ordprice, orddiscpercent, orddisccash, ordprom, ordtax, ordqty, ordtype, orddate, ordtime, ordprn, ordbillto, ordbillto_lotid, ordlot, ordrcvnam, packbill_id, Terminal, pos_date, memo2) " &
+                      "select '9', fodid, fodname, fodname, '', N'ส่ง', 35, 0, 0, 0, 0, 1, 'D', getdate(), getdate(), fodprinter, '9', 2, 2, 52001, @p0, 'T', @p1, '' from fodmast where fodname = N'ชาเย็น'", id, Date.Today)
+            Ui.Run(Sub() PayCash("200"))
+            Assert.Equal("จ่าย", Bill()("bilstatus"))
+            Assert.Equal("A", Pos.Scalar("select status from IncludeBill where ID = @p0", id))
+        Finally
+            Pos.Query("pos_admin", "delete from ordtrans where ordtableno = '9'; delete from IncludeBill where tableno_child = '9'")
+        End Try
+    End Sub
     <Fact>
     Public Sub CancelBill_WithReason_PutsLinesBackAndFreesTable()
         Ui.Reset()
@@ -302,6 +324,28 @@ Public Class BillTests
         Assert.Equal(1, t.Rows.Count)
         Assert.Equal("สมหญิง", t.Rows(0)("dep_name"))
         Assert.Equal(700D, CDec(t.Rows(0)("dep_amount")))
+    End Sub
+
+    <Fact>
+    Public Sub Deposits_EditKeepsTheSatang()
+        Ui.Reset()
+        Pos.Query("pos_admin", "delete from tbl_dep where dep_tel = '0833333333'; insert into tbl_dep (dep_name, dep_surname, dep_amount, dep_tel, dep_fax, remark, dep_date, Createdate, pos_date) " &
+                  "values (N'สมศรี', N'มีสุข', 1500.50, '0833333333', '0', '', getdate(), getdate(), getdate())")
+        OnModal(Of deposit_frm)(Sub(f)
+                                    ClickCell(f.dgvSpec, 0, 0)
+                                    f.t_remark.Text = "โต๊ะ 5"
+                                    Ui.Click(f, "ToolStripButton2")
+                                    Ui.Click(f, "ToolStripButton4")
+                                End Sub)
+        Ui.Run(Sub()
+                   Pos.LogInAs(Pos.ManagerPin)
+                   Forms.MainMenu.Show()
+                   Ui.Click(Forms.MainMenu, "Button13")
+               End Sub)
+        Check()
+        Dim r As DataRow = Pos.Query("pos_admin", "select * from tbl_dep where dep_tel = '0833333333'").Rows(0)
+        Assert.Equal("โต๊ะ 5", r("remark"))
+        Assert.Equal(1500.5D, CDec(r("dep_amount")))
     End Sub
     ''' <summary>Logs the manager in, bills table 7 and pays it in cash: the paid bill's id.</summary>
     Private Shared Function PaidBill(ByVal cash As String) As Integer
@@ -509,6 +553,46 @@ Public Class BillTests
             ShareValue.SetParameter("SV_Charge", saved(0)) : ShareValue.SetParameter("SV_cal", saved(1))
             ShareValue.SetParameter("Vat_Type", saved(2)) : ShareValue.show_invoice = saved(3) : ShareValue.SetParameter("Vat_cal", saved(4))
             Pos.Query("pos_admin", "update empmast set Dis_Cash = 0")
+        End Try
+    End Sub
+
+    ''' <summary>No VAT, a 10% service charge and no discount on food of 240: the printed bill's net
+    ''' total is the amount due, 264, not the food subtotal.</summary>
+    <Fact>
+    Public Sub PrintedBill_NoVatNoDiscount_NetTotalIsTheAmountDue()
+        Ui.Reset()
+        SeedTable("ข้าวผัดกุ้ง", 2, 120, "ต้มยำกุ้ง", 1, 120)
+        Dim printedBefore As Integer = Pos.Printed("BillPrinter").Length
+        Dim saved As String = ShareValue.Vat_Type
+        ShareValue.SetParameter("Bill_Print", "Y") : ShareValue.SetParameter("Vat_Type", "N")
+        Try
+            Ui.Run(Sub()
+                       Pos.LogInAs(Pos.ManagerPin)
+                       CheckBill()
+                   End Sub)
+            Assert.Equal(264D, CDec(Bill()("biltotal")))
+            Assert.Matches("ยอดรวมสุทธิ\s+:\s+264\.00", PrintedSince(printedBefore, "ยอดรวมสุทธิ"))
+        Finally
+            ShareValue.SetParameter("Bill_Print", "N") : ShareValue.SetParameter("Vat_Type", saved)
+        End Try
+    End Sub
+
+    ''' <summary>VAT included at 7% on a paid bill of 240: the receipt's VAT line is the share inside the
+    ''' price, 240 × 7 / 107 = 15 (rounded down), and the food line is the other 225.</summary>
+    <Fact>
+    Public Sub Receipt_VatIncluded_ShowsTheShareInsideThePrice()
+        Ui.Reset()
+        SeedTable("ข้าวผัดกุ้ง", 2, 120, "ต้มยำกุ้ง", 1, 120)
+        Dim printedBefore As Integer = Pos.Printed("BillPrinter").Length
+        Dim saved() As String = {ShareValue.SV_Charge, ShareValue.Vat_Type, ShareValue.show_invoice}
+        ShareValue.SetParameter("SV_Charge", "N") : ShareValue.SetParameter("Vat_Type", "I") : ShareValue.show_invoice = "Y"
+        Try
+            PaidBill("240")
+            Dim printed As String = PrintedSince(printedBefore, "เงินสดรับมา")
+            Assert.Matches("ภาษีมูลค่าเพิ่ม\s*:\s+15\.00", printed)
+            Assert.Matches("ค่าอาหาร-เครื่องดื่ม\s*:\s+225\.00", printed)
+        Finally
+            ShareValue.SetParameter("SV_Charge", saved(0)) : ShareValue.SetParameter("Vat_Type", saved(1)) : ShareValue.show_invoice = saved(2)
         End Try
     End Sub
 

@@ -187,4 +187,18 @@ Public Class DeliveryTests
         Assert.Equal(52001, CInt(bill("user_receive")))
         Assert.Equal(240D, CDec(Pos.Scalar("select Amount from Accounting where Acc_type = 'I' and ItemName = N'ยอดขาย' and Remark = @p0", "หมายเลขบิล :" & CInt(bill("billid")))))
     End Sub
+
+    ''' <summary>A deposit entered on the delivery bill counts toward the money received, as in Casheir.</summary>
+    <Fact>
+    Public Sub DeliveryBill_DepositCountsAsReceived()
+        Ui.Run(Sub()
+                   Using b As New Order_Bill_dev1
+                       b.t_net.Text = "216.00"
+                       b.dep_tbx1.Text = "216.00"
+                       b.SumMoney()
+                       Assert.Equal("216.00", b.t_rtotal.Text)
+                       Assert.Equal(0D, CDec(b.t_rnet.Text))
+                   End Using
+               End Sub)
+    End Sub
 End Class

@@ -420,6 +420,24 @@ Public Class OrderTests
                End Sub)
     End Sub
 
+    ''' <summary>Job 6 without the role: the PIN prompt for an occupied destination is cancelled, and the next table clicked is taken as the destination.</summary>
+    <Fact>
+    Public Sub MoveTable_WithoutTheRole_CancelledPromptPicksAgain()
+        Start(Pos.EmployeePin, "1", "2", "3")
+        Pos.Scalar("insert into ordtrans (ordtableno, ordfood, ordfname, ordfnamesp, ordstat, ordprice, ordqty, ordbillto, ordbillto_lotid, ordlot) values ('1', 1, N'ข้าวผัดกุ้ง', N'ข้าวผัดกุ้ง', N'ครัว', 60, 1, '1', 0, 0), ('2', 1, N'ข้าวผัดกุ้ง', N'ข้าวผัดกุ้ง', N'ครัว', 60, 1, '2', 0, 0)")
+        Ui.Replies.Enqueue(DialogResult.Cancel)
+        Ui.Run(Sub()
+                   UserRole.Remove("movetable")
+                   Forms.Table_frm.Show()
+                   Forms.Table_frm.RefreshForm()
+                   Ui.Click(Forms.Table_frm, "Button4")
+                   For Each t As String In {"1", "2", "3"}
+                       Buttons(Forms.Table_frm.GroupBox1).First(Function(b) b.Name = t).PerformClick()
+                   Next
+               End Sub)
+        Assert.Equal(1, CInt(Pos.Scalar("select count(*) from ordtrans where ordbillto = '3'")))
+    End Sub
+
     ''' <summary>Job 7: แยกโต๊ะ splits a free table into sub-tables (an occupied one is refused); a sub-table then takes its own order.</summary>
     <Fact>
     Public Sub SplitTable_AndUseSubTable()
@@ -506,7 +524,7 @@ Public Class OrderTests
         Assert.Equal("Close", Pos.Scalar("select tstatus from trn_open_table where tableno = '2'"))
     End Sub
     ''' <summary>
-    ''' Line amounts: a weighed food is quantity x price / unit rounded to whole baht, also when its
+    ''' Line amounts: a weighed food is quantity x price / unit, with its satang, also when its
     ''' quantity is keyed again; a piece food is quantity x price, a special item adds its price per
     ''' piece, more keeps the unit price with its special; the screen's total is the sum of the lines.
     ''' </summary>
@@ -524,7 +542,7 @@ Public Class OrderTests
             Assert.Equal(150D, CDec(Lines("1").Rows(0)("ordprice")))
             Keypad("333")
             Ui.Run(Sub() Ui.Click(Forms.Order_frm, "Button5"))
-            Assert.Equal({333D, 200D}, {CDec(Lines("1").Rows(0)("ordqty")), CDec(Lines("1").Rows(0)("ordprice"))})
+            Assert.Equal({333D, 199.8D}, {CDec(Lines("1").Rows(0)("ordqty")), CDec(Lines("1").Rows(0)("ordprice"))})
 
             ClickFood("อาหารจานเดียว", "ไก่ทอด")
             Keypad("3")
@@ -535,12 +553,41 @@ Public Class OrderTests
             Assert.Equal(270D, CDec(Lines("1").Rows(1)("ordprice")))
             Ui.Run(Sub()
                        Ui.Click(Forms.Order_frm, "Button2")
-                       Assert.Equal("560.00", Forms.Order_frm.t_total.Text)
+                       Assert.Equal("559.80", Forms.Order_frm.t_total.Text)
                    End Sub)
             Assert.Equal({4D, 360D}, {CDec(Lines("1").Rows(1)("ordqty")), CDec(Lines("1").Rows(1)("ordprice"))})
         Finally
             Pos.Scalar("delete from special_spec_order where spfodid = @p0", piece)
             Pos.Scalar("delete from fodmast where fodid in (@p0, @p1)", piece, weighed)
         End Try
+    End Sub
+
+    ''' <summary>Job 12: opening a table with no lines of its own warns when a sub-table (lot 1) merged into its bill still has unpaid lines.</summary>
+    <Fact>
+    Public Sub MergedSubTableUnpaid_WarnsOnOpeningTheParent()
+        Start(Pos.ManagerPin, "1", "2")
+        Pos.Scalar("insert into IncludeBill (tableno_parent, tablelot_parent, tableno_child, tablelot_child, status) values ('1', 0, '2', 1, 'A')")
+        Dim id As Integer = CInt(Pos.Scalar("select ID from IncludeBill where tableno_parent = '1' and tableno_child = '2'"))
+        Pos.Query("pos_admin", "insert into ordtrans (ordtableno, ordfood, ordfname, ordqty, ordbillto, ordbillto_lotid, ordstat, ordprn_time, ordcdate, ordlot, packbill_id) values ('2', 1, N'ข้าวผัดกุ้ง', 1, '2', 1, N'ครัว', 0, getdate(), 1, @p0)", id)
+        ClickTable("1")
+        Assert.Contains("มีรายการค้างชำระ เนื่องจากการรวมบิล โปรดกดปุ่มเช็คบิลหรือปุ่มรับชำระเพื่อดูข้อมูล", Ui.Messages)
+    End Sub
+
+    ''' <summary>Job 2's search with «และ» and «ทุกหมวด» looks for the name in every group.</summary>
+    <Fact>
+    Public Sub SearchFood_AndAllGroups_FindsTheName()
+        Start(Pos.ManagerPin, "1")
+        ClickTable("1")
+        Dim found As String() = {}
+        Ui.OnDialog(Of SearchFood)(Sub(f)
+                                       f.op_tbx.Text = "และ"
+                                       f.foodgroup_tbx.Text = "ทุกหมวด"
+                                       f.Foodname_tbx.Text = "ผัดไทย"
+                                       Ui.Click(f, "Button1")
+                                       found = f.dvgFood.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("fodname").Value)).ToArray()
+                                       Ui.Click(f, "Button2")
+                                   End Sub)
+        Ui.Run(Sub() Ui.Click(Forms.Order_frm, "Button16"))
+        Assert.Contains("ผัดไทย", found)
     End Sub
 End Class

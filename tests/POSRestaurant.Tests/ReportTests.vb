@@ -176,6 +176,32 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>
+    ''' Issue 44: with VAT included at 7%, the daily report's VAT is the 7/107 share of the gross
+    ''' (335 gives 21.92) and net sales the rest (313.08).
+    ''' </summary>
+    <Fact>
+    Public Sub DailySalesVatIncludedIsTheShareOfTheGross()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        SellToday()
+        Dim saved() As String = {ShareValue.Vat_Type, ShareValue.Vat_Percent}
+        ShareValue.SetParameter("Vat_Type", "I") : ShareValue.SetParameter("Vat_Percent", "7")
+        Try
+            Dim before As Integer = Pos.Printed("ReportPrinter").Length
+            Ui.OnDialog(Of daily)(Sub(f) f.BeginInvoke(Sub()
+                                                             Ui.Click(f, "Button1")
+                                                             f.Close()
+                                                         End Sub))
+            OnReportDay(Sub(f) Ui.Click(f, "Button13"))
+            Dim printed As String = Pos.Printed("ReportPrinter").Substring(before)
+            Assert.Matches("ภาษีมูลค่าเพิ่ม\s+21\.92", printed)
+            Assert.Matches("ยอดขายสุทธิ\s+313\.08", printed)
+        Finally
+            ShareValue.SetParameter("Vat_Type", saved(0)) : ShareValue.SetParameter("Vat_Percent", saved(1))
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Issue 29: «ยอดขายประจำเดือน» and then «ยอดขายประจำปี» on the one daily screen, whose date pickers
     ''' stay hidden for both; each prints, the year with today's sales.
     ''' </summary>
@@ -196,6 +222,27 @@ Public Class ReportTests
                     End Sub)
         Assert.Equal({"พิมพ์รายงานเรียบร้อย", "พิมพ์รายงานเรียบร้อย"}, Ui.Messages.ToArray())
         Assert.Matches("รายงานขายประจำปี[\s\S]*ยอดรับสุทธิ\s+335\.00", Pos.Printed("ReportPrinter").Substring(before))
+    End Sub
+
+    ''' <summary>
+    ''' «สรุปยอดขายประจำปี» on the daily screen covers the year chosen in its list (last year, with one
+    ''' paid bill of 120), not today's sales.
+    ''' </summary>
+    <Fact>
+    Public Sub YearSumPrintsTheChosenYear()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        SellToday()
+        Pos.Query("pos_admin", "insert into billctrl(bilcdate, biltblnm, billtbllot, bilbeforetotal, biltotal, bilstatus, Vat_Value, SV_value, pos_date) " &
+                  "values (@p0, '9', 0, 120, 120, @p1, 0, 0, @p0)", New Date(Now.Year - 1, 6, 15), "จ่าย")
+        Dim before As Integer = Pos.Printed("ReportPrinter").Length
+        Ui.OnDialog(Of daily)(Sub(d) d.BeginInvoke(Sub()
+                                                       d.ComboBox2.SelectedIndex = 1
+                                                       Ui.Click(d, "Button1")
+                                                       d.Close()
+                                                   End Sub))
+        OnReportDay(Sub(f) Ui.Click(f, "Button7"))
+        Assert.Matches("ยอดรับสุทธิ\s+120\.00", Pos.Printed("ReportPrinter").Substring(before))
     End Sub
 
     ''' <summary>
