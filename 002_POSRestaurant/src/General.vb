@@ -218,6 +218,18 @@ Public Class General
         Return Spacename
 
     End Function
+
+    ''' <summary>
+    ''' After a failed export: quits the Excel it started, without saving, unless an earlier export
+    ''' already showed it to the user, and clears the reference.
+    ''' </summary>
+    Public Shared Sub QuitExcel(ByRef app As Excel.Application)
+        If app IsNot Nothing AndAlso Not app.Visible Then
+            app.DisplayAlerts = False
+            app.Quit()
+            app = Nothing
+        End If
+    End Sub
 End Class
 
 ''' <summary>

@@ -597,12 +597,7 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Workbooks.Close()
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -653,12 +648,7 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Workbooks.Close()
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -730,12 +720,7 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Workbooks.Close()
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -805,12 +790,7 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Workbooks.Close()
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -879,12 +859,7 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Workbooks.Close()
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -944,12 +919,7 @@ Public Class daily
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Workbooks.Close()
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try

@@ -116,11 +116,7 @@ Public Class frmAnalysisofmaterials
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try

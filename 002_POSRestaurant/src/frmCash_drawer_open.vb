@@ -179,11 +179,7 @@ Public Class frmCash_drawer_open
 
                 Catch ex As Exception
                     Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
-                    If Not ObjExcel Is Nothing AndAlso Not ObjExcel.Visible Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     MsgBox(ex.Message)
                 End Try
             End If

@@ -503,10 +503,7 @@ Public Class frmCom_Detail
 
             System.Threading.Thread.CurrentThread.CurrentCulture = culture
         Catch ex As Exception
-            If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                ObjExcel.DisplayAlerts = False
-                ObjExcel.Quit()
-            End If
+            General.QuitExcel(ObjExcel)
             MessageBox.Show(ex.Message & vbNewLine & ex.StackTrace, "Error")
         Finally
             System.Threading.Thread.CurrentThread.CurrentCulture = culture

@@ -455,11 +455,7 @@ Public Class monthly
                     System.Windows.Forms.Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -540,11 +536,7 @@ Public Class monthly
                     System.Windows.Forms.Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -620,11 +612,7 @@ Public Class monthly
                     System.Windows.Forms.Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try
@@ -700,11 +688,7 @@ Public Class monthly
                     System.Windows.Forms.Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try

@@ -573,11 +573,7 @@ Public Class rptBestseller
                     ' Both the success path and the error path set the culture to th-TH.
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
                     MsgBox(ex.Message)
                 End Try

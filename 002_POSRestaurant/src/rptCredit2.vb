@@ -272,11 +272,7 @@ Public Class rptCredit2
                 System.Windows.Forms.Cursor.Current = Cursors.Default
                 System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
             Catch ex As Exception
-                If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                    ObjExcel.DisplayAlerts = False
-                    ObjExcel.Quit()
-                    ObjExcel = Nothing
-                End If
+                General.QuitExcel(ObjExcel)
                 Dim ErrMsg As String
                 ErrMsg = ex.Message
                 MsgBox(ErrMsg.ToString)

@@ -118,11 +118,7 @@ Public Class rptCustomer
             System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
 
         Catch ex As Exception
-            If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                ObjExcel.DisplayAlerts = False
-                ObjExcel.Quit()
-                ObjExcel = Nothing
-            End If
+            General.QuitExcel(ObjExcel)
 
         End Try
     End Sub

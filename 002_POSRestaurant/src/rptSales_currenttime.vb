@@ -444,11 +444,7 @@ Public Class rptSales_currenttime
                     System.Threading.Thread.CurrentThread.CurrentCulture = _
                         New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = _
                     New System.Globalization.CultureInfo("th-TH")
                     ' Display the error that occurred.

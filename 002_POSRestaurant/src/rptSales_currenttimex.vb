@@ -163,11 +163,7 @@ Public Class rptSales_currenttimex
                     Cursor.Current = Cursors.Default
                     Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
 

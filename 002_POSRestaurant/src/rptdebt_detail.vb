@@ -353,11 +353,7 @@ Public Class rptdebt_detail
                     Cursor.Current = Cursors.Default
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                 Catch ex As Exception
-                    If ObjExcel IsNot Nothing AndAlso Not ObjExcel.Visible Then
-                        ObjExcel.DisplayAlerts = False
-                        ObjExcel.Quit()
-                        ObjExcel = Nothing
-                    End If
+                    General.QuitExcel(ObjExcel)
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
                     MsgBox(ex.Message)
 

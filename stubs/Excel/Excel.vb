@@ -30,9 +30,10 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property Visible As Boolean
         Public Property DisplayAlerts As Boolean = True
 
-        ' Closes the open workbooks without saving; there is no process to end.
+        ' Drops the open workbook without saving it (the file was read whole when it was opened);
+        ' there is no process to end.
         Public Sub Quit()
-            Workbooks.Close()
+            ActiveWorkbook = Nothing
         End Sub
     End Class
 
@@ -56,11 +57,6 @@ Namespace Microsoft.Office.Interop.Excel
             _app.ActiveWorkbook = New Workbook(Filename)
             Return _app.ActiveWorkbook
         End Function
-
-        ' Drops the open workbook without saving it; the file was read whole when it was opened.
-        Public Sub Close()
-            _app.ActiveWorkbook = Nothing
-        End Sub
     End Class
 
     Public Class Workbook
