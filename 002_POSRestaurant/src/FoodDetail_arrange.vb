@@ -146,16 +146,7 @@ Public Class FoodDetail_arrange
     Sub CreateListFood()
         Dim x As Integer = 310
         Dim y As Integer = 30
-        Dim old_controls(GroupBox1.Controls.Count - 1) As Control
-        GroupBox1.Controls.CopyTo(old_controls, 0)
-        GroupBox1.Controls.Clear()
-        For Each old_c As Control In old_controls
-            Dim old_font As Font = old_c.Font
-            old_c.Dispose()
-            If old_font IsNot GroupBox1.Font Then
-                old_font.Dispose()
-            End If
-        Next
+        General.ClearControls(GroupBox1)
         ' Page count rounds up, so 45 rows with MaxFoodlist 20 shows "n/3".
         Label1.Text = page_fl & "/" & CInt(Math.Ceiling(total_fl / MaxFoodlist))
 

@@ -230,6 +230,31 @@ Public Class General
             app = Nothing
         End If
     End Sub
+
+    ''' <summary>
+    ''' Empties box of the controls the code put there, disposing each as DisposeControl does with
+    ''' box's own font left alone.
+    ''' </summary>
+    Public Shared Sub ClearControls(ByVal box As Control)
+        For i As Integer = box.Controls.Count - 1 To 0 Step -1
+            DisposeControl(box.Controls(i), box.Font)
+        Next
+        box.Controls.Clear()
+    End Sub
+
+    ''' <summary>
+    ''' Disposes c with the image, background image and font the code gave it; a font that is
+    ''' shared_font stays.
+    ''' </summary>
+    Public Shared Sub DisposeControl(ByVal c As Control, Optional ByVal shared_font As Font = Nothing)
+        Dim fnt As Font = c.Font
+        Dim img As Image = If(TypeOf c Is ButtonBase, DirectCast(c, ButtonBase).Image, Nothing)
+        Dim back As Image = c.BackgroundImage
+        c.Dispose()
+        If img IsNot Nothing Then img.Dispose()
+        If back IsNot Nothing Then back.Dispose()
+        If fnt IsNot shared_font Then fnt.Dispose()
+    End Sub
 End Class
 
 ''' <summary>

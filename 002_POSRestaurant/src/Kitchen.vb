@@ -347,16 +347,7 @@ Public Class Kitchen
     End Sub
 
     Sub ClearTable()
-        Dim ctls As Control.ControlCollection = Me.Controls("GroupBox1").Controls
-        For i As Integer = ctls.Count - 1 To 0 Step -1
-            Dim c As Control = ctls(i)
-            Dim f As Font = c.Font
-            c.Dispose()
-            If Not f Is GroupBox1.Font Then
-                f.Dispose()
-            End If
-        Next
-        ctls.Clear()
+        General.ClearControls(Me.Controls("GroupBox1"))
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click

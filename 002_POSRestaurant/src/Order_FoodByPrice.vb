@@ -166,17 +166,7 @@ Public Class Order_FoodByPrice
         Dim i As Integer
         Dim LeftX As Integer = 4
         Dim TopY As Integer = 16
-        Dim oldControls(Panel1.Controls.Count - 1) As Control
-        Panel1.Controls.CopyTo(oldControls, 0)
-        Dim oldFonts(oldControls.Length - 1) As Font
-        For j As Integer = 0 To oldControls.Length - 1
-            oldFonts(j) = oldControls(j).Font
-        Next
-        Panel1.Controls.Clear()
-        For j As Integer = 0 To oldControls.Length - 1
-            oldControls(j).Dispose()
-            If oldFonts(j) IsNot Panel1.Font Then oldFonts(j).Dispose()
-        Next
+        General.ClearControls(Panel1)
         ' Page count rounds up: 25 prices with MaxFoodlist 12 gives 3.
         l_Lfood.Text = page_fl & "/" & CInt(Math.Ceiling(total_fl / ShareValue.MaxFoodlist))
 

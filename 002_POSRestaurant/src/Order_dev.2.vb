@@ -355,7 +355,7 @@ Partial Public Class Order_dev
         page_fl = 0
         ClearOrder()
         GroupBox3.Text = "รายการอาหารประเภท " & button_fg_sp.Text
-        ClearFoodButtons()
+        General.ClearControls(GroupBox3)
         ' The check comes after the selection and the food panel are cleared. In a trial copy the
         ' panel is left empty and the dialog never opens.
         If ShareValue.Demo = "Y" Then
@@ -379,7 +379,7 @@ Partial Public Class Order_dev
             b_Lnext.Visible = True
         End If
         GroupBox3.Text = "รายการอาหารประเภท " & button_fg.Text
-        ClearFoodButtons()
+        General.ClearControls(GroupBox3)
         ' This group returns one row per distinct fodname (its lowest fodid), with the id column
         ' named fodids. It has no price, unit or printer columns.
         If button_fg.Text = "ตามราคา" Then

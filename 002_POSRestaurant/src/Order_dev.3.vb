@@ -55,7 +55,7 @@ Partial Public Class Order_dev
         Dim y As Integer = 16
 
         '******************************************************
-        ClearFoodButtons()
+        General.ClearControls(GroupBox3)
         ' Page label such as "3/3": with MaxFoodlist 20 and 45 foods, Ceiling(45 / 20) gives 3
         ' pages.
         l_Lfood.Text = CInt(page_fl) & "/" & CInt(Math.Ceiling(total_fl / ShareValue.MaxFoodlist))
@@ -153,24 +153,6 @@ Partial Public Class Order_dev
 
         Next
         '******************************************************
-    End Sub
-
-    Private Sub ClearFoodButtons()
-        Dim old(GroupBox3.Controls.Count - 1) As Control
-        GroupBox3.Controls.CopyTo(old, 0)
-        GroupBox3.Controls.Clear()
-        For Each c As Control In old
-            If TypeOf c Is Button Then
-                Dim ob As Button = DirectCast(c, Button)
-                Dim img As Image = ob.Image
-                Dim back As Image = ob.BackgroundImage
-                Dim f As Font = ob.Font
-                ob.Dispose()
-                If img IsNot Nothing Then img.Dispose()
-                If back IsNot Nothing Then back.Dispose()
-                If f IsNot Nothing Then f.Dispose()
-            End If
-        Next
     End Sub
 
     Sub SetPropertiesFL(ByVal b As Button)
@@ -275,19 +257,7 @@ Partial Public Class Order_dev
     'special*********************************************************************************************************************************************************
     Sub BindSpecial(ByVal Type As String)
         Try
-            Do While GroupBox7.Controls.Count > 0
-                Dim old_ctl As Control = GroupBox7.Controls(0)
-                Dim old_font As Font = old_ctl.Font
-                Dim old_btn As Button = TryCast(old_ctl, Button)
-                Dim old_img As System.Drawing.Image = Nothing
-                If old_btn IsNot Nothing Then old_img = old_btn.Image
-                Dim is_own_font As Boolean = old_font IsNot GroupBox7.Font
-                GroupBox7.Controls.RemoveAt(0)
-                old_ctl.Dispose()
-                If old_img IsNot Nothing Then old_img.Dispose()
-                If is_own_font Then old_font.Dispose()
-            Loop
-            GroupBox7.Controls.Clear()
+            General.ClearControls(GroupBox7)
 
             If Type = "Load" Then
                 ' Special groups come 9 at a time and are loaded into tb_fl. After this, tb_fl no

@@ -393,7 +393,7 @@ Partial Public Class Order_frm
             If order_empid = 0 Then Exit Sub
             ClearOrder()
             GroupBox3.Text = "รายการอาหารประเภท " & button_fg_sp.Text
-            ClearFoodButtons()
+            General.ClearControls(GroupBox3)
             ' In demo mode off-menu entry is refused, but the order view has already been cleared.
             If ShareValue.Demo = "Y" Then
                 MsgBox("เวอร์ชั่นทดลองไม่อนุญาตให้ใช้งานฟังก์ชั่นอาหารนอกเมนู")
@@ -403,7 +403,7 @@ Partial Public Class Order_frm
         Else
             ClearOrder()
             GroupBox3.Text = "รายการอาหารประเภท " & button_fg_sp.Text
-            ClearFoodButtons()
+            General.ClearControls(GroupBox3)
             If ShareValue.Demo = "Y" Then
                 MsgBox("เวอร์ชั่นทดลองไม่อนุญาตให้ใช้งานฟังก์ชั่นอาหารนอกเมนู")
             Else

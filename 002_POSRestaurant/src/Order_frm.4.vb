@@ -34,7 +34,7 @@ Partial Public Class Order_frm
 
 
             GroupBox3.Text = "รายการอาหารประเภท " & Me.button_fg.Text
-            ClearFoodButtons()
+            General.ClearControls(GroupBox3)
 
             ' This category keeps one row per fodname, the one with the lowest fodid, aliased as
             ' fodids. CreateListFood reads "fodids" for this category, so the alias must stay.
@@ -77,7 +77,7 @@ Partial Public Class Order_frm
 
 
             GroupBox3.Text = "รายการอาหารประเภท " & Me.button_fg.Text
-            ClearFoodButtons()
+            General.ClearControls(GroupBox3)
 
             If Me.button_fg.Text = "ตามราคา" Then
                 Me.food_l = " select  fodid as fodids,fodname,flag_hide,fod_image,red,green,blue,fodname_eng from fodmast " & _
@@ -231,7 +231,7 @@ Partial Public Class Order_frm
         Dim fnt As Font
         Dim fnt_long As Font
 
-        ClearFoodButtons()
+        General.ClearControls(GroupBox3)
 
         ' Example: 25 items with MaxFoodlist 10 gives Ceiling(2.5) = 3 pages, shown as "1/3".
         l_Lfood.Text = page_fl & "/" & CInt(Math.Ceiling(total_fl / ShareValue.MaxFoodlist))
@@ -339,24 +339,6 @@ Partial Public Class Order_frm
             End If
         Next
 
-    End Sub
-
-    Private Sub ClearFoodButtons()
-        Dim old(Me.GroupBox3.Controls.Count - 1) As Control
-        Me.GroupBox3.Controls.CopyTo(old, 0)
-        Me.GroupBox3.Controls.Clear()
-        For Each c As Control In old
-            If TypeOf c Is Button Then
-                Dim ob As Button = DirectCast(c, Button)
-                Dim img As Image = ob.Image
-                Dim back As Image = ob.BackgroundImage
-                Dim f As Font = ob.Font
-                ob.Dispose()
-                If img IsNot Nothing Then img.Dispose()
-                If back IsNot Nothing Then back.Dispose()
-                If f IsNot Nothing Then f.Dispose()
-            End If
-        Next
     End Sub
 
     Public Sub SetPropertiesFL(ByVal b As Button)

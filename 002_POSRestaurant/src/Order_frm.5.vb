@@ -24,19 +24,7 @@ Partial Public Class Order_frm
 
         Try
 
-            Do While GroupBox7.Controls.Count > 0
-                Dim old_ctl As Control = GroupBox7.Controls(0)
-                Dim old_font As Font = old_ctl.Font
-                Dim old_btn As Button = TryCast(old_ctl, Button)
-                Dim old_img As System.Drawing.Image = Nothing
-                If old_btn IsNot Nothing Then old_img = old_btn.Image
-                Dim is_own_font As Boolean = old_font IsNot GroupBox7.Font
-                GroupBox7.Controls.RemoveAt(0)
-                old_ctl.Dispose()
-                If old_img IsNot Nothing Then old_img.Dispose()
-                If is_own_font Then old_font.Dispose()
-            Loop
-            GroupBox7.Controls.Clear()
+            General.ClearControls(GroupBox7)
 
             If Type = "Load" Then
                 food_l = "select top " & 9 & " * from specgrp_tbl where  flag_hide = 'N' order by specgrpid "

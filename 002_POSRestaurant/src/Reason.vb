@@ -133,13 +133,7 @@ Public Class Reason
         Dim i As Integer
         Dim a As Integer = 22 'จุดเริ่มของข้างขวา
         Dim b As Integer = 30 'จุดเริ่มของข้างบน
-        For j As Integer = Panel2.Controls.Count - 1 To 0 Step -1
-            Dim old As Control = Panel2.Controls(j)
-            Dim oldFont As Font = old.Font
-            old.Dispose()
-            If oldFont IsNot Panel2.Font Then oldFont.Dispose()
-        Next
-        Panel2.Controls.Clear()
+        General.ClearControls(Panel2)
         ' Page count rounds up, e.g. 25 reasons with MaxReason 12 gives 3 pages.
         l_Lfood.Text = page & "/" & CInt(Math.Ceiling(total / ShareValue.MaxReason))
         ' This re-sorts ascending so a page fetched by Back lays out in the same order as one

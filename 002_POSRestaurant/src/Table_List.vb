@@ -145,8 +145,7 @@ Public Class Table_List
 
         l_tblsplit.Text = page & "/" & CInt(Math.Ceiling(total / ShareValue.Maxtblsplit))
 
-        DisposePanelButtons()
-        Panel1.Controls.Clear()
+        General.ClearControls(Panel1)
         ' x is 0-based, and on the last page max can pass the row count, so the check below skips
         ' the missing rows.
         For x = min - 1 To max - 1
@@ -249,15 +248,6 @@ Public Class Table_List
 
     Private Sub back_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles back_btn.Click
         Bindtblspilt("Back")
-    End Sub
-
-    Private Sub DisposePanelButtons()
-        For i As Integer = Panel1.Controls.Count - 1 To 0 Step -1
-            Dim c As Control = Panel1.Controls(i)
-            Dim f As Font = c.Font
-            c.Dispose()
-            If f IsNot Panel1.Font Then f.Dispose()
-        Next
     End Sub
 
 End Class

@@ -142,24 +142,7 @@ Public Class Table_frm
         t_r.Text = ObjAcc.GetTotalR("")
     End Sub
     Public Sub ClearTable()
-        Dim grp As Control = Me.Controls.Item("GroupBox1")
-        Dim old(grp.Controls.Count - 1) As Control
-        grp.Controls.CopyTo(old, 0)
-        Me.Controls.Item("GroupBox1").Controls.Clear()
-        For Each c As Control In old
-            Dim ob As Button = TryCast(c, Button)
-            If ob IsNot Nothing Then
-                Dim img As System.Drawing.Image = ob.Image
-                Dim bg As System.Drawing.Image = ob.BackgroundImage
-                Dim fnt As Font = ob.Font
-                ob.Dispose()
-                If img IsNot Nothing Then img.Dispose()
-                If bg IsNot Nothing Then bg.Dispose()
-                fnt.Dispose()
-            Else
-                c.Dispose()
-            End If
-        Next
+        General.ClearControls(Me.Controls.Item("GroupBox1"))
     End Sub
 
     Public Sub CreateTable()
@@ -217,10 +200,7 @@ Public Class Table_frm
             If ObjGen.CheckNull(tb.Rows(icount).Item("flag_hide"), "") <> "Y" Then
                 GroupBox1.Controls.Add(btn)
             Else
-                If btn.Image IsNot Nothing Then btn.Image.Dispose()
-                If btn.BackgroundImage IsNot Nothing Then btn.BackgroundImage.Dispose()
-                btn.Font.Dispose()
-                btn.Dispose()
+                General.DisposeControl(btn)
             End If
             AddHandler btn.Click, AddressOf Me.ButtonClick
         Next

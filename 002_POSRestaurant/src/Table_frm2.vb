@@ -210,30 +210,8 @@ Public Class Table_frm2
     End Sub
 
     Public Sub ClearTable()
-        Dim oldControls(Me.Controls.Item("GroupBox1").Controls.Count - 1) As Control
-        Me.Controls.Item("GroupBox1").Controls.CopyTo(oldControls, 0)
-        Me.Controls.Item("GroupBox1").Controls.Clear()
-        For Each c As Control In oldControls
-            ReleaseButton(c)
-        Next
+        General.ClearControls(Me.Controls.Item("GroupBox1"))
 
-    End Sub
-
-    Private Sub ReleaseButton(ByVal c As Control)
-        Dim b As Button = TryCast(c, Button)
-        If b IsNot Nothing Then
-            If b.Image IsNot Nothing Then
-                b.Image.Dispose()
-                b.Image = Nothing
-            End If
-            If b.BackgroundImage IsNot Nothing Then
-                b.BackgroundImage.Dispose()
-                b.BackgroundImage = Nothing
-            End If
-        End If
-        Dim fnt As Font = c.Font
-        c.Dispose()
-        fnt.Dispose()
     End Sub
 
     Public Sub CreateTable()
@@ -305,7 +283,7 @@ Public Class Table_frm2
             If ObjGen.CheckNull(tb.Rows(n)("flag_hide"), "") <> "Y" Then
                 GroupBox1.Controls.Add(bt)
             Else
-                ReleaseButton(bt)
+                General.DisposeControl(bt)
             End If
 
             AddHandler bt.Click, AddressOf ButtonClick
