@@ -212,13 +212,9 @@ Public Class ManageUser1
         If Not System.IO.Directory.Exists(ShareValue.SavePath & t_empid.Text) Then
             System.IO.Directory.CreateDirectory(ShareValue.SavePath & t_empid.Text)
         End If
-        If t_picture.ImageLocation = t_picture.Tag Then Return True
         If t_picture.ImageLocation <> t_picture.Tag Then
             System.IO.File.Copy(t_picture.ImageLocation, ShareValue.SavePath & t_empid.Text & "\" & t_empid.Text & t_picture.ImageLocation.Substring(t_picture.ImageLocation.LastIndexOf(".")), True)
             t_picture.ImageLocation = ShareValue.SavePath & t_empid.Text & "\" & t_empid.Text & t_picture.ImageLocation.Substring(t_picture.ImageLocation.LastIndexOf("."))
-        Else
-            MessageBox.Show("ไม่สามาร save รูปภาพได้!!! กรุณาใช้รูปภาพที่ไม่ได้อยู่ใน Folder" + ShareValue.SavePath, "ผลการตรวจสอบ", MessageBoxButtons.OK)
-            Return False
         End If
         Return True
     End Function
