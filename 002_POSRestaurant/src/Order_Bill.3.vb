@@ -248,9 +248,10 @@ Partial Public Class Order_Bill
         For i As Integer = 0 To tb_l.Rows.Count - 1
             ' ordprice is added as it is, with no multiplication by ordqty. The text boxes hold
             ' the running sums.
-            t_total.Text = CDec(t_total.Text) + IIf(IsDBNull(tb_l.Rows(i).Item("ordprice")), 0, tb_l.Rows(i).Item("ordprice"))
+            Dim price As Decimal = CDec(IIf(IsDBNull(tb_l.Rows(i).Item("ordprice")), 0D, tb_l.Rows(i).Item("ordprice")))
+            t_total.Text = CDec(t_total.Text) + price
             If ObjGen.CheckNull(tb_l.Rows(i).Item("fdiscount"), "") = "Y" Then
-                t_discount.Text = CDec(t_discount.Text) + IIf(IsDBNull(tb_l.Rows(i).Item("ordprice")), 0, tb_l.Rows(i).Item("ordprice"))
+                t_discount.Text = CDec(t_discount.Text) + price
             End If
         Next
         ' For example, 1234.5 is shown as "1,234.50".

@@ -224,9 +224,10 @@ Partial Public Class Order_Bill1
         ' Totals cover every row of tb_l, not just the page shown.
         For idx = 0 To tb_l.Rows.Count - 1
             ' The text boxes serve as running totals and are re-read with CDec on each pass.
-            Me.t_total.Text = CDec(Me.t_total.Text) + IIf(IsDBNull(tb_l.Rows(idx).Item("ordprice")), 0, tb_l.Rows(idx).Item("ordprice"))
+            Dim price As Decimal = CDec(IIf(IsDBNull(tb_l.Rows(idx).Item("ordprice")), 0D, tb_l.Rows(idx).Item("ordprice")))
+            Me.t_total.Text = CDec(Me.t_total.Text) + price
             If ObjGen.CheckNull(tb_l.Rows(idx).Item("fdiscount"), "") = "Y" Then
-                Me.t_discount.Text = CDec(Me.t_discount.Text) + IIf(IsDBNull(tb_l.Rows(idx).Item("ordprice")), 0, tb_l.Rows(idx).Item("ordprice"))
+                Me.t_discount.Text = CDec(Me.t_discount.Text) + price
             End If
         Next
         ' "0,0.00" adds group separators and two decimals. For example, 1234.5 becomes "1,234.50".

@@ -270,10 +270,11 @@ Partial Public Class Order_Bill_dev1024
         t_total.Text = "0"
         t_discount.Text = "0"
         For i = 0 To tb_l.Rows.Count - 1
-            t_total.Text = CDec(t_total.Text) + IIf(IsDBNull(tb_l.Rows(i)("ordprice")), 0, tb_l.Rows(i)("ordprice"))
+            Dim price As Decimal = CDec(IIf(IsDBNull(tb_l.Rows(i)("ordprice")), 0D, tb_l.Rows(i)("ordprice")))
+            t_total.Text = CDec(t_total.Text) + price
 
             If ObjGen.CheckNull(tb_l.Rows(i)("fdiscount"), "") = "Y" Then
-                t_discount.Text = CDec(t_discount.Text) + IIf(IsDBNull(tb_l.Rows(i)("ordprice")), 0, tb_l.Rows(i)("ordprice"))
+                t_discount.Text = CDec(t_discount.Text) + price
             End If
         Next
         ' Formatting adds thousand separators, so 1234.5 becomes "1,234.50". CalDiscount runs
