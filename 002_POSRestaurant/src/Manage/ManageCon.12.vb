@@ -10,11 +10,7 @@ Partial Public Class ManageCon
     ''' </summary>
     Public Function ExecNonquery(ByVal str As String, ByVal ParamArray values() As Object) As Boolean
         Try
-            Call OpenSQL()
-            Dim cmd As New SqlCommand(str, Conn)
-            For n As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & n, If(values(n), ""))
-            Next
+            Dim cmd As SqlCommand = ParamCommand(str, values)
             cmd.ExecuteNonQuery()
             cmd.Dispose()
             Call CloseSQL()
@@ -32,11 +28,7 @@ Partial Public Class ManageCon
     ''' </summary>
     Public Function ExecScalar(ByVal str As String, ByVal ParamArray values() As Object) As String
         Try
-            Call OpenSQL()
-            Dim cmd As New SqlCommand(str, Conn)
-            For n As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & n, If(values(n), ""))
-            Next
+            Dim cmd As SqlCommand = ParamCommand(str, values)
             Dim scalar As Object = cmd.ExecuteScalar()
             cmd.Dispose()
             Call CloseSQL()
@@ -46,6 +38,16 @@ Partial Public Class ManageCon
             Call CloseSQL()
             Return "0"
         End Try
+    End Function
+
+    ''' <summary>Opens the main database and gives the command str with values as @p0, @p1, ...</summary>
+    Private Function ParamCommand(ByVal str As String, ByVal values() As Object) As SqlCommand
+        Call OpenSQL()
+        Dim cmd As New SqlCommand(str, Conn)
+        For n As Integer = 0 To values.Length - 1
+            cmd.Parameters.AddWithValue("@p" & n, If(values(n), ""))
+        Next
+        Return cmd
     End Function
 End Class
 End Namespace
