@@ -103,8 +103,8 @@ Public Class frmInventory
             Num = find_matric(cbxUnit.Text)
         End If
 
-        Dim NewAmount As Long = OldAmount + txtCost.Text
-        Dim New_qty As Long = OldReal_Qty + (CInt(txtQuanlity.Text) * Num)
+        Dim NewAmount As Double = OldAmount + CDbl(txtCost.Text)
+        Dim New_qty As Double = OldReal_Qty + (CDbl(txtQuanlity.Text) * Num)
         Dim NewAvgCost As Decimal
         If NewAmount <> 0 And New_qty <> 0 Then
             NewAvgCost = Format((NewAmount / New_qty), "00.00")
@@ -128,8 +128,8 @@ Public Class frmInventory
             Num = find_matric(cbxUnit.Text)
         End If
 
-        Dim NewAmount As Long = txtCost.Text
-        Dim New_qty As Long = (CInt(txtQuanlity.Text) * Num)
+        Dim NewAmount As Double = CDbl(txtCost.Text)
+        Dim New_qty As Double = (CDbl(txtQuanlity.Text) * Num)
         Dim NewAvgCost As Decimal
         If NewAmount <> 0 And New_qty <> 0 Then
             NewAvgCost = Format((NewAmount / New_qty), "00.00")
@@ -170,8 +170,8 @@ Public Class frmInventory
     Function NewIn() As Boolean
         Dim Num As Long = 1
         Num = find_matric(cbxUnit.Text)
-        Dim newAmount As Long = txtCost.Text
-        Dim new_qty As Long = (CInt(txtQuanlity.Text) * Num)
+        Dim newAmount As Double = CDbl(txtCost.Text)
+        Dim new_qty As Double = (CDbl(txtQuanlity.Text) * Num)
         Dim newAvgCost As Decimal
         If newAmount <> 0 AndAlso new_qty <> 0 Then
             newAvgCost = Format((newAmount / new_qty), "00.00")
@@ -197,8 +197,8 @@ Public Class frmInventory
     Function NewTran() As Boolean
         Dim Num As Long = 1
         Num = find_matric(cbxUnit.Text)
-        Dim Amount As Long = txtCost.Text
-        Dim Real_Qty As Long = (CInt(txtQuanlity.Text) * Num)
+        Dim Amount As Double = CDbl(txtCost.Text)
+        Dim Real_Qty As Double = (CDbl(txtQuanlity.Text) * Num)
         Dim AvgCost As Decimal
         If Amount <> 0 AndAlso Real_Qty > 0 Then
             AvgCost = Format((Amount / Real_Qty), "00.00")
@@ -223,18 +223,18 @@ Public Class frmInventory
 
     Function NewTran2() As Boolean
         'เสต็บแรก บันทับค่าเดิม ด้วยค่าตรงข้ามก่อน
-        Dim Amount As Long = (OldAmount * -1)
-        Dim Real_Qty As Long = (OldReal_Qty * -1)
+        Dim Amount As Double = (OldAmount * -1)
+        Dim Real_Qty As Double = (OldReal_Qty * -1)
         Dim AvgCost As Decimal
         If Amount <> 0 AndAlso Real_Qty <> 0 Then
-            AvgCost = Format((Amount / Real_Qty) * -1, "00.00")
+            AvgCost = Format((Amount / Real_Qty), "00.00")
         Else
             AvgCost = 0.0
         End If
 
         Dim UnitID As Integer = 0
         If cbxUnit.Text <> "" Then
-            UnitID = find_UnitID(old_unitname)
+            UnitID = Oldunit
         End If
 
         Dim sql As String = "Insert Into AdjustItem(item_id,Amount,AvgCost,CreateDate,CreateUser,Real_Qty,UnitID)values('<item_id>',<Amount>,<AvgCost>,'" & ObjGen.ChgDate(Now, 0) & "','<CreateUser>',<Real_Qty>,<UnitID>)"
@@ -254,7 +254,7 @@ Public Class frmInventory
             Num = find_matric(cbxUnit.Text)
         End If
         Amount = txtCost.Text
-        Real_Qty = (CInt(txtQuanlity.Text) * Num)
+        Real_Qty = (CDbl(txtQuanlity.Text) * Num)
         If Amount <> 0 AndAlso Real_Qty > 0 Then
             AvgCost = Format((Amount / Real_Qty), "00.00")
         Else
@@ -275,21 +275,20 @@ Public Class frmInventory
     End Function
 
     Function DelTran() As Boolean
-        Dim Num As Long = 1
-        Num = find_matric(cbxUnit.Text)
-        Dim Amount As Long = CDbl(txtCost.Text) * -1
-        Dim Real_Qty As Long = CInt(txtQuanlity.Text) * Num * -1
+        CheckNum()
+        Dim Amount As Double = OldAmount * -1
+        Dim Real_Qty As Double = OldReal_Qty * -1
 
         Dim AvgCost As Decimal
         If Amount <> 0 AndAlso Real_Qty <> 0 Then
-            AvgCost = Format((Amount / Real_Qty) * -1, "00.00")
+            AvgCost = Format((Amount / Real_Qty), "00.00")
         Else
             AvgCost = 0.0
         End If
 
         Dim UnitID As Integer = 0
         If cbxUnit.Text <> "" Then
-            UnitID = find_UnitID(old_unitname)
+            UnitID = Oldunit
         End If
 
         Dim sql As String = "Insert Into AdjustItem(item_id,Amount,AvgCost,CreateDate,CreateUser,Real_Qty,UnitID)values('<item_id>',<Amount>,<AvgCost>,'" & ObjGen.ChgDate(Now, 0) & "','<CreateUser>',<Real_Qty>,<UnitID>)"
