@@ -106,9 +106,9 @@ Public Class frmInventory1
     ''' OldReal_Qty hold the current row.
     ''' </summary>
     Function UpdateNum() As Boolean
-        Dim Amount As Long
+        Dim Amount As Double
         Dim AvgCost As Decimal
-        Dim real_qty As Long
+        Dim real_qty As Double
         Dim sql As String
         Dim matric As Integer = 1
         ' If the chosen unit has the same QuantityperUnit as the stored unit, the quantity is
@@ -120,10 +120,9 @@ Public Class frmInventory1
             matric = Me.find_matric(cbxUnit.Text)
         End If
 
-        ' Amount is a Long, so the summed cost is rounded to a whole number. Example: 200 + 100 =
-        ' 300, and 40 + 2 × 10 = 60, giving AvgCost 5.00.
+        ' Example: 200 + 100 = 300, and 40 + 2 × 10 = 60, giving AvgCost 5.00.
         Amount = OldAmount + CDbl(txtCost.Text)
-        real_qty = OldReal_Qty + CInt(txtQuanlity.Text) * matric
+        real_qty = OldReal_Qty + CDbl(txtQuanlity.Text) * matric
         If Amount <> 0 And real_qty <> 0 Then
             ' The "00.00" format keeps two decimals. The zero check avoids dividing by zero.
             AvgCost = Format(CDbl(Amount / real_qty), "00.00")
@@ -144,9 +143,9 @@ Public Class frmInventory1
     ''' them.
     ''' </summary>
     Function UpdateNum2() As Boolean
-        Dim Amount As Long
+        Dim Amount As Double
         Dim AvgCost As Decimal
-        Dim real_qty As Long
+        Dim real_qty As Double
         Dim sql As String
         Dim matric As Long = 1
         If Me.find_matric(cbxUnit.Text) = Me.find_matric(old_unitname) Then
@@ -155,8 +154,8 @@ Public Class frmInventory1
             matric = Me.find_matric(cbxUnit.Text)
         End If
 
-        Amount = CLng(txtCost.Text)
-        real_qty = CInt(txtQuanlity.Text) * matric
+        Amount = CDbl(txtCost.Text)
+        real_qty = CDbl(txtQuanlity.Text) * matric
         If Amount <> 0 And real_qty <> 0 Then
             AvgCost = Format(CDbl(Amount / real_qty), "00.00")
         Else
@@ -206,15 +205,15 @@ Public Class frmInventory1
     ''' quantity is always scaled by QuantityperUnit.
     ''' </summary>
     Function NewIn() As Boolean
-        Dim Amount As Long
+        Dim Amount As Double
         Dim AvgCost As Decimal
-        Dim real_qty As Long
+        Dim real_qty As Double
         Dim sql As String
         Dim UnitID As Integer
         Dim matric As Long = 1
         matric = Me.find_matric(cbxUnit.Text)
-        Amount = CLng(txtCost.Text)
-        real_qty = CInt(txtQuanlity.Text) * matric
+        Amount = CDbl(txtCost.Text)
+        real_qty = CDbl(txtQuanlity.Text) * matric
         If Amount <> 0 And real_qty <> 0 Then
             AvgCost = Format(CDbl(Amount / real_qty), "00.00")
         Else
@@ -233,15 +232,15 @@ Public Class frmInventory1
         Return ObjAcc.ExecNonquery(sql)
     End Function
     Function NewTran() As Boolean
-        Dim Amount As Long
+        Dim Amount As Double
         Dim AvgCost As Decimal
-        Dim real_qty As Long
+        Dim real_qty As Double
         Dim sql As String
         Dim UnitID As Integer
         Dim matric As Long = 1
         matric = Me.find_matric(cbxUnit.Text)
-        Amount = CLng(txtCost.Text)
-        real_qty = CInt(txtQuanlity.Text) * matric
+        Amount = CDbl(txtCost.Text)
+        real_qty = CDbl(txtQuanlity.Text) * matric
         ' A negative quantity gives AvgCost 0 here, unlike the <> 0 check elsewhere.
         If Amount <> 0 And real_qty > 0 Then
             AvgCost = Format(CDbl(Amount / real_qty), "00.00")
@@ -267,23 +266,23 @@ Public Class frmInventory1
     ''' </summary>
     Function NewTran2() As Boolean
 
-        Dim Amount As Long
+        Dim Amount As Double
         Dim AvgCost As Decimal
-        Dim real_qty As Long
+        Dim real_qty As Double
         Dim sql As String
         Dim UnitID As Integer
-        ' Example: old 200 over 40 gives Amount -200, Real_Qty -40 and AvgCost 5.00. The extra -1
-        ' keeps the average positive.
-        Amount = CLng(OldAmount * -1)
-        real_qty = CLng(OldReal_Qty * -1)
+        ' Example: old 200 over 40 gives Amount -200, Real_Qty -40 and AvgCost 5.00. The two
+        ' negatives cancel, so the average stays positive.
+        Amount = OldAmount * -1
+        real_qty = OldReal_Qty * -1
         If Amount <> 0 And real_qty <> 0 Then
-            AvgCost = Format((CDbl(Amount / real_qty) * -1), "00.00")
+            AvgCost = Format(CDbl(Amount / real_qty), "00.00")
         Else
             AvgCost = 0
         End If
         UnitID = 0
         ' The reversal line uses the unit the row was stored in, not the newly chosen one.
-        If cbxUnit.Text <> "" Then UnitID = Me.find_UnitID(old_unitname)
+        If cbxUnit.Text <> "" Then UnitID = Me.Oldunit
         sql = "Insert Into AdjustItem(item_id,Amount,AvgCost,CreateDate,CreateUser,Real_Qty,UnitID)values('<item_id>',<Amount>,<AvgCost>,'" & ObjGen.ChgDate(Now, False) & "','<CreateUser>',<Real_Qty>,<UnitID>)"
         sql = sql.Replace("<item_id>", tbxItemId.Text)
         sql = sql.Replace("<Amount>", Amount)
@@ -301,8 +300,8 @@ Public Class frmInventory1
         Else
             matric = Me.find_matric(cbxUnit.Text)
         End If
-        Amount = CLng(txtCost.Text)
-        real_qty = CInt(txtQuanlity.Text) * matric
+        Amount = CDbl(txtCost.Text)
+        real_qty = CDbl(txtQuanlity.Text) * matric
         If Amount <> 0 And real_qty > 0 Then
             AvgCost = Format(CDbl(Amount / real_qty), "00.00")
         Else
@@ -322,29 +321,27 @@ Public Class frmInventory1
     End Function
 
     ''' <summary>
-    ''' Records a negated history line for the values in the boxes, then deletes the stock row.
+    ''' Records a negated history line for the stored stock row, then deletes that row.
     ''' </summary>
     Function DelTran() As Boolean
 
-        Dim Amount As Long
+        Dim Amount As Double
         Dim AvgCost As Decimal
-        Dim real_qty As Long
+        Dim real_qty As Double
         Dim sql, sql2 As String
         Dim UnitID As Integer
-        Dim matric As Long = 1
 
-        matric = Me.find_matric(cbxUnit.Text)
-        ' Example: cost 150 and quantity 30 with QuantityperUnit 1 give Amount -150, Real_Qty -30
-        ' and AvgCost 5.00.
-        Amount = CDbl(txtCost.Text) * -1
-        real_qty = CInt(txtQuanlity.Text) * matric * -1
+        CheckNum()
+        ' Example: a stored cost of 150 over 30 gives Amount -150, Real_Qty -30 and AvgCost 5.00.
+        Amount = OldAmount * -1
+        real_qty = OldReal_Qty * -1
         If Amount <> 0 And real_qty <> 0 Then
-            AvgCost = Format((CDbl(Amount / real_qty) * -1), "00.00")
+            AvgCost = Format(CDbl(Amount / real_qty), "00.00")
         Else
             AvgCost = 0
         End If
         UnitID = 0
-        If cbxUnit.Text <> "" Then UnitID = Me.find_UnitID(old_unitname)
+        If cbxUnit.Text <> "" Then UnitID = Me.Oldunit
         sql = "Insert Into AdjustItem(item_id,Amount,AvgCost,CreateDate,CreateUser,Real_Qty,UnitID)values('<item_id>',<Amount>,<AvgCost>,'" & ObjGen.ChgDate(Now, False) & "','<CreateUser>',<Real_Qty>,<UnitID>)"
         sql = sql.Replace("<item_id>", tbxItemId.Text)
         sql = sql.Replace("<Amount>", Amount)
@@ -495,8 +492,7 @@ Public Class frmInventory1
             txtCost.Text = dgvStock.Rows(e.RowIndex).Cells("Amount").Value.ToString
             cbxUnit.SelectedValue = dgvStock.Rows(e.RowIndex).Cells("UnitID").Value
             tbxItemId.Text = dgvStock.Rows(e.RowIndex).Cells("item_id").Value.ToString
-            ' Kept for the unit comparison in UpdateNum, UpdateNum2 and NewTran2, and for the
-            ' reversal line's unit.
+            ' Kept for the unit comparison in UpdateNum, UpdateNum2 and NewTran2.
             old_unitname = dgvStock.Rows(e.RowIndex).Cells("smallunit").Value.ToString
             old_unitid = CInt(dgvStock.Rows(e.RowIndex).Cells("UnitID").Value.ToString)
 
