@@ -21,8 +21,8 @@ Public Class frmInvoice
         End If
     End Sub
     ''' <summary>
-    ''' Order matters: init binds the title list and sets a fresh customer ID before clear_data
-    ''' blanks the fields. bindbilid selects the placeholder, which the change handler ignores.
+    ''' Order matters: init binds the title list before clear_data blanks the fields and sets a
+    ''' fresh customer ID. bindbilid selects the placeholder, which the change handler ignores.
     ''' retreivedata fills the shop labels that Validate_field checks.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -39,9 +39,6 @@ Public Class frmInvoice
     End Sub
 
     Private Sub init()
-        ' txtID gets a newly generated ID here. It stays there unless a member lookup replaces it,
-        ' and clear_data never resets it.
-        find_memid()
         Dim dtTemp As New DataTable
         Dim strSQL As String = "select distinct InitialName ,InitialID from Initial order by InitialID"
         Try
@@ -58,6 +55,8 @@ Public Class frmInvoice
     End Sub
     Private Sub clear_data()
         Memid.Text = "0"
+        ' txtID gets a newly generated ID, which a member lookup may replace.
+        find_memid()
         DataGrid_list.Rows.Clear()
         txtTitle.Text = ""
         txtName.Text = ""
