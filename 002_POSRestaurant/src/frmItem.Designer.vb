@@ -250,7 +250,7 @@ Partial Class frmItem
         '
         'Cost
         '
-        Me.Cost.DataPropertyName = "CreateDate"
+        Me.Cost.DataPropertyName = "Cost"
         Me.Cost.HeaderText = "ราคา"
         Me.Cost.Name = "Cost"
         Me.Cost.ReadOnly = True
