@@ -263,7 +263,7 @@ Partial Class frmItem1
         '
         'Cost
         '
-        Me.Cost.DataPropertyName = "CreateDate"
+        Me.Cost.DataPropertyName = "Cost"
         Me.Cost.HeaderText = "ราคา"
         Me.Cost.Name = "Cost"
         Me.Cost.ReadOnly = True
