@@ -33,7 +33,7 @@ Partial Public Class frmMember
         ' it to "1" just before calling.
         Dim sql As String = "Insert Into IncomeByMember(MemberID,RecieveDate,Total,ICType) values('<MemberID>','" & ObjGen.ChgDate(Now, 0) & "',<Total>,'<ICType>')"
         sql = sql.Replace("<MemberID>", SqlText(txtID.Text))
-        sql = sql.Replace("<Total>", SqlNumber(txtRenew.Text))
+        sql = sql.Replace("<Total>", SqlNumber(CStr(CDec(txtRenew.Text) * CInt(Calculator.TextBox1.Text))))
         sql = sql.Replace("<ICType>", SqlText(ICType))
         Return ObjAcc.ExecNonquery(sql)
     End Function
@@ -113,9 +113,9 @@ Partial Public Class frmMember
             sql = sql.Replace("<Expiredate>", SqlText(ObjGen.ChgDate(lb_expired.Text, 0)))
             Return ObjAcc.ExecNonquery(sql)
         Else
-            ' Telephone is unquoted here and filled through SqlNumber. CheckValid turns an empty
-            ' phone into 0 beforehand. A null NumofRenew counts as 0 before the increment, and
-            ' AdmitDate is left unchanged.
+            ' Telephone is unquoted here, so it is filled with a quoted text literal that keeps a
+            ' leading 0. CheckValid turns an empty phone into 0 beforehand. A null NumofRenew
+            ' counts as 0 before the increment, and AdmitDate is left unchanged.
             sqlRenew = "Update Member Set InitialID = '<InitialID>',FullName = '<FullName>',Sex = '<Sex>',IDCard = '<IDCard>',Address = '<Address>',Home = '<Home>',Moo = '<Moo>',Soi = '<Soi>',townname = '<townname>',floor = '<floor>',room = '<room>',road = '<road>',place = '<place>',canton = '<canton>',Province = '<Province>',PostCode = '<PostCode>' ,Telephone = <Telephone>,BirthDay = '<BirthDay>',MemberPic = '<MemberPic>',Expiredate = '<Expiredate>',NumofRenew= isnull(NumofRenew,0)+<NumofRenew>,LastRenewDate='<LastRenewDate>'  ,M_Email = '<M_Email>',M_Email2 = '<M_Email2>',M_Facebook = '<M_Facebook>',M_twister = '<M_twister>',M_Hi5 = '<M_Hi5>',M_other = '<M_other>',DeliveryName = '<DeliveryName>',Address2 = '<Address2>',Home2 = '<Home2>',Moo2 = '<Moo2>',Soi2 = '<Soi2>',townname2 = '<townname2>',floor2 = '<floor2>',room2 = '<room2>',road2 = '<road2>',place2 = '<place2>', canton2 = '<canton2>',Province2 = '<Province2>',PostCode2 = '<PostCode2>',Tel = '<Tel>',Tel2 = '<Tel2>',mobile = '<mobile>',Detial = '<Detial>',Remark = '<Remark>',copy_flag = '<copy_flag>',MemberID = '" & SqlText(txtID.Text) & "' where MemberID = '<MemberID>'"
             sqlRenew = sqlRenew.Replace("<MemberID>", SqlText(Old_memid))
             sqlRenew = sqlRenew.Replace("<InitialID>", SqlText(CStr(txtTitle.SelectedValue)))
@@ -153,7 +153,7 @@ Partial Public Class frmMember
             sqlRenew = sqlRenew.Replace("<Detial>", SqlText(txtDetail.Text.Replace(vbCrLf, "")))
             sqlRenew = sqlRenew.Replace("<Remark>", SqlText(txtRemark.Text.Replace(vbCrLf, "")))
             sqlRenew = sqlRenew.Replace("<copy_flag>", SqlText(copy_flag))
-            sqlRenew = sqlRenew.Replace("<Telephone>", SqlNumber(txtTel.Text))
+            sqlRenew = sqlRenew.Replace("<Telephone>", "'" & SqlText(txtTel.Text) & "'")
             sqlRenew = sqlRenew.Replace("<BirthDay>", SqlText(ObjGen.ChgDate(txtBirthdate.Text, 0)))
             ' The dates come from ChgDate and are not passed through SqlText, unlike the text
             ' fields.
@@ -172,13 +172,13 @@ Partial Public Class frmMember
     End Function
 
     Public Function UpdateIncome() As Boolean
-        ' Rewrites every IncomeByMember row whose MemberID matches Old_memid, with the signup fee
-        ' in txtFee.
-        Dim sql As String = "Update IncomeByMember Set RecieveDate = '" & ObjGen.ChgDate(Now, 0) & "',Total = <Total>,ICType = '<ICType>' Where MemberID = '<MemberID>'"
+        ' Sets the signup row (ICType "0") of Old_memid to the fee in txtFee, then moves every
+        ' IncomeByMember row of Old_memid to the ID in txtID.
+        Dim sql As String = "Update IncomeByMember Set Total = <Total> Where MemberID = '<MemberID>' And ICType = '0'"
         sql = sql.Replace("<MemberID>", SqlText(Old_memid))
         sql = sql.Replace("<Total>", SqlNumber(txtFee.Text))
-        sql = sql.Replace("<ICType>", SqlText(ICType))
-        Return ObjAcc.ExecNonquery(sql)
+        If Not ObjAcc.ExecNonquery(sql) Then Return False
+        Return ObjAcc.ExecNonquery("Update IncomeByMember Set MemberID = @p0 Where MemberID = @p1", txtID.Text, Old_memid)
     End Function
 
     ''' <summary>
@@ -190,6 +190,7 @@ Partial Public Class frmMember
         If txtID.Text <> "" And B_save.Text = "ปรับปรุงข้อมูล" Then
             If MsgBox("ยืนยันการยกเลิกสมาชิก " & txtName.Text & "", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                 If ObjAcc.ExecNonquery("update Member set status = 'C' where  MemberID = '" & SqlText(txtID.Text) & "'") Then
+                    result = True
                     MsgBox("ยกเลิกสมาชิก " & txtName.Text & " เรียบร้อย")
                     ClearDetail()
                     TabControl2.Enabled = False
@@ -269,8 +270,7 @@ Partial Public Class frmMember
         If txtTypec.Text = "" Then
             msg &= vbCrLf & "กรุณาเลือกประเภทสมาชิกจาก DataGrid"
         End If
-        ' An empty phone is set to 0, so the renew SQL gets a number in its unquoted Telephone
-        ' slot.
+        ' An empty phone is saved as 0.
         If txtTel.Text = "" Then
             txtTel.Text = 0
         End If
@@ -425,14 +425,15 @@ Partial Public Class frmMember
         ' Any file name containing ".JPG", in any case, is accepted. Cancelling the dialog leaves
         ' FileName empty and changes nothing.
         If OpenFileDialog1.FileName.ToUpper.IndexOf(".JPG") >= 0 Then
-            Dim img As Image = Image.FromFile(OpenFileDialog1.FileName)
+            Using img As Image = Image.FromFile(OpenFileDialog1.FileName)
 
-            ' Pictures larger than 200 x 200 pixels are refused, and the current picture is kept.
-            If img.Height > 200 Or img.Width > 200 Then
-                MessageBox.Show("ไฟล์รูปภาพที่ใช้ต้องมีขนาดความกว้างไม่เกิน 200 pixel และความยาวไม่เกิน 200 pixel!!", "ข้อผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                ' Pictures larger than 200 x 200 pixels are refused, and the current picture is kept.
+                If img.Height > 200 Or img.Width > 200 Then
+                    MessageBox.Show("ไฟล์รูปภาพที่ใช้ต้องมีขนาดความกว้างไม่เกิน 200 pixel และความยาวไม่เกิน 200 pixel!!", "ข้อผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
-                Exit Sub
-            End If
+                    Exit Sub
+                End If
+            End Using
 
             t_picture.ImageLocation = OpenFileDialog1.FileName
         Else
@@ -475,7 +476,7 @@ Partial Public Class frmMember
                         ICType = "1"
                         If Income2() Then
                             ObjAcc.CheckCat("ค่าต่ออายุสมาชิก")
-                            ObjAcc.insert_account(txtRenew.Text, "ค่าต่ออายุสมาชิก", "หมายเลขสมาชิก :" & txtID.Text, "I")
+                            ObjAcc.insert_account(CStr(CDec(txtRenew.Text) * CInt(Calculator.TextBox1.Text)), "ค่าต่ออายุสมาชิก", "หมายเลขสมาชิก :" & txtID.Text, "I")
                             ' The message shows the renew fee multiplied by the years.
                             MsgBox("ต่ออายุสมาชิกเรียบร้อย" & vbCrLf & "ค่าใช้จ่ายในการต่ออายุสมาชิกคือ " & CInt(txtRenew.Text) * CInt(Calculator.TextBox1.Text) & "บาท")
                             TabControl2.Tag = txtID.Text
@@ -498,7 +499,7 @@ Partial Public Class frmMember
         End If
     End Sub
     Private Sub txtPostcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPostcode.KeyPress
-        If Asc(e.KeyChar) <> 5 Then
+        If Asc(e.KeyChar) <> 13 Then
             ObjGen.chkNumericKeyPress(e)
         End If
     End Sub

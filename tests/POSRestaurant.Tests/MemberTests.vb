@@ -364,7 +364,9 @@ Public Class MemberTests
             Dim renewed As DataRow = Pos.Query("pos_admin", "select Expiredate, NumofRenew, LastRenewDate from Member where MemberID = @p0", first).Rows(0)
             Assert.Equal(Today.AddDays(365 * 3), CDate(renewed("Expiredate")).Date)
             Assert.Equal(2, CInt(renewed("NumofRenew")))
-            Assert.Equal(300D, CDec(Pos.Scalar("select Total from IncomeByMember where MemberID = @p0 and ICType = '1'", first)))
+            Assert.Equal(600D, CDec(Pos.Scalar("select Total from IncomeByMember where MemberID = @p0 and ICType = '1'", first)))
+            Assert.Equal(600D, CDec(Pos.Scalar("select Amount from Accounting where Acc_type = 'I' and ItemName = 'ค่าต่ออายุสมาชิก' and Remark = @p0", "หมายเลขสมาชิก :" & first)))
+            Assert.Equal("0811111111", Pos.Scalar("select Telephone from Member where MemberID = @p0", first))
 
             ' Pick the member again: picture and new dates, then save.
             OnModal(Of frmMemberList)(Sub(l) ClickCell(l.dgvmember2, l.dgvmember2.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = first).Index, 2))
