@@ -25,11 +25,6 @@ Public Class frmMember1
         Return value IsNot Nothing AndAlso Decimal.TryParse(value, System.Globalization.NumberStyles.AllowDecimalPoint, System.Globalization.CultureInfo.InvariantCulture, number)
     End Function
 
-    Private Function SqlNumber(ByVal value As String) As String
-        If IsNumberText(value) Then Return value
-        Return "0"
-    End Function
-
     Private Sub frmMember1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
             frmMemberList.ShowDialog()
@@ -312,7 +307,7 @@ Public Class frmMember1
         strIns = strIns.Replace("<Address>", SqlText(txtAdd.Text))
         strIns = strIns.Replace("<Province>", SqlText(txtProvice.Text))
         strIns = strIns.Replace("<PostCode>", SqlText(txtPostcode.Text))
-        strIns = strIns.Replace("<Telephone>", SqlNumber(txtTel.Text))
+        strIns = strIns.Replace("<Telephone>", "'" & SqlText(txtTel.Text) & "'")
         strIns = strIns.Replace("<BirthDay>", ObjGen.ChgDate(txtBirthdate.Text, 0))
         strIns = strIns.Replace("<MemberType>", txtMem.Text)
         strIns = strIns.Replace("<AdmitDate>", ObjGen.ChgDate(lb_regist.Text, 0))
@@ -335,7 +330,7 @@ Public Class frmMember1
         Dim stracc_add As String = "Insert Into IncomeByMember(MemberID,RecieveDate,Total,ICType) " & _
                                 "values('<MemberID>','" & ObjGen.ChgDate(Now, 0) & "',<Total>,'<ICType>')"
         stracc_add = stracc_add.Replace("<MemberID>", txtID.Text)
-        stracc_add = stracc_add.Replace("<Total>", txtRenew.Text)
+        stracc_add = stracc_add.Replace("<Total>", CStr(CDec(txtRenew.Text) * CInt(Calculator.TextBox1.Text)))
         stracc_add = stracc_add.Replace("<ICType>", ICType)
         Return ObjAcc.ExecNonquery(stracc_add)
     End Function
@@ -360,7 +355,7 @@ Public Class frmMember1
             str = str.Replace("<Address>", SqlText(txtAdd.Text))
             str = str.Replace("<Province>", SqlText(txtProvice.Text))
             str = str.Replace("<PostCode>", SqlText(txtPostcode.Text))
-            str = str.Replace("<Telephone>", SqlNumber(txtTel.Text))
+            str = str.Replace("<Telephone>", "'" & SqlText(txtTel.Text) & "'")
             str = str.Replace("<BirthDay>", ObjGen.ChgDate(txtBirthdate.Text, 0))
             str = str.Replace("<MemberPic>", t_picture.ImageLocation.Replace(ShareValue.SavePath, ""))
 
@@ -379,7 +374,7 @@ Public Class frmMember1
             str = str.Replace("<Address>", SqlText(txtAdd.Text))
             str = str.Replace("<Province>", SqlText(txtProvice.Text))
             str = str.Replace("<PostCode>", SqlText(txtPostcode.Text))
-            str = str.Replace("<Telephone>", SqlNumber(txtTel.Text))
+            str = str.Replace("<Telephone>", "'" & SqlText(txtTel.Text) & "'")
             str = str.Replace("<BirthDay>", ObjGen.ChgDate(txtBirthdate.Text, 0))
             str = str.Replace("<LastRenewDate>", ObjGen.ChgDate(Now(), 0))
             str = str.Replace("<NumofRenew>", numofrenew)
@@ -389,10 +384,9 @@ Public Class frmMember1
         End If
     End Function
     Function UpdateIncome() As Boolean
-        Dim stracc_add As String = "Update IncomeByMember Set RecieveDate = '" & ObjGen.ChgDate(Now, 0) & "',Total = <Total>,ICType = '<ICType>' Where MemberID = '<MemberID>'"
+        Dim stracc_add As String = "Update IncomeByMember Set Total = <Total> Where MemberID = '<MemberID>' And ICType = '0'"
         stracc_add = stracc_add.Replace("<MemberID>", txtID.Text)
         stracc_add = stracc_add.Replace("<Total>", txtFee.Text)
-        stracc_add = stracc_add.Replace("<ICType>", ICType)
         Return ObjAcc.ExecNonquery(stracc_add)
     End Function
 
@@ -406,6 +400,7 @@ Public Class frmMember1
                         MsgBox("ยกเลิกสมาชิก " & txtName.Text & " เรียบร้อย", MsgBoxStyle.OkOnly)
                         ClearDetail()
                         GroupBox1.Enabled = False
+                        Return True
                     Else
                         Return False
                     End If
@@ -568,10 +563,12 @@ Public Class frmMember1
         If OpenFileDialog1.FileName.ToUpper.IndexOf(".JPG") >= 0 Then
             Dim im As Image = Image.FromFile(OpenFileDialog1.FileName)
             If im.Height > 160 Or im.Width > 140 Then
+                im.Dispose()
 
                 MessageBox.Show("ไฟล์รูปภาพที่ใช้ต้องมีขนาดความกว้างไม่เกิน 160 pixel และความยาวไม่เกิน 140 pixel!!", "ข้อผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Return
             Else
+                im.Dispose()
                 t_picture.ImageLocation = OpenFileDialog1.FileName
             End If
 
@@ -607,7 +604,7 @@ Public Class frmMember1
                         Dim s As Boolean = Income2()
                         If s Then
                             ObjAcc.CheckCat("ค่าต่ออายุสมาชิก")
-                            ObjAcc.insert_account(txtRenew.Text, "ค่าต่ออายุสมาชิก", "หมายเลขสมาชิก :" & txtID.Text, "I")
+                            ObjAcc.insert_account(CStr(CDec(txtRenew.Text) * CInt(Calculator.TextBox1.Text)), "ค่าต่ออายุสมาชิก", "หมายเลขสมาชิก :" & txtID.Text, "I")
                             MsgBox("ต่ออายุสมาชิกเรียบร้อย" & vbNewLine & "ค่าใช้จ่ายในการต่ออายุสมาชิกคือ " & CInt(txtRenew.Text) * CInt(Calculator.TextBox1.Text) & "บาท", MsgBoxStyle.OkOnly)
                             GroupBox1.Tag = txtID.Text
                             SelectMember()
@@ -627,7 +624,7 @@ Public Class frmMember1
     End Sub
 
     Private Sub txtPostcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPostcode.KeyPress
-        If Asc(e.KeyChar) = 5 Then Exit Sub
+        If Asc(e.KeyChar) = 13 Then Exit Sub
         ObjGen.chkNumericKeyPress(e)
     End Sub
 
