@@ -170,7 +170,7 @@ Partial Class frmPrivilegeMember
         '
         'AdmitMemberfee
         '
-        Me.AdmitMemberfee.DataPropertyName = "MemberTypeName"
+        Me.AdmitMemberfee.DataPropertyName = "AdmitMemberfee"
         Me.AdmitMemberfee.HeaderText = "ค่าสมัครสมาชิก"
         Me.AdmitMemberfee.Name = "AdmitMemberfee"
         Me.AdmitMemberfee.ReadOnly = True
@@ -178,7 +178,7 @@ Partial Class frmPrivilegeMember
         '
         'MemberRenew
         '
-        Me.MemberRenew.DataPropertyName = "MemberTypeName"
+        Me.MemberRenew.DataPropertyName = "MemberRenew"
         Me.MemberRenew.HeaderText = "ค่าต่ออายุสมาชิก"
         Me.MemberRenew.Name = "MemberRenew"
         Me.MemberRenew.ReadOnly = True
@@ -194,7 +194,7 @@ Partial Class frmPrivilegeMember
         '
         'MemberDuration
         '
-        Me.MemberDuration.DataPropertyName = "MemberTypeName"
+        Me.MemberDuration.DataPropertyName = "MemberDuration"
         Me.MemberDuration.HeaderText = "อายุสมาชิก"
         Me.MemberDuration.Name = "MemberDuration"
         Me.MemberDuration.ReadOnly = True
@@ -202,7 +202,7 @@ Partial Class frmPrivilegeMember
         '
         'BuyRateDiscount
         '
-        Me.BuyRateDiscount.DataPropertyName = "MemberTypeName"
+        Me.BuyRateDiscount.DataPropertyName = "BuyRateDiscount"
         Me.BuyRateDiscount.HeaderText = "ส่วนลด(%) ค่าอาหาร"
         Me.BuyRateDiscount.Name = "BuyRateDiscount"
         Me.BuyRateDiscount.ReadOnly = True
