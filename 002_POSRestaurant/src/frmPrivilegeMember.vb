@@ -122,6 +122,14 @@ Public Class frmPrivilegeMember
         End If
     End Function
 
+    ''' <summary>
+    ''' A number box as an SQL literal: what IsNumeric takes ("1,500", "฿500") is written in the
+    ''' invariant form (1500, 500); anything else is 0.
+    ''' </summary>
+    Private Function SqlNumber(ByVal text As String) As String
+        Return If(IsNumeric(text), CDbl(text).ToString(System.Globalization.CultureInfo.InvariantCulture), "0")
+    End Function
+
     Function NewPM() As Boolean
         'MemberType,MemberTypeName,AdmitMemberfee,MemberRenew,MemberDuration,BuyRateDiscount,QtyRate,MemberUpgrade,YearRenew
         'รหัสประเภทสมาชิก,ชื่อประเภทสมาชิก,ค่าสมัครสมาชิก,ค่าต่ออายุสมาชิก,ระยะเวลาต่ออายุสมาชิก(0=ตลอดชีพ หรือ 1=1ปี),ปรับ%ลดค่าอาหาร,จำนวนค่าอาหารที่กำหนดว่าถ้าบาง qtyขึ้นไป สิทธิ์
@@ -131,27 +139,27 @@ Public Class frmPrivilegeMember
         ' Doubling single quotes keeps the name inside its SQL string literal, so a name like
         ' O'Neil is stored as typed.
         strInsert = strInsert.Replace("<MemberTypeName>", txtName.Text.Replace("'", "''"))
-        strInsert = strInsert.Replace("<AdmitMemberfee>", IIf(IsNumeric(txtFee.Text), txtFee.Text, 0))
-        strInsert = strInsert.Replace("<MemberRenew>", IIf(IsNumeric(txtRenew.Text), txtRenew.Text, 0))
+        strInsert = strInsert.Replace("<AdmitMemberfee>", SqlNumber(txtFee.Text))
+        strInsert = strInsert.Replace("<MemberRenew>", SqlNumber(txtRenew.Text))
         ' Any period other than type1 is saved as 1 (one year).
         strInsert = strInsert.Replace("<MemberDuration>", IIf(txtPeriod.Text = type1, 0, 1))
         ' txtDis allows at most 3 characters, e.g. 100.
-        strInsert = strInsert.Replace("<BuyRateDiscount>", IIf(IsNumeric(txtDis.Text), txtDis.Text, 0))
-        strInsert = strInsert.Replace("<QtyRate>", IIf(IsNumeric(txtNum.Text), txtNum.Text, 0))
-        strInsert = strInsert.Replace("<MemberUpgrade>", IIf(IsNumeric(tbx_renew.Text), tbx_renew.Text, 0))
-        strInsert = strInsert.Replace("<YearRenew>", IIf(IsNumeric(tbxyear.Text), tbxyear.Text, 0))
+        strInsert = strInsert.Replace("<BuyRateDiscount>", SqlNumber(txtDis.Text))
+        strInsert = strInsert.Replace("<QtyRate>", SqlNumber(txtNum.Text))
+        strInsert = strInsert.Replace("<MemberUpgrade>", SqlNumber(tbx_renew.Text))
+        strInsert = strInsert.Replace("<YearRenew>", SqlNumber(tbxyear.Text))
         Return ObjAcc.ExecNonquery(strInsert)
     End Function
     Function UpdatePM() As Boolean
         Dim strUpdate As String = "Update PrivilegeMember set   MemberTypeName = '<MemberTypeName>',AdmitMemberfee = <AdmitMemberfee>,MemberRenew = <MemberRenew>,MemberDuration = <MemberDuration>,BuyRateDiscount = <BuyRateDiscount>,QtyRate = <QtyRate>,YearRenew=<YearRenew> ,MemberUpgrade=<MemberUpgrade> where MemberType = " & txtID.Text
         strUpdate = strUpdate.Replace("<MemberTypeName>", txtName.Text.Replace("'", "''"))
-        strUpdate = strUpdate.Replace("<AdmitMemberfee>", IIf(IsNumeric(txtFee.Text), txtFee.Text, 0))
-        strUpdate = strUpdate.Replace("<MemberRenew>", IIf(IsNumeric(txtRenew.Text), txtRenew.Text, 0))
+        strUpdate = strUpdate.Replace("<AdmitMemberfee>", SqlNumber(txtFee.Text))
+        strUpdate = strUpdate.Replace("<MemberRenew>", SqlNumber(txtRenew.Text))
         strUpdate = strUpdate.Replace("<MemberDuration>", IIf(txtPeriod.Text = type1, 0, 1))
-        strUpdate = strUpdate.Replace("<BuyRateDiscount>", IIf(IsNumeric(txtDis.Text), txtDis.Text, 0))
-        strUpdate = strUpdate.Replace("<QtyRate>", IIf(IsNumeric(txtNum.Text), txtNum.Text, 0))
-        strUpdate = strUpdate.Replace("<MemberUpgrade>", IIf(IsNumeric(tbx_renew.Text), tbx_renew.Text, 0))
-        strUpdate = strUpdate.Replace("<YearRenew>", IIf(IsNumeric(tbxyear.Text), tbxyear.Text, 0))
+        strUpdate = strUpdate.Replace("<BuyRateDiscount>", SqlNumber(txtDis.Text))
+        strUpdate = strUpdate.Replace("<QtyRate>", SqlNumber(txtNum.Text))
+        strUpdate = strUpdate.Replace("<MemberUpgrade>", SqlNumber(tbx_renew.Text))
+        strUpdate = strUpdate.Replace("<YearRenew>", SqlNumber(tbxyear.Text))
 
         Return ObjAcc.ExecNonquery(strUpdate)
     End Function
