@@ -76,7 +76,7 @@ Public Class frmSearchItem
                     MessageBox.Show("กรุณาระบุเงื่อนไข", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     cbxOp.Focus()
                     Return False
-                ElseIf cbxOp.Text = "ไม่ระบุ" Then
+                ElseIf txtRe.Text.Trim() = "" Then
                     MessageBox.Show("กรุณาระบุเงื่อนไข", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     If txtRe.Visible = True Then
                         txtRe.Focus()
@@ -118,7 +118,7 @@ Public Class frmSearchItem
             If Me.txtName.Text <> "" Then
                 ' Single quotes are doubled so a name containing an apostrophe stays inside the
                 ' SQL literal.
-                str = str & " and item_name like '%" & txtName.Text.Replace("'", "''") & "%' "
+                str = str & " and (item_name like '%" & txtName.Text.Replace("'", "''") & "%' "
             End If
             ' When a name is given, the second clause is joined with opJoin; validate_field has
             ' already rejected "ไม่ระบุ" in op_tbx for that case.
@@ -143,6 +143,9 @@ Public Class frmSearchItem
                      " Real_Qty  " & cbxOp.Text & " " & Val(txtRe.Text).ToString(InvariantCulture)
                 Case Else
             End Select
+            If Me.txtName.Text <> "" Then
+                str = str & ") "
+            End If
         Else
             Exit Sub
         End If
