@@ -172,21 +172,19 @@ Public Class frmShop
     End Function
 
     ''' <summary>
-    ''' Returns False when the entry counts as a duplicate. With a branch given, that needs a row
-    ''' matching the name in either language and a row matching the branch in either language. The
-    ''' two queries are separate, so these can be different rows.
+    ''' Returns False when the entry counts as a duplicate. With a branch given, that needs one row
+    ''' (other than the one being edited) matching both the name and the branch, each in either
+    ''' language.
     ''' </summary>
     Public Function CheckName() As Boolean
-        Dim chknameSql, sqlBran As String
-        Dim dtName, dtBranName, dtNameEdit, dtBranNameEdit, dtAdd As DataTable
+        Dim chknameSql As String
+        Dim dtName, dtNameEdit, dtAdd As DataTable
         If Me.txtBranch.Text <> "" Or Me.txtBranchEng.Text <> "" Then
             If Me.Type = "ADD" Then
                 chknameSql = "Select * from Shop_detail  where ShopName = '" & SqlText(Me.txtName.Text) & "' or ShopName_eng = '" & SqlText(Me.txtNameEng.Text) & "'"
                 dtName = ObjAcc.GetDataTable(chknameSql, "")
                 If dtName.Rows.Count > 0 Then
-                    sqlBran = "select * from Shop_detail  where ShopBranch = '" & SqlText(Me.txtBranch.Text) & "' or ShopBranch_eng = '" & SqlText(Me.txtBranchEng.Text) & "'"
-                    dtBranName = ObjAcc.GetDataTable(sqlBran, "")
-                    If dtBranName.Rows.Count > 0 Then
+                    If CInt(ObjAcc.ExecScalar("select count(*) from Shop_detail where (ShopBranch = @p0 or ShopBranch_eng = @p1) and (ShopName = @p2 or ShopName_eng = @p3)", Me.txtBranch.Text, Me.txtBranchEng.Text, Me.txtName.Text, Me.txtNameEng.Text)) > 0 Then
                         Return False
                     End If
                     Return True
@@ -198,9 +196,7 @@ Public Class frmShop
                 chknameSql = "select * from Shop_detail  where (ShopName = '" & SqlText(Me.txtName.Text) & "' or ShopName_eng = '" & SqlText(Me.txtNameEng.Text) & "') and ShopID <> " & Me.txtID.Text
                 dtNameEdit = ObjAcc.GetDataTable(chknameSql, "")
                 If dtNameEdit.Rows.Count > 0 Then
-                    sqlBran = "select * from Shop_detail  where (ShopBranch = '" & SqlText(Me.txtBranch.Text) & "' or ShopBranch_eng = '" & SqlText(Me.txtBranchEng.Text) & "') and ShopID <> " & Me.txtID.Text
-                    dtBranNameEdit = ObjAcc.GetDataTable(sqlBran, "")
-                    If dtBranNameEdit.Rows.Count > 0 Then
+                    If CInt(ObjAcc.ExecScalar("select count(*) from Shop_detail where (ShopBranch = @p0 or ShopBranch_eng = @p1) and (ShopName = @p2 or ShopName_eng = @p3) and ShopID <> @p4", Me.txtBranch.Text, Me.txtBranchEng.Text, Me.txtName.Text, Me.txtNameEng.Text, CInt(Me.txtID.Text))) > 0 Then
                         Return False
 
                     End If
@@ -210,7 +206,7 @@ Public Class frmShop
             End If
         Else
             If Me.Type = "ADD" Then
-                chknameSql = "select * from Shop_detail  where Shop_Add = '" & SqlText(Me.txtName.Text) & "' or ShopName_eng = '" & SqlText(Me.txtNameEng.Text) & "'"
+                chknameSql = "select * from Shop_detail  where ShopName = '" & SqlText(Me.txtName.Text) & "' or ShopName_eng = '" & SqlText(Me.txtNameEng.Text) & "'"
                 dtAdd = ObjAcc.GetDataTable(chknameSql, "")
                 If dtAdd.Rows.Count > 0 Then
                     Return False
