@@ -251,6 +251,8 @@ Public Class frm_dev_detail
                 Else
                     ObjAcc.ExecNonquery(SqlInsertTemp)
                 End If
+            Else
+                Exit Sub
             End If
             ' The order screen receives the bill number and member id before this form clears
             ' itself and closes.
