@@ -168,17 +168,20 @@ Public Class frm_dev_list
                 Order_dev.Show()
                 Me.Close()
             Else
-                ' Only a nonzero bill number opens detail_dev. Any exception in this branch is
-                ' swallowed and the screen stays as it is.
+                ' Only a nonzero bill number opens detail_dev. Otherwise, or on any exception in
+                ' this branch, the lock is closed again and the screen stays as it is.
                 Try
                     CD = dgvDev.Rows(e.RowIndex).Cells("CreateDate").Value.ToString
 
                     bill_id = ObjGen.CheckNull(dgvDev.Rows(e.RowIndex).Cells("billid").Value.ToString, CStr(0))
                     If bill_id <> 0 Then
                         detail_dev.Show()
+                    Else
+                        ObjAcc.close_table(De_ID)
                     End If
                 Catch ex As Exception
-
+                    ObjAcc.close_table(De_ID)
+                    MessageBox.Show(ex.Message, "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End Try
 
             End If
@@ -195,8 +198,8 @@ Public Class frm_dev_list
         For k As Integer = 0 To dgvDev.Rows.Count - 1
             If Me.dgvDev.Rows(k).Cells("ordstat").Value = "ยังไม่รับ  order" Then
                 DelBill = dgvDev.Rows(k).Cells("A").Value
+                ObjAcc.ExecNonquery("Delete From Devmast Where dev_id = '" & Replace(DelBill, "'", "''") & "'")
             End If
-            ObjAcc.ExecNonquery("Delete From Devmast Where dev_id = '" & Replace(DelBill, "'", "''") & "'")
 
         Next
         ' Reloads the grid so deleted bills disappear from it.
