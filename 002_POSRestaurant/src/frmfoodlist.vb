@@ -103,7 +103,7 @@ Public Class frmfoodlist
                 + " FROM (fodmast INNER JOIN foodgrp ON fodmast.grpid = foodgrp.grpid) " _
                 + " inner join (select distinct fodid from food_formula) C" _
                 + " on fodmast.fodid = C.fodid where fodname like '%" _
-                + nameText + "%' and fodgrp = '" + groupstr + "'"
+                + nameText + "%' " & IIf(groupstr <> "", "and fodgrp = '" + groupstr + "'", "")
             Else
                 food_condition_str3 = " SELECT fodmast.fodid, fodmast.fodname, " _
                 + "fodmast.fodprice, fodmast.fodgrp,CASE WHEN " _
@@ -111,7 +111,7 @@ Public Class frmfoodlist
                 + " FROM ( fodmast INNER JOIN foodgrp ON fodmast.grpid = foodgrp.grpid) " _
                 + " left join (select distinct fodid from food_formula)E " _
                 + " on fodmast.fodid = E.fodid where fodname like '%" _
-                + nameText + "%' and fodgrp = '" + groupstr + "'"
+                + nameText + "%' " & IIf(groupstr <> "", "and fodgrp = '" + groupstr + "'", "")
             End If
 
             dt = ObjAcc.GetDataTable(food_condition_str3, "tb1")
@@ -308,7 +308,7 @@ Public Class frmfoodlist
                     + " FROM (fodmast INNER JOIN foodgrp ON fodmast.grpid = foodgrp.grpid) " _
                     + " inner join (select distinct fodid from food_formula) C" _
                     + " on fodmast.fodid = C.fodid where fodname like '%" _
-                    + nameText + "%' and fodgrp = '" + groupstr + "'"
+                    + nameText + "%' " & IIf(groupstr <> "", "and fodgrp = '" + groupstr + "'", "")
                 Else
                     food_condition_str3 = " SELECT fodmast.fodid, fodmast.fodname, " _
                     + "fodmast.fodprice, fodmast.fodgrp,CASE WHEN " _
@@ -316,7 +316,7 @@ Public Class frmfoodlist
                     + " FROM ( fodmast INNER JOIN foodgrp ON fodmast.grpid = foodgrp.grpid) " _
                     + " left join (select distinct fodid from food_formula)E " _
                     + " on fodmast.fodid = E.fodid where fodname like '%" _
-                    + nameText + "%' and fodgrp = '" + groupstr + "'"
+                    + nameText + "%' " & IIf(groupstr <> "", "and fodgrp = '" + groupstr + "'", "")
                 End If
 
                 dt = ObjAcc.GetDataTable(food_condition_str3, "tb1")
