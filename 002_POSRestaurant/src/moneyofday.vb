@@ -14,8 +14,8 @@ Public Class moneyofday
         ' amount and time.
         If Not Calculator.TextBox1.Text = 0 Then
             t_money.Text = Calculator.TextBox1.Text
-            t_update_time.Text = vbCrLf & Format(Now(), "dd/MM/yyyy hh:mm:ss")
-            t_update_time.Tag = Format(Now(), "dd/MM/yyyy hh:mm:ss")
+            t_update_time.Text = vbCrLf & Format(Now(), "dd/MM/yyyy HH:mm:ss")
+            t_update_time.Tag = Format(Now(), "dd/MM/yyyy HH:mm:ss")
         End If
 
     End Sub
