@@ -99,7 +99,7 @@ Public Class re_printbill
                 tmp_total = tb_S.Rows(0).Item("biltotal")
                 TextBox1.Text = ObjGen.CheckNull(tb_S.Rows(0).Item("bildiscountp_amount"), 0)
                 TextBox2.Text = ObjGen.CheckNull(tb_S.Rows(0).Item("bildiscountpm_amount"), 0)
-                TextBox3.Text = tb_S.Rows(0).Item("bildiscountpm")
+                TextBox3.Text = ObjGen.CheckNull(tb_S.Rows(0).Item("bildiscountpm"), 0)
             End If
 
         End If
@@ -150,12 +150,12 @@ Public Class re_printbill
                 tb_S = ObjAcc.GetDataTable(strtb, "")
             End If
             If tb_S.Rows.Count > 0 Then
-                bilcusid = tb_S.Rows(0).Item("biltblnm")
-                bilcuslot = tb_S.Rows(0).Item("billtbllot")
-                billttdis_m = tb_S.Rows(0).Item("memid")
-                bilttdisperM = tb_S.Rows(0).Item("bildiscountpm")
-                bilttdisp_amount = tb_S.Rows(0).Item("bildiscountp_amount")
-                bilttdis_m_amount = tb_S.Rows(0).Item("bildiscountpm_amount")
+                bilcusid = ObjGen.CheckNull(tb_S.Rows(0).Item("biltblnm"), bilcusid)
+                bilcuslot = ObjGen.CheckNull(tb_S.Rows(0).Item("billtbllot"), bilcuslot)
+                billttdis_m = ObjGen.CheckNull(tb_S.Rows(0).Item("memid"), billttdis_m)
+                bilttdisperM = ObjGen.CheckNull(tb_S.Rows(0).Item("bildiscountpm"), bilttdisperM)
+                bilttdisp_amount = ObjGen.CheckNull(tb_S.Rows(0).Item("bildiscountp_amount"), bilttdisp_amount)
+                bilttdis_m_amount = ObjGen.CheckNull(tb_S.Rows(0).Item("bildiscountpm_amount"), bilttdis_m_amount)
 
             End If
 
