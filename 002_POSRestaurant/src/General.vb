@@ -232,6 +232,16 @@ Public Class General
     End Sub
 
     ''' <summary>
+    ''' Closes and disposes the report a viewer showed, once a new one replaces it or the screen goes.
+    ''' </summary>
+    Public Shared Sub CloseReport(ByVal report As CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        If report IsNot Nothing Then
+            report.Close()
+            report.Dispose()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Empties box of the controls the code put there, disposing each as DisposeControl does with
     ''' box's own font left alone.
     ''' </summary>

@@ -1,12 +1,10 @@
 Public Class rptAnnual_Account
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
+    Dim ShownReport As CrysAccAnnual
     Dim EngClass As New EngClass
     Private Sub rptAnnual_Account_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim crtableMonthAccount As New CrysAccAnnual
-        crtableMonthAccount.Close()
-        crtableMonthAccount.Dispose()
-        crtableMonthAccount = Nothing
+        General.CloseReport(ShownReport)
     End Sub
     Private Sub rptAnnual_Account_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If ShareValue.POS_language = "English" Then
@@ -114,13 +112,13 @@ Public Class rptAnnual_Account
                                 "  group by " &
                                 " month(Accounting.pos_date) ) " &
                                 "AS C ON A.month1 = C.month3)" &
-                                " order by month1"
+                                " order by A.month1"
         ' Only the value "Y" selects the history database; any other value, including empty, reads
         ' the live one. This must follow the same rule as the title set on load.
         If ShareValue.select_database_history <> "Y" Then
-            dt = ObjAcc.GetDataTable(strSql, "")
+            dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
         Else
-            dt = ObjAcc.GetDataTableHis(strSql, "")
+            dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
         End If
         ' Both branches bind the table, so an empty year still shows the report with no rows.
         If dt.Rows.Count > 0 Then
@@ -130,6 +128,8 @@ Public Class rptAnnual_Account
             crtableMonthAccount.SetDataSource(dt)
             crvAnnual.ReportSource = crtableMonthAccount
         End If
+        General.CloseReport(ShownReport)
+        ShownReport = crtableMonthAccount
 
     End Sub
 
