@@ -6,13 +6,10 @@ Public Class rptBuyAccount
     Dim dt As New DataTable
     Dim ObjExcel As Excel.Application
     Dim objgen As New General
+    Dim ShownReport As CrysBuyAccount
     Dim EngClass As New EngClass
     Private Sub rptBuyAccount_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim objrpt As New CrysBuyAccount
-
-        objrpt.Close()
-        objrpt.Dispose()
-        objrpt = Nothing
+        General.CloseReport(ShownReport)
     End Sub
 
     Private Sub rptBuyAccount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -75,9 +72,9 @@ Public Class rptBuyAccount
               " FROM Accounting left JOIN Unit ON Accounting.UnitID = Unit.UnitID  WHERE Accounting.Acc_type = 'P' AND Accounting.Status not in ('C','D') AND convert(varchar(30),Accounting.pos_date,112)  >= '" & _
               objgen.ChgDate(fdate.Text, 2) & "' AND convert(varchar(30),Accounting.pos_date,112)   <= '" & objgen.ChgDate(tdate.Text, 2) & "'"
         If select_database_history <> "Y" Then
-            dt = ObjAcc.GetDataTable(sql, "")
+            dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
         Else
-            dt = ObjAcc.GetDataTableHis(sql, "")
+            dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
         End If
 
         If dt.Rows.Count > 0 Then
@@ -89,6 +86,8 @@ Public Class rptBuyAccount
             objrpt.SetDataSource(dt)
             crvBuy.ReportSource = objrpt
         End If
+        General.CloseReport(ShownReport)
+        ShownReport = objrpt
     End Sub
 
 
@@ -118,10 +117,10 @@ Public Class rptBuyAccount
             End If
             filename = SaveFileDialog1.FileName
 
+            Dim oldCI As CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
             Try
-                Dim oldCI As CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 ' Interop calls run under en-US. Both the success and the failure path then set
-                ' th-TH.
+                ' the culture back to oldCI.
                 System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                 ObjExcel = New Excel.ApplicationClass
@@ -151,11 +150,11 @@ Public Class rptBuyAccount
                 ObjExcel.Visible = True
                 ObjWorkBook = Nothing
                 System.Windows.Forms.Cursor.Current = Cursors.Default
-                System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
 
             Catch ex As Exception
                 General.QuitExcel(ObjExcel)
-                System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
 
                 MsgBox(ex.Message)
             End Try
