@@ -346,9 +346,9 @@ Public Class Setting_print
     End Sub
     Private Sub C_printbill_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C_printbill.CheckedChanged
         If C_printbill.Checked = True Then
-            chk3.Enabled = True : chk4.Enabled = True : logo1.Enabled = True : logo2.Enabled = True
+            chk3.Enabled = True : chk4.Enabled = True : logo1.Enabled = True : logo2.Enabled = True : RadioButton5.Enabled = True
         Else
-            chk3.Enabled = False : chk4.Enabled = False : logo1.Enabled = False : logo2.Enabled = False
+            chk3.Enabled = False : chk4.Enabled = False : logo1.Enabled = False : logo2.Enabled = False : RadioButton5.Enabled = False
         End If
     End Sub
     Private Sub C_rec2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C_rec2.CheckedChanged
