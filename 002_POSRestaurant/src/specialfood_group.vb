@@ -225,7 +225,7 @@ Public Class specialfood_group
             Exit Function
         End If
         If t_picture.ImageLocation <> ShareValue.SavePath & sp_foldername & "\" & last_pic & t_picture.Tag Then
-            Dim My_file2 As New IO.FileInfo(ShareValue.SavePath & sp_foldername & last_pic & t_picture.Tag)
+            Dim My_file2 As New IO.FileInfo(ShareValue.SavePath & sp_foldername & "\" & last_pic & t_picture.Tag)
             If My_file2.Exists Then
                 My_file2.Delete()
             End If
@@ -257,9 +257,11 @@ Public Class specialfood_group
             ' The limit matches the 90x65 picture box. A 90x65 image is accepted, while 91x65 is
             ' rejected.
             If MyPic.Height > 65 Or MyPic.Width > 90 Then
+                MyPic.Dispose()
                 MessageBox.Show("ไฟล์รูปภาพที่ใช้ต้องมีขนาดความกว้างไม่เกิน 90 pixel และความยาวไม่เกิน 65 pixel!!", "ข้อผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             Else
+                MyPic.Dispose()
                 t_picture.ImageLocation = OpenFileDialog1.FileName
             End If
         ElseIf OpenFileDialog1.FileName = "" Then
