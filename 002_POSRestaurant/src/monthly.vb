@@ -112,8 +112,9 @@ Public Class monthly
 
             End If
         Catch ex As Exception
-            ' Any exception from the steps above, including a null SelectedItem, ends here and is
-            ' only shown in a message box.
+            ' Any exception from the steps above, including a null SelectedItem, ends here: the
+            ' cursor is reset and the message shown.
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -335,6 +336,7 @@ Public Class monthly
                 Me.Cursor = Cursors.Default
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -403,12 +405,11 @@ Public Class monthly
 
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 fileName = SaveFileDialog1.FileName
+                Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     ' Excel interop calls run under en-US. Both the success path and the error
-                    ' path then set th-TH, whatever culture the thread had before. That culture
-                    ' governs later Format calls on this thread, including the year in the date
-                    ' strings built by the button handlers.
+                    ' path then set oldCI back, which governs later Format calls on this thread,
+                    ' including the year in the date strings built by the button handlers.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                     ObjExcel = New Excel.ApplicationClass
@@ -453,10 +454,10 @@ Public Class monthly
                     ObjExcel.Visible = True
                     WB = Nothing
                     System.Windows.Forms.Cursor.Current = Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
                     MsgBox(ex.Message)
                 End Try
 
@@ -478,8 +479,8 @@ Public Class monthly
 
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 fileName = SaveFileDialog1.FileName
+                Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                     ObjExcel = New Excel.ApplicationClass
@@ -534,10 +535,10 @@ Public Class monthly
                     ObjExcel.Visible = True
                     WB = Nothing
                     System.Windows.Forms.Cursor.Current = Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
                     MsgBox(ex.Message)
                 End Try
 
@@ -559,8 +560,8 @@ Public Class monthly
 
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 fileName = SaveFileDialog1.FileName
+                Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                     ObjExcel = New Excel.ApplicationClass
@@ -610,10 +611,10 @@ Public Class monthly
                     ObjExcel.Visible = True
                     WB = Nothing
                     System.Windows.Forms.Cursor.Current = Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
                     MsgBox(ex.Message)
                 End Try
 
@@ -635,8 +636,8 @@ Public Class monthly
 
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 fileName = SaveFileDialog1.FileName
+                Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                     ObjExcel = New Excel.ApplicationClass
@@ -686,10 +687,10 @@ Public Class monthly
                     ObjExcel.Visible = True
                     WB = Nothing
                     System.Windows.Forms.Cursor.Current = Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
                     MsgBox(ex.Message)
                 End Try
 

@@ -17,14 +17,12 @@ Public Class rptBadseller
     Dim ThirtyDate As Date = Nothing
     Dim ObjExcel As Excel.Application
     Dim Objgen As New General
+    Dim ShownReport As CrysBadseller
     Dim EngClass As New EngClass
 
 
     Private Sub rptBadseller_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim report As New CrysBadseller
-        report.Close()
-        report.Dispose()
-        report = Nothing
+        General.CloseReport(ShownReport)
     End Sub
 
 
@@ -263,11 +261,11 @@ Public Class rptBadseller
             ' month(pos_date).
             SQL = "select  * from ( select top 20 * from ( SELECT  ordtrans.ordfname,sum(ordqty) as qty,'N' as flag" & _
                 " FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales <> 'Y' " & _
-                  " and month(pos_date) " & " = '" & Objgen.ChgDate(Now, 0).Substring(5, 2) & "'" & _
+                  " and month(pos_date) " & " = '" & Objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(pos_date) = year(getdate())" & _
                        "  and ordstat = 'จ่าย'" & _
                          "group by ordfname union" & _
                           " SELECT ordtrans.ordfname,count(1), 'Y' FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid" & _
-                            " where fodsusales ='Y' and month(pos_date) " & " ='" & Objgen.ChgDate(Now, 0).Substring(5, 2) & "'" & _
+                            " where fodsusales ='Y' and month(pos_date) " & " ='" & Objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(pos_date) = year(getdate())" & _
                                        "   and ordstat = 'จ่าย'" & _
                              " group by ordfname) A order by qty) as b order by qty"
 
@@ -338,9 +336,9 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty ) as b order by qty"
 
             If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
+                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
             Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
+                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
             End If
 
         End If
@@ -358,9 +356,9 @@ Public Class rptBadseller
 
 
             If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
+                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
             Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
+                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
             End If
 
         End If
@@ -380,9 +378,9 @@ Public Class rptBadseller
 
 
             If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
+                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
             Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
+                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
             End If
 
         End If
@@ -402,9 +400,9 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty) as b order by qty"
 
             If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
+                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
             Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
+                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
             End If
 
 
@@ -426,28 +424,28 @@ Public Class rptBadseller
 
 
             If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
+                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
             Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
+                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
             End If
         End If
 
         If RbMonth.Checked = True Then
             SQL = "select * from ( select top 20 * from ( SELECT  ordtrans.ordfname,sum(ordqty) as qty,'N' as flag" & _
                 " FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales <> 'Y' " & _
-                  " and month(pos_date) " & " = '" & Objgen.ChgDate(Now, 0).Substring(5, 2) & "'" & _
+                  " and month(pos_date) " & " = '" & Objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(pos_date) = year(getdate())" & _
                      "  and ordstat = 'จ่าย'" & _
                         "group by ordfname union" & _
                           " SELECT ordtrans.ordfname,count(1), 'Y' FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid" & _
-                            " where fodsusales ='Y' and month(pos_date) " & " =  '" & Objgen.ChgDate(Now, 0).Substring(5, 2) & "'" & _
+                            " where fodsusales ='Y' and month(pos_date) " & " =  '" & Objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(pos_date) = year(getdate())" & _
                                       " and ordstat = 'จ่าย'" & _
                              " group by ordfname) A order by qty ) as b order by qty"
 
 
             If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
+                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
             Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
+                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
             End If
         End If
 
@@ -463,9 +461,9 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty) as b order by qty"
 
             If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
+                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
             Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
+                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
             End If
 
         End If
@@ -477,6 +475,8 @@ Public Class rptBadseller
             report.SetDataSource(dt)
             crvBadSeller.ReportSource = report
         End If
+        General.CloseReport(ShownReport)
+        ShownReport = report
 
 
     End Sub
@@ -531,10 +531,10 @@ Public Class rptBadseller
             ' If the dialog is accepted and the file name is not an empty string open it for saving.
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 FileEx = SaveFileDialog1.FileName
+                Dim objCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim objCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     ' Excel automation runs under en-US; both the success path and the error
-                    ' handler then set the thread to th-TH.
+                    ' handler then put the saved culture back.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                     ObjExcel = New Excel.Application
@@ -563,10 +563,10 @@ Public Class rptBadseller
 
 
                     Cursor.Current = Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = objCI
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = objCI
                     MsgBox(ex.Message)
                     Exit Sub
                 End Try

@@ -13,13 +13,11 @@ Public Class rptBestseller
 
     Dim ObjExcel As Excel.Application
     Dim objgen As New General
+    Dim ShownReport As CrysBestSeller
     Dim EngClass As New EngClass
 
     Private Sub rptBestseller_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        Dim report As New CrysBestSeller
-        report.Close()
-        report.Dispose()
-        report = Nothing
+        General.CloseReport(ShownReport)
     End Sub
 
     ''' <summary>
@@ -261,10 +259,10 @@ Public Class rptBestseller
             ' separator and a two-digit month.
             strSql = "select  * from ( select top 20 * from ( " & _
                     "SELECT  ordtrans.ordfname,sum(ordqty) as qty,'N' as flag " & _
-                    "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales <> 'Y'  and month(pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "'  " & _
+                    "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales <> 'Y'  and month(pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(pos_date) = year(getdate())  " & _
                     "and ordstat = 'จ่าย'group by ordfname union " & _
                     "SELECT ordtrans.ordfname,count(1), 'Y' " & _
-                    "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and month(pos_date)  ='" & objgen.ChgDate(Now, 0).Substring(5, 2) & "'  " & _
+                    "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and month(pos_date)  ='" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(pos_date) = year(getdate())  " & _
                     " and ordstat = 'จ่าย' group by ordfname) A order by qty desc) as b order by qty desc"
 
 
@@ -338,10 +336,10 @@ Public Class rptBestseller
 
             If ShareValue.select_database_history <> "Y" Then
 
-                dt = ObjAcc.GetDataTable(strSql, "")
+                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
 
             Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
+                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
             End If
 
         End If
@@ -358,10 +356,10 @@ Public Class rptBestseller
 
             If ShareValue.select_database_history <> "Y" Then
 
-                dt = ObjAcc.GetDataTable(strSql, "")
+                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
 
             Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
+                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
             End If
 
         End If
@@ -380,10 +378,10 @@ Public Class rptBestseller
 
             If ShareValue.select_database_history <> "Y" Then
 
-                dt = ObjAcc.GetDataTable(strSql, "")
+                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
 
             Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
+                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
             End If
 
         End If
@@ -401,10 +399,10 @@ Public Class rptBestseller
 
             If ShareValue.select_database_history <> "Y" Then
 
-                dt = ObjAcc.GetDataTable(strSql, "")
+                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
 
             Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
+                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
             End If
 
         End If
@@ -423,10 +421,10 @@ Public Class rptBestseller
 
             If ShareValue.select_database_history <> "Y" Then
 
-                dt = ObjAcc.GetDataTable(strSql, "")
+                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
 
             Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
+                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
             End If
 
         End If
@@ -435,19 +433,19 @@ Public Class rptBestseller
 
             strSql = "select * from ( select top 20 * from ( " & _
                     "SELECT  ordtrans.ordfname,sum(ordqty) as qty,'N' as flag  " & _
-                    "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales <> 'Y'  and month(pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "'  " & _
+                    "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales <> 'Y'  and month(pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(pos_date) = year(getdate())  " & _
                     "and ordstat = 'จ่าย'group by ordfname union " & _
                     "SELECT ordtrans.ordfname,count(1), 'Y' " & _
-                    "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and month(pos_date)  =  '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "'" & _
+                    "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and month(pos_date)  =  '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(pos_date) = year(getdate())" & _
                     " and ordstat = 'จ่าย' group by ordfname) A order by qty desc) as b order by qty desc"
 
 
             If ShareValue.select_database_history <> "Y" Then
 
-                dt = ObjAcc.GetDataTable(strSql, "")
+                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
 
             Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
+                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
             End If
         End If
 
@@ -463,10 +461,10 @@ Public Class rptBestseller
 
             If ShareValue.select_database_history <> "Y" Then
 
-                dt = ObjAcc.GetDataTable(strSql, "")
+                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
 
             Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
+                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
             End If
 
         End If
@@ -479,6 +477,8 @@ Public Class rptBestseller
             report.SetDataSource(dt)
             crvBestseller.ReportSource = report
         End If
+        General.CloseReport(ShownReport)
+        ShownReport = report
     End Sub
 
     ''' <summary>
@@ -535,9 +535,8 @@ Public Class rptBestseller
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 filename = SaveFileDialog1.FileName
                 'Copy ไฟล์จาก Template
+                Dim oldCI As CultureInfo = Thread.CurrentThread.CurrentCulture
                 Try
-
-                    Dim oldCI As CultureInfo = Thread.CurrentThread.CurrentCulture
                     ' Excel calls run under en-US. Excel Interop is known to fail on some calls
                     ' when the thread culture does not match the installed Excel language.
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
@@ -570,11 +569,11 @@ Public Class rptBestseller
                     bk = Nothing
                     System.Windows.Forms.Cursor.Current = Cursors.Default
 
-                    ' Both the success path and the error path set the culture to th-TH.
-                    Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
+                    ' Both the success path and the error path put the saved culture back.
+                    Thread.CurrentThread.CurrentCulture = oldCI
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
+                    Thread.CurrentThread.CurrentCulture = oldCI
                     MsgBox(ex.Message)
                 End Try
             End If

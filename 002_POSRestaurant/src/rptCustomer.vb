@@ -11,13 +11,11 @@ Public Class rptCustomer
     Dim objgen As New General
     Dim ds As New DataSet
     Dim dt2 As New DataTable
+    Dim ShownReport As CrysCustomer
     Dim EngClass As New EngClass
 
     Private Sub rptCustomer_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim rpt As New CrysCustomer
-        rpt.Close()
-        rpt.Dispose()
-        rpt = Nothing
+        General.CloseReport(ShownReport)
     End Sub
     ''' <summary>
     ''' Both pickers start at pos_date, so the first report covers that one day.
@@ -72,7 +70,7 @@ Public Class rptCustomer
             " and   convert(varchar(30),tbCustNum.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "'" & _
             " group by convert(varchar(10),tbCustNum.pos_date,103)  "
 
-        dt2 = ObjAcc.GetDataTable(sqls, "")
+        dt2 = If(ObjAcc.GetDataTable(sqls, ""), New DataTable)
         If dt2.Rows.Count > 0 Then
             rpt.SetDataSource(dt2)
             crvCustomer.ReportSource = rpt
@@ -80,7 +78,8 @@ Public Class rptCustomer
             rpt.SetDataSource(dt2)
             crvCustomer.ReportSource = rpt
         End If
-
+        General.CloseReport(ShownReport)
+        ShownReport = rpt
     End Sub
     Private Sub tbExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbExport.Click
         Dim str_file As String = ""
@@ -90,11 +89,10 @@ Public Class rptCustomer
             str_file = SaveFileDialog1.FileName
         End If
         If dgvCustomer.Rows.Count = 0 OrElse str_file = "" Then Exit Sub
+        Dim oCurCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         Try
-
-            Dim oCurCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
-            ' Excel is driven under en-US culture, then switched to th-TH once the workbook is
-            ' saved.
+            ' Excel is driven under en-US culture, then set back to oCurCulture once the workbook
+            ' is saved or the export fails.
             System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
             ObjExcel = New Excel.Application
             ' The template is copied over the chosen file, overwriting it, so the template itself
@@ -115,11 +113,12 @@ Public Class rptCustomer
             Workbook = Nothing
             Cursor.Current = Cursors.Default
 
-            System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+            System.Threading.Thread.CurrentThread.CurrentCulture = oCurCulture
 
         Catch ex As Exception
             General.QuitExcel(ObjExcel)
-
+            System.Threading.Thread.CurrentThread.CurrentCulture = oCurCulture
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub TbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbClose.Click

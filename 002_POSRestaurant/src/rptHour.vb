@@ -7,19 +7,14 @@ Public Class rptHour
     Dim dt As New DataTable
     Dim ObjExcel As Excel.Application
     Dim objgen As New General
+    Dim ShownReport As CrysHour
+    Dim ShownReport_Paper As CrysHour_Paper
     Dim EngClass As New EngClass
 
 
     Private Sub rptHour_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim crRpt As New CrysHour
-        crRpt.Close()
-        crRpt.Dispose()
-        crRpt = Nothing
-
-        Dim crRpt_Paper As New CrysHour_Paper
-        crRpt_Paper.Close()
-        crRpt_Paper.Dispose()
-        crRpt_Paper = Nothing
+        General.CloseReport(ShownReport)
+        General.CloseReport(ShownReport_Paper)
     End Sub
 
     Private Sub rptHour_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -156,9 +151,9 @@ Public Class rptHour
                              "  ON tbl_hr.number = A.H1 "
 
         If select_database_history <> "Y" Then
-            dt = ObjAcc.GetDataTable(sql, "")
+            dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
         Else
-            dt = ObjAcc.GetDataTableHis(sql, "")
+            dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
         End If
 
         ' Both branches bind the viewers, even to an empty table, so figures from an earlier date
@@ -179,6 +174,10 @@ Public Class rptHour
             MessageBox.Show("ไม่พบข้อมูล")
 
         End If
+        General.CloseReport(ShownReport)
+        General.CloseReport(ShownReport_Paper)
+        ShownReport = crRpt
+        ShownReport_Paper = crRpt_Paper
     End Sub
 
     Private Sub TbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbClose.Click
@@ -198,11 +197,11 @@ Public Class rptHour
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 filename = SaveFileDialog1.FileName
 
+                Dim objThreadCurrent As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim objThreadCurrent As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     ' Excel is driven under en-US so interop calls and values are not interpreted
-                    ' with the Thai culture. Both the success and the error path switch back to
-                    ' th-TH.
+                    ' with the Thai culture. Both the success and the error path put the saved
+                    ' culture back.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                     ObjExcel = New Excel.ApplicationClass
@@ -239,11 +238,11 @@ Public Class rptHour
                     ObjExcel.Visible = True
                     ObjBook = Nothing
                     Cursor.Current = Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = objThreadCurrent
 
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = objThreadCurrent
                     MsgBox(ex.Message)
                 End Try
 

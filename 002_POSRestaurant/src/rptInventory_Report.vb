@@ -5,13 +5,11 @@ Public Class rptInventory_Report
     Dim ObjAcc As New ManageCon
     Dim dt As New DataTable
     Dim ObjExcel As Excel.Application
+    Dim ShownReport As CrysInventory
     Dim EngClass As New EngClass
 
-    Private Sub rptInventory_Report_DockChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DockChanged
-        Dim _report As New CrysInventory
-        _report.Close()
-        _report.Dispose()
-        _report = Nothing
+    Private Sub rptInventory_Report_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        General.CloseReport(ShownReport)
     End Sub
 
     Private Sub rptInventory_Report_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -27,9 +25,9 @@ Public Class rptInventory_Report
         ' the report fields and the Excel export read.
         Dim strSQL As String = " SELECT item_detail.item_name, cast(Inventory.Real_Qty as dec(10,2)) as Real_Qty, cast(item_detail.Pointlow as dec(10,2)) as Pointlow, Unit.smallunit, cast(Inventory.AvgCost as dec(10,2)) as AvgCost, cast(Inventory.Amount as dec(10,2)) as Amount " & _
         " FROM (Inventory INNER JOIN item_detail ON Inventory.item_id = item_detail.item_id) INNER JOIN Unit ON Inventory.UnitID = Unit.UnitID "
-        dt = ObjAcc.GetDataTable(strSQL, "")
+        dt = If(ObjAcc.GetDataTable(strSQL, ""), New DataTable)
 
-        ' An empty result is still bound, so the viewer shows an empty report.
+        ' An empty or failed result is still bound, so the viewer shows an empty report.
         If dt.Rows.Count > 0 Then
             report.SetDataSource(dt)
             Me.crvInventory.ReportSource = report
@@ -37,6 +35,8 @@ Public Class rptInventory_Report
             report.SetDataSource(dt)
             Me.crvInventory.ReportSource = report
         End If
+        General.CloseReport(ShownReport)
+        ShownReport = report
     End Sub
 
     Private Sub TbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbClose.Click
@@ -52,10 +52,10 @@ Public Class rptInventory_Report
             Me.SaveFileDialog1.Title = "Save an Excel file"
             If Me.SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso Me.SaveFileDialog1.FileName <> "" Then
                 strFileName = Me.SaveFileDialog1.FileName
+                Dim sc As System.Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim sc As System.Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
-                    ' Excel interop calls are made under en-US culture, and th-TH is set again on
-                    ' both the success and the error path.
+                    ' Excel interop calls are made under en-US culture, and the saved culture is set
+                    ' again on both the success and the error path.
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
                     ObjExcel = New Excel.ApplicationClass
                     ' The template must exist under the startup folder; any file already at the
@@ -80,10 +80,10 @@ Public Class rptInventory_Report
                     ObjExcel.Visible = True
                     mWB = Nothing
                     Cursor.Current = Cursors.Default
-                    Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
+                    Thread.CurrentThread.CurrentCulture = sc
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
+                    Thread.CurrentThread.CurrentCulture = sc
                     MsgBox(ex.Message)
                     Return
                 End Try

@@ -17,15 +17,13 @@ Public Class rptRe_Name
     Dim dt As New DataTable
     Dim dt2 As New DataTable
     Dim ObjExcel As Excel.Application
+    Dim ShownReport As CrysRe_Name
     Dim objgen As New General
     Dim f As Boolean = True
     Dim EngClass As New EngClass
 
     Private Sub rptRe_Name_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim rpt As New CrysRe_Name
-        rpt.Close()
-        rpt.Dispose()
-        rpt = Nothing
+        General.CloseReport(ShownReport)
     End Sub
 
     ''' <summary>
@@ -250,12 +248,12 @@ Public Class rptRe_Name
                         "order by convert(varchar(11),billctrl.pos_date,103)"
         End If
         If ShareValue.select_database_history <> "Y" Then
-            dt2 = ObjAcc.GetDataTable(sql, "")
+            dt2 = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
         Else
-            dt2 = ObjAcc.GetDataTableHis(sql, "")
+            dt2 = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
         End If
-        ' An empty table is still bound, so the viewer shows an empty report rather than the
-        ' previous result.
+        ' An empty or failed result is still bound, so the viewer shows an empty report rather
+        ' than the previous result.
         If dt2.Rows.Count > 0 Then
             rptSumFood.SetDataSource(dt2)
             crvName.ReportSource = rptSumFood
@@ -263,6 +261,8 @@ Public Class rptRe_Name
             rptSumFood.SetDataSource(dt2)
             crvName.ReportSource = rptSumFood
         End If
+        General.CloseReport(ShownReport)
+        ShownReport = rptSumFood
     End Sub
     Private Sub tbExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbExport.Click
         If dgvName.Rows.Count > 0 Then
@@ -271,10 +271,10 @@ Public Class rptRe_Name
             SaveFileDialog1.Title = "Save an Excel file"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 FileName = SaveFileDialog1.FileName
+                Dim PreviousCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim PreviousCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
-                    ' Excel automation runs under en-US. Afterwards the culture is set to th-TH,
-                    ' not back to PreviousCulture, on both the success and the error path.
+                    ' Excel automation runs under en-US. Afterwards the culture is set back to
+                    ' PreviousCulture on both the success and the error path.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                     ObjExcel = New Excel.ApplicationClass()
@@ -318,11 +318,11 @@ Public Class rptRe_Name
                     ObjExcel.Visible = True
                     ObjWorkBook = Nothing
                     System.Windows.Forms.Cursor.Current = Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = PreviousCulture
 
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = PreviousCulture
                     MsgBox(ex.Message)
 
                 End Try
@@ -376,7 +376,7 @@ Public Class rptRe_Name
         size = 0
         counfood = 0
 
-        If dt.Rows.Count > 0 Then
+        If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
 
             'Insert Header 2
             item1 = "0"

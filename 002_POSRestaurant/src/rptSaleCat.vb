@@ -19,18 +19,13 @@ Public Class rptSaleCat
     ''' </summary>
     Public from_date As String
     Public to_date As String
+    Dim ShownReport As CrysSaleCat
+    Dim ShownReport_Paper As CrysSaleCat_Paper
     Dim EngClass As New EngClass
 
     Private Sub rptSaleCat_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim rpt1 As New CrysSaleCat
-        rpt1.Close()
-        rpt1.Dispose()
-        rpt1 = Nothing
-
-        Dim rpt1_Paper As New CrysSaleCat_Paper
-        rpt1_Paper.Close()
-        rpt1_Paper.Dispose()
-        rpt1_Paper = Nothing
+        General.CloseReport(ShownReport)
+        General.CloseReport(ShownReport_Paper)
     End Sub
 
     ''' <summary>
@@ -303,14 +298,14 @@ Public Class rptSaleCat
 
             If RbMonth.Checked = True Then
 
-                ' Only the month number is matched. Year is not part of the filter, so the same
-                ' month of every year in the database is included. Substring(5, 2) assumes ChgDate
-                ' format 0 puts a four-digit year at offset 0 and a two-digit month at offset 5.
+                ' The month number and the current year (the server's) are matched. Substring(5, 2)
+                ' assumes ChgDate format 0 puts a four-digit year at offset 0 and a two-digit month at
+                ' offset 5.
                 Dim str As String = " select grpdesc,total_amt,discountp,discountm,price from foodgrp inner join " & _
           " ( SELECT  grpid, sum(ordprice) as total_amt,    " & _
           " sum(dis_percent) as discountp,     sum(dis_member) as discountm,     sum(ordprice - dis_percent - dis_member) as price   FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid " & _
            "  inner join billctrl on ordbill = billid and  convert(varchar(30),ordtrans.pos_date,112) = convert(varchar(30),billctrl.pos_date,112) " & _
-          " where ordstat = 'จ่าย' and  month(ordtrans.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and  month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
+          " where ordstat = 'จ่าย' and  month(ordtrans.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and  month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(billctrl.pos_date) = year(getdate())  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
                 If select_database_history <> "Y" Then
                     dt = ObjAcc.GetDataTable(str, "")
@@ -440,12 +435,12 @@ Public Class rptSaleCat
 
             If RbMonth.Checked = True Then
 
-                ' Same month-only rule as the old path, applied to the bill date alone.
+                ' Same month-and-year rule as the old path, applied to the bill date alone.
                 Dim str As String = " select grpdesc,total_amt,discountp,discountm,price from foodgrp inner join " & _
           " ( SELECT  grpid, sum(ordprice) as total_amt,    " & _
           " sum(dis_percent) as discountp,     sum(dis_member) as discountm,     sum(ordprice - dis_percent - dis_member) as price   FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid " & _
            "  inner join billctrl on ordbill = billid  where ordstat = 'จ่าย' " & _
-           "and  month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
+           "and  month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(billctrl.pos_date) = year(getdate())  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
                 If select_database_history <> "Y" Then
                     dt = ObjAcc.GetDataTable(str, "")
                 Else
@@ -526,9 +521,9 @@ Public Class rptSaleCat
             "convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -541,9 +536,9 @@ Public Class rptSaleCat
           " where ordstat = 'จ่าย' and convert(varchar(8),ordtrans.pos_date,112) = '" & objgen.ChgDate(Now, 2) & "' and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(Now, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -556,9 +551,9 @@ Public Class rptSaleCat
           " where ordstat = 'จ่าย' and convert(varchar(8),ordtrans.pos_date,112) = '" & objgen.ChgDate(YtdDate, 2) & "' and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(YtdDate, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -573,9 +568,9 @@ Public Class rptSaleCat
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -590,9 +585,9 @@ Public Class rptSaleCat
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -602,11 +597,11 @@ Public Class rptSaleCat
           " ( SELECT  grpid, sum(ordprice) as total_amt,    " & _
           " sum(dis_percent) as discountp,     sum(dis_member) as discountm,     sum(ordprice - dis_percent - dis_member) as price   FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid " & _
            "  inner join billctrl on ordbill = billid and  convert(varchar(30),ordtrans.pos_date,112) = convert(varchar(30),billctrl.pos_date,112) " & _
-          " where ordstat = 'จ่าย' and month(ordtrans.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
+          " where ordstat = 'จ่าย' and month(ordtrans.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(billctrl.pos_date) = year(getdate()) group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -618,9 +613,9 @@ Public Class rptSaleCat
            "  inner join billctrl on ordbill = billid and  convert(varchar(30),ordtrans.pos_date,112) = convert(varchar(30),billctrl.pos_date,112) " & _
           " where ordstat = 'จ่าย' and year(ordtrans.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(0, 4) & "' and year(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(0, 4) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
         Else
@@ -654,9 +649,9 @@ Public Class rptSaleCat
             "convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -669,9 +664,9 @@ Public Class rptSaleCat
           " where ordstat = 'จ่าย'  and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(Now, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -684,9 +679,9 @@ Public Class rptSaleCat
           " and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(YtdDate, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -700,9 +695,9 @@ Public Class rptSaleCat
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -716,9 +711,9 @@ Public Class rptSaleCat
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -728,11 +723,11 @@ Public Class rptSaleCat
           " ( SELECT  grpid, sum(ordprice) as total_amt,    " & _
           " sum(dis_percent) as discountp,     sum(dis_member) as discountm,     sum(ordprice - dis_percent - dis_member) as price   FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid " & _
            "  inner join billctrl on ordbill = billid  where ordstat = 'จ่าย'  " & _
-           "and  month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
+           "and  month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(billctrl.pos_date) = year(getdate()) group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
 
@@ -744,9 +739,9 @@ Public Class rptSaleCat
           " inner join billctrl on ordbill = billid  where ordstat = 'จ่าย'  " & _
                " and   year(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(0, 4) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
                 If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
+                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
+                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
             End If
         End If
@@ -767,6 +762,10 @@ Public Class rptSaleCat
             rpt_paper.SetDataSource(dt)
             crvCat_Paper.ReportSource = rpt_paper
         End If
+        General.CloseReport(ShownReport)
+        General.CloseReport(ShownReport_Paper)
+        ShownReport = rpt
+        ShownReport_Paper = rpt_paper
     End Sub
 
     ''' <summary>
@@ -821,10 +820,10 @@ Public Class rptSaleCat
             ' Export continues only when the dialog is accepted and FileName is not empty.
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 NameFile = SaveFileDialog1.FileName
+                Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim oldCI As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
-                    ' Excel interop calls run under en-US. Every path out of the Try sets the
-                    ' culture to th-TH afterwards.
+                    ' Excel interop calls run under en-US. Every path out of the Try puts the
+                    ' saved culture back afterwards.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                     ObjExcel = New Excel.ApplicationClass
@@ -857,13 +856,12 @@ Public Class rptSaleCat
                     ObjExcel.Visible = True
                     excelbook = Nothing
                     Cursor.Current = Cursors.Default
-                    ' Set on both the success and error paths. The culture captured in oldCI is
-                    ' not the one put back.
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    ' Set on both the success and error paths.
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
                     MsgBox(ex.Message)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
                 End Try
             End If
         Else

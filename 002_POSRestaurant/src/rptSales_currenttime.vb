@@ -11,6 +11,7 @@ Public Class rptSales_currenttime
     Dim dt3 As New DataTable
     Dim dt4 As New DataTable
     Dim ObjExcel As Excel.Application
+    Dim ShownReport As ReportDocument
     Dim EngClass As New EngClass
     Public Enum Monthx
         มกราคม = 1
@@ -39,10 +40,7 @@ Public Class rptSales_currenttime
 
 #Region "rptVat_Disposed"
     Private Sub rptSales_currenttime_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim rpt As CrystalSale3 = New CrystalSale3
-        rpt.Close()
-        rpt.Dispose()
-        rpt = Nothing
+        General.CloseReport(ShownReport)
     End Sub
 #End Region
 
@@ -247,7 +245,7 @@ Public Class rptSales_currenttime
                 "FROM billctrl  WHERE bilstatus= 'จ่าย'and ( freebill <> 'Y' or freebill is null) " & _
                 " and  convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(from_date1, 2) & "' " & _
                 " and   convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(to_date1, 2) & "' " & _
-                "GROUP BY  month(billctrl.pos_date)"
+                "GROUP BY  month(billctrl.pos_date) order by  month(billctrl.pos_date)"
 
             If ShareValue.select_database_history <> "Y" Then
                 dt3 = ObjAcc.GetDataTable(stsql, "")
@@ -298,12 +296,12 @@ Public Class rptSales_currenttime
                 " and   convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' " & _
                 "GROUP BY convert(varchar(30),billctrl.pos_date,103)"
                 If ShareValue.select_database_history <> "Y" Then
-                    dt2 = ObjAcc.GetDataTable(sql, "")
+                    dt2 = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTableHis(sql, "")
+                    dt2 = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
-                ' Both branches bind the table, so an empty range replaces any earlier report with
-                ' an empty one.
+                ' Both branches bind the table, so an empty range or a failed query replaces any
+                ' earlier report with an empty one.
                 If dt2.Rows.Count > 0 Then
                     rpt.SetDataSource(dt2)
                     crvSales.ReportSource = rpt
@@ -327,9 +325,9 @@ Public Class rptSales_currenttime
                  " and   convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(to_date1, 2) & "' " & _
                  "GROUP BY convert(varchar(30),billctrl.pos_date,103)"
                 If ShareValue.select_database_history <> "Y" Then
-                    dt3 = ObjAcc.GetDataTable(sql, "")
+                    dt3 = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt3 = ObjAcc.GetDataTableHis(sql, "")
+                    dt3 = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
                 If dt3.Rows.Count > 0 Then
                     rpt.SetDataSource(dt3)
@@ -339,6 +337,8 @@ Public Class rptSales_currenttime
                     crvSales.ReportSource = rpt
                 End If
             End If
+            General.CloseReport(ShownReport)
+            ShownReport = rpt
         Else
             Dim rpt As CrystalSale3 = New CrystalSale3
             Dim sql As String
@@ -372,9 +372,9 @@ Public Class rptSales_currenttime
                     "GROUP BY  month(billctrl.pos_date) order by  month(billctrl.pos_date)"
 
                 If ShareValue.select_database_history <> "Y" Then
-                    dt3 = ObjAcc.GetDataTable(sql, "")
+                    dt3 = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
                 Else
-                    dt3 = ObjAcc.GetDataTableHis(sql, "")
+                    dt3 = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
                 End If
                 If dt3.Rows.Count > 0 Then
                     rpt.SetDataSource(dt3)
@@ -384,6 +384,8 @@ Public Class rptSales_currenttime
                     crvSales.ReportSource = rpt
                 End If
             End If
+            General.CloseReport(ShownReport)
+            ShownReport = rpt
         End If
 
     End Sub
@@ -404,11 +406,10 @@ Public Class rptSales_currenttime
             ' written.
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 namepath = SaveFileDialog1.FileName
+                Dim oldci As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
                     ' The Excel interop calls run under en-US culture. Afterwards the thread
-                    ' culture is set to th-TH, both after success and in the Catch block. It is
-                    ' not restored from oldci.
-                    Dim oldci As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+                    ' culture is set back to oldci, both after success and in the Catch block.
                     System.Threading.Thread.CurrentThread.CurrentCulture = _
                         New System.Globalization.CultureInfo("en-US")
                     ObjExcel = New Excel.ApplicationClass()
@@ -441,12 +442,10 @@ Public Class rptSales_currenttime
                     wb = Nothing
                     System.Windows.Forms.Cursor.Current = Cursors.Default
 
-                    System.Threading.Thread.CurrentThread.CurrentCulture = _
-                        New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldci
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = _
-                    New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldci
                     ' Display the error that occurred.
                     MsgBox(ex.Message)
                 End Try

@@ -2,15 +2,13 @@ Public Class rptSales_currenttimex
     Dim ObjAcc As New Manage.ManageCon
     Dim dt As New DataTable
     Dim ObjExcel As Excel.Application
+    Dim ShownReport As CrystalSale_currenttime
     Dim objgen As New General
     Dim EngClass As New EngClass
 
 
     Private Sub rptSales_currenttimex_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim fo As New CrystalSale_currenttime
-        fo.Close()
-        fo.Dispose()
-        fo = Nothing
+        General.CloseReport(ShownReport)
     End Sub
 
     Private Sub rptSales_currenttime_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -96,12 +94,13 @@ Public Class rptSales_currenttimex
                            "WHERE bilstatus= 'จ่าย'and ( freebill <> 'Y' or freebill is null)  " & _
                            "and  convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(ShareValue.pos_date, 2) & "'"
         If Not select_database_history = "Y" Then
-            dt = ObjAcc.GetDataTable(sql, "")
+            dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
         Else
-            dt = ObjAcc.GetDataTableHis(sql, "")
+            dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
         End If
 
-        ' The table is bound even when empty, so the viewer always shows the latest query result.
+        ' The table is bound even when empty or failed, so the viewer always shows the latest
+        ' query result.
         If dt.Rows.Count > 0 Then
             fo.SetDataSource(dt)
             Me.crvSales.ReportSource = fo
@@ -109,6 +108,8 @@ Public Class rptSales_currenttimex
             fo.SetDataSource(dt)
             Me.crvSales.ReportSource = fo
         End If
+        General.CloseReport(ShownReport)
+        ShownReport = fo
     End Sub
 
     Private Sub tbExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbExport.Click
@@ -121,12 +122,11 @@ Public Class rptSales_currenttimex
 
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 filename = SaveFileDialog1.FileName
+                Dim currentCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
 
-                    Dim currentCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
-
                     ' Excel automation runs under en-US. Both the success and failure paths then
-                    ' set th-TH.
+                    ' set currentCulture back.
                     Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                     Dim ObjBooks As Excel.Workbook
@@ -161,10 +161,10 @@ Public Class rptSales_currenttimex
                     ObjBooks = Nothing
 
                     Cursor.Current = Cursors.Default
-                    Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    Threading.Thread.CurrentThread.CurrentCulture = currentCulture
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    Threading.Thread.CurrentThread.CurrentCulture = currentCulture
                     MsgBox(ex.Message)
 
                 End Try

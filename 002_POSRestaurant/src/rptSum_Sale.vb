@@ -13,14 +13,12 @@ Public Class rptSum_Sale
     Dim objgen As New General
     Dim ds As New DataSet
     Dim dt2 As New DataTable
+    Dim ShownReport As CrysSum_Sale
     Dim EngClass As New EngClass
     Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
 
     Private Sub rptSum_Sale_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim rpt As New CrysSum_Sale
-        rpt.Close()
-        rpt.Dispose()
-        rpt = Nothing
+        General.CloseReport(ShownReport)
     End Sub
 
     ''' <summary>
@@ -46,7 +44,7 @@ Public Class rptSum_Sale
     Private Sub init_sub()
         Dim sql = "select distinct grpdesc from foodgrp order by grpdesc"
         Try
-            dt = ObjAcc.GetDataTable(sql, "tb1")
+            dt = If(ObjAcc.GetDataTable(sql, "tb1"), New DataTable)
             ' The two fixed entries go first and index 0 is selected. Filtering matches on text,
             ' so a foodgrp row whose grpdesc equals either fixed entry is handled as that entry.
             cbx_grp.Items.Add("ไม่ระบุ")
@@ -342,9 +340,9 @@ Public Class rptSum_Sale
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),ordtrans.pos_date,103) "
 
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(strcom2, "tb2")
+                    dt2 = If(ObjAcc.GetDataTableHis(strcom2, "tb2"), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(strcom2, "tb2")
+                    dt2 = If(ObjAcc.GetDataTable(strcom2, "tb2"), New DataTable)
                 End If
                 
                 ' Both branches bind the same way, so an empty result still replaces the report on
@@ -378,9 +376,9 @@ Public Class rptSum_Sale
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),ordtrans.pos_date,103) "
 
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(strcom3, "tb2")
+                    dt2 = If(ObjAcc.GetDataTableHis(strcom3, "tb2"), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(strcom3, "tb2")
+                    dt2 = If(ObjAcc.GetDataTable(strcom3, "tb2"), New DataTable)
                 End If
 
                 If dt2.Rows.Count > 0 Then
@@ -412,9 +410,9 @@ Public Class rptSum_Sale
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),ordtrans.pos_date,103) "
 
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(strcom4, "tb2")
+                    dt2 = If(ObjAcc.GetDataTableHis(strcom4, "tb2"), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(strcom4, "tb2")
+                    dt2 = If(ObjAcc.GetDataTable(strcom4, "tb2"), New DataTable)
                 End If
 
                 If dt2.Rows.Count > 0 Then
@@ -453,9 +451,9 @@ Public Class rptSum_Sale
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),billctrl.pos_date,103) "
 
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(strcom2, "tb2")
+                    dt2 = If(ObjAcc.GetDataTableHis(strcom2, "tb2"), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(strcom2, "tb2")
+                    dt2 = If(ObjAcc.GetDataTable(strcom2, "tb2"), New DataTable)
                 End If
 
                 If dt2.Rows.Count > 0 Then
@@ -488,9 +486,9 @@ Public Class rptSum_Sale
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),billctrl.pos_date,103) "
 
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(strcom3, "tb2")
+                    dt2 = If(ObjAcc.GetDataTableHis(strcom3, "tb2"), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(strcom3, "tb2")
+                    dt2 = If(ObjAcc.GetDataTable(strcom3, "tb2"), New DataTable)
                 End If
 
                 If dt2.Rows.Count > 0 Then
@@ -523,9 +521,9 @@ Public Class rptSum_Sale
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),billctrl.pos_date,103) "
 
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(strcom4, "tb2")
+                    dt2 = If(ObjAcc.GetDataTableHis(strcom4, "tb2"), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(strcom4, "tb2")
+                    dt2 = If(ObjAcc.GetDataTable(strcom4, "tb2"), New DataTable)
                 End If
 
                 If dt2.Rows.Count > 0 Then
@@ -541,7 +539,13 @@ Public Class rptSum_Sale
                 op_tbx.Focus()
             End If
         End If
-        
+        ' The warning above binds no report, so the one shown stays and the unused one is closed.
+        If crvSale.ReportSource Is rpt2 Then
+            General.CloseReport(ShownReport)
+            ShownReport = rpt2
+        Else
+            General.CloseReport(rpt2)
+        End If
     End Sub
 
     ''' <summary>
@@ -626,13 +630,13 @@ Public Class rptSum_Sale
             Cursor.Current = System.Windows.Forms.Cursors.Default
 
             ' Set here on success and again in the Catch, so the thread leaves this handler in
-            ' th-TH either way.
-            System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+            ' the culture it had on entry either way.
+            System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
 
         Catch ex As Exception
             General.QuitExcel(ObjExcel)
             MsgBox(ex.Message)
-            System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+            System.Threading.Thread.CurrentThread.CurrentCulture = oldCI
         End Try
     End Sub
 

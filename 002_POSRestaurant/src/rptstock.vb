@@ -3,11 +3,9 @@ Public Class rptStock
     Dim ObjAcc As New ManageCon
     Dim dt As New DataTable
     Dim ObjExcel As Excel.Application
+    Dim ShownReport As CrysStock
     Private Sub rptStock_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim rpt As New CrysStock
-        rpt.Close()
-        rpt.Dispose()
-        rpt = Nothing
+        General.CloseReport(ShownReport)
     End Sub
 
     Private Sub rptStock_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -60,9 +58,9 @@ Public Class rptStock
         Dim sql As String = " SELECT  D.CatName,B.item_name,A.Real_Qty,Unit.smallunit,A.Amount,B.Pointlow  " & _
         " FROM (((Inventory A INNER JOIN item_detail  B ON A.item_id = 	B.item_id))  left  JOIN ItemCategory D ON B.CatID = D.CatID) left JOIN unit on A.UnitID = Unit.UnitID "
         If select_database_history <> "Y" Then
-            dt = ObjAcc.GetDataTable(sql, "")
+            dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
         Else
-            dt = ObjAcc.GetDataTableHis(sql, "")
+            dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
         End If
         If dt.Rows.Count > 0 Then
             rptBarCode.SetDataSource(dt)
@@ -71,6 +69,8 @@ Public Class rptStock
             rptBarCode.SetDataSource(dt)
             crvStock.ReportSource = rptBarCode
         End If
+        General.CloseReport(ShownReport)
+        ShownReport = rptBarCode
     End Sub
 
     Private Sub TbReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbReport.Click
@@ -99,9 +99,10 @@ Public Class rptStock
         If dgvBuy.Rows.Count = 0 Then
                 Exit Sub
         End If
+        Dim culture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         Try
-            Dim culture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
-            ' Excel is driven under en-US culture; the thread is set to th-TH after the export.
+            ' Excel is driven under en-US culture; the thread gets its culture back after the export
+            ' or its failure.
             System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
             ObjExcel = New Excel.Application
             ' The template is copied over the chosen path with overwrite on, so any existing file
@@ -128,9 +129,11 @@ Public Class rptStock
             ObjExcel.Visible = True
             ObjWorkBook = Nothing
             Cursor.Current = Cursors.Default
-            System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+            System.Threading.Thread.CurrentThread.CurrentCulture = culture
         Catch ex As Exception
             General.QuitExcel(ObjExcel)
+            System.Threading.Thread.CurrentThread.CurrentCulture = culture
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class
