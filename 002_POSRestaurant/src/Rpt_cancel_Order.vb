@@ -14,11 +14,9 @@ Public Class Rpt_cancel_Order
     Private ObjExcel As Excel.Application
     Dim objgen As New General
     Dim EngClass As New EngClass
+    Dim ShownReport As CrysCancel_Order
     Private Sub Rpt_cancel_Order_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim obj As New CrysCancel_Order
-        obj.Close()
-        obj.Dispose()
-        obj = Nothing
+        General.CloseReport(ShownReport)
     End Sub
 
     Private Sub Rpt_cancel_Order_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -59,9 +57,9 @@ Public Class Rpt_cancel_Order
 
         ' The screen title set on load tells the user which of these two databases is in use.
         If select_database_history <> "Y" Then
-            dt = objacc.GetDataTable(sql, "")
+            dt = If(objacc.GetDataTable(sql, ""), New DataTable)
         Else
-            dt = objacc.GetDataTableHis(sql, "")
+            dt = If(objacc.GetDataTableHis(sql, ""), New DataTable)
         End If
 
         ' An empty result is still bound, so the viewer clears what the previous run showed.
@@ -72,6 +70,8 @@ Public Class Rpt_cancel_Order
             obj.SetDataSource(dt)
             Crv_cancel.ReportSource = obj
         End If
+        General.CloseReport(ShownReport)
+        ShownReport = obj
 
         ' This hidden grid is the source for the Excel export. Its cell names must match the
         ' column aliases in the query.
@@ -113,10 +113,10 @@ Public Class Rpt_cancel_Order
 
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 sourcefile = SaveFileDialog1.FileName
+                Dim ct As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim ct As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
-                    ' Excel automation runs under en-US. The culture is set back to th-TH on both
-                    ' the success and the error path.
+                    ' Excel automation runs under en-US. The saved culture is set back on both the
+                    ' success and the error path.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     ObjExcel = New Excel.ApplicationClass
                     ' The template is copied over the chosen file, replacing any file already
@@ -145,10 +145,10 @@ Public Class Rpt_cancel_Order
 
                     xlWorkBook = Nothing
                     Cursor.Current = Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = ct
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = ct
                     MsgBox(ex.Message)
                 End Try
             End If

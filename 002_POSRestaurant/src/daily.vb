@@ -530,15 +530,15 @@ Public Class daily
             ' exported.
             If dlg_result = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
+                Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
 
                     Dim Row_Index As Integer
                     Dim arr() As String
-                    Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     ' Excel Interop calls can fail when the thread culture is not English, so the
-                    ' culture is switched to en-US before Excel is created. It is set back to
-                    ' th-TH on both the success path and the error path. Any new exit from this
-                    ' block must restore th-TH as well, or later Format and CDate calls on this
+                    ' culture is switched to en-US before Excel is created. The saved culture is
+                    ' set back on both the success path and the error path. Any new exit from this
+                    ' block must restore it as well, or later Format and CDate calls on this
                     ' thread will run under en-US.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     ObjExcel = Nothing
@@ -595,10 +595,10 @@ Public Class daily
                     ObjExcel.Visible = True
                     ObjWorkBook = Nothing
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                     MsgBox(ex.Message)
                 End Try
             End If
@@ -617,11 +617,11 @@ Public Class daily
             SaveFileDialog1.Title = "Save an Excel file"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
+                Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
 
                     Dim Row_Index As Integer
                     Dim arr() As String
-                    Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     ObjExcel = Nothing
                     ObjExcel = New Excel.Application
@@ -646,10 +646,10 @@ Public Class daily
                     ObjExcel.Visible = True
                     ObjWorkBook = Nothing
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                     MsgBox(ex.Message)
                 End Try
             End If
@@ -668,11 +668,11 @@ Public Class daily
             SaveFileDialog1.Title = "Save an Excel file"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
+                Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
 
                     Dim Row_Index As Integer
                     Dim arr() As String
-                    Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     ObjExcel = Nothing
                     ObjExcel = New Excel.Application
@@ -718,10 +718,10 @@ Public Class daily
                     ObjExcel.Visible = True
                     ObjWorkBook = Nothing
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                     MsgBox(ex.Message)
                 End Try
             End If
@@ -740,11 +740,11 @@ Public Class daily
             SaveFileDialog1.Title = "Save an Excel file"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
+                Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
 
                     Dim Row_Index As Integer
                     Dim arr() As String
-                    Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     ObjExcel = Nothing
                     ObjExcel = New Excel.Application
@@ -788,10 +788,10 @@ Public Class daily
                     ObjExcel.Visible = True
                     ObjWorkBook = Nothing
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                     MsgBox(ex.Message)
                 End Try
             End If
@@ -809,11 +809,11 @@ Public Class daily
             SaveFileDialog1.Title = "Save an Excel file"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
+                Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
 
                     Dim Row_Index As Integer
                     Dim arr() As String
-                    Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     ObjExcel = Nothing
                     ObjExcel = New Excel.Application
@@ -857,10 +857,10 @@ Public Class daily
                     ObjExcel.Visible = True
                     ObjWorkBook = Nothing
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                     MsgBox(ex.Message)
                 End Try
             End If
@@ -878,11 +878,11 @@ Public Class daily
             SaveFileDialog1.Title = "Save an Excel file"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 myDocument = SaveFileDialog1.FileName
+                Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
 
                     Dim Row_Index As Integer
                     Dim arr() As String
-                    Dim op_cul As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     ObjExcel = Nothing
                     ObjExcel = New Excel.Application
@@ -917,10 +917,10 @@ Public Class daily
                     ObjExcel.Visible = True
                     ObjWorkBook = Nothing
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = op_cul
                     MsgBox(ex.Message)
                 End Try
             End If

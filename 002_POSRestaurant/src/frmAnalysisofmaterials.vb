@@ -15,12 +15,7 @@ Public Class frmAnalysisofmaterials
     Dim objgen As New General
 
     Private Sub frmAnalysisofmaterials_Disposed(sender As Object, e As System.EventArgs) Handles Me.Disposed
-        Dim re As CrysChart = TryCast(Me.CrystalReportViewer1.ReportSource, CrysChart)
-        If re IsNot Nothing Then
-            re.Close()
-            re.Dispose()
-        End If
-        re = Nothing
+        General.CloseReport(TryCast(Me.CrystalReportViewer1.ReportSource, CrysChart))
     End Sub
 
     Private Sub frmAnalysisofmaterials_Load(sender As Object, e As System.EventArgs) Handles Me.Load
@@ -82,10 +77,10 @@ Public Class frmAnalysisofmaterials
             Else
 
                 stpath = SaveFileDialog1.FileName
+                Dim oldCI As System.Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim oldCI As System.Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
-                    ' Excel Interop calls run under en-US, and both exit paths set the culture to
-                    ' th-TH.
+                    ' Excel Interop calls run under en-US, and both exit paths set the saved
+                    ' culture back.
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
                     ObjExcel = New Excel.ApplicationClass
 
@@ -114,10 +109,10 @@ Public Class frmAnalysisofmaterials
                     ObjExcel.Visible = True
                     ObjWorkbook = Nothing
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                    Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
+                    Thread.CurrentThread.CurrentCulture = oldCI
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
+                    Thread.CurrentThread.CurrentCulture = oldCI
                     MsgBox(ex.Message)
                 End Try
             End If
@@ -136,7 +131,7 @@ Public Class frmAnalysisofmaterials
                                " SELECT  a.amount*(-1) as sum_amount, qty*(-1) as  sum_qty,A.item_id,case when Real_Qty > 0 then((qty*(-1))*100)/Real_Qty else 100 end as sum_qty_percent , item_detail.item_name " & _
                                " FROM  ((SELECT Sum(AdjustItem.Amount) AS amount, Sum(AdjustItem.Real_Qty) AS  qty, AdjustItem.item_id  FROM AdjustItem WHERE AdjustItem.Remark Like '%ตัด stock%' and  convert(varchar(30),pos_date,112)   >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and  convert(varchar(30),pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' GROUP BY AdjustItem.item_id )  AS A   INNER JOIN Inventory ON A.item_id = Inventory.item_id ) Left JOIN item_detail ON A.item_id = item_detail.item_id ) AS B order by sum_qty desc"
 
-        dt = ObjAcc.GetDataTable(Sqlstr, "")
+        dt = If(ObjAcc.GetDataTable(Sqlstr, ""), New DataTable)
 
         ' An empty result is still bound, so the chart shows no data.
         If dt.Rows.Count > 0 Then
@@ -147,10 +142,7 @@ Public Class frmAnalysisofmaterials
             re.SetDataSource(dt)
             Me.CrystalReportViewer1.ReportSource = re
         End If
-        If old IsNot Nothing Then
-            old.Close()
-            old.Dispose()
-        End If
+        General.CloseReport(old)
 
     End Sub
 

@@ -5,12 +5,7 @@ Public Class frmBillDetail
     Dim EngClass As New EngClass
 
     Private Sub frmBillDetail_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim objRp As CrysBillDetail = objReport
-        If objRp IsNot Nothing Then
-            objRp.Close()
-            objRp.Dispose()
-        End If
-        objRp = Nothing
+        General.CloseReport(objReport)
         objReport = Nothing
     End Sub
 
@@ -97,9 +92,9 @@ Public Class frmBillDetail
                             " <= '" & objgen.ChgDate(tdate.Text, 2) & "' order by billid"
 
         If select_database_history = "Y" Then
-            dt = ObjAcc.GetDataTableHis(Sql, "")
+            dt = If(ObjAcc.GetDataTableHis(Sql, ""), New DataTable)
         Else
-            dt = ObjAcc.GetDataTable(Sql, "")
+            dt = If(ObjAcc.GetDataTable(Sql, ""), New DataTable)
         End If
 
         ' An empty table is still bound, so the viewer clears instead of keeping the previous
@@ -111,10 +106,7 @@ Public Class frmBillDetail
             objRp.SetDataSource(dt)
             crvBill.ReportSource = objRp
         End If
-        If objReport IsNot Nothing Then
-            objReport.Close()
-            objReport.Dispose()
-        End If
+        General.CloseReport(objReport)
         objReport = objRp
     End Sub
 
@@ -125,10 +117,10 @@ Public Class frmBillDetail
             SaveFileDialog1.Title = "Save an Excel file"
             If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 pathName = SaveFileDialog1.FileName
+                Dim objculture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim objculture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     ' Excel calls run under en-US. Both the success path and the error path then
-                    ' set the culture to th-TH.
+                    ' set the saved culture back.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     ObjExcel = New Excel.Application
                     ' The template is copied over the chosen file and only the copy is opened, so
@@ -158,10 +150,10 @@ Public Class frmBillDetail
                     ObjExcel.Visible = True
                     objWorkBook = Nothing
                     Cursor.Current = Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = objculture
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = objculture
                     MsgBox(ex.Message)
                 End Try
             End If

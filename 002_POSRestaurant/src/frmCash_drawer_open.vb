@@ -8,12 +8,7 @@ Public Class frmCash_drawer_open
 
     Private Sub frmCash_drawer_open_Disposed(ByVal sender As Object, _
       ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim Report As CrysCash_drawe = objReport
-        If Not Report Is Nothing Then
-            Report.Close()
-            Report.Dispose()
-        End If
-        Report = Nothing
+        General.CloseReport(objReport)
         objReport = Nothing
     End Sub
 
@@ -109,14 +104,10 @@ Public Class frmCash_drawer_open
                 Report.SetDataSource(dt)
                 crvCash.ReportSource = Report
             End If
-            If Not objReport Is Nothing Then
-                objReport.Close()
-                objReport.Dispose()
-            End If
+            General.CloseReport(objReport)
             objReport = Report
         Else
-            Report.Close()
-            Report.Dispose()
+            General.CloseReport(Report)
         End If
 
     End Sub
@@ -140,10 +131,10 @@ Public Class frmCash_drawer_open
             Dim dlgResult As Windows.Forms.DialogResult = SaveFileDialog1.ShowDialog()
             If dlgResult = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 filexls = SaveFileDialog1.FileName
+                Dim ci As System.Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim ci As System.Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
                     ' Excel automation runs under en-US. Both the success and the error path set
-                    ' the culture to th-TH afterwards.
+                    ' the saved culture back afterwards.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                     ObjExcel = Nothing
@@ -175,10 +166,10 @@ Public Class frmCash_drawer_open
                     m_objBooks = Nothing
                     Cursor.Current = Cursors.Default
 
-                    Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    Threading.Thread.CurrentThread.CurrentCulture = ci
 
                 Catch ex As Exception
-                    Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    Threading.Thread.CurrentThread.CurrentCulture = ci
                     General.QuitExcel(ObjExcel)
                     MsgBox(ex.Message)
                 End Try

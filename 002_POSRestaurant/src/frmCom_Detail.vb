@@ -24,13 +24,8 @@ Public Class frmCom_Detail
     Public SEmpID_for As Integer
 
     Private Sub frmCom_Detail_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim rpt As CrysCom_Detail = shownRpt
-        If rpt IsNot Nothing Then
-            rpt.Close()
-            rpt.Dispose()
-        End If
+        General.CloseReport(shownRpt)
         shownRpt = Nothing
-        rpt = Nothing
     End Sub
 
     ''' <summary>
@@ -60,7 +55,7 @@ Public Class frmCom_Detail
 
         Dim sql As String = "select distinct Emp_Name from empmast where Emp_Name not in ('TGT','IT') order by Emp_Name"
         Try
-            dt = ObjAcc.GetDataTable(sql, "tb1")
+            dt = If(ObjAcc.GetDataTable(sql, "tb1"), New DataTable)
             cbx_Emp.Items.Add("ไม่ระบุ")
             cbx_Emp.Items.Add("ทั้งหมด")
             For i As Integer = 0 To dt.Rows.Count - 1
@@ -267,9 +262,9 @@ Public Class frmCom_Detail
                     " and   convert(varchar(30),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' or empmast.Emp_Name = '" & sql_sub_and & "'" & _
                     " and ordtrans.ordstat = 'จ่าย'  ORDER BY empmast.Emp_Name "
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(sql_o_and, "")
+                    dt2 = If(ObjAcc.GetDataTableHis(sql_o_and, ""), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(sql_o_and, "")
+                    dt2 = If(ObjAcc.GetDataTable(sql_o_and, ""), New DataTable)
                 End If
                 ' Both branches bind dt2, even when it is empty. That way the viewer shows an
                 ' empty report rather than keeping the last one.
@@ -291,9 +286,9 @@ Public Class frmCom_Detail
                     " and   convert(varchar(30),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' and empmast.Emp_Name = '" & sql_sub_and & "'" & _
                     " ORDER BY empmast.Emp_Name "
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(sql_sub_and, "")
+                    dt2 = If(ObjAcc.GetDataTableHis(sql_sub_and, ""), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(sql_sub_and, "")
+                    dt2 = If(ObjAcc.GetDataTable(sql_sub_and, ""), New DataTable)
                 End If
 
                 If dt2.Rows.Count > 0 Then
@@ -315,9 +310,9 @@ Public Class frmCom_Detail
                     " WHERE ordtrans.ordstat = 'จ่าย' and convert(varchar(30),ordtrans.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
                     " and   convert(varchar(30),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' ORDER BY empmast.Emp_Name "
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(sql_refer, "")
+                    dt2 = If(ObjAcc.GetDataTableHis(sql_refer, ""), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(sql_refer, "")
+                    dt2 = If(ObjAcc.GetDataTable(sql_refer, ""), New DataTable)
                 End If
 
                 If dt2.Rows.Count > 0 Then
@@ -345,9 +340,9 @@ Public Class frmCom_Detail
                     " and   convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' or empmast.Emp_Name = '" & sql_sub_and & "'" & _
                     " and ordtrans.ordstat = 'จ่าย'  ORDER BY empmast.Emp_Name "
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(sql_o_and, "")
+                    dt2 = If(ObjAcc.GetDataTableHis(sql_o_and, ""), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(sql_o_and, "")
+                    dt2 = If(ObjAcc.GetDataTable(sql_o_and, ""), New DataTable)
                 End If
 
                 If dt2.Rows.Count > 0 Then
@@ -371,9 +366,9 @@ Public Class frmCom_Detail
                     " and   convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' and empmast.Emp_Name = '" & sql_sub_and & "'" & _
                     " ORDER BY empmast.Emp_Name "
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(sql_sub_and, "")
+                    dt2 = If(ObjAcc.GetDataTableHis(sql_sub_and, ""), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(sql_sub_and, "")
+                    dt2 = If(ObjAcc.GetDataTable(sql_sub_and, ""), New DataTable)
                 End If
 
                 If dt2.Rows.Count > 0 Then
@@ -396,9 +391,9 @@ Public Class frmCom_Detail
                     "WHERE ordtrans.ordstat = 'จ่าย' and bilstatus = 'จ่าย' and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
                     " and   convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' ORDER BY empmast.Emp_Name "
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(sql_refer, "")
+                    dt2 = If(ObjAcc.GetDataTableHis(sql_refer, ""), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(sql_refer, "")
+                    dt2 = If(ObjAcc.GetDataTable(sql_refer, ""), New DataTable)
                 End If
 
                 If dt2.Rows.Count > 0 Then
@@ -417,14 +412,10 @@ Public Class frmCom_Detail
         End If
       
         If crvCom.ReportSource Is rpt Then
-            If shownRpt IsNot Nothing AndAlso shownRpt IsNot rpt Then
-                shownRpt.Close()
-                shownRpt.Dispose()
-            End If
+            If shownRpt IsNot rpt Then General.CloseReport(shownRpt)
             shownRpt = rpt
         Else
-            rpt.Close()
-            rpt.Dispose()
+            General.CloseReport(rpt)
         End If
     End Sub
     ''' <summary>

@@ -8,6 +8,7 @@ Public Class rptAccount_Daily
     Dim dt As New DataTable
     Dim objgen As New General
     Dim EngClass As New EngClass
+    Dim ShownReport As ReportDocument
     ''' <summary>
     ''' Month bounds as day/month/year text, set on load and again on each month-mode click, then
     ''' read by showReport2 through ChgDate.
@@ -34,10 +35,7 @@ Public Class rptAccount_Daily
     End Enum
 #End Region
     Private Sub rptAccount_Daily_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim rpt As New CrysAccDaily
-        rpt.Close()
-        rpt.Dispose()
-        rpt = Nothing
+        General.CloseReport(ShownReport)
     End Sub
     Private Sub rptAccount_Daily_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If ShareValue.POS_language = "English" Then
@@ -178,11 +176,13 @@ Public Class rptAccount_Daily
         sql = "SELECT  date1,D.CatName,Income,Payment,Income-Payment as remain FROM (((SELECT  distinct(Accounting.CatID) as ID1 , convert(varchar(30),Accounting.pos_date,103)  as date1  FROM Accounting  where Accounting.Status not in ( 'C','D')  and convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.fdate.Text, 2) & "'  and   convert(varchar(30),Accounting.pos_date,112)  <= '" & objgen.ChgDate(Me.tdate.Text, 2) & "') AS A  Left Join  (SELECT Accounting.CatID as ID2, sum(Accounting.Amount) as Income , convert(varchar(30),Accounting.pos_date,103) as date2  FROM Accounting where Acc_type = 'I' and  Accounting.Status not in ( 'C','D')  and  convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.fdate.Text, 2) & "'  and   convert(varchar(30),Accounting.pos_date,112)  <= '" & objgen.ChgDate(Me.tdate.Text, 2) & "'  group by  Accounting.CatID, convert(varchar(30),Accounting.pos_date,103)  ) AS B ON A.ID1 = B.ID2 and a.date1 = b.date2 ) Left Join  (SELECT Accounting.CatID as ID3, sum(Accounting.Amount) as Payment , convert(varchar(30),Accounting.pos_date,103) as date3  FROM Accounting where Acc_type = 'P' and  Accounting.Status not in ( 'C','D')   and  convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.fdate.Text, 2) & "'  and  convert(varchar(30),Accounting.pos_date,112) <= '" & objgen.ChgDate(Me.tdate.Text, 2) & "'  group by  Accounting.CatID, convert(varchar(30),Accounting.pos_date,103)) AS C ON A.ID1 = C.ID3 and a.date1 = c.date3) Left JOIN AccItemCategory as D ON A.ID1 = D.CatID order by convert(varchar(30),date1,112)  "
 
 
-        If ShareValue.select_database_history <> "Y" Then dt = ObjAcc.GetDataTable(sql, "") Else dt = ObjAcc.GetDataTableHis(sql, "")
+        If ShareValue.select_database_history <> "Y" Then dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable) Else dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
         ' When there are no rows, the viewer keeps the report it showed before.
         If dt.Rows.Count > 0 Then
             rpt.SetDataSource(dt)
             crvDaily.ReportSource = rpt
+            General.CloseReport(ShownReport)
+            ShownReport = rpt
         End If
     End Sub
     Private Sub BtReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -249,7 +249,7 @@ Public Class rptAccount_Daily
         sql = "SELECT  date1,D.CatName,Income,Payment  FROM (((SELECT  distinct(Accounting.CatID) as ID1 , convert(varchar(30),Accounting.pos_date,103) as date1  FROM Accounting  where Accounting.Status not in ( 'C','D')  and convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.from_date2, 2) & "'  and   convert(varchar(30),Accounting.pos_date,112)  <= '" & objgen.ChgDate(Me.to_date2, 2) & "') AS A  Left Join  (SELECT Accounting.CatID as ID2, sum(Accounting.Amount) as Income , convert(varchar(30),Accounting.pos_date,103) as date2  FROM Accounting where Acc_type = 'I' and  Accounting.Status not in ( 'C','D')  and  convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.from_date2, 2) & "'  and   convert(varchar(30),Accounting.pos_date,112)  <= '" & objgen.ChgDate(Me.to_date2, 2) & "'  group by  Accounting.CatID, convert(varchar(30),Accounting.pos_date,103)) AS B ON A.ID1 = B.ID2 and a.date1 = b.date2 ) Left Join  (SELECT Accounting.CatID as ID3, sum(Accounting.Amount) as Payment , convert(varchar(30),Accounting.pos_date,103) as date3  FROM Accounting where Acc_type = 'P' and  Accounting.Status not in ( 'C','D')   and  convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.from_date2, 2) & "'  and   convert(varchar(30),Accounting.pos_date,112)  <= '" & objgen.ChgDate(Me.to_date2, 2) & "'  group by  Accounting.CatID, convert(varchar(30),Accounting.pos_date,103)    ) AS C ON A.ID1 = C.ID3 and a.date1 = c.date3) Left JOIN AccItemCategory as D ON A.ID1 = D.CatID order by date1 "
 
 
-        If ShareValue.select_database_history <> "Y" Then dt = ObjAcc.GetDataTable(sql, "") Else dt = ObjAcc.GetDataTableHis(sql, "")
+        If ShareValue.select_database_history <> "Y" Then dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable) Else dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
         ' Both branches bind the result, so an empty month clears the viewer.
         If dt.Rows.Count > 0 Then
             rpt.SetDataSource(dt)
@@ -258,5 +258,7 @@ Public Class rptAccount_Daily
             rpt.SetDataSource(dt)
             crvDaily.ReportSource = rpt
         End If
+        General.CloseReport(ShownReport)
+        ShownReport = rpt
     End Sub
 End Class

@@ -18,12 +18,10 @@ Public Class rptCredit2
     Dim dt2 As New DataTable
     Dim EngClass As New EngClass
     Dim flag_eng As Boolean ' EngClass adds its list items with AddRange, so once per instance
+    Dim ShownReport As CrysCredit
 
     Private Sub rptCredit2_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim RptDetail As New CrysCredit
-        RptDetail.Close()
-        RptDetail.Dispose()
-        RptDetail = Nothing
+        General.CloseReport(ShownReport)
     End Sub
 
     Private Sub rptCredit2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -143,9 +141,9 @@ Public Class rptCredit2
                              " WHERE (((billctrl.bilstatus)='จ่าย')) and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   credit_type <> '' and convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "'"
 
             If select_database_history = "Y" Then
-                dt2 = ObjAcc.GetDataTableHis(sqlTxt3, "tb2")
+                dt2 = If(ObjAcc.GetDataTableHis(sqlTxt3, "tb2"), New DataTable)
             Else
-                dt2 = ObjAcc.GetDataTable(sqlTxt3, "tb2")
+                dt2 = If(ObjAcc.GetDataTable(sqlTxt3, "tb2"), New DataTable)
             End If
 
             ' Both branches bind, so an empty result still replaces the previous report with an
@@ -168,9 +166,9 @@ Public Class rptCredit2
                               " or (((billctrl.bilstatus)='จ่าย')) and credit_type ='" & cno & "'"
 
             If select_database_history = "Y" Then
-                dt2 = ObjAcc.GetDataTableHis(sqlTxt4, "tb2")
+                dt2 = If(ObjAcc.GetDataTableHis(sqlTxt4, "tb2"), New DataTable)
             Else
-                dt2 = ObjAcc.GetDataTable(sqlTxt4, "tb2")
+                dt2 = If(ObjAcc.GetDataTable(sqlTxt4, "tb2"), New DataTable)
             End If
 
             If dt2.Rows.Count > 0 Then
@@ -188,9 +186,9 @@ Public Class rptCredit2
                                " WHERE (((billctrl.bilstatus)='จ่าย')) and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' and credit_type <> '' and credit_type ='" & cno & "'"
 
             If select_database_history = "Y" Then
-                dt2 = ObjAcc.GetDataTableHis(sqlTxt5, "tb2")
+                dt2 = If(ObjAcc.GetDataTableHis(sqlTxt5, "tb2"), New DataTable)
             Else
-                dt2 = ObjAcc.GetDataTable(sqlTxt5, "tb2")
+                dt2 = If(ObjAcc.GetDataTable(sqlTxt5, "tb2"), New DataTable)
             End If
 
             If dt2.Rows.Count > 0 Then
@@ -208,13 +206,17 @@ Public Class rptCredit2
             MessageBox.Show("กรุณาเลือก และ/หรือ หากท่านต้องการค้นหาข้อมูล ด้วย 2 เงื่อนไข", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             op_tbx.Focus()
         End If
+        If crvCredit2.ReportSource Is RptDetail Then
+            General.CloseReport(ShownReport)
+            ShownReport = RptDetail
+        End If
 
     End Sub
 
     Private Sub tbExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbExport.Click
         Dim i As Integer
         Dim Excel_path As String
-        Dim ci As System.Globalization.CultureInfo
+        Dim ci As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         ' The grid disallows user-added rows, so Rows.Count holds only fetched bills and no blank
         ' new-row placeholder is exported. The grid is hidden; it exists to feed this export, so
         ' the spreadsheet follows ShowData's query, not the report's.
@@ -234,10 +236,9 @@ Public Class rptCredit2
 
             Application.DoEvents()
             Try
-                ci = System.Threading.Thread.CurrentThread.CurrentCulture
                 ' Excel interop calls can fail when the thread culture is not en-US, so the
                 ' culture is switched before any Excel object is touched. Both the success and
-                ' error paths set it to th-TH afterwards.
+                ' error paths set the saved culture back afterwards.
                 System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                 ObjExcel = New Excel.ApplicationClass
                 ' The template is copied over the chosen path, replacing any existing file, and
@@ -270,13 +271,13 @@ Public Class rptCredit2
                 ObjExcel.Visible = True
                 ObjWorkbook = Nothing
                 System.Windows.Forms.Cursor.Current = Cursors.Default
-                System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                System.Threading.Thread.CurrentThread.CurrentCulture = ci
             Catch ex As Exception
                 General.QuitExcel(ObjExcel)
                 Dim ErrMsg As String
                 ErrMsg = ex.Message
                 MsgBox(ErrMsg.ToString)
-                System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                System.Threading.Thread.CurrentThread.CurrentCulture = ci
             End Try
         End If
 

@@ -13,11 +13,9 @@ Public Class rptPayment
     Dim ObjExcel As Excel.Application
     Dim objgen As New General
     Dim EngClass As New EngClass
+    Dim ShownReport As CrysPayment
     Private Sub rptPayment_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim rpt As New CrysPayment
-        rpt.Close()
-        rpt.Dispose()
-        rpt = Nothing
+        General.CloseReport(ShownReport)
     End Sub
     Private Sub rptPayment_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If ShareValue.POS_language = "English" Then
@@ -78,9 +76,9 @@ Public Class rptPayment
         ' so each bill repeats once per Shop_detail row.
         Dim sqlst As String = "Select convert(varchar(11),billctrl.pos_date,103) as bill_date,billid,'99999' as ID_Pay,biltotal, case when freebill <> 'Y' or freebill is null then (case when billcash_receive > 0 then 'เงินสด ' else ' '  end +case when billcredit_receive > 0 then 'บัตร '  else ' ' end + case when billvoucher_receive > 0 then 'คูปอง '  else ' ' end)+ (case when debt_amount > 0 then 'หนี้ ' else ' ' end ) + (case when deposit_amount > 0 then 'มัดจำ ' else ' ' end ) else 'บิลฟรี' end as detail, case when billcash_receive > 0 then (billcash_receive-bilchng) else 0 end billcash_receive,billcredit_receive, debt_amount As Debt,billvoucher_receive, 0.00 As Check1, 0.00 As Transfer, deposit_amount As Pledge,Emp_Name,Terminal, ltrim(Shop_detail.ShopName) as ShopName  FROM  Shop_detail, billctrl INNER JOIN empmast ON billctrl.user_receive = empmast.Emp_ID  where bilstatus in ('จ่าย') and  convert(varchar(8),pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   convert(varchar(8),pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' order by billid"
         If ShareValue.select_database_history = "Y" Then
-            dt2 = ObjAcc.GetDataTableHis(sqlst, "")
+            dt2 = If(ObjAcc.GetDataTableHis(sqlst, ""), New DataTable)
         Else
-            dt2 = ObjAcc.GetDataTable(sqlst, "")
+            dt2 = If(ObjAcc.GetDataTable(sqlst, ""), New DataTable)
         End If
         ' An empty result is still bound, so the viewer replaces the previous range's report.
         If dt2.Rows.Count > 0 Then
@@ -90,6 +88,8 @@ Public Class rptPayment
             rpt.SetDataSource(dt2)
             crvPay.ReportSource = rpt
         End If
+        General.CloseReport(ShownReport)
+        ShownReport = rpt
     End Sub
 
     Private Sub TbReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbReport.Click
@@ -108,9 +108,9 @@ Public Class rptPayment
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 filename = SaveFileDialog1.FileName
 
+                Dim oldCI As System.Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
                 Try
-                    Dim oldCI As System.Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
-                    ' Excel is driven under en-US. Both exit paths afterwards set th-TH.
+                    ' Excel is driven under en-US. Both exit paths then restore the saved culture.
                     Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     ObjExcel = New Excel.ApplicationClass
                     ' The template overwrites any existing file at the chosen path, so the
@@ -146,10 +146,10 @@ Public Class rptPayment
                     ObjExcel.Visible = True
                     excelworkbook = Nothing
                     Cursor.Current = Cursors.Default
-                    Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    Thread.CurrentThread.CurrentCulture = oldCI
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    Thread.CurrentThread.CurrentCulture = oldCI
                     MsgBox(ex.Message)
                 End Try
 

@@ -16,10 +16,9 @@ Public Class rptdebt_detail
     Public to_date1 As String
     Private objgen As New General
     Dim EngClass As New EngClass
+    Dim ShownReport As CrysDebt_owner
     Private Sub rptdebt_detail_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim obj As New CrysDebt_owner
-        obj.Close()
-        obj.Dispose()
+        General.CloseReport(ShownReport)
     End Sub
     Private Sub rptSales_currenttime_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If ShareValue.POS_language = "English" Then
@@ -246,9 +245,9 @@ Public Class rptdebt_detail
                 " convert(varchar(8),debt_detail.pos_date,112) " & _
                 " <= '" & objgen.ChgDate(tdate.Text, 2) & "' and billctrl.bilstatus = 'จ่าย'"
                 If ShareValue.select_database_history = "Y" Then
-                    dt2 = ObjAcc.GetDataTableHis(strsql, "")
+                    dt2 = If(ObjAcc.GetDataTableHis(strsql, ""), New DataTable)
                 Else
-                    dt2 = ObjAcc.GetDataTable(strsql, "")
+                    dt2 = If(ObjAcc.GetDataTable(strsql, ""), New DataTable)
                 End If
                 ' Both branches bind the table, so an empty result still replaces the report shown
                 ' before.
@@ -268,9 +267,9 @@ Public Class rptdebt_detail
                 " convert(varchar(8),debt_detail.pos_date,112) " & _
                 " <= '" & Replace(objgen.ChgDate(to_date1, 2), "'", "''") & "' and billctrl.bilstatus = 'จ่าย'"
                 If ShareValue.select_database_history = "Y" Then
-                    dt3 = ObjAcc.GetDataTableHis(strsql, "")
+                    dt3 = If(ObjAcc.GetDataTableHis(strsql, ""), New DataTable)
                 Else
-                    dt3 = ObjAcc.GetDataTable(strsql, "")
+                    dt3 = If(ObjAcc.GetDataTable(strsql, ""), New DataTable)
                 End If
                 If dt3.Rows.Count > 0 Then
                     obj.SetDataSource(dt3)
@@ -280,6 +279,8 @@ Public Class rptdebt_detail
                     crvSales.ReportSource = obj
                 End If
             End If
+            General.CloseReport(ShownReport)
+            ShownReport = obj
         Else
             Dim obj As New CrysDebt_owner
 
@@ -291,9 +292,9 @@ Public Class rptdebt_detail
                  " convert(varchar(8),debt_detail.pos_date,112) " & _
                  " <= '" & Replace(objgen.ChgDate(to_date1, 2), "'", "''") & "' and billctrl.bilstatus = 'จ่าย'"
                 If ShareValue.select_database_history = "Y" Then
-                    dt3 = ObjAcc.GetDataTableHis(strsql, "")
+                    dt3 = If(ObjAcc.GetDataTableHis(strsql, ""), New DataTable)
                 Else
-                    dt3 = ObjAcc.GetDataTable(strsql, "")
+                    dt3 = If(ObjAcc.GetDataTable(strsql, ""), New DataTable)
                 End If
                 If dt3.Rows.Count > 0 Then
                     obj.SetDataSource(dt3)
@@ -303,6 +304,8 @@ Public Class rptdebt_detail
                     crvSales.ReportSource = obj
                 End If
             End If
+            General.CloseReport(ShownReport)
+            ShownReport = obj
         End If
 
 
@@ -318,11 +321,11 @@ Public Class rptdebt_detail
             ' A cancelled dialog or an empty name skips the export.
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
                 save_file = SaveFileDialog1.FileName
+                Dim currentCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                 Try
 
-                    Dim currentCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     ' The thread culture is en-US while Excel is driven. Both the success and the
-                    ' failure path end by setting th-TH.
+                    ' failure path end by setting the saved culture back.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
                     ObjExcel = New Excel.ApplicationClass
@@ -351,10 +354,10 @@ Public Class rptdebt_detail
                     eWorkBooks = Nothing
 
                     Cursor.Current = Cursors.Default
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = currentCulture
                 Catch ex As Exception
                     General.QuitExcel(ObjExcel)
-                    System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("th-TH")
+                    System.Threading.Thread.CurrentThread.CurrentCulture = currentCulture
                     MsgBox(ex.Message)
 
                 End Try
