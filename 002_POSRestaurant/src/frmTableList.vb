@@ -83,15 +83,7 @@ Public Class frmTableList
         Me.Cursor = Cursors.Default
     End Sub
     Sub ClearTable()
-        Dim old(Me.Controls("GroupBox1").Controls.Count - 1) As Control
-        Me.Controls("GroupBox1").Controls.CopyTo(old, 0)
-        Me.Controls("GroupBox1").Controls.Clear()
-        For Each c As Control In old
-            Dim b As Button = TryCast(c, Button)
-            If b IsNot Nothing AndAlso b.Image IsNot Nothing Then b.Image.Dispose() : b.Image = Nothing
-            If b IsNot Nothing AndAlso b.BackgroundImage IsNot Nothing Then b.BackgroundImage.Dispose() : b.BackgroundImage = Nothing
-            c.Dispose()
-        Next
+        General.ClearControls(Me.Controls("GroupBox1"))
     End Sub
     Sub CreateTable()
         ClearTable()
@@ -122,6 +114,7 @@ Public Class frmTableList
                 End If
                 b.TextAlign = System.Drawing.ContentAlignment.TopCenter
                 b.Font = fontweb
+                normalFont.Dispose()
             Else
                 If ObjGen.CheckNull(tb.Rows(i)("tbl_seat_image"), "") <> "" Then
                     Dim file1 As New System.IO.FileInfo(SavePath & tb.Rows(i)("tbl_seat_image"))
@@ -131,11 +124,12 @@ Public Class frmTableList
                 End If
                 b.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
                 b.Font = normalFont
+                fontweb.Dispose()
             End If
             CheckStatus(b, tb.Rows(i)("status"))
             b.SetBounds(CInt(tb.Rows(i)("POS_X")), CInt(tb.Rows(i)("POS_Y")), W, H)
             SetProperties(b)
-            If ObjGen.CheckNull(tb.Rows(i)("flag_hide"), "") <> "Y" Then Me.GroupBox1.Controls.Add(b)
+            If ObjGen.CheckNull(tb.Rows(i)("flag_hide"), "") <> "Y" Then Me.GroupBox1.Controls.Add(b) Else General.DisposeControl(b)
             AddHandler b.Click, AddressOf ButtonClick
 
         Next
@@ -277,7 +271,6 @@ Public Class frmTableList
         OpenFileDialog1.FileName.ToUpper.IndexOf(".GIF") >= 0 OrElse _
         OpenFileDialog1.FileName.ToUpper.IndexOf(".PNG") >= 0 Then
 
-            Dim [of] As Image = Image.FromFile(OpenFileDialog1.FileName)
             Dim file As New System.IO.FileInfo(OpenFileDialog1.FileName)
             If Not file.Exists() AndAlso OpenFileDialog1.FileName <> "" Then
                 Me.GroupBox1.BackgroundImage = Nothing

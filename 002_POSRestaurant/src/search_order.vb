@@ -208,7 +208,6 @@ Public Class search_order
         ' Accepts the name if the extension text appears anywhere in it; a cancelled dialog leaves
         ' FileName empty and does nothing.
         If OpenFileDialog1.FileName.ToUpper.IndexOf(".JPG") >= 0 OrElse OpenFileDialog1.FileName.ToUpper.IndexOf(".GIF") >= 0 OrElse OpenFileDialog1.FileName.ToUpper.IndexOf(".PNG") >= 0 Then
-            Dim CheckFile21 As Image = Image.FromFile(OpenFileDialog1.FileName)
             Dim CheckFile22 As System.IO.FileInfo = New System.IO.FileInfo(OpenFileDialog1.FileName)
             If Not CheckFile22.Exists Then
                 Me.BackgroundImage = Nothing
