@@ -715,7 +715,7 @@ Public Class Adding_Sp
 
         If t_picture.ImageLocation <> ShareValue.SavePath & sp_foldername & "\" & foodseq & t_picture.Tag Then
 
-            Dim fodPic As New FileInfo(ShareValue.SavePath & sp_foldername & foodseq & t_picture.Tag)
+            Dim fodPic As New FileInfo(ShareValue.SavePath & sp_foldername & "\" & foodseq & t_picture.Tag)
             If fodPic.Exists Then
                 fodPic.Delete()
             End If

@@ -946,8 +946,10 @@ Public Class FoodDetail
         If (OpenFileDialog1.FileName.ToUpper.IndexOf(".JPG") >= 0 Or OpenFileDialog1.FileName.ToUpper.IndexOf(".GIF") >= 0 Or OpenFileDialog1.FileName.ToUpper.IndexOf(".PNG") >= 0) Then
             Dim p As Image = Image.FromFile(OpenFileDialog1.FileName)
             If p.Height <= 65 And p.Width <= 90 Then
+                p.Dispose()
                 t_picture.ImageLocation = OpenFileDialog1.FileName
             Else
+                p.Dispose()
                 MessageBox.Show("ไฟล์รูปภาพที่ใช้ต้องมีขนาดความกว้างไม่เกิน 90 pixel และความยาวไม่เกิน 65 pixel!!", "ข้อผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If

@@ -1072,7 +1072,6 @@ Public Class LogIn
         OpenFileDialog1.ShowDialog()
         If OpenFileDialog1.FileName.ToUpper.IndexOf(".JPG") >= 0 OrElse OpenFileDialog1.FileName.ToUpper.IndexOf(".GIF") >= 0 OrElse OpenFileDialog1.FileName.ToUpper.IndexOf(".PNG") >= 0 Then
 
-            Dim imgProduct As System.Drawing.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
             Dim FileInf As New FileInfo(OpenFileDialog1.FileName)
 
             If Not FileInf.Exists AndAlso OpenFileDialog1.FileName <> "" Then
@@ -1108,7 +1107,6 @@ Public Class LogIn
         OpenFileDialog1.Filter = "Images Files (*.png, *.gif, *.jpg)|*.png;*.gif;*.jpg"
         OpenFileDialog1.ShowDialog()
         If OpenFileDialog1.FileName.ToUpper.IndexOf(".JPG") >= 0 OrElse OpenFileDialog1.FileName.ToUpper.IndexOf(".GIF") >= 0 OrElse OpenFileDialog1.FileName.ToUpper.IndexOf(".PNG") >= 0 Then
-            Dim imgProduct As System.Drawing.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
             Dim FileInf As New FileInfo(OpenFileDialog1.FileName)
 
             If Not FileInf.Exists AndAlso OpenFileDialog1.FileName <> "" Then

@@ -76,7 +76,7 @@ Partial Class Member_upgrade_list
         '
         'AdmitMemberfee
         '
-        Me.AdmitMemberfee.DataPropertyName = "MemberTypeName"
+        Me.AdmitMemberfee.DataPropertyName = "AdmitMemberfee"
         Me.AdmitMemberfee.HeaderText = "ค่าสมัครสมาชิก"
         Me.AdmitMemberfee.Name = "AdmitMemberfee"
         Me.AdmitMemberfee.ReadOnly = True
@@ -84,7 +84,7 @@ Partial Class Member_upgrade_list
         '
         'MemberRenew
         '
-        Me.MemberRenew.DataPropertyName = "MemberTypeName"
+        Me.MemberRenew.DataPropertyName = "MemberRenew"
         Me.MemberRenew.HeaderText = "ค่าต่ออายุสมาชิก"
         Me.MemberRenew.Name = "MemberRenew"
         Me.MemberRenew.ReadOnly = True
@@ -100,7 +100,7 @@ Partial Class Member_upgrade_list
         '
         'MemberDuration
         '
-        Me.MemberDuration.DataPropertyName = "MemberTypeName"
+        Me.MemberDuration.DataPropertyName = "MemberDuration"
         Me.MemberDuration.HeaderText = "ระยะเวลาการเป็นสมาชิก"
         Me.MemberDuration.Name = "MemberDuration"
         Me.MemberDuration.ReadOnly = True
@@ -108,7 +108,7 @@ Partial Class Member_upgrade_list
         '
         'BuyRateDiscount
         '
-        Me.BuyRateDiscount.DataPropertyName = "MemberTypeName"
+        Me.BuyRateDiscount.DataPropertyName = "BuyRateDiscount"
         Me.BuyRateDiscount.HeaderText = "ส่วนลด(%) ค่าอาหาร"
         Me.BuyRateDiscount.Name = "BuyRateDiscount"
         Me.BuyRateDiscount.ReadOnly = True

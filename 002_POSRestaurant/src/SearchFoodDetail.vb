@@ -167,7 +167,7 @@ Public Class SearchFoodDetail
                                     & foodname & "%' or fodname_eng like '%" _
                                     & foodname & "%' or old_fodid like '%" _
                                     & foodname & "%') " _
-                                    & " and fodgrp = '" & subgroup & "' " _
+                                    & IIf(subgroup <> "", " and fodgrp = '" & subgroup & "' ", "") _
                                     & " order by fodid"
 
 
@@ -260,7 +260,7 @@ Public Class SearchFoodDetail
                                 & foodname & "%' or fodname_eng like '%" _
                                 & foodname & "%' or old_fodid like '%" _
                                 & foodname & "%') " _
-                                & " and fodgrp = '" & subgroup & "' " _
+                                & IIf(subgroup <> "", " and fodgrp = '" & subgroup & "' ", "") _
                                 & " order by fodid"
 
 
@@ -523,7 +523,7 @@ Public Class SearchFoodDetail
                                     & foodname & "%' or fodname_eng like '%" _
                                     & foodname & "%' or old_fodid like '%" _
                                     & foodname & "%') " _
-                                    & " and fodgrp = '" & subgroup & "' " _
+                                    & IIf(subgroup <> "", " and fodgrp = '" & subgroup & "' ", "") _
                                     & " order by fodid"
                 dt8 = objSQL.GetDataTable(sql_2, "tb1")
 

@@ -574,10 +574,6 @@ Public Class Table_frm2
         ' The extension is checked by substring on the upper-cased path. A cancelled dialog leaves
         ' FileName empty and exits without a message.
         If OpenFileDialog1.FileName.ToUpper.IndexOf(".JPG") >= 0 OrElse OpenFileDialog1.FileName.ToUpper.IndexOf(".GIF") >= 0 OrElse OpenFileDialog1.FileName.ToUpper.IndexOf(".PNG") >= 0 Then
-            Dim img As Image
-
-            img = Image.FromFile(OpenFileDialog1.FileName)
-
             Dim p As New System.IO.FileInfo(OpenFileDialog1.FileName)
             If p.Exists = False AndAlso OpenFileDialog1.FileName <> "" Then
                 GroupBox1.BackgroundImage = Nothing

@@ -130,7 +130,7 @@ Public Class detail_dev
             ' Missing discount amounts show as 0.
             TextBox1.Text = ObjGen.CheckNull(tb_S.Rows(0).Item("bildiscountp_amount"), 0)
             TextBox2.Text = ObjGen.CheckNull(tb_S.Rows(0).Item("bildiscountpm_amount"), 0)
-            TextBox3.Text = tb_S.Rows(0).Item("bildiscountpm")
+            TextBox3.Text = ObjGen.CheckNull(tb_S.Rows(0).Item("bildiscountpm"), 0)
             TextBox4.Text = tb_S.Rows(0).Item("biltotal")
             TextBox6.Text = tb_S.Rows(0).Item("billid")
             TextBox5.Text = tb_S.Rows(0).Item("biltblnm")
