@@ -597,4 +597,69 @@ Public Class BackOfficeTests2
         Assert.NotEqual("C", dt.Rows(0)("Status").ToString())
         Assert.Equal(300D, CDec(dt.Rows(0)("Amount")))
     End Sub
+
+    <Fact>
+    Public Sub StockScreens_FractionalCostKept_DeleteReversesTheStoredRow()
+        Start()
+        ' A food unit and item (frmInventory), a beverage unit and item (frmInventory1).
+        Pos.Query("pos_admin", "insert into Unit (UnitName, QuantityperUnit, smallunit, type) values (N'BO กิโลกรัม', 1, N'BO กิโลกรัม', 'F'), (N'BO ขวด', 1, N'BO ขวด', 'B'); " &
+                  "insert into item_detail (item_name, Item_UnitID) select N'BO กุ้งแห้ง', UnitID from Unit where UnitName = N'BO กิโลกรัม' union all select N'BO โซดา', UnitID from Unit where UnitName = N'BO ขวด'")
+        ' 3 in at 10.50, then the row picked from the grid, its cost box changed and deleted.
+        OnModal(Of frmInventory)(Sub(f)
+                                     f.tbxItemId.Text = CStr(Pos.Scalar("select item_id from item_detail where item_name = N'BO กุ้งแห้ง'")) : f.cbxItem.Text = "BO กุ้งแห้ง"
+                                     f.cbxUnit.SelectedIndex = f.cbxUnit.FindStringExact("BO กิโลกรัม")
+                                     f.txtQuanlity.Text = "3" : f.txtCost.Text = "10.50"
+                                     Ui.Click(f, "ToolStripButton1")
+                                     Handler(f, "dgvStock_CellClick1", New DataGridViewCellEventArgs(0, RowOf(f.dgvStock, "item_name", "BO กุ้งแห้ง")))
+                                     f.txtCost.Text = "99"
+                                     Ui.Click(f, "ToolStripButton5")
+                                     f.Close()
+                                 End Sub)
+        OnModal(Of frmInventory1)(Sub(f)
+                                      f.tbxItemId.Text = CStr(Pos.Scalar("select item_id from item_detail where item_name = N'BO โซดา'")) : f.cbxItem.Text = "BO โซดา"
+                                      f.cbxUnit.SelectedIndex = f.cbxUnit.FindStringExact("BO ขวด")
+                                      f.txtQuanlity.Text = "3" : f.txtCost.Text = "10.50"
+                                      Ui.Click(f, "ToolStripButton1")
+                                      Handler(f, "dgvStock_CellClick1", New DataGridViewCellEventArgs(0, RowOf(f.dgvStock, "item_name", "BO โซดา")))
+                                      f.txtCost.Text = "99"
+                                      Ui.Click(f, "ToolStripButton5")
+                                      f.Close()
+                                  End Sub)
+        Ui.Run(Sub()
+                   Forms.frmInventory.ShowDialog()
+                   Forms.frmInventory1.ShowDialog()
+               End Sub)
+        Check()
+        ' Each history: the stock in, and its exact reversal in the stored unit, average cost positive.
+        For Each s As String() In {New String() {"BO กุ้งแห้ง", "BO กิโลกรัม"}, New String() {"BO โซดา", "BO ขวด"}}
+            Dim dt As DataTable = Pos.Query("pos_admin", "select a.Amount, a.Real_Qty, a.AvgCost from AdjustItem a join item_detail i on a.item_id = i.item_id join Unit u on a.UnitID = u.UnitID where i.item_name = @p0 and u.UnitName = @p1 order by a.Amount", s(0), s(1))
+            Assert.Equal({"-10.50 -3.00 3.50", "10.50 3.00 3.50"}, dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray.Select(Function(x) CDec(x).ToString("0.00", Globalization.CultureInfo.InvariantCulture)))).ToArray())
+        Next
+        Assert.Equal(0, CInt(Pos.Scalar("select count(*) from Inventory")))
+    End Sub
+
+    <Fact>
+    Public Sub Shop_NewNameAndBranch_AreCheckedOnTheSameShop()
+        Start()
+        Pos.Query("pos_admin", "delete from Shop_detail where ShopName like 'BO %'")
+        Try
+            Ui.Run(Sub()
+                       Ui.Click(Forms.MainMenu, "Button18")
+                       Dim f As frmShop = Forms.frmShop
+                       ' (A, 1) and (B, 2), then (A, 2): a new pair although A and 2 are each stored; then (A, 1) again.
+                       For Each s As String() In {New String() {"BO ร้านเอ", "สาขาหนึ่ง"}, New String() {"BO ร้านบี", "สาขาสอง"}, New String() {"BO ร้านเอ", "สาขาสอง"}, New String() {"BO ร้านเอ", "สาขาหนึ่ง"}}
+                           f.txtName.Text = s(0) : f.txtBranch.Text = s(1)
+                           f.txtAdd.Text = "9 ถนนริมน้ำ" : f.txtProvince.Text = "ชลบุรี"
+                           f.cbxCurrent.Checked = False
+                           Ui.Click(f, "ToolStripButton2")
+                       Next
+                       Ui.Click(f, "ToolStripButton5")
+                   End Sub)
+            Dim dt As DataTable = Pos.Query("pos_admin", "select ShopName, ShopBranch from Shop_detail where ShopName like 'BO %' order by ShopID")
+            Assert.Equal({"BO ร้านเอ/สาขาหนึ่ง", "BO ร้านบี/สาขาสอง", "BO ร้านเอ/สาขาสอง"}, dt.Rows.Cast(Of DataRow)().Select(Function(r) r("ShopName") & "/" & r("ShopBranch")))
+            Assert.Single(Ui.Messages.Where(Function(m) m.Contains("ข้อมูลนี้มีอยู่แล้วในระบบ")))
+        Finally
+            Pos.Query("pos_admin", "delete from Shop_detail where ShopName like 'BO %'")
+        End Try
+    End Sub
 End Class

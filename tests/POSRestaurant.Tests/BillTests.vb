@@ -504,6 +504,46 @@ Public Class BillTests
         Assert.Contains("บริษัท ทดสอบ จำกัด", printed)
         Assert.Contains("66.00", printed)
     End Sub
+
+    <Fact>
+    Public Sub TaxInvoice_PrintingOff_NextCustomerGetsANewCustomerID()
+        Ui.Reset()
+        SeedTable("ข้าวผัดกุ้ง", 1, 60)
+        If CInt(Pos.Scalar("select count(*) from Initial")) = 0 Then Pos.Query("pos_admin", "insert into Initial (InitialName) values (N'นาย')")
+        Pos.Query("pos_admin", "delete from Member where MemberID = 'C99001' or FullName = N'ลูกค้า ใหม่'; " &
+                  "insert into Member (MemberID, InitialID, FullName, Address, Province, PostCode, Telephone, Expiredate) " &
+                  "select 'C99001', min(InitialID), N'บริษัท ทดสอบ จำกัด', N'9 ถนนสุขุมวิท', N'กรุงเทพมหานคร', '10110', '021234567', '2099-01-01' from Initial")
+        Dim billid As Integer = PaidBill("100")
+        Pos.Query("pos_admin", "delete from Invoice where billid = @p0", billid)
+        Dim saved As String = ShareValue.Full_Receipt_Print
+        ShareValue.Full_Receipt_Print = "N"
+        Try
+            OnModal(Of frmInvoice)(Sub(f)
+                                       Dim pickBill As Action = Sub() f.bilid_tbx.SelectedItem = f.bilid_tbx.Items.Cast(Of Object).First(Function(x) x.ToString() = billid.ToString())
+                                       ' The member's invoice; with printing off the screen stays open.
+                                       pickBill()
+                                       f.Memid.Text = "C99001"
+                                       Ui.Click(f, "Button1")
+                                       Ui.Click(f, "ToolStripButton1")
+                                       ' Then a new customer on the same screen.
+                                       pickBill()
+                                       f.txtTitle.SelectedIndex = -1 : f.txtTitle.SelectedIndex = 0
+                                       f.txtName.Text = "ลูกค้า ใหม่" : f.txtAdd.Text = "1 ถนนสีลม" : f.txtProvice.Text = "กรุงเทพมหานคร" : f.txtPostcode.Text = "10500" : f.txtTel.Text = "022222222"
+                                       Ui.Click(f, "ToolStripButton1")
+                                       Ui.Click(f, "ToolStripButton2")
+                                   End Sub)
+            Ui.Run(Sub()
+                       Forms.MainMenu.Show()
+                       Ui.Click(Forms.MainMenu, "Button21")
+                   End Sub)
+            Check()
+        Finally
+            ShareValue.Full_Receipt_Print = saved
+        End Try
+        Dim newID As String = CStr(Pos.Scalar("select MemberID from Member where FullName = N'ลูกค้า ใหม่'"))
+        Assert.NotEqual("C99001", newID)
+        Assert.Equal({"C99001", newID}, Pos.Query("pos_admin", "select memid from Invoice where billid = @p0 order by InvoiceNo", billid).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+    End Sub
     ''' <summary>Food 240, cash discount 40 (net 200): the bill's service charge and VAT follow the
     ''' settings, and the payment, the sales entry and the receipt carry the bill's amounts.</summary>
     <Theory>

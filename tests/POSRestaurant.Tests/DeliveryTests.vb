@@ -201,4 +201,25 @@ Public Class DeliveryTests
                    End Using
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Delivery_DispatchedRowWithoutBillNumber_LeavesTheBillUnlocked()
+        Start()
+        Pos.Query("pos_admin", "insert into Devmast (dev_id, Mem_id, Emp_ID, billid, CreateDate, pos_date) values ('D5', 'DLV01', '52001', null, getdate(), @p0); " &
+                  "insert into ordtrans (ordtableno, ordfood, ordfname, ordfnamesp, ordkit, ordstat, ordprice, orddiscpercent, orddisccash, ordprom, ordtax, ordqty, ordtype, orddate, ordtime, ordprn, ordbillto, ordbillto_lotid, ordlot, ordrcvnam, packbill_id, Terminal, pos_date, memo2) " &
+                  "select 'D5', fodid, fodname, fodname, '', N'จ่าย', 90, 0, 0, 0, 0, 1, 'D', getdate(), getdate(), fodprinter, 'D5', 0, 0, 52001, 0, 'T', @p0, '' from fodmast where fodname = N'ข้าวผัดกุ้ง'", Date.Today)
+        Ui.Run(Sub()
+                   F.MainMenu.Show()
+                   Ui.Click(F.MainMenu, "Button8")
+                   Dim l As frm_dev_list = F.frm_dev_list
+                   Dim r As Integer = Row(l, "D5")
+                   Assert.Equal("จัดส่ง", CStr(l.dgvDev.Rows(r).Cells("ordstat").Value))
+                   ClickCell(l.dgvDev, r, 1)
+                   Assert.True(l.Visible)
+                   Ui.Click(l, "Button2")
+               End Sub)
+        Check()
+        ' No screen holds the bill, so no terminal may be kept out of it.
+        Assert.NotEqual("Open", CStr(Pos.Scalar("select tstatus from trn_open_table where tableno = 'D5'")))
+    End Sub
 End Class

@@ -386,4 +386,85 @@ Public Class ReportTests
         Assert.Equal(335D, history.Rows.Cast(Of DataRow).Sum(Function(r) CDec(r("biltotal"))))
         Assert.Equal(0D, current.Rows.Cast(Of DataRow).Sum(Function(r) CDec(r("biltotal"))))
     End Sub
+
+    ''' <summary>
+    ''' rptAnnual_Account lists this year's months in calendar order, January before February, not
+    ''' in the order of their Thai names.
+    ''' </summary>
+    <Fact>
+    Public Sub AnnualAccountListsMonthsInCalendarOrder()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        ShareValue.select_database_history = "N"
+        Pos.Query("pos_admin", "delete from Accounting")
+        For Each m As Integer In {1, 2}
+            Pos.Query("pos_admin", "Insert Into Accounting(Acc_type,ItemName,CatID,Quanlity,UnitID,Amount,AvgCost,Remark,CreateDate,CreateUser,SupID,Status,pos_date)values('I','ขายเศษอาหาร',0,1,0,@p0,@p0,'',getdate(),@p1,0,'A',@p2)",
+                      m * 100, UserDetail(2), New Date(Now.Year, m, 1))
+        Next
+        Dim rows As DataTable = Nothing
+        Ui.Run(Sub()
+                   Dim f As New rptAnnual_Account
+                   f.Show()
+                   rows = Shown(f).First()
+                   f.Close()
+               End Sub)
+        Assert.Equal({"มกราคม", "กุมภาพันธ์"}, rows.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("month1"))).ToArray())
+        Assert.Equal({100D, 200D}, rows.Rows.Cast(Of DataRow).Select(Function(r) CDec(r("Income"))).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' Issue 46: «รายงานสินค้าขายดี» (rptBestseller) for the current month counts this year's sales only;
+    ''' the tom yum sold in this month a year ago stays out.
+    ''' </summary>
+    <Fact>
+    Public Sub BestsellerMonthLeavesTheSameMonthOfLastYearOut()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        ShareValue.select_database_history = "N"
+        SellToday()
+        Pos.Query("pos_admin", "update ordtrans set pos_date = @p0 where ordfname = @p1", Now.AddYears(-1), "ต้มยำกุ้ง")
+        Dim rows As DataTable = Nothing
+        Ui.Run(Sub()
+                   Dim menu As Report_frm = POS_Restaurant.My.MyProject.Forms.Report_frm
+                   menu.Show()
+                   Ui.Click(menu, "Button9")
+                   Dim f As rptBestseller = Opened(Of rptBestseller)()
+                   f.RbMonth.Checked = True
+                   Ui.Click(f, "TbReport")
+                   rows = Shown(f).First()
+                   f.Close()
+               End Sub)
+        Dim names As String() = rows.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("ordfname"))).ToArray()
+        Assert.Contains("ข้าวผัดกุ้ง", names)
+        Assert.DoesNotContain("ต้มยำกุ้ง", names)
+    End Sub
+
+    ''' <summary>
+    ''' Issue 46: an Excel export gives back the culture the program runs in. After «ยอดขายปัจจุบัน»
+    ''' (rptSales_currenttimex) exports, amounts still format with "฿" and times with AM/PM.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportKeepsTheRunningCulture()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        ShareValue.select_database_history = "N"
+        SellToday()
+        Ui.Run(AddressOf Templates)
+        Dim xls As String = IO.Path.Combine(IO.Path.GetTempPath(), "w46_current.xls")
+        Dim culture As Globalization.CultureInfo = Nothing
+        Ui.Run(Sub()
+                   Dim menu As Report_frm = POS_Restaurant.My.MyProject.Forms.Report_frm
+                   menu.Show()
+                   Ui.Click(menu, "Button19")
+                   Dim f As rptSales_currenttimex = Opened(Of rptSales_currenttimex)()
+                   SaveAs(f.SaveFileDialog1, xls)
+                   Ui.Click(f, "tbExport")
+                   culture = Threading.Thread.CurrentThread.CurrentCulture
+                   f.Close()
+               End Sub)
+        Assert.Equal("฿", culture.NumberFormat.CurrencySymbol)
+        Assert.Equal("PM", culture.DateTimeFormat.PMDesignator)
+        ' Sales_CurrentTime.xls: the day's one row at row 4, net received in J.
+        Assert.Equal(335D, CDec(Cells(xls)("J4")))
+    End Sub
 End Class
