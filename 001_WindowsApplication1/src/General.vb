@@ -73,7 +73,6 @@ Public Class General
         Dim ArDate As Array
         Dim D, M, Y, TimeStr As String
         If Values <> "" Then
-            Values = Values.ToString
             TimeStr = ""
             If Values.IndexOf(" ") <> -1 Then
                 TimeStr = Values.Substring(Values.IndexOf(" ") + 1)

@@ -88,8 +88,7 @@ Public Class ManagePrinter
     End Sub
     Public Function DetermineIfFileExists(ByVal fileName As String) As Boolean
         'begin the function
-        Dim strFileName As String = fileName
-        Dim myFile As New IO.FileInfo(strFileName)
+        Dim myFile As New IO.FileInfo(fileName)
         If Not myFile.Exists Then
             DetermineIfFileExists = False
             Exit Function
@@ -263,7 +262,6 @@ Public Class ManagePrinter
     ''' </summary>
     Function check_doc_again(ByVal limit_check As Date, ByVal order_date As String) As DataTable
         Dim Q_str As String
-        Dim tb_print_again As New DataTable
         Q_str = "SELECT id,ordid,ordfname,ordfnamesp,ordqty,ordtableno,ordlot,ordbillto,ordbillto_lotid,ordcdate,fodgrp,printername, " & _
                 " printerid,ordstat,ordfood,ordtype,numofcopy,kit_lang,old_oid,reason_var,qty,lot_set,Real_Printer,Print_obj,PrintList.pc_name,PrintList.POS_name,Emp_ID,Emp_Name " & _
                 " FROM PrintList " & _
@@ -271,12 +269,10 @@ Public Class ManagePrinter
         time_out = "N"
         If DateTime.Compare(Now, limit_check) > 0 Then
             time_out = "Y"
-            tb_print_again = ObjAcc.GetDataTable(Q_str, "")
-            Return tb_print_again
+            Return ObjAcc.GetDataTable(Q_str, "")
         End If
         Thread.Sleep(2000)
-        tb_print_again = ObjAcc.GetDataTable(Q_str, "")
-        Return tb_print_again
+        Return ObjAcc.GetDataTable(Q_str, "")
     End Function
     ''' <summary>
     ''' Builds the command list for Print_Ticket.print_command. Each entry is "kind;fields;", with

@@ -160,8 +160,7 @@ Partial Public Class Casheir
         End If
 
         If tb_bill_tmp.Rows.Count > 0 Then
-            Dim st As Boolean = Type = "Load" Or Type = "Next"
-            If st Then
+            If Type = "Load" Or Type = "Next" Then
                 ' Load and wrap reset page_ord to 0 first, so the first page shows as 1.
                 page_ord = page_ord + 1
                 bindbilldata(tb_bill_tmp)

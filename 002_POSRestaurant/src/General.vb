@@ -57,7 +57,6 @@ Public Class General
         Dim Y, M, D As String
         
         If Values <> "" Then
-            Values = Values.ToString
             klock = ""
 
             If Values.IndexOf(" ") <> -1 Then

@@ -143,8 +143,7 @@ Public Class ManagePathDb2
             If testconnection() = True Then
                 If testconnection2() = True Then
                     If testconnection3() = True Then
-                        Dim chang As Boolean = check_changing()
-                        If chang = True Then
+                        If check_changing() = True Then
                             ' The three connection strings share the server, user and password and
                             ' differ only in Initial Catalog. Keep this field order, because
                             ' Form1_Load reads it by position.

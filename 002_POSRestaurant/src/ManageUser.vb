@@ -141,9 +141,7 @@ Public Class ManageUser
         End If
 
         sql = "select count(*) from empmast where Emp_ID= " & id & " "
-        Dim cc As Integer = 0
-        cc = ObjACC.ExecScalar(sql)
-        Return cc
+        Return ObjACC.ExecScalar(sql)
 
     End Function
     Public Sub CheckChildren(ByVal parentNode)

@@ -122,9 +122,7 @@ Public Class ManageUser1
             chkP = t_empid.Text
         End If
         str = "select count(*) from empmast where Emp_ID= " & chkP & " "
-        Dim intCount As Integer = 0
-        intCount = ObjACC.ExecScalar(str)
-        Return intCount
+        Return ObjACC.ExecScalar(str)
     End Function
     Sub CheckChildren(ByVal parentNode)
         If parentNode.Checked = True Then

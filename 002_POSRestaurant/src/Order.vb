@@ -164,9 +164,7 @@ Partial Public Class Order_frm
     End Sub
     Public Function check_transaction_available() As Boolean
 
-        Dim retcode As Boolean = True
-
-        Return retcode
+        Return True
     End Function
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
 

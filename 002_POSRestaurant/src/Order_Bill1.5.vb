@@ -126,7 +126,7 @@ Partial Public Class Order_Bill1
             If flag_free = "Y" Then
                 ' Complimentary bills go through NewBill2 and all others through NewBill. A False
                 ' result leaves billid unusable, hence the warning below.
-                If ObjAcc.NewBill2(billid, tbname, lot, CDec(t_total.Text), CDec(netamt), CDec(t_disper.Text), CDec(t_discash.Text), CDec(t_discount.Text), Label13.Text, CInt(Label5.Text), IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), Vat, flag_free, ShareValue.Vat_cal, ShareValue.SV_cal, Chargeamt, vatamt, CInt(TextBox1.Text), CInt(TextBox2.Text), flag_free) Then
+                If ObjAcc.NewBill2(billid, tbname, lot, CDec(t_total.Text), netamt, CDec(t_disper.Text), CDec(t_discash.Text), CDec(t_discount.Text), Label13.Text, CInt(Label5.Text), IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), Vat, flag_free, ShareValue.Vat_cal, ShareValue.SV_cal, Chargeamt, vatamt, CInt(TextBox1.Text), CInt(TextBox2.Text), flag_free) Then
                     If UpdateOrder(billid) Then
                         If ShareValue.Bill_Print = "Y" Then
                             m_MessageMonitorThread = MessageMonitorThread2.GetInstance()
@@ -150,7 +150,7 @@ Partial Public Class Order_Bill1
                     MessageBox.Show("โปรดแจ้งเจ้าหน้าที่ระบบเนื่องจาก ระบบสร้าง Billid ที่มีค่าเป็น 0", "โปรดตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
             Else
-                If ObjAcc.NewBill(billid, tbname, lot, CDec(t_total.Text), CDec(netamt), CDec(t_disper.Text), CDec(t_discash.Text), CDec(t_discount.Text), Label13.Text, CInt(Label5.Text), IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), Vat, ShareValue.Vat_cal, ShareValue.SV_cal, Chargeamt, vatamt, CInt(TextBox1.Text), CInt(TextBox2.Text), flag_free) Then
+                If ObjAcc.NewBill(billid, tbname, lot, CDec(t_total.Text), netamt, CDec(t_disper.Text), CDec(t_discash.Text), CDec(t_discount.Text), Label13.Text, CInt(Label5.Text), IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), Vat, ShareValue.Vat_cal, ShareValue.SV_cal, Chargeamt, vatamt, CInt(TextBox1.Text), CInt(TextBox2.Text), flag_free) Then
                     If UpdateOrder(billid) Then
                         If ShareValue.Bill_Print = "Y" Then
                             m_MessageMonitorThread = MessageMonitorThread2.GetInstance()

@@ -30,8 +30,7 @@ Public Class Order_Bill_Cancel
         ' An open bill is one whose bilstatus is NULL or empty. Quotes in the table name are
         ' doubled for the SQL literal.
         sql = "select billid,bilbeforetotal,bildiscountp,bildiscountc from billctrl where (bilstatus is null or bilstatus = '') and biltblnm = '" & Replace(tbname, "'", "''") & "' and billtbllot = " & CStr(lot) & " order by billid"
-        Dim tb As DataTable = ObjAcc.GetDataTable(sql, "billctrl")
-        DataGridView1.DataSource = tb
+        DataGridView1.DataSource = ObjAcc.GetDataTable(sql, "billctrl")
     End Sub
     Public Sub BindValue(ByVal idx As Integer)
         t_disc.Text = DataGridView1.Rows(idx).Cells("bildiscountc").Value

@@ -62,7 +62,7 @@ Partial Public Class Order_Bill_dev1
         End If
 
         SumDis = System.Math.Ceiling(SumDis) + CDec(t_discash.Text)
-        If CDec(SumDis) > CDec(t_total.Text) AndAlso flag_free <> "Y" Then
+        If SumDis > CDec(t_total.Text) AndAlso flag_free <> "Y" Then
 
             MsgBox("ส่วนลดเงินสด+ส่วนลดเปอร์เซ็นต์ ที่ท่านระบุเกินราคาสินค้าจริง")
             t_net.Text = t_total.Text

@@ -93,7 +93,7 @@ Partial Public Class Order_Bill_dev1
     Function SumMoney() As Boolean
         Dim total As Decimal
         total = CDec(t_rcash.Text) + CDec(t_rcreditcash.Text) + CDec(t_rgif.Text) + CDec(debt_tbx1.Text) + CDec(dep_tbx1.Text)
-        t_rtotal.Text = Format(CDec(total), "0,0.00")
+        t_rtotal.Text = Format(total, "0,0.00")
         t_rnet.Text = CStr(CDec(t_rtotal.Text) - CDec(t_net.Text))
 
     End Function

@@ -58,7 +58,7 @@ Partial Public Class Order_dev
         General.ClearControls(GroupBox3)
         ' Page label such as "3/3": with MaxFoodlist 20 and 45 foods, Ceiling(45 / 20) gives 3
         ' pages.
-        l_Lfood.Text = CInt(page_fl) & "/" & CInt(Math.Ceiling(total_fl / ShareValue.MaxFoodlist))
+        l_Lfood.Text = page_fl & "/" & CInt(Math.Ceiling(total_fl / ShareValue.MaxFoodlist))
 
         For i As Integer = 0 To tb_fl_tmp.Rows.Count - 1
             '***********************************CreateButton******************

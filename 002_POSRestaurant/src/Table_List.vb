@@ -190,14 +190,13 @@ Public Class Table_List
     ''' rows, and WhiteSmoke when nothing matches.
     ''' </summary>
     Sub SetProperties(ByVal b As Button, ByVal Lot_tblname As String, ByVal Lotnum As Integer)
-        Dim sizefont As Font, x As Integer
+        Dim x As Integer
         If ShareValue.screenWidth >= 1280 AndAlso ShareValue.screenHeight >= 1024 Then
             x = 25
         Else
             x = 20
         End If
-        sizefont = New Font("Angsana New", x, FontStyle.Bold)
-        b.Font = sizefont
+        b.Font = New Font("Angsana New", x, FontStyle.Bold)
         b.TextAlign = ContentAlignment.MiddleCenter
         ' The union also credits open orders of merged child bills (IncludeBill status A or H) to
         ' their parent table.

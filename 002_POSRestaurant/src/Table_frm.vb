@@ -149,7 +149,7 @@ Public Class Table_frm
         ClearTable()
         ' The page count rounds up: 45 tables at MaxTable 20 show "1/3". MaxTable must be a
         ' positive number.
-        Label1.Text = page & "/" & CInt(Math.Ceiling(total / CInt(MaxTable)))
+        Label1.Text = page & "/" & CInt(Math.Ceiling(total / MaxTable))
         Dim count As Integer = 0
         For icount As Integer = 0 To tb.Rows.Count - 1
             Dim btn As New Button
@@ -602,14 +602,14 @@ Public Class Table_frm
 
     End Sub
     Private Sub save_new_table()
-        Dim Temp_name_source As String = source_table.ToString
+        Dim Temp_name_source As String = source_table
         ' Names come as "table_lot", the format the tblsplit query in ButtonClick builds, or as a
         ' bare table name. "T5_2" gives table T5 lot 2, and "T5" gives lot 0. A table name that
         ' contains "_" is cut at the first one. A non-numeric lot part throws on the implicit
         ' conversion to Integer.
         Dim temp_source() As String = Temp_name_source.Split("_")
         Dim Temp_lot_source As Integer
-        Dim Temp_name As String = destination_table.ToString
+        Dim Temp_name As String = destination_table
         Dim temp() As String = Temp_name.Split("_")
         Dim Temp_lot As Integer
         Dim Temp_name_source_f, Temp_name_f As String

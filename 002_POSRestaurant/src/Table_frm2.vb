@@ -238,7 +238,7 @@ Public Class Table_frm2
             ' Tag layout is "tblid;tblseat;empid;tblname", separated by semicolons.
             bt.Tag = ObjGen.CheckNull(tb.Rows(n)("tblid"), "") & ";" & ObjGen.CheckNull(tb.Rows(n)("tblseat"), "") & ";" & ObjGen.CheckNull(tb.Rows(n)("empid"), "") & ";" & ObjGen.CheckNull(tb.Rows(n)("tblname"), "")
 
-            Dim fontHeight1 As Int32 = CInt(ShareValue.fontHeight_table)
+            Dim fontHeight1 As Int32 = ShareValue.fontHeight_table
             Dim fontHeight2 As Int32 = 13
             Dim fnt1 As New Font("Angsana New", fontHeight1, FontStyle.Bold)
             Dim fnt2 As New Font("Tahoma", fontHeight2, FontStyle.Bold)

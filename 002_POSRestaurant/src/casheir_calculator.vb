@@ -400,7 +400,7 @@ Public Class casheir_calculator
         EqualClicked = True
         IsOperatorClick = True
         IsClear = False
-        Value = TextBox1.Text.ToString  'ค่าที่เป็นพื้นฐานที่จำค่าไว้โดยปุ่ม + - / X
+        Value = TextBox1.Text  'ค่าที่เป็นพื้นฐานที่จำค่าไว้โดยปุ่ม + - / X
     End Sub
 
     Private Sub DevideByXData()
@@ -462,7 +462,7 @@ Public Class casheir_calculator
         Try
             DevideByXData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -470,7 +470,7 @@ Public Class casheir_calculator
         Try
             EqualData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -478,7 +478,7 @@ Public Class casheir_calculator
         Try
             SquartData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -486,7 +486,7 @@ Public Class casheir_calculator
         Try
             Percantage()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
     End Sub
@@ -496,7 +496,7 @@ Public Class casheir_calculator
             ClearAll()
             TextBox1.Focus()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -504,7 +504,7 @@ Public Class casheir_calculator
         Try
             ClearLast()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -512,7 +512,7 @@ Public Class casheir_calculator
         Try
             GetBack()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -520,7 +520,7 @@ Public Class casheir_calculator
         Try
             MemoryClearData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -528,7 +528,7 @@ Public Class casheir_calculator
         Try
             MemoryReplayData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -536,7 +536,7 @@ Public Class casheir_calculator
         Try
             MemoryLastData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -544,7 +544,7 @@ Public Class casheir_calculator
         Try
             MemoryData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -552,7 +552,7 @@ Public Class casheir_calculator
         Try
             DotData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -560,7 +560,7 @@ Public Class casheir_calculator
         Try
             PluseMinuseData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -568,7 +568,7 @@ Public Class casheir_calculator
         Try
             ButtonData("0")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -576,7 +576,7 @@ Public Class casheir_calculator
         Try
             ButtonData("1")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -584,7 +584,7 @@ Public Class casheir_calculator
         Try
             ButtonData("2")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -592,7 +592,7 @@ Public Class casheir_calculator
         Try
             ButtonData("3")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -600,7 +600,7 @@ Public Class casheir_calculator
         Try
             ButtonData("4")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -608,7 +608,7 @@ Public Class casheir_calculator
         Try
             ButtonData("5")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -616,7 +616,7 @@ Public Class casheir_calculator
         Try
             ButtonData("6")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -624,7 +624,7 @@ Public Class casheir_calculator
         Try
             ButtonData("7")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -632,7 +632,7 @@ Public Class casheir_calculator
         Try
             ButtonData("8")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -640,7 +640,7 @@ Public Class casheir_calculator
         Try
             ButtonData("9")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -670,7 +670,7 @@ Public Class casheir_calculator
             LabelMemoryDisplay.Refresh()
             TextBox1.Focus()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -710,7 +710,7 @@ Public Class casheir_calculator
                 If e.KeyCode = Keys.D2 Then SquartData() : Exit Sub
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -739,7 +739,7 @@ Public Class casheir_calculator
         Try
             DevideData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -747,7 +747,7 @@ Public Class casheir_calculator
         Try
             MultyPlyData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -755,7 +755,7 @@ Public Class casheir_calculator
         Try
             DeducteData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -763,7 +763,7 @@ Public Class casheir_calculator
         Try
             AdditionData()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -802,7 +802,7 @@ Public Class casheir_calculator
             Try
                 EqualData()
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(ex.Message, "Error ...", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
             TextBox1.Focus()
             Me.Close()

@@ -693,7 +693,7 @@ Public Class daily
                             ' second IndexOf return -1, Substring then throws, and control goes to
                             ' the Catch.
                             If arr(1).IndexOf("/") = -1 Then
-                                ObjWorkSheet.Range("A" & Row_Index + 5).Value = arr(1).ToString
+                                ObjWorkSheet.Range("A" & Row_Index + 5).Value = arr(1)
                             Else
                                 Dim curpos As Integer = 0
                                 curpos = arr(1).IndexOf("/")
@@ -706,9 +706,9 @@ Public Class daily
 
                             End If
 
-                            ObjWorkSheet.Range("B" & Row_Index + 5).Value = arr(2).ToString
+                            ObjWorkSheet.Range("B" & Row_Index + 5).Value = arr(2)
 
-                            ObjWorkSheet.Range("C" & Row_Index + 5).Value = arr(3).ToString
+                            ObjWorkSheet.Range("C" & Row_Index + 5).Value = arr(3)
 
                         End If
 

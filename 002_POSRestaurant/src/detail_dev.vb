@@ -43,7 +43,7 @@ Public Class detail_dev
 
         ' Single quotes in the member ID are doubled so the value stays inside the SQL string
         ' literal.
-        Dim str As String = "SELECT Member.*, Initial.InitialName, PrivilegeMember.MemberTypeName, PrivilegeMember.AdmitMemberfee, PrivilegeMember.MemberRenew, PrivilegeMember.MemberDuration, PrivilegeMember.BuyRateDiscount,MemberUpgrade,YearRenew  FROM (Member left JOIN Initial ON Member.InitialID = Initial.InitialID) left JOIN PrivilegeMember ON Member.MemberType = PrivilegeMember.MemberType  where Member.MemberID = '" & Replace(CStr(frm_dev_list.mem_id), "'", "''") & "'"
+        Dim str As String = "SELECT Member.*, Initial.InitialName, PrivilegeMember.MemberTypeName, PrivilegeMember.AdmitMemberfee, PrivilegeMember.MemberRenew, PrivilegeMember.MemberDuration, PrivilegeMember.BuyRateDiscount,MemberUpgrade,YearRenew  FROM (Member left JOIN Initial ON Member.InitialID = Initial.InitialID) left JOIN PrivilegeMember ON Member.MemberType = PrivilegeMember.MemberType  where Member.MemberID = '" & Replace(frm_dev_list.mem_id, "'", "''") & "'"
         Dim Tb As New DataTable
         Tb = ObjAcc.GetDataTable(str, "tb")
         If Not (Tb Is Nothing) Then

@@ -102,7 +102,7 @@ Public Class foodset
         End If
         Dim dt6 As New DataTable
         Dim arrS As Array
-        arrS = foodsetname_tbx.Text.ToString.Split(New Char() {"|"c})
+        arrS = foodsetname_tbx.Text.Split(New Char() {"|"c})
 
         Dim sql_str7 As Object = "SELECT fodid, fodname , fodprice FROM fodmast where fodgrp = 'อาหารชุด' " & _
                                  " and fodname = '" & arrS(0).ToString.Replace("'", "''") & "' "
@@ -126,7 +126,7 @@ Public Class foodset
 
     Private Sub fodprice_tbx_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles fodprice_tbx.SelectedIndexChanged
         Dim arr As Array
-        arr = foodsetname_tbx.Text.ToString.Split(New Char() {"|"c})
+        arr = foodsetname_tbx.Text.Split(New Char() {"|"c})
 
         If fodprice_tbx.Text = "" Then
             fodprice_tbx.Text = 0
@@ -155,7 +155,7 @@ Public Class foodset
     Sub showdata()
         If foodsetname_tbx.Text <> "เลือกชื่ออาหารชุด" And fodprice_tbx.Text <> "" Then
             Dim arr As Array
-            arr = foodsetname_tbx.Text.ToString.Split(New Char() {"|"c})
+            arr = foodsetname_tbx.Text.Split(New Char() {"|"c})
 
 
             Try

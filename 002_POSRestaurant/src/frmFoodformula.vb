@@ -165,9 +165,9 @@ Public Class frmFoodformula
             Next
             dgvItem2.Rows.Add(1)
             dgvItem2.Rows(dgvItem2.Rows.Count - 1).Cells(0).Value = cbxItem.Tag.ToString
-            dgvItem2.Rows(dgvItem2.Rows.Count - 1).Cells(1).Value = cbxItem.Text.ToString
-            dgvItem2.Rows(dgvItem2.Rows.Count - 1).Cells(2).Value = txtAmount.Text.ToString
-            dgvItem2.Rows(dgvItem2.Rows.Count - 1).Cells(3).Value = cbxUnit.Text.ToString
+            dgvItem2.Rows(dgvItem2.Rows.Count - 1).Cells(1).Value = cbxItem.Text
+            dgvItem2.Rows(dgvItem2.Rows.Count - 1).Cells(2).Value = txtAmount.Text
+            dgvItem2.Rows(dgvItem2.Rows.Count - 1).Cells(3).Value = cbxUnit.Text
         End If
     End Sub
 

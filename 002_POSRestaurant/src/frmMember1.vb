@@ -471,10 +471,8 @@ Public Class frmMember1
             If tmp1 Then
                 tmp2 = CheckValid("Add")
                 If tmp2 Then
-                    Dim s As Boolean = SaveMember()
-                    If s Then
-                        Dim i As Boolean = Income()
-                        If i Then
+                    If SaveMember() Then
+                        If Income() Then
                             ObjAcc.CheckCat("ค่าสมัครสมาชิก")
                             ObjAcc.insert_account(txtFee.Text, "ค่าสมัครสมาชิก", "หมายเลขสมาชิก :" & txtID.Text, "I")
                             MsgBox("สมัครสมาชิกใหม่เรียบร้อย" & vbNewLine & "ค่าใช้จ่ายในการสมัครสมาชิกคือ " & CInt(txtFee.Text) & "บาท", MsgBoxStyle.OkOnly)
@@ -590,19 +588,16 @@ Public Class frmMember1
             If CInt(Calculator.TextBox1.Text) > CInt(lb_remain.Text) Then
                 MessageBox.Show("สามารถต่ออายุได้ไม่เกิน " & lb_remain.Text & " ปี" & vbNewLine & "โปรดระบุจำนวนปีที่ต้องการต่ออายุใหม่อีกครั้ง", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
-                Dim tmp As Boolean = CheckValid("Update")
-                If tmp Then
+                If CheckValid("Update") Then
                     If lblStatus.Text = "Active" Then
                         newDate = MD(lb_expired.Text, Calculator.TextBox1.Text)
                     Else
                         newDate = MD(Format(Now, "dd/MM/yyyy"), Calculator.TextBox1.Text)
 
                     End If
-                    Dim i As Boolean = UpdateMember(CDate(newDate), "Renew", Calculator.TextBox1.Text)
-                    If i Then
+                    If UpdateMember(CDate(newDate), "Renew", Calculator.TextBox1.Text) Then
                         ICType = "1"
-                        Dim s As Boolean = Income2()
-                        If s Then
+                        If Income2() Then
                             ObjAcc.CheckCat("ค่าต่ออายุสมาชิก")
                             ObjAcc.insert_account(CStr(CDec(txtRenew.Text) * CInt(Calculator.TextBox1.Text)), "ค่าต่ออายุสมาชิก", "หมายเลขสมาชิก :" & txtID.Text, "I")
                             MsgBox("ต่ออายุสมาชิกเรียบร้อย" & vbNewLine & "ค่าใช้จ่ายในการต่ออายุสมาชิกคือ " & CInt(txtRenew.Text) * CInt(Calculator.TextBox1.Text) & "บาท", MsgBoxStyle.OkOnly)

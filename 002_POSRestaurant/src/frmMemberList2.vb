@@ -50,12 +50,12 @@ Public Class frmMemberList2
         If txtType.Text = "ทั้งหมด" Then
             mtype = ""
         Else
-            mtype = txtType.Text.ToString
+            mtype = txtType.Text
         End If
         If txtsex.Text = "ทั้งหมด" Then
             msex = ""
         Else
-            msex = txtsex.Text.ToString
+            msex = txtsex.Text
         End If
         If txtName.Text <> "" Then
             ' Quotes are doubled so a name with an apostrophe stays inside the SQL literal.

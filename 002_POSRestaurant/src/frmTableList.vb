@@ -96,9 +96,8 @@ Public Class frmTableList
             b.Name = ObjGen.CheckNull(tb.Rows(i)("tblname"), "")
             b.Tag = ObjGen.CheckNull(tb.Rows(i)("tblid"), "") & ";" & ObjGen.CheckNull(tb.Rows(i)("tblseat"), "") & ";" & _
                   ObjGen.CheckNull(tb.Rows(i)("empid"), "") & ";" & ObjGen.CheckNull(tb.Rows(i)("tblname"), "")
-            Dim textHeight As Integer = fontHeight_table
             Dim webh As Integer = 13
-            Dim normalFont As New Font("Angsana New", textHeight, FontStyle.Bold)
+            Dim normalFont As New Font("Angsana New", fontHeight_table, FontStyle.Bold)
             Dim fontweb As New Font("Tahoma", webh, FontStyle.Bold)
             b.Text = ObjGen.CheckNull(tb.Rows(i)("tblname"), "")
             If ObjGen.CheckNull(tb.Rows(i)("tbl_background"), "") <> "" Then

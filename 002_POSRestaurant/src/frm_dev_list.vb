@@ -99,7 +99,7 @@ Public Class frm_dev_list
 
                 Me.dgvDev.Rows(Me.dgvDev.Rows.Count - 1).Cells("CreateDate").Value = dt.Rows(k).Item("CreateDate").ToString
                 Me.dgvDev.Rows(Me.dgvDev.Rows.Count - 1).Cells("Mobile").Value = dt.Rows(k).Item("Mobile").ToString
-                Me.dgvDev.Rows(Me.dgvDev.Rows.Count - 1).Cells("ordstat").Value = CheckStatus(CStr(dt.Rows(k).Item("A"))).ToString
+                Me.dgvDev.Rows(Me.dgvDev.Rows.Count - 1).Cells("ordstat").Value = CheckStatus(CStr(dt.Rows(k).Item("A")))
                 Me.dgvDev.Rows(Me.dgvDev.Rows.Count - 1).Cells("MemberID").Value = dt.Rows(k).Item("MemberID").ToString
                 Me.dgvDev.Rows(Me.dgvDev.Rows.Count - 1).Cells("billid").Value = dt.Rows(k).Item("billid").ToString
                 If Me.dgvDev.Rows(Me.dgvDev.Rows.Count - 1).Cells("ordstat").Value = "รับ order/ส่งครัว" Then

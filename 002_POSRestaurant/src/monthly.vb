@@ -516,7 +516,7 @@ Public Class monthly
 
                                 WS.Range("A" + CStr(i + 5)).Value = "'" + w1 + "/" + w3 + "/" + w2
                             Else
-                                WS.Range("A" + CStr(i + 5)).Value = mystr(1).ToString
+                                WS.Range("A" + CStr(i + 5)).Value = mystr(1)
 
                             End If
 
@@ -592,7 +592,7 @@ Public Class monthly
 
                                 WS.Range("A" + CStr(i + 5)).Value = "'" + w1 + "/" + w3 + "/" + w2
                             Else
-                                WS.Range("A" + CStr(i + 5)).Value = mystr(1).ToString
+                                WS.Range("A" + CStr(i + 5)).Value = mystr(1)
 
                             End If
 
@@ -668,7 +668,7 @@ Public Class monthly
 
                                 WS.Range("A" + CStr(i + 5)).Value = "'" + w1 + "/" + w3 + "/" + w2
                             Else
-                                WS.Range("A" + CStr(i + 5)).Value = mystr(1).ToString
+                                WS.Range("A" + CStr(i + 5)).Value = mystr(1)
 
                             End If
 

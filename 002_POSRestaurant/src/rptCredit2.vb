@@ -274,9 +274,7 @@ Public Class rptCredit2
                 System.Threading.Thread.CurrentThread.CurrentCulture = ci
             Catch ex As Exception
                 General.QuitExcel(ObjExcel)
-                Dim ErrMsg As String
-                ErrMsg = ex.Message
-                MsgBox(ErrMsg.ToString)
+                MsgBox(ex.Message)
                 System.Threading.Thread.CurrentThread.CurrentCulture = ci
             End Try
         End If

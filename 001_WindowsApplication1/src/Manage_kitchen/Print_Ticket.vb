@@ -186,7 +186,7 @@ Public Class Print_Ticket
                     str_ticketnote = ""
                     Dim item_first_Str As String
 
-                    If CountThai(str_item_str.ToString) <= CInt(pCharinLine) Then
+                    If CountThai(str_item_str) <= CInt(pCharinLine) Then
                         item_first_Str = str_item_str
                     Else
                         ' CountThai never exceeds Length, so this branch always has more than 25
@@ -306,7 +306,7 @@ Public Class Print_Ticket
                     str_ticketnote = ""
                     Dim item_first_Str As String
 
-                    If CountThai(str_item_str.ToString) <= CInt(pCharinLine) Then
+                    If CountThai(str_item_str) <= CInt(pCharinLine) Then
                         item_first_Str = str_item_str
                     Else
                         item_first_Str = str_item_str.Substring(0, 25)

@@ -12,7 +12,6 @@ Namespace Manage
         ''' </summary>
         Public Function ChgDate(ByVal Values As String, Optional ByVal formatx As Integer = 0) As String
             If Values <> "" Then
-                Values = Values.ToString
                 Dim HM As String = ""
                 ' The time is only converted when a space follows the date. A time without AM or
                 ' PM is kept as it stands.

@@ -469,8 +469,7 @@ Partial Public Class ManageCon
 " AND (IncludeBill.ID = ordtrans.packbill_id) AND (IncludeBill.tableno_child = ordtrans.ordbillto)    " & _
 " where  IncludeBill.status in ('A','H') and ordstat  In ('บิล') " & _
 " ) A "
-            Dim dt As DataTable = GetDataTable(sqlstr, "")
-            Return dt.Rows.Count
+            Return GetDataTable(sqlstr, "").Rows.Count
         Catch ex As Exception
             Return 0
         End Try

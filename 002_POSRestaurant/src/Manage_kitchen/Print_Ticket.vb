@@ -368,7 +368,7 @@ Public Class Print_Ticket
                     b = ""
                     ' Names within pCharinLine counted characters print whole. Longer ones print
                     ' at most their first 25 characters, counted by Length.
-                    If CountThai(fooddetail.ToString()) <= CInt(pCharinLine) Then
+                    If CountThai(fooddetail) <= CInt(pCharinLine) Then
                         stringprint = fooddetail
                     Else
                         stringprint = fooddetail.Substring(0, Math.Min(25, fooddetail.Length))
@@ -453,7 +453,7 @@ Public Class Print_Ticket
                     Dim stringprint As String
 
                     b = ""
-                    If CountThai(fooddetail.ToString()) <= CInt(pCharinLine) Then
+                    If CountThai(fooddetail) <= CInt(pCharinLine) Then
                         stringprint = fooddetail
                     Else
                         stringprint = fooddetail.Substring(0, Math.Min(25, fooddetail.Length))
@@ -615,12 +615,12 @@ Public Class Print_Ticket
                     ' tabbed out. For example, with pCharinLine 20, a name counting 8 leaves 12.
                     ' That is more than 9, so the name gets 14 spaces and two tabs, or three tabs
                     ' if the gap is 17 or more and the name holds any CountThai_S character.
-                    If CInt(CountThai(itemname.ToString())) < CInt(pCharinLine) Then
-                        stringlist = CInt(pCharinLine) - CInt(CountThai(itemname.ToString()))
+                    If CountThai(itemname) < CInt(pCharinLine) Then
+                        stringlist = CInt(pCharinLine) - CountThai(itemname)
 
                         If (stringlist > 9) Then
 
-                            If stringlist >= 17 And CountThai_S(itemname.ToString()) > 0 Then
+                            If stringlist >= 17 And CountThai_S(itemname) > 0 Then
                                 kitdet = itemname & fill_str.PadRight(stringlist + 2) & vbTab & vbTab & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
                             Else
                                 kitdet = itemname & fill_str.PadRight(stringlist + 2) & vbTab & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
@@ -646,8 +646,8 @@ Public Class Print_Ticket
                         ' Names whose counted width reaches pCharinLine are cut to their first 20
                         ' characters, a fixed number rather than pCharinLine. The tab count comes
                         ' from the uppercase, CountThai_S and CountThai_O counts.
-                        If (CountThai_upper(itemname.ToString()) >= 4) Then
-                            If (CountThai_S(itemname.ToString()) >= 3 And CountThai_O(itemname) < 4) Then
+                        If (CountThai_upper(itemname) >= 4) Then
+                            If (CountThai_S(itemname) >= 3 And CountThai_O(itemname) < 4) Then
                                 kitdet = itemname.Substring(0, 20) & vbTab & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
                             Else
                                 kitdet = itemname.Substring(0, 20) & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
@@ -924,12 +924,12 @@ Public Class Print_Ticket
                     fill_str = ""
 
 
-                    If CInt(CountThai(itemname.ToString())) < CInt(pCharinLine) Then
-                        stringlist = CInt(pCharinLine) - CInt(CountThai(itemname.ToString()))
+                    If CountThai(itemname) < CInt(pCharinLine) Then
+                        stringlist = CInt(pCharinLine) - CountThai(itemname)
 
                         If (stringlist > 9) Then
 
-                            If stringlist >= 17 And CountThai_S(itemname.ToString()) > 0 Then
+                            If stringlist >= 17 And CountThai_S(itemname) > 0 Then
                                 kitdet = itemname & fill_str.PadRight(stringlist + 2) & vbTab & vbTab & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
                             Else
                                 kitdet = itemname & fill_str.PadRight(stringlist + 2) & vbTab & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
@@ -950,8 +950,8 @@ Public Class Print_Ticket
 
                         End If
                     Else
-                        If (CountThai_upper(itemname.ToString()) >= 4) Then
-                            If (CountThai_S(itemname.ToString()) >= 3 And CountThai_O(itemname) < 4) Then
+                        If (CountThai_upper(itemname) >= 4) Then
+                            If (CountThai_S(itemname) >= 3 And CountThai_O(itemname) < 4) Then
                                 kitdet = itemname.Substring(0, 20) & vbTab & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
                             Else
                                 kitdet = itemname.Substring(0, 20) & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
@@ -1246,11 +1246,11 @@ Public Class Print_Ticket
                     w32prn.SetDeviceFont(8, printer_font, False)
                     fill_str = ""
 
-                    If CInt(CountThai(itemname.ToString())) < CInt(pCharinLine) Then
-                        stringlist = CInt(pCharinLine) - CInt(CountThai(itemname.ToString()))
+                    If CountThai(itemname) < CInt(pCharinLine) Then
+                        stringlist = CInt(pCharinLine) - CountThai(itemname)
                         If (stringlist > 9) Then
 
-                            If stringlist >= 17 And CountThai_S(itemname.ToString()) > 0 Then
+                            If stringlist >= 17 And CountThai_S(itemname) > 0 Then
                                 kitdet = itemname & fill_str.PadRight(stringlist + 2) & vbTab & vbTab & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
                             Else
                                 kitdet = itemname & fill_str.PadRight(stringlist + 2) & vbTab & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
@@ -1271,8 +1271,8 @@ Public Class Print_Ticket
 
                         End If
                     Else
-                        If (CountThai_upper(itemname.ToString()) >= 4) Then
-                            If (CountThai_S(itemname.ToString()) >= 3 And CountThai_O(itemname) < 4) Then
+                        If (CountThai_upper(itemname) >= 4) Then
+                            If (CountThai_S(itemname) >= 3 And CountThai_O(itemname) < 4) Then
                                 kitdet = itemname.Substring(0, 20) & vbTab & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
                             Else
                                 kitdet = itemname.Substring(0, 20) & vbTab & Qty & vbTab & fill_str.PadRight(6) & price
@@ -2049,8 +2049,8 @@ Public Class Print_Ticket
 
                     ' A name counted exactly at pCharinLine still goes on one line. Longer names
                     ' are cut to 19 characters, and a single tab is always used.
-                    If CInt(CountThai(itemname.ToString())) <= CInt(pCharinLine) Then
-                        stringlist = CInt(pCharinLine) - CInt(CountThai(itemname.ToString()))
+                    If CountThai(itemname) <= CInt(pCharinLine) Then
+                        stringlist = CInt(pCharinLine) - CountThai(itemname)
 
 
                         If stringlist > 16 Then
@@ -2214,8 +2214,8 @@ Public Class Print_Ticket
                         End If
 
 
-                        If CountThai(sumsales.ToString()) <= CInt(pCharinLine) Then
-                            stringlist = CInt(pCharinLine) - CInt(CountThai(sumsales.ToString()))
+                        If CountThai(sumsales) <= CInt(pCharinLine) Then
+                            stringlist = CInt(pCharinLine) - CountThai(sumsales)
 
                             If stringlist > 16 Then
                                 sumsales2 = sumsales & fill_str.PadRight(stringlist + 2) & vbTab
@@ -2265,13 +2265,13 @@ Public Class Print_Ticket
                     foodqty = kitdetailarr(3)
                     w32prn.SetDeviceFont(8, printer_font, False)
                     fill_str = ""
-                    If CountThai(fooddetail.ToString()) < CInt(pCharinLine) Then
-                        stringlist = CInt(pCharinLine) - CInt(CountThai(fooddetail.ToString()))
+                    If CountThai(fooddetail) < CInt(pCharinLine) Then
+                        stringlist = CInt(pCharinLine) - CountThai(fooddetail)
 
 
                         If (stringlist > 9) Then
 
-                            If stringlist >= 17 And CountThai_S(fooddetail.ToString()) > 0 Then
+                            If stringlist >= 17 And CountThai_S(fooddetail) > 0 Then
                                 kitdet = fooddetail & fill_str.PadRight(stringlist + 2) & vbTab & vbTab & vbTab & fooddecript & vbTab & fill_str.PadRight(6) & foodqty
                             Else
                                 kitdet = fooddetail & fill_str.PadRight(stringlist + 2) & vbTab & vbTab & fooddecript & vbTab & fill_str.PadRight(6) & foodqty
@@ -2293,8 +2293,8 @@ Public Class Print_Ticket
                         End If
 
                     Else
-                        If CountThai_upper(fooddetail.ToString()) >= 4 Then
-                            If (CountThai_S(fooddetail.ToString()) >= 3 And CountThai_O(fooddetail) < 4) Then
+                        If CountThai_upper(fooddetail) >= 4 Then
+                            If (CountThai_S(fooddetail) >= 3 And CountThai_O(fooddetail) < 4) Then
                                 kitdet = fooddetail.Substring(0, 20) & vbTab & vbTab & fooddecript & vbTab & fill_str.PadRight(6) & foodqty
                             Else
                                 kitdet = fooddetail.Substring(0, 20) & vbTab & fooddecript & vbTab & fill_str.PadRight(6) & foodqty

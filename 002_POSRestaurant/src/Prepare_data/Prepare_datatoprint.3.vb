@@ -79,7 +79,7 @@ Namespace Prepare_data
                     money_right = 0
 
                     money_right = ObjGen.CheckNull(dt.Rows(0).Item("total"), "0")
-                    data = data + Format(CDbl(money_right), "#,###.00") + ";"
+                    data = data + Format(money_right, "#,###.00") + ";"
                     data += "บาท;"
 
                     report_arraylist.Add(data)

@@ -92,7 +92,7 @@ Partial Public Class Prepare_datatoprint
                 print_Str = print_Str & "ยอดรับสุทธิ;"
                 sum_field = 0
                 sum_field = ObjGen.CheckNull(returndbtable1.Rows(0)("total"), "0")
-                print_Str = print_Str & Format(CDbl(sum_field), "#,###.00") & ";"
+                print_Str = print_Str & Format(sum_field, "#,###.00") & ";"
                 print_Str = print_Str & "บาท;"
                 report_arraylist.Add(print_Str)
                 print_Str = ""

@@ -88,7 +88,7 @@ Namespace Prepare_data
                         Dim totalbil As Double = 0
                         ' A NULL total becomes 0 through the "0" default.
                         totalbil = ObjGen.CheckNull(tbrep.Rows(j)("total"), "0")
-                        tmp = tmp & Format(CDbl(totalbil), "#,###.00") & ";"
+                        tmp = tmp & Format(totalbil, "#,###.00") & ";"
                         tmp = tmp & "บาท;"
                         report_arraylist.Add(tmp)
                         tmp = ""

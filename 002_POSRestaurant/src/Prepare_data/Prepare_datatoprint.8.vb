@@ -86,7 +86,7 @@ Partial Public Class Prepare_datatoprint
                     subtemp = subtemp & "ยอดรับสุทธิ;"
                     number = 0
                     number = ObjGen.CheckNull(dt1.Rows(month_n)("total"), ("0"))
-                    subtemp = subtemp & Format(CDbl(number), "#,###.00") & ";"
+                    subtemp = subtemp & Format(number, "#,###.00") & ";"
                     subtemp = subtemp & "บาท;"
                     report_arraylist.Add(subtemp)
                     subtemp = ""
