@@ -811,7 +811,7 @@ Public Class Adding_Sp
 
     Private Sub sp_price_tbx_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles sp_price_tbx.KeyPress
         ' Enter (13) is let through; all other keys go to objgen.chkNumericKeyPress.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Return
         Else
             objgen.chkNumericKeyPress(e)

@@ -54,11 +54,11 @@ Public Class Calculator
             AddKey(e.KeyChar)
         ElseIf e.KeyChar = "." Then
             ButtonDot.PerformClick()
-        ElseIf e.KeyChar = Chr(8) Then
+        ElseIf e.KeyChar = Chr(Keys.Back) Then
             TextBox1.Text = IIf(TextBox1.Text.Length > 1, TextBox1.Text.Substring(0, TextBox1.Text.Length - 1), "0")
-        ElseIf e.KeyChar = Chr(13) Then
+        ElseIf e.KeyChar = Chr(Keys.Enter) Then
             Button3.PerformClick()
-        ElseIf e.KeyChar = Chr(27) Then
+        ElseIf e.KeyChar = Chr(Keys.Escape) Then
             Button2.PerformClick()
         End If
     End Sub

@@ -210,7 +210,7 @@ Public Class EmpList
 
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         ' Enter runs the same search as Button1.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             page_fg = 0
             total_fg = 0
             emp_list = "select * from empmast where Emp_Name like '%" & Replace(Trim(TextBox1.Text), "'", "''") & "%' order by Emp_Name "

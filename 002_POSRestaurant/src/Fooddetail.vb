@@ -1072,7 +1072,7 @@ Public Class FoodDetail
     ''' Enter (13) passes through before the numeric key filter.
     ''' </summary>
     Private Sub fodprice_tbx_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles fodprice_tbx.KeyPress
-        If Asc(e.KeyChar) = 13 Then Exit Sub
+        If Asc(e.KeyChar) = Keys.Enter Then Exit Sub
         ObjGen.chkNumericKeyPress(e)
     End Sub
 
@@ -1097,7 +1097,7 @@ Public Class FoodDetail
     End Sub
 
     Private Sub fodprom_tbx_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles fodprom_tbx.KeyPress
-        If Asc(e.KeyChar) = 13 Then Exit Sub
+        If Asc(e.KeyChar) = Keys.Enter Then Exit Sub
         ObjGen.chkNumericKeyPress(e)
     End Sub
 

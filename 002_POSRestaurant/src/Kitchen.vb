@@ -176,11 +176,11 @@ Public Class Kitchen
             ' B_hight characters, so a 30-character name with B_hight 20 shows its first 20.
             b.Text = "ID:         " & _
                       IIf(ObjGen.CheckNull(kt_tmp.Rows(j)("ordid_parent"), "") <> 0, ObjGen.CheckNull(kt_tmp.Rows(j)("ordid_parent"), ""), ObjGen.CheckNull(kt_tmp.Rows(j)("kstordid"), "")) & _
-                      Chr(13) & Chr(10) & "โต๊ะ:       " & ObjGen.CheckNull(kt_tmp.Rows(j)("ksttableno"), "") & _
-                      Chr(13) & Chr(10) & "อาหาร:   " & IIf(ObjGen.CheckNull(kt_tmp.Rows(j)("kstfname"), "").Length > 0, Mid(ObjGen.CheckNull(kt_tmp.Rows(j)("kstfname"), ""), 1, IIf(ObjGen.CheckNull(kt_tmp.Rows(j)("kstfname"), "").Length > ShareValue.B_hight, ShareValue.B_hight, ObjGen.CheckNull(kt_tmp.Rows(j)("kstfname"), "").Length)), "") & _
-                      Chr(13) & Chr(10) & "จำนวน:   " & ObjGen.CheckNull(kt_tmp.Rows(j)("kstqty"), "") & _
-                      Chr(13) & Chr(10) & "วันที่:      " & dspKSTCDate & _
-                      Chr(13) & Chr(10) & "เวลา:      " & dspKSTCTime
+                      vbCrLf & "โต๊ะ:       " & ObjGen.CheckNull(kt_tmp.Rows(j)("ksttableno"), "") & _
+                      vbCrLf & "อาหาร:   " & IIf(ObjGen.CheckNull(kt_tmp.Rows(j)("kstfname"), "").Length > 0, Mid(ObjGen.CheckNull(kt_tmp.Rows(j)("kstfname"), ""), 1, IIf(ObjGen.CheckNull(kt_tmp.Rows(j)("kstfname"), "").Length > ShareValue.B_hight, ShareValue.B_hight, ObjGen.CheckNull(kt_tmp.Rows(j)("kstfname"), "").Length)), "") & _
+                      vbCrLf & "จำนวน:   " & ObjGen.CheckNull(kt_tmp.Rows(j)("kstqty"), "") & _
+                      vbCrLf & "วันที่:      " & dspKSTCDate & _
+                      vbCrLf & "เวลา:      " & dspKSTCTime
 
             ' Tiles go left to right with an 8-pixel gap, and a new row starts after every
             ' PerPageKT-th tile. With PerPageKT 4 and W_Kt 200, x runs 20, 228, 436, 644, then

@@ -1136,7 +1136,7 @@ Public Class LogIn
 
     Private Sub PasswordTextBox_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PasswordTextBox.KeyPress
         ' Enter runs the same login as the OK button.
-        If e.KeyChar = Chr(13) Then '# Enter
+        If e.KeyChar = Chr(Keys.Enter) Then '# Enter
             Me.Cursor = Windows.Forms.Cursors.WaitCursor
             LoginPG()
             Me.Cursor = Windows.Forms.Cursors.Default

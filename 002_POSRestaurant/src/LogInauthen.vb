@@ -51,7 +51,7 @@ Public Class LogInauthen
 
     Private Sub PasswordTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PasswordTextBox.KeyPress
         ' Enter runs the same check as the Login button. The wait cursor covers the lookup.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.Cursor = Cursors.WaitCursor
             LoginPG()
             Me.Cursor = Cursors.Default
@@ -227,7 +227,7 @@ Public Class LogInauthen
     End Sub
 
     Private Sub UsernameTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             LoginPG()
         End If
     End Sub

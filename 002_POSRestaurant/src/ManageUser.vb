@@ -659,7 +659,7 @@ Public Class ManageUser
     End Sub
 
     Private Sub t_citizen_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles t_citizen.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Exit Sub
         Else
             ObjGen.chkNumericKeyPress(e)
@@ -667,7 +667,7 @@ Public Class ManageUser
     End Sub
 
     Private Sub t_password_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles t_password.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Exit Sub
         Else
             ObjGen.chkNumericKeyPress(e)
@@ -819,7 +819,7 @@ Public Class ManageUser
     End Sub
 
     Private Sub t_social_security_no_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles t_social_security_no.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Exit Sub
         Else
             ObjGen.chkNumericKeyPress(e)
@@ -827,7 +827,7 @@ Public Class ManageUser
     End Sub
 
     Private Sub t_bank_account_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles t_bank_account.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Exit Sub
         Else
             ObjGen.chkNumericKeyPress(e)
@@ -839,7 +839,7 @@ Public Class ManageUser
     End Sub
 
     Private Sub t_tel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles t_tel.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Exit Sub
         Else
             ObjGen.chkNumericKeyPress(e)
@@ -847,7 +847,7 @@ Public Class ManageUser
     End Sub
 
     Private Sub c_tel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles c_tel.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Exit Sub
         Else
             ObjGen.chkNumericKeyPress(e)
@@ -855,7 +855,7 @@ Public Class ManageUser
     End Sub
 
     Private Sub t_postcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles t_postcode.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Exit Sub
         Else
             ObjGen.chkNumericKeyPress(e)
@@ -863,7 +863,7 @@ Public Class ManageUser
     End Sub
 
     Private Sub t_dcash_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles t_dcash.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Exit Sub
         Else
             ObjGen.chkNumericKeyPress(e)
@@ -871,7 +871,7 @@ Public Class ManageUser
     End Sub
 
     Private Sub t_disPercent_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles t_disPercent.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Exit Sub
         Else
             ObjGen.chkNumericKeyPress(e)

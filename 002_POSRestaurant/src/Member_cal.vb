@@ -191,10 +191,10 @@ Public Class Member_cal
     End Sub
 
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
-        ' Chr(13) is the carriage return that the Return key produces, so a physical Return closes
+        ' Chr(Keys.Enter) is the carriage return that the Return key produces, so a physical Return closes
         ' the form just like Enter. Other keys are not filtered and go straight into the box, so a
         ' hardware keyboard can enter characters the pad lacks.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.Close()
         End If
     End Sub

@@ -62,7 +62,7 @@ Public Class SearchBev
             Next
             foodgroup_tbx.SelectedIndex = 0
         Catch ex As Exception
-            MessageBox.Show(ex.Message & Chr(13) & Chr(10) & ex.StackTrace, "Error")
+            MessageBox.Show(ex.Message & vbCrLf & ex.StackTrace, "Error")
         End Try
         ' This runs outside the Try, so the operator defaults to not specified even if the group
         ' query fails.
@@ -185,7 +185,7 @@ IIf(gropid <> "" And foodgroup_tbx.Text <> "ไม่ระบุ", " and fodgrp
 
     Private Sub Foodname_tbx_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Foodname_tbx.KeyPress
         ' Enter (Chr 13) runs the same search as Button1. The two copies must be kept identical.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Dim subsql, subsql_Or, subsql_And, subsql_Not, subsql_All As String
             Dim gropid As String
             If foodgroup_tbx.Text = "ทุกหมวด" Then

@@ -310,7 +310,7 @@ Public Class SearchFood
     ''' </summary>
     Private Sub Foodname_tbx_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Foodname_tbx.KeyPress
         Dim str, g_str, gx_str, gy_str, sc_str As String
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Dim food_txt As String = Replace(Me.Foodname_tbx.Text, "'", "''")
             If foodgroup_tbx.Text = "ทุกหมวด" Then
                 g_str = ""

@@ -87,7 +87,7 @@ Public Class SearchFoodDetail
             foodgroup_tbx.SelectedIndex = 0
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message & Chr(13) & Chr(10) & ex.StackTrace, "Error")
+            MessageBox.Show(ex.Message & vbCrLf & ex.StackTrace, "Error")
         End Try
 
         ' op_tbx is a DropDownList, so assigning Text selects the matching item. The search
@@ -477,7 +477,7 @@ Public Class SearchFoodDetail
     ''' </summary>
     Private Sub Foodname_tbx_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Foodname_tbx.KeyPress
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Dim sql_1 As String
             Dim sql_2 As String
             Dim sql_4 As String

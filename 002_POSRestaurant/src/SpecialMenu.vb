@@ -258,7 +258,7 @@ Public Class SpecialMenu
     Public Function chkNumericKeyPress(ByRef e As KeyPressEventArgs) As Boolean
         ' Digits, backspace and "." are allowed. Any other key becomes a null char, so the box
         ' ignores it.
-        If ((e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Microsoft.VisualBasic.ChrW(8) Or e.KeyChar = ".") Then
+        If ((e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Back) Or e.KeyChar = ".") Then
             Return (False)
         Else
             e.KeyChar = ""

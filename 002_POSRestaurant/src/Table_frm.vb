@@ -638,11 +638,11 @@ Public Class Table_frm
             ' The move is refused when the destination is the parent of an active or held merged
             ' bill, or the child of an active one. Only the destination is checked.
             If countbill > 0 Then
-                MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & Chr(13) & Chr(10) & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & vbCrLf & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Me.clear_sparate_table()
                 Exit Sub
             ElseIf countbillcatch > 0 Then
-                MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & Chr(13) & Chr(10) & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & vbCrLf & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Me.clear_sparate_table()
                 Exit Sub
             Else
@@ -682,11 +682,11 @@ Public Class Table_frm
             Dim s1_2 As String = "select count(*) from IncludeBill where  tableno_child = '" & SqlText(Temp_name_f) & "' and tablelot_child = " & Temp_lot & " and status in ('A')"
             Dim countbillcatch As Integer = ObjAcc.ExecScalar(s1_2)
             If countbill > 0 Then
-                MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & Chr(13) & Chr(10) & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & vbCrLf & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Me.clear_sparate_table()
                 Exit Sub
             ElseIf countbillcatch > 0 Then
-                MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & Chr(13) & Chr(10) & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & vbCrLf & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Me.clear_sparate_table()
                 Exit Sub
             Else
@@ -709,7 +709,7 @@ Public Class Table_frm
                 End If
             End If
         Else
-            If MsgBox("พนักงานไม่มีสิทธิ์์ย้ายรายการไปรวมกับรายการอื่นของโต๊ะที่เปิดใช้งานอยู่" & Chr(13) & Chr(10) & "กรุณาให้ผู้ที่มีสิทธิ์ ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
+            If MsgBox("พนักงานไม่มีสิทธิ์์ย้ายรายการไปรวมกับรายการอื่นของโต๊ะที่เปิดใช้งานอยู่" & vbCrLf & "กรุณาให้ผู้ที่มีสิทธิ์ ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                 LogInauthen.type = "movetable"
                 LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์ย้ายโต๊ะ"
                 LogInauthen.ShowDialog()
@@ -719,11 +719,11 @@ Public Class Table_frm
                     Dim s1_2 As String = "select count(*) from IncludeBill where  tableno_child = '" & SqlText(Temp_name_f) & "' and tablelot_child = " & Temp_lot & " and status in ('A')"
                     Dim countbillcatch As Integer = ObjAcc.ExecScalar(s1_2)
                     If countbill > 0 Then
-                        MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & Chr(13) & Chr(10) & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & vbCrLf & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Me.clear_sparate_table()
                         Exit Sub
                     ElseIf countbillcatch > 0 Then
-                        MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & Chr(13) & Chr(10) & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        MessageBox.Show("โปรดยกเลิกการรวมบิลก่อนทำการย้ายโต๊ะ!!!" & vbCrLf & "เนื่องจากคุณเลือกโต๊ะที่จ่ายเงินและขอรวมบิลเป็นโต๊ะเดียวกัน", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Me.clear_sparate_table()
                         Exit Sub
                     Else

@@ -136,8 +136,8 @@ Public Class UserList
     End Sub
 
     Private Sub txtUser_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUser.KeyPress
-        ' ChrW(13) is Enter, which searches like Button2.
-        If e.KeyChar = ChrW(13) Then
+        ' Enter searches like Button2.
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Me.Cursor = Cursors.WaitCursor
             BindUser()
             Me.Cursor = Cursors.Arrow

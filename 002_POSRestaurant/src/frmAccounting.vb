@@ -379,12 +379,12 @@ Public Class frmAccounting
     End Sub
     Private Sub txtQuanlity_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtQuanlity.KeyPress
         ' Enter (13) is let through before the numeric filter.
-        If Asc(e.KeyChar) = 13 Then Exit Sub
+        If Asc(e.KeyChar) = Keys.Enter Then Exit Sub
         '------ Check Key Press 
         ObjGen.chkNumericKeyPress(e)
     End Sub
     Private Sub txtCost_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtCost.KeyPress
-        If Asc(e.KeyChar) = 13 Then Exit Sub
+        If Asc(e.KeyChar) = Keys.Enter Then Exit Sub
         '------ Check Key Press 
         ObjGen.chkNumericKeyPress(e)
     End Sub

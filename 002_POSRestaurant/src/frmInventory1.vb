@@ -502,12 +502,12 @@ Public Class frmInventory1
 
     Private Sub txtQuanlity_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtQuanlity.KeyPress
         ' Enter (13) passes before the numeric filter sees it.
-        If Asc(e.KeyChar) = 13 Then Exit Sub
+        If Asc(e.KeyChar) = Keys.Enter Then Exit Sub
         ObjGen.chkNumericKeyPress(e)
     End Sub
 
     Private Sub txtCost_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCost.KeyPress
-        If Asc(e.KeyChar) = 13 Then Exit Sub
+        If Asc(e.KeyChar) = Keys.Enter Then Exit Sub
         ObjGen.chkNumericKeyPress(e)
     End Sub
 

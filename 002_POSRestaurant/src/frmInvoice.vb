@@ -397,19 +397,19 @@ Public Class frmInvoice
     Private Sub txtTel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTel.KeyPress
         ' Enter (13) goes through without filtering. Every other key is passed to
         ' chkNumericKeyPress.
-        If Not Asc(e.KeyChar) = 13 Then
+        If Not Asc(e.KeyChar) = Keys.Enter Then
             ObjGen.chkNumericKeyPress(e)
         End If
     End Sub
 
     Private Sub txtPostcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPostcode.KeyPress
-        If Not Asc(e.KeyChar) = 13 Then
+        If Not Asc(e.KeyChar) = Keys.Enter Then
             ObjGen.chkNumericKeyPress(e)
         End If
     End Sub
 
     Private Sub Memid_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Memid.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             bindmember_detail()
         End If
     End Sub

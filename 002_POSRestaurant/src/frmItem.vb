@@ -377,7 +377,7 @@ Public Class frmItem
 
     Private Sub txtpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtpoint.KeyPress
         ' Enter is let through before the numeric filter.
-        If Asc(e.KeyChar) = 13 Then Exit Sub
+        If Asc(e.KeyChar) = Keys.Enter Then Exit Sub
         ObjGen.chkNumericKeyPress(e)
     End Sub
 

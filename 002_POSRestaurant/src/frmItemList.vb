@@ -65,7 +65,7 @@ Public Class frmItemList
     End Sub
 
     Private Sub txtName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtName.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             Button2.PerformClick()
         End If

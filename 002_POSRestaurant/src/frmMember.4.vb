@@ -494,17 +494,17 @@ Partial Public Class frmMember
     End Sub
     Private Sub txtCitizen_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCitizen.KeyPress
         ' Enter (13) bypasses the numeric filter.
-        If Asc(e.KeyChar) <> 13 Then
+        If Asc(e.KeyChar) <> Keys.Enter Then
             ObjGen.chkNumericKeyPress(e)
         End If
     End Sub
     Private Sub txtPostcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPostcode.KeyPress
-        If Asc(e.KeyChar) <> 13 Then
+        If Asc(e.KeyChar) <> Keys.Enter Then
             ObjGen.chkNumericKeyPress(e)
         End If
     End Sub
     Private Sub txtTel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTel.KeyPress
-        If Asc(e.KeyChar) <> 13 Then
+        If Asc(e.KeyChar) <> Keys.Enter Then
             ObjGen.chkNumericKeyPress(e)
         End If
     End Sub

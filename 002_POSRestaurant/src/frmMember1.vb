@@ -614,17 +614,17 @@ Public Class frmMember1
     End Sub
 
     Private Sub txtCitizen_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCitizen.KeyPress
-        If Asc(e.KeyChar) = 13 Then Exit Sub
+        If Asc(e.KeyChar) = Keys.Enter Then Exit Sub
         ObjGen.chkNumericKeyPress(e)
     End Sub
 
     Private Sub txtPostcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPostcode.KeyPress
-        If Asc(e.KeyChar) = 13 Then Exit Sub
+        If Asc(e.KeyChar) = Keys.Enter Then Exit Sub
         ObjGen.chkNumericKeyPress(e)
     End Sub
 
     Private Sub txtTel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTel.KeyPress
-        If Asc(e.KeyChar) = 13 Then Exit Sub
+        If Asc(e.KeyChar) = Keys.Enter Then Exit Sub
         ObjGen.chkNumericKeyPress(e)
     End Sub
     Public Sub New()

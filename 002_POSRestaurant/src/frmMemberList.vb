@@ -153,7 +153,7 @@ Public Class frmMemberList
 
     Private Sub txtName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtName.KeyPress
         ' Enter runs the same search as Button2.
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Me.Cursor = Cursors.WaitCursor
             BindUser()
 
@@ -162,7 +162,7 @@ Public Class frmMemberList
     End Sub
 
     Private Sub txttel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txttel.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Me.Cursor = Cursors.WaitCursor
             BindUser()
 

@@ -137,7 +137,7 @@ Public Class frmMemberList2
     End Sub
 
     Private Sub txtName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtName.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Cursor = Cursors.WaitCursor
             BindUser()
             Cursor = Cursors.Arrow

@@ -265,7 +265,7 @@ Public Class frmfoodlist
     End Function
 
     Private Sub txtName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtName.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Dim groupstr, food_condition_str2, food_condition_str3, food_condition_str4, food_condition_str5 As String
             Dim nameText As String = txtName.Text.Replace("'", "''")
 

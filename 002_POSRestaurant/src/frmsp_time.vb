@@ -23,7 +23,7 @@ Public Class frmsp_time
     End Sub
 
     Private Sub MaskedTextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MaskedTextBox1.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             Button1.PerformClick()
         End If

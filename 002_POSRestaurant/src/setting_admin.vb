@@ -164,7 +164,7 @@ Public Class setting_admin
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Only a Yes answer runs the deletes below.
-        If MessageBox.Show("ข้อมูลที่คุณล้างจะไม่สามารถกู้กลับได้ โปรดตรวจสอบให้แน่ใจว่าคุณได้ทำการสำเนาข้อมูลไว้แล้ว" & Chr(13) & Chr(10) & "ยืนยันการล้างข้อมูลใช่หรือไม่?", "คำยืนยัน", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+        If MessageBox.Show("ข้อมูลที่คุณล้างจะไม่สามารถกู้กลับได้ โปรดตรวจสอบให้แน่ใจว่าคุณได้ทำการสำเนาข้อมูลไว้แล้ว" & vbCrLf & "ยืนยันการล้างข้อมูลใช่หรือไม่?", "คำยืนยัน", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             ' ordtrans and billctrl are truncated rather than deleted; in SQL Server that also
             ' resets any identity seed.
             Call delete_table2("ordtrans")

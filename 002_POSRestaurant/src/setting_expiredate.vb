@@ -34,7 +34,7 @@ Public Class setting_expiredate
     End Sub
 
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Exit Sub
         End If
         objgen.chkNumericKeyPress(e)

@@ -5,7 +5,7 @@ Public Class Setting_password
     ''' KeyPreview is set on this form, so an Enter pressed inside TextBox1 reaches this handler.
     ''' </summary>
     Private Sub Setting_password_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             If TextBox1.Text = "POS123" Then
                 setting_admin.Show()
                 Me.Hide()

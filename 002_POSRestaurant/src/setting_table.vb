@@ -49,7 +49,7 @@ Public Class setting_table
 
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         ' Enter returns early, so chkNumericKeyPress never sees it.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Exit Sub
         End If
         objgen.chkNumericKeyPress(e)
