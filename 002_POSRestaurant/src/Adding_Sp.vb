@@ -394,7 +394,7 @@ Public Class Adding_Sp
                         "',flag_hide = '" & SqlText(flag_hide_tbx.Text) & "' ,printbill = '" & printbill & "',allfood = '" & allfood & "' where msp_id = " & sp_id_tbx.Text
 
                 ' special_spec_order is only touched after master_special reports success, and
-                ' allfoodx only runs after both do.
+                ' addspecial_allfood only runs after both do.
                 If objSQL.ExecNonquery(sql) = True Then
                     ' Rows are matched on special_fodname and special_grpname, which were captured
                     ' when the grid row was clicked. A rename or a group change therefore still
@@ -405,7 +405,7 @@ Public Class Adding_Sp
                     "', specgrpid = " & sp_grp_cmb.SelectedValue & ",printbill = '" & printbill & "' where specialdesc = '" & SqlText(special_fodname) & "' and specgrp = '" & SqlText(special_grpname) & _
                     "' and specialdesc_eng = '" & SqlText(special_fodname_eng) & "'"
                     If objSQL.ExecNonquery(upd_sql) = True Then
-                        allfoodx()
+                        addspecial_allfood()
                         MessageBox.Show("แก้ไขข้อมูลเรียบร้อยแล้ว!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         ClearAlldata()
                         showdata()
@@ -600,7 +600,7 @@ Public Class Adding_Sp
 
 
                 If objSQL.ExecNonquery(strsql) = True Then
-                    allfoodx()
+                    addspecial_allfood()
                     MessageBox.Show("เพิ่มข้อมูลเรียบร้อยแล้ว!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     ClearAlldata()
                     showdata()
@@ -616,14 +616,14 @@ Public Class Adding_Sp
     ''' <summary>
     ''' When CheckBox2 is ticked, links the option in the edit area to every dish.
     ''' </summary>
-    Sub allfoodx()
+    Sub addspecial_allfood()
         Dim fod_tb As New DataTable
         Dim fodall_tb As New DataTable
 
         Dim upd_sql As String
         Dim strsql As String
         Dim i As Integer
-        Dim v As String
+        Dim fodall_sql As String
         ' Only the ticked state does anything; unticking neither adds nor removes links.
         If CheckBox2.Checked = True Then
             ' First pass covers dishes that already have rows in special_spec_order but lack this
@@ -649,8 +649,8 @@ Public Class Adding_Sp
 
             ' Second pass covers dishes in fodmast with no rows at all in special_spec_order. This
             ' set cannot overlap the first pass, which only covers dishes already present.
-            v = "select * from fodmast  where fodid not in (select distinct spfodid  from special_spec_order)  "
-            fodall_tb = objSQL.GetDataTable(v, "")
+            fodall_sql = "select * from fodmast  where fodid not in (select distinct spfodid  from special_spec_order)  "
+            fodall_tb = objSQL.GetDataTable(fodall_sql, "")
             If fodall_tb.Rows.Count > 0 Then
                 For i = 0 To fodall_tb.Rows.Count - 1
                     upd_sql = "insert into special_spec_order (spfodid,spfodname,spfodgrpid,spfodgrp,specgrpid,specgrp,specialdesc,specprice,sp_background,specialdesc_eng) values " & _

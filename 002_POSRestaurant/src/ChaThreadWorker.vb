@@ -23,8 +23,8 @@ Public Class ChaThreadWorker
     Protected Overrides Sub Work_Process()
 
         Dim sQLKit As String = "", sSQLBK As String = ""
-        Dim syod_ As String = ""
-        Dim syod_2 As String = ""
+        Dim sqlPrintLot As String = ""
+        Dim sqlKitStat As String = ""
         Dim lot_set_ As Integer
         Dim HostPC As String = System.Net.Dns.GetHostName()
         Dim TbPC As String = ""
@@ -33,7 +33,7 @@ Public Class ChaThreadWorker
         Dim sFooter As String = ""
         Dim sNumDoc As String = ""
         Dim sTypePrint As String = ""
-        Dim qq As String = ";;;"
+        Dim printerConfig As String = ";;;"
         Dim lotid_sap As String = ""
         Dim OrderTo_sap As String = ""
         Dim post_ As String = ""
@@ -61,18 +61,18 @@ Public Class ChaThreadWorker
                         tmpnumdoc = WorkItem.datatab.Select("printername = '" & SqlText(WorkItem.datatab.Rows(g).Item("printername")) & "' AND sendtoprint = 'Y' AND order_style = '1 ตั๋ว/1 ชุดรายการอาหาร'").Length
 
                         ' A null printerid is sent as 0.
-                        qq = objacc.checkPrinter_print(IIf(IsDBNull(WorkItem.datatab.Rows(g).Item("printerid")) = True, 0, WorkItem.datatab.Rows(g).Item("printerid")), "1 ตั๋ว/1 ชุดรายการอาหาร")
+                        printerConfig = objacc.checkPrinter_print(IIf(IsDBNull(WorkItem.datatab.Rows(g).Item("printerid")) = True, 0, WorkItem.datatab.Rows(g).Item("printerid")), "1 ตั๋ว/1 ชุดรายการอาหาร")
 
                         ' The config string must hold at least four ';'-separated fields (path,
                         ' Daybill, footer, number of doc), or the index access fails. An empty
                         ' string or ";;;" means no config, which is handled by the fallback below.
-                        If qq <> "" AndAlso Trim(qq) <> ";;;" Then
-                            Dim sss() As String = qq.Split(Chr(59))
+                        If printerConfig <> "" AndAlso Trim(printerConfig) <> ";;;" Then
+                            Dim configFields() As String = printerConfig.Split(Chr(59))
 
-                            PrrBill = sss(0)
-                            Daybill = sss(1)
-                            sFooter = sss(2)
-                            sNumDoc = sss(3)
+                            PrrBill = configFields(0)
+                            Daybill = configFields(1)
+                            sFooter = configFields(2)
+                            sNumDoc = configFields(3)
                             ' A UNC path like "\\KIT1\EPSON" has its last backslash at index 6, so
                             ' post_ = "EPSON" (from 1-based position 8) and TbPC = "KIT1" (4
                             ' characters from position 3). The path must begin with two
@@ -112,10 +112,10 @@ Public Class ChaThreadWorker
                         ' This timestamp is the key for reading back the lot just inserted. It
                         ' only has to equal the value written in the same insert.
                         lotid_sap = Format(Now, "dd/MM/yyyy hh:mm:ss:fffffff")
-                        syod_ = "insert into PrintList_lot(tablename,lot,pc_name,number_of_doc,order_date,date_check) values('" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "'," & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & ",'" & SqlText(TbPC) & "'," & tmpnumdoc & ",'" & ObjGen.ChgDate(Order_Date, 0) & "','" & lotid_sap & "')"
+                        sqlPrintLot = "insert into PrintList_lot(tablename,lot,pc_name,number_of_doc,order_date,date_check) values('" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "'," & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & ",'" & SqlText(TbPC) & "'," & tmpnumdoc & ",'" & ObjGen.ChgDate(Order_Date, 0) & "','" & lotid_sap & "')"
                         ' The main lot table is written first, and lot_set is read back only from
                         ' it, never from the _BK copy.
-                        objacc.ExecScalar_PrintServer(syod_)
+                        objacc.ExecScalar_PrintServer(sqlPrintLot)
                         OrderTo_sap = "insert into PrintList_lot_BK(tablename,lot,pc_name,number_of_doc,order_date,date_check) values('" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "'," & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & ",'" & SqlText(TbPC) & "'," & tmpnumdoc & ",'" & ObjGen.ChgDate(Order_Date, 0) & "','" & lotid_sap & "')"
 
                         objacc.ExecScalar_PrintServer(OrderTo_sap)
@@ -130,16 +130,16 @@ Public Class ChaThreadWorker
                     ' Each other row always gets its own lot of one document.
                     tmpnumdoc = 1
                     purnname = ""
-                    qq = objacc.checkPrinter_print(IIf(IsDBNull(WorkItem.datatab.Rows(g).Item("printerid")) = True, 0, WorkItem.datatab.Rows(g).Item("printerid")), "1 ตั๋ว/1 รายการอาหาร")
-                    If qq <> "" AndAlso Trim(qq) <> ";;;" Then
+                    printerConfig = objacc.checkPrinter_print(IIf(IsDBNull(WorkItem.datatab.Rows(g).Item("printerid")) = True, 0, WorkItem.datatab.Rows(g).Item("printerid")), "1 ตั๋ว/1 รายการอาหาร")
+                    If printerConfig <> "" AndAlso Trim(printerConfig) <> ";;;" Then
 
 
-                        Dim sss() As String = qq.Split(Chr(59))
+                        Dim configFields() As String = printerConfig.Split(Chr(59))
 
-                        PrrBill = sss(0)
-                        Daybill = sss(1)
-                        sFooter = sss(2)
-                        sNumDoc = sss(3)
+                        PrrBill = configFields(0)
+                        Daybill = configFields(1)
+                        sFooter = configFields(2)
+                        sNumDoc = configFields(3)
 
                         If PrrBill.IndexOf("\") >= 0 Then
                             post_ = Mid(PrrBill, PrrBill.LastIndexOf("\") + 2, PrrBill.Length)
@@ -174,10 +174,10 @@ Public Class ChaThreadWorker
                     ' max picks the higher lot_set.
                     lotid_sap = Format(Now, "dd/MM/yyyy H:mm:ss:fffffff")
 
-                    syod_ = "insert into PrintList_lot(tablename,lot,pc_name,number_of_doc,order_date,date_check) values('" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "'," & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & ",'" & SqlText(TbPC) & "'," & tmpnumdoc & ",'" & ObjGen.ChgDate(Order_Date, 0) & "','" & lotid_sap & "')"
+                    sqlPrintLot = "insert into PrintList_lot(tablename,lot,pc_name,number_of_doc,order_date,date_check) values('" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "'," & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & ",'" & SqlText(TbPC) & "'," & tmpnumdoc & ",'" & ObjGen.ChgDate(Order_Date, 0) & "','" & lotid_sap & "')"
 
 
-                    objacc.ExecScalar_PrintServer(syod_)
+                    objacc.ExecScalar_PrintServer(sqlPrintLot)
 
 
                     OrderTo_sap = "insert into PrintList_lot_BK(tablename,lot,pc_name,number_of_doc,order_date,date_check) values('" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "'," & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & ",'" & SqlText(TbPC) & "'," & tmpnumdoc & ",'" & ObjGen.ChgDate(Order_Date, 0) & "','" & lotid_sap & "')"
@@ -195,7 +195,7 @@ Public Class ChaThreadWorker
             ' ordcdate, in both the print queue and the kitchen status.
             If WorkItem.reason_var = "" Then
                 If WorkItem.datatab.Rows(g).Item("sendtoprint") = "Y" Then
-                    ' lot_set_, qq, sTypePrint, TbPC and lotid_sap come from the latest lot
+                    ' lot_set_, printerConfig, sTypePrint, TbPC and lotid_sap come from the latest lot
                     ' opened. For a set-menu row that did not open a lot, that is the previous
                     ' row's lot. Numeric columns are concatenated unquoted, so they must hold
                     ' non-null numbers. Real_Printer stores the whole config string from
@@ -205,7 +205,7 @@ Public Class ChaThreadWorker
                     " values(" & WorkItem.datatab.Rows(g).Item("ordid") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordfname")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordfnamesp")) & "'," & WorkItem.datatab.Rows(g).Item("ordqty") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordtableno")) & "' " & _
                      " ," & WorkItem.datatab.Rows(g).Item("ordlot") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "'," & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & ",'" & IIf(ObjGen.ChgDate(WorkItem.datatab.Rows(g).Item("ordcdate").ToString, 0) = "0000-00-00 00:00:00", D_Bf_Date, ObjGen.ChgDate(WorkItem.datatab.Rows(g).Item("ordcdate").ToString, 0)) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("fodgrp")) & "' " & _
                      " ,'" & SqlText(WorkItem.datatab.Rows(g).Item("printername")) & "'," & IIf(IsDBNull(WorkItem.datatab.Rows(g).Item("printerid")) = True, 0, WorkItem.datatab.Rows(g).Item("printerid")) & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordstat")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordfood")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordtype")) & "'" & _
-                     " ," & WorkItem.numof_copy & ",'" & SqlText(WorkItem.lang) & "','" & SqlText(WorkItem.reason_var) & "'," & WorkItem.old_oid & "," & WorkItem.qty & "," & lot_set_ & ",'" & SqlText(IIf(Not (qq.IndexOf("\") = -1), qq, qq)) _
+                     " ," & WorkItem.numof_copy & ",'" & SqlText(WorkItem.lang) & "','" & SqlText(WorkItem.reason_var) & "'," & WorkItem.old_oid & "," & WorkItem.qty & "," & lot_set_ & ",'" & SqlText(IIf(Not (printerConfig.IndexOf("\") = -1), printerConfig, printerConfig)) _
                      & "','" & SqlText(sTypePrint) & "','" & SqlText(TbPC) & "','" & lotid_sap & "','" & SqlText(HostPC) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("Holdorder")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordrcvnam")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("Emp_Name")) & "')"
 
                     objacc.ExecNonquery_PrintServer(sQLKit)
@@ -216,7 +216,7 @@ Public Class ChaThreadWorker
                         " values(" & WorkItem.datatab.Rows(g).Item("ordid") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordfname")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordfnamesp")) & "'," & WorkItem.datatab.Rows(g).Item("ordqty") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordtableno")) & "' " & _
                          " ," & WorkItem.datatab.Rows(g).Item("ordlot") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "'," & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & ",'" & IIf(ObjGen.ChgDate(WorkItem.datatab.Rows(g).Item("ordcdate").ToString, 0) = "0000-00-00 00:00:00", D_Bf_Date, ObjGen.ChgDate(WorkItem.datatab.Rows(g).Item("ordcdate").ToString, 0)) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("fodgrp")) & "' " & _
                          " ,'" & SqlText(WorkItem.datatab.Rows(g).Item("printername")) & "'," & IIf(IsDBNull(WorkItem.datatab.Rows(g).Item("printerid")) = True, 0, WorkItem.datatab.Rows(g).Item("printerid")) & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordstat")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordfood")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordtype")) & "'" & _
-                         " ," & WorkItem.numof_copy & ",'" & SqlText(WorkItem.lang) & "','" & SqlText(WorkItem.reason_var) & "'," & WorkItem.old_oid & "," & WorkItem.qty & "," & lot_set_ & ",'" & SqlText(IIf(Not (qq.IndexOf("\") = -1), qq, qq)) _
+                         " ," & WorkItem.numof_copy & ",'" & SqlText(WorkItem.lang) & "','" & SqlText(WorkItem.reason_var) & "'," & WorkItem.old_oid & "," & WorkItem.qty & "," & lot_set_ & ",'" & SqlText(IIf(Not (printerConfig.IndexOf("\") = -1), printerConfig, printerConfig)) _
                       & "','" & SqlText(sTypePrint) & "','" & SqlText(TbPC) & "','" & lotid_sap & "','" & SqlText(HostPC) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("Holdorder")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordrcvnam")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("Emp_Name")) & "')"
 
                     objacc.ExecNonquery_PrintServer(sSQLBK)
@@ -225,10 +225,10 @@ Public Class ChaThreadWorker
                 ' ExecNonquery, not to the print server. A ';' in the name is stored as '|'.
                 ' ordfood is unquoted here, so it must be numeric.
                 If ShareValue.Show_Kitchen = "Y" Then
-                    syod_2 = "INSERT INTO kitstat ( kstordid,kstcdate,ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype) " & _
+                    sqlKitStat = "INSERT INTO kitstat ( kstordid,kstcdate,ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype) " & _
                         " values(" & WorkItem.datatab.Rows(g).Item("ordid") & ",'" & IIf(ObjGen.ChgDate(WorkItem.datatab.Rows(g).Item("ordcdate").ToString, 0) = "0000-00-00 00:00:00", D_Bf_Date, ObjGen.ChgDate(WorkItem.datatab.Rows(g).Item("ordcdate").ToString, 0)) & "', '" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "' , " & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & "," & WorkItem.datatab.Rows(g).Item("ordfood") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordfnamesp").ToString.Replace(";", "|")) & "','','ปกติ'," & WorkItem.datatab.Rows(g).Item("ordqty") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordtype")) & "')"
 
-                    objacc.ExecNonquery(syod_2)
+                    objacc.ExecNonquery(sqlKitStat)
 
                 End If
             Else
@@ -239,7 +239,7 @@ Public Class ChaThreadWorker
                     " values(" & WorkItem.datatab.Rows(g).Item("ordid") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordfname")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordfnamesp")) & "'," & WorkItem.datatab.Rows(g).Item("ordqty") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordtableno")) & "' " & _
                      " ," & WorkItem.datatab.Rows(g).Item("ordlot") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "'," & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & ",'" & ObjGen.ChgDate(Now, 0) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("fodgrp")) & "' " & _
                      " ,'" & SqlText(WorkItem.datatab.Rows(g).Item("printername")) & "'," & IIf(IsDBNull(WorkItem.datatab.Rows(g).Item("printerid")) = True, 0, WorkItem.datatab.Rows(g).Item("printerid")) & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordstat")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordfood")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordtype")) & "'" & _
-                     " ," & WorkItem.numof_copy & ",'" & SqlText(WorkItem.lang) & "','" & SqlText(WorkItem.reason_var) & "'," & WorkItem.old_oid & "," & WorkItem.qty & "," & lot_set_ & ",'" & SqlText(IIf(Not (qq.IndexOf("\") = -1), qq, qq)) _
+                     " ," & WorkItem.numof_copy & ",'" & SqlText(WorkItem.lang) & "','" & SqlText(WorkItem.reason_var) & "'," & WorkItem.old_oid & "," & WorkItem.qty & "," & lot_set_ & ",'" & SqlText(IIf(Not (printerConfig.IndexOf("\") = -1), printerConfig, printerConfig)) _
                      & "','" & SqlText(sTypePrint) & "','" & SqlText(TbPC) & "','" & lotid_sap & "','" & SqlText(HostPC) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("Holdorder")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordrcvnam")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("Emp_Name")) & "')"
 
 
@@ -250,17 +250,17 @@ Public Class ChaThreadWorker
                         " values(" & WorkItem.datatab.Rows(g).Item("ordid") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordfname")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordfnamesp")) & "'," & WorkItem.datatab.Rows(g).Item("ordqty") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordtableno")) & "' " & _
                          " ," & WorkItem.datatab.Rows(g).Item("ordlot") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "'," & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & ",'" & ObjGen.ChgDate(Now, 0) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("fodgrp")) & "' " & _
                          " ,'" & SqlText(WorkItem.datatab.Rows(g).Item("printername")) & "'," & IIf(IsDBNull(WorkItem.datatab.Rows(g).Item("printerid")) = True, 0, WorkItem.datatab.Rows(g).Item("printerid")) & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordstat")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordfood")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordtype")) & "'" & _
-                         " ," & WorkItem.numof_copy & ",'" & SqlText(WorkItem.lang) & "','" & SqlText(WorkItem.reason_var) & "'," & WorkItem.old_oid & "," & WorkItem.qty & "," & lot_set_ & ",'" & SqlText(IIf(Not (qq.IndexOf("\") = -1), qq, qq)) _
+                         " ," & WorkItem.numof_copy & ",'" & SqlText(WorkItem.lang) & "','" & SqlText(WorkItem.reason_var) & "'," & WorkItem.old_oid & "," & WorkItem.qty & "," & lot_set_ & ",'" & SqlText(IIf(Not (printerConfig.IndexOf("\") = -1), printerConfig, printerConfig)) _
                       & "','" & SqlText(sTypePrint) & "','" & SqlText(TbPC) & "','" & lotid_sap & "','" & SqlText(HostPC) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("Holdorder")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("ordrcvnam")) & "','" & SqlText(WorkItem.datatab.Rows(g).Item("Emp_Name")) & "')"
 
                     objacc.ExecNonquery_PrintServer(sSQLBK)
 
                 End If
                 If ShareValue.Show_Kitchen = "Y" Then
-                    syod_2 = "INSERT INTO kitstat ( kstordid,kstcdate,ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype) " & _
+                    sqlKitStat = "INSERT INTO kitstat ( kstordid,kstcdate,ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype) " & _
                         " values(" & WorkItem.datatab.Rows(g).Item("ordid") & ",'" & ObjGen.ChgDate(Now, 0) & "', '" & SqlText(WorkItem.datatab.Rows(g).Item("ordbillto")) & "' , " & WorkItem.datatab.Rows(g).Item("ordbillto_lotid") & "," & WorkItem.datatab.Rows(g).Item("ordfood") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordfnamesp").ToString.Replace(";", "|")) & "','','ปกติ'," & WorkItem.datatab.Rows(g).Item("ordqty") & ",'" & SqlText(WorkItem.datatab.Rows(g).Item("ordtype")) & "')"
 
-                    objacc.ExecNonquery(syod_2)
+                    objacc.ExecNonquery(sqlKitStat)
 
                 End If
 

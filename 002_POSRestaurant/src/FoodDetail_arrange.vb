@@ -49,7 +49,7 @@ Public Class FoodDetail_arrange
             tb = ObjAcc.GetDataTable(str, "")
             Call CreateTableTemp()
             Call BindPrice("Load")
-            init_A()
+            ResetMoveSelection()
         End If
 
     End Sub
@@ -218,7 +218,7 @@ Public Class FoodDetail_arrange
 
     Sub Button_fl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         button_fl = sender
-        ' Two-click selection: step 1 records the source, step 2 the destination. init_A puts it
+        ' Two-click selection: step 1 records the source, step 2 the destination. ResetMoveSelection puts it
         ' back to step 1.
         If flag_move_pos = "Y" And count_pos_select = 1 And source_pos = "" Then
             checksource_pos()
@@ -265,13 +265,13 @@ Public Class FoodDetail_arrange
         ' source row takes the destination's. If the second update fails, both rows share one
         ' order_id until the reset button renumbers them.
         str = "update fodmast set order_id = " & source_id & " where fodid = '" & Replace(destination_pos, "'", "''") & "'"
-        ' init_A runs only when both updates succeed. Otherwise destination_pos stays set, so
-        ' Button_fl_Click ignores every click until init_A runs again.
+        ' ResetMoveSelection runs only when both updates succeed. Otherwise destination_pos stays set, so
+        ' Button_fl_Click ignores every click until ResetMoveSelection runs again.
         If ObjAcc.ExecNonquery(str) Then
             Dim str_update As String
             str_update = "update fodmast set order_id = " & destination_id & " where fodid = '" & Replace(source_pos, "'", "''") & "'"
             If ObjAcc.ExecNonquery(str_update) Then
-                init_A()
+                ResetMoveSelection()
             End If
         End If
         Call RefreshForm()
@@ -308,7 +308,7 @@ Public Class FoodDetail_arrange
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Call BindPrice("Back")
     End Sub
-    Sub init_A()
+    Sub ResetMoveSelection()
         flag_move_pos = "Y"
         count_pos_select = 1
         source_pos = ""
@@ -339,7 +339,7 @@ Public Class FoodDetail_arrange
             tb = ObjAcc.GetDataTable(str, "")
             Call CreateTableTemp()
             Call BindPrice("Load")
-            init_A()
+            ResetMoveSelection()
         Else
             MsgBox("กรุณาเลือกหมวดอาหารที่ต้องการก่อน")
         End If
@@ -355,7 +355,7 @@ Public Class FoodDetail_arrange
             ' Alpha is dropped, so the stored and shown colour is always opaque RGB.
             curr_button.BackColor = Color.FromArgb(ColorDialog1.Color.R, ColorDialog1.Color.G, ColorDialog1.Color.B)
             Call Updatefoodcolor(curr_button.Text, ColorDialog1.Color.R, ColorDialog1.Color.G, ColorDialog1.Color.B)
-            init_A()
+            ResetMoveSelection()
             Call RefreshForm()
         End If
 
@@ -383,13 +383,13 @@ Public Class FoodDetail_arrange
 
     Private Sub แสดงปมToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles แสดงปมToolStripMenuItem.Click
         Update_flaghide(curr_button.Text, "N")
-        init_A()
+        ResetMoveSelection()
         Call RefreshForm()
     End Sub
 
     Private Sub ซอนปมToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ซอนปมToolStripMenuItem.Click
         Update_flaghide(curr_button.Text, "Y")
-        init_A()
+        ResetMoveSelection()
         Call RefreshForm()
     End Sub
 
@@ -401,7 +401,7 @@ Public Class FoodDetail_arrange
     Private Sub Move_pos_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_pos.Click
         Me.Cursor = Cursors.WaitCursor
         ' Drops any half-made selection before renumbering, then redraws the current page.
-        init_A()
+        ResetMoveSelection()
         Call check_position()
 
         Call RefreshForm()

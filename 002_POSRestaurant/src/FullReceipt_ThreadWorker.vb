@@ -26,7 +26,7 @@ Public Class FullReceipt_ThreadWorker : Inherits ThreadWorker(Of ThreadParms_Inv
         Dim l_before_food As Integer
         Dim i, r1 As Integer
         Dim M_discount, M_total As Integer
-        Dim printemp As Integer
+        Dim bill_printerid As Integer
         Dim numof_copy As Integer
         Dim Namemember As String
         Dim dt, dt_member, dttemp As System.Data.DataTable
@@ -72,8 +72,8 @@ Public Class FullReceipt_ThreadWorker : Inherits ThreadWorker(Of ThreadParms_Inv
         Namemember = ""
         curr_id = 0
         M_total = 0
-        printemp = objacc.ExecScalar("select printerid from printmast WHERE printdesc = 'Bill'")
-        printemp = IIf(IsDBNull(printemp) = True, 0, printemp)
+        bill_printerid = objacc.ExecScalar("select printerid from printmast WHERE printdesc = 'Bill'")
+        bill_printerid = IIf(IsDBNull(bill_printerid) = True, 0, bill_printerid)
         total_before_vat = 0
         discountpre = 0
         discounper = 0
@@ -362,7 +362,7 @@ Public Class FullReceipt_ThreadWorker : Inherits ThreadWorker(Of ThreadParms_Inv
                 str_devicename = ""
             End If
 
-            printer_name_slect = objacc.checkPrinter_print(printemp, "")
+            printer_name_slect = objacc.checkPrinter_print(bill_printerid, "")
             ' A printer result of ";;;" means no printer is set for the bill. The lines are
             ' discarded without printing.
             If Trim(printer_name_slect) <> ";;;" Then

@@ -54,7 +54,7 @@ Public Class General
     Public Function ChgDate(ByVal Values As String, Optional ByVal formatx As Integer = 0) As String
         Dim parts() As String
         Dim klock As String = ""
-        Dim Y, M, D As String
+        Dim hh, mm, ss As String
         
         If Values <> "" Then
             klock = ""
@@ -67,23 +67,23 @@ Public Class General
                     Dim partsx As Array = klock.Split(":")
                     ' 12 PM is noon, so it keeps hour 12 instead of becoming 24.
                     If CInt(partsx(0)) = 12 Then
-                        Y = "12"
+                        hh = "12"
                     Else
                         ' Under Option Strict Off the string hour is added to 12 as a number, so a
                         ' PM hour of "3" becomes 15 and "3:05:00 PM" becomes "15:05:00".
-                        Y = CInt(partsx(0) + 12)
+                        hh = CInt(partsx(0) + 12)
                     End If
-                    ' Here Y, M and D hold hour, minute and second. A three-part time keeps its
+                    ' Here hh, mm and ss hold hour, minute and second. A three-part time keeps its
                     ' seconds; a two-part time such as "3:05 PM" gets "00" seconds and gives
                     ' "15:05:00".
                     If partsx.Length = 3 Then
-                        M = partsx(1)
-                        D = partsx(2).ToString.Replace(" PM", "")
+                        mm = partsx(1)
+                        ss = partsx(2).ToString.Replace(" PM", "")
                     Else
-                        D = "00"
-                        M = partsx(1).ToString.Replace(" PM", "")
+                        ss = "00"
+                        mm = partsx(1).ToString.Replace(" PM", "")
                     End If
-                    klock = Y & ":" & M & ":" & D
+                    klock = hh & ":" & mm & ":" & ss
                 End If
 
                  If klock.IndexOf("AM") <> -1 Then
@@ -92,18 +92,18 @@ Public Class General
                     ' 12 AM is midnight, so its hour becomes "00"; other AM hours pass through
                     ' unchanged.
                     If CInt(partsx(0)) = 12 Then
-                        Y = "00"
+                        hh = "00"
                     Else
-                        Y = partsx(0)
+                        hh = partsx(0)
                     End If
                     If partsx.Length = 3 Then
-                        M = partsx(1)
-                        D = partsx(2).ToString.Replace(" AM", "")
+                        mm = partsx(1)
+                        ss = partsx(2).ToString.Replace(" AM", "")
                     Else
-                        D = "00"
-                        M = partsx(1).ToString.Replace(" AM", "")
+                        ss = "00"
+                        mm = partsx(1).ToString.Replace(" AM", "")
                     End If
-                    klock = Y & ":" & M & ":" & D
+                    klock = hh & ":" & mm & ":" & ss
                 End If
 
                 ' The time is cut off here so that splitting on "/" sees only the date; the

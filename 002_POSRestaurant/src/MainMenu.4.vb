@@ -55,13 +55,13 @@ Partial Public Class MainMenu
     ''' The role check of MainMenu's buttons, Printer_menu's and re_printbill's roll-back: True when the user has the role, or when a
     ''' user who has it enters a password in LogInauthen.
     ''' </summary>
-    Public Shared Function AllowRole(ByVal role As String, ByVal what As String) As Boolean
+    Public Shared Function AllowRole(ByVal role As String, ByVal actionName As String) As Boolean
         If ShareValue.CheckRole(role, False) = True Then
             Return True
         End If
-        If MsgBox("พนักงานไม่มีสิทธิ์์" & what & " กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
+        If MsgBox("พนักงานไม่มีสิทธิ์์" & actionName & " กรุณาให้ผู้ที่มีสิทธิ์์ใส่รหัสผ่าน", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
             LogInauthen.type = role
-            LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์" & what
+            LogInauthen.Text = "ระบุรหัสพนักงานที่มีสิทธิ์์" & actionName
             LogInauthen.ShowDialog()
             Return LogInauthen.PasswordTextBox.Text <> ""
         End If

@@ -34,7 +34,7 @@ Public Class ManagePathDb
             Return False
         End Try
     End Function
-    Public Function testconnection2() As Boolean
+    Public Function testconnection_printserver() As Boolean
         Try
             Dim con As New SqlConnection
             With con
@@ -47,7 +47,7 @@ Public Class ManagePathDb
             Return False
         End Try
     End Function
-    Public Function testconnection3() As Boolean
+    Public Function testconnection_history() As Boolean
         Try
             Dim con As New SqlConnection
             With con
@@ -105,10 +105,10 @@ Public Class ManagePathDb
 
         ' Order matters. All three catalogs must open before anything is written, so a partly
         ' valid set of paths is never saved.
-        If validate1() Then
+        If validate_field() Then
             If testconnection() Then
-                If testconnection2() Then
-                    If testconnection3() Then
+                If testconnection_printserver() Then
+                    If testconnection_history() Then
                         ' Even with valid connections, nothing is saved or closed unless at least
                         ' one field differs from what was loaded.
                         If check_changing() Then
@@ -180,7 +180,7 @@ Public Class ManagePathDb
     ''' Every field must be non-empty, and the password too. The first empty field gets focus and
     ''' stops the check.
     ''' </summary>
-    Function validate1() As Boolean
+    Function validate_field() As Boolean
 
         If txtServer.Text = "" Then
 
@@ -267,7 +267,7 @@ Public Class ManagePathDb
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If testconnection2() Then
+        If testconnection_printserver() Then
             MessageBox.Show("ติดต่อฐานข้อมูลสำเร็จ", "ผลการติดต่อ", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             MessageBox.Show("ไม่สามารถติดต่อฐานข้อมูลได้!", "ผลการติดต่อ", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -294,7 +294,7 @@ Public Class ManagePathDb
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        If testconnection3() Then
+        If testconnection_history() Then
             MessageBox.Show("ติดต่อฐานข้อมูลสำเร็จ", "ผลการติดต่อ", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             MessageBox.Show("ไม่สามารถติดต่อฐานข้อมูลได้!", "ผลการติดต่อ", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -49,7 +49,7 @@ Public Class ManagePathDb2
         End Try
 
     End Function
-    Function testconnection2() As Boolean
+    Function testconnection_printserver() As Boolean
 
         Dim con As SqlConnection
         Try
@@ -71,7 +71,7 @@ Public Class ManagePathDb2
 
     End Function
 
-    Function testconnection3() As Boolean
+    Function testconnection_history() As Boolean
 
         Dim con As SqlConnection
         Try
@@ -139,10 +139,10 @@ Public Class ManagePathDb2
     Private Sub ToolStripButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton1.Click
         ' All three databases must open before anything is written, so the config never receives a
         ' set that failed to connect. Each failure focuses its own field.
-        If validate1() = True Then
+        If validate_field() = True Then
             If testconnection() = True Then
-                If testconnection2() = True Then
-                    If testconnection3() = True Then
+                If testconnection_printserver() = True Then
+                    If testconnection_history() = True Then
                         If check_changing() = True Then
                             ' The three connection strings share the server, user and password and
                             ' differ only in Initial Catalog. Keep this field order, because
@@ -232,7 +232,7 @@ Public Class ManagePathDb2
     ''' Checks run top to bottom. The first empty field shows a message, takes focus and stops the
     ''' check.
     ''' </summary>
-    Public Function validate1() As Boolean
+    Public Function validate_field() As Boolean
 
         If txtServer.Text = "" Then
             MsgBox("กรุณาระบุชื่อ Server ")
@@ -333,7 +333,7 @@ Public Class ManagePathDb2
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If testconnection2() = True Then
+        If testconnection_printserver() = True Then
             MessageBox.Show("ติดต่อฐานข้อมูลสำเร็จ", "ผลการติดต่อ", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             MessageBox.Show("ไม่สามารถติดต่อฐานข้อมูลได้!", "ผลการติดต่อ", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -367,7 +367,7 @@ Public Class ManagePathDb2
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        If testconnection3() = True Then
+        If testconnection_history() = True Then
             MessageBox.Show("ติดต่อฐานข้อมูลสำเร็จ", "ผลการติดต่อ", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             MessageBox.Show("ไม่สามารถติดต่อฐานข้อมูลได้!", "ผลการติดต่อ", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -686,7 +686,6 @@ Public Class ManageUser
 
     Private Sub B_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Save.Click
         Try
-            Dim ob As Boolean
             If B_Save.Text = "บันทึก" And t_empid.Text <> "" Then
                 If MsgBox("ยืนยันการบันทึกข้อมูลพนักงานใหม่ " & t_fname.Text & " " & t_lname.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                     If CheckValid("Add") = True Then

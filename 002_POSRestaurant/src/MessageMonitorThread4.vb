@@ -88,10 +88,10 @@ Public Class MessageMonitorThread4
 #End Region
 
 #Region "ENQUEUE"
-    Public Sub Enqueue(ByVal p_DataToWriteToDB As ThreadParms_EasyReceipt)
+    Public Sub Enqueue(ByVal p_PrintJob As ThreadParms_EasyReceipt)
 
         SyncLock m_Queue
-            m_Queue.Enqueue(p_DataToWriteToDB)
+            m_Queue.Enqueue(p_PrintJob)
             m_Count += 1
         End SyncLock
     End Sub

@@ -222,8 +222,8 @@ Partial Public Class Order_Bill
                 ElseIf tb_r.Rows(r)("ordstat") = "ครัว" Then
                     If ShareValue.Show_Kitchen = "Y" Then
                         Dim sql As String
-                        Dim j2 As String
-                        Dim j3 As String
+                        Dim sql_food As String
+                        Dim sql_foodset As String
                         ' The moved quantity is taken off the original kitchen record, then a
                         ' kitchen record is inserted for the new order id j.
                         sql = "Update kitstat  set  kstqty = kstqty - " & tb_r.Rows(r)("ordqty") & " WHERE kstordid = " & tb_r.Rows(r)("ordid")
@@ -232,21 +232,21 @@ Partial Public Class Order_Bill
 
                         ' Ordinary items use ordfnamesp as the kitchen name. Set items (fodgrp
                         ' 'อาหารชุด') are excluded here and inserted below with fodsetname.
-                        j2 = "INSERT INTO kitstat ( kstordid, ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype,parent_id)  " & _
+                        sql_food = "INSERT INTO kitstat ( kstordid, ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype,parent_id)  " & _
                                   "SELECT ordid, ordbillto, ordbillto_lotid,ordfood, ordfnamesp, ordprn,'ปกติ', ordqty, ordtype,ordid_parent  " & _
                                   "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid  " & _
                                    "WHERE ordid = <ordid> and ordtrans.ordstat = 'ครัว'  and fodmast.fodgrp <> 'อาหารชุด' "
 
-                        j2 = j2.Replace("<ordid>", j)
-                        ObjAcc.ExecNonquery(j2)
+                        sql_food = sql_food.Replace("<ordid>", j)
+                        ObjAcc.ExecNonquery(sql_food)
 
-                        j3 = "INSERT INTO kitstat ( kstordid, ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype,parent_id)  " & _
+                        sql_foodset = "INSERT INTO kitstat ( kstordid, ksttableno, kstlotid, kstfood,kstfname, kstkit, kststat , kstqty, ksttype,parent_id)  " & _
                                 "SELECT ordid, ordbillto, ordbillto_lotid,ordfood, fodsetname,ordprn,'ปกติ', ordqty, ordtype,ordid_parent  " & _
                                 "FROM (ordtrans INNER JOIN fodsetmast ON ordtrans.ordfood = fodsetmast.fodid) INNER JOIN fodmast ON fodsetmast.fodid = fodmast.fodid  " & _
                                 "WHERE  ordtrans.ordstat='ครัว' and  fodmast.fodgrp ='อาหารชุด' and ordid = <ordid> "
 
-                        j3 = j3.Replace("<ordid>", j)
-                        ObjAcc.ExecNonquery(j3)
+                        sql_foodset = sql_foodset.Replace("<ordid>", j)
+                        ObjAcc.ExecNonquery(sql_foodset)
                     End If
                 End If
                 ' Only successfully created order ids are recorded, so a later failure can delete

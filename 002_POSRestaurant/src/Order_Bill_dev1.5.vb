@@ -94,19 +94,19 @@ Partial Public Class Order_Bill_dev1
                 If incluebill > 0 Then
                 Else
 
-                    Dim strqty_in As String = ""
-                    strqty_in = "Update IncludeBill set status = 'C' where  tableno_child='" & SqlText(tbname) & "' and tablelot_child = " & lot & " and status in ('A','H')"
-                    ObjAcc.ExecNonquery(strqty_in)
-                    Dim strqty_in_ = ""
-                    strqty_in_ = "Update IncludeBill set status = 'C' where  tableno_parent='" & SqlText(tbname) & "' and tablelot_parent = " & lot & " and status in ('A','H')"
-                    ObjAcc.ExecNonquery(strqty_in_)
+                    Dim strupdatechild As String = ""
+                    strupdatechild = "Update IncludeBill set status = 'C' where  tableno_child='" & SqlText(tbname) & "' and tablelot_child = " & lot & " and status in ('A','H')"
+                    ObjAcc.ExecNonquery(strupdatechild)
+                    Dim strupdateparent = ""
+                    strupdateparent = "Update IncludeBill set status = 'C' where  tableno_parent='" & SqlText(tbname) & "' and tablelot_parent = " & lot & " and status in ('A','H')"
+                    ObjAcc.ExecNonquery(strupdateparent)
                 End If
 
             Else
                 ' No other table is merged into this one, so only its own parent links are closed.
-                Dim strqty_in As String = ""
-                strqty_in = "Update IncludeBill set status = 'C' where  tableno_parent='" & SqlText(tbname) & "' and tablelot_parent = " & lot & " and status in ('A','H')"
-                ObjAcc.ExecNonquery(strqty_in)
+                Dim strupdateparent As String = ""
+                strupdateparent = "Update IncludeBill set status = 'C' where  tableno_parent='" & SqlText(tbname) & "' and tablelot_parent = " & lot & " and status in ('A','H')"
+                ObjAcc.ExecNonquery(strupdateparent)
 
             End If
 

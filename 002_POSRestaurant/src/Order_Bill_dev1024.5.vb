@@ -51,11 +51,11 @@ Partial Public Class Order_Bill_dev1024
 
         If strid <> "" Then
             Dim sql_head As String = "select count(*) from ordtrans where CASE WHEN packbill_id <> 0 THEN  cast(packbill_id as varchar) else cast('' as varchar) end + CASE WHEN ordbillto_lotid = 0 THEN ordbillto ELSE  ordbillto+'_'+cast(ordbillto_lotid as varchar) END in ( " & strid & " ) and ordstat not in ('จ่าย','ยกเลิก')"
-            Dim cn_equal_0 As Integer = 0
-            cn_equal_0 = ObjAcc.ExecScalar(sql_head)
+            Dim open_count As Integer = 0
+            open_count = ObjAcc.ExecScalar(sql_head)
             ' While any child still has open orders, the merge links stay open. Otherwise the
             ' child and parent links are both closed with 'C'.
-            If cn_equal_0 > 0 Then
+            If open_count > 0 Then
             Else
                 Dim strchild As String = ""
                 strchild = "Update IncludeBill set status = 'C' where  tableno_child='" & Replace(tbname, "'", "''") & "' and tablelot_child = " & lot & " and status in ('A','H')"
@@ -150,7 +150,7 @@ Partial Public Class Order_Bill_dev1024
         Dim mDiscount, com As Double
         Dim mDiscount2 As Decimal = 0
         com = 0
-        Dim snull As String
+        Dim sql_commission As String
         For i As Integer = 0 To tb_l.Rows.Count - 1
             nDiscount = 0 : mDiscount = 0
             ' Items not flagged "Y" keep zero discounts, but their commission and paid status are
@@ -191,12 +191,12 @@ Partial Public Class Order_Bill_dev1024
                 End If
             End If
 
-            snull = "select case when Commission_emp is null then 0 else Commission_emp end as Commission_emp from fodmast where fodid = " & tb_l.Rows(i).Item("ordfood")
+            sql_commission = "select case when Commission_emp is null then 0 else Commission_emp end as Commission_emp from fodmast where fodid = " & tb_l.Rows(i).Item("ordfood")
             Dim tb_TMP As New DataTable
             ' Reset per item, so a food with no fodmast row earns zero commission.
             Dim Commission_emp As Integer = 0
             If ShareValue.show_Commission = "Y" Then
-                tb_TMP = ObjAcc.GetDataTable(snull, "")
+                tb_TMP = ObjAcc.GetDataTable(sql_commission, "")
                 If tb_TMP.Rows.Count > 0 Then
                     Commission_emp = tb_TMP.Rows(0).Item("Commission_emp")
                 End If

@@ -8,9 +8,9 @@ Partial Public Class Order_Bill_dev1024
     Inherits System.Windows.Forms.Form
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim bi As Boolean
-        bi = ShareValue.CheckRole("billfree", False)
-        If bi = True Then
+        Dim allowFree As Boolean
+        allowFree = ShareValue.CheckRole("billfree", False)
+        If allowFree = True Then
             Text = "พิมพ์บิล - บิลฟรี"
             If (Button4.Text = "บิลฟรี") Then
                 Button4.Text = "ยกเลิกบิลฟรี"

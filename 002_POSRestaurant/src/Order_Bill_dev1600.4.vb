@@ -5,9 +5,9 @@ Partial Public Class Order_Bill_dev1600
 
     Public Sub CalDiscount()
         Dim i As Integer
-        Dim j As Double
-        Dim k As Double
-        Dim d As New Decimal
+        Dim disPercent As Double
+        Dim disMember As Double
+        Dim sumDiscount As New Decimal
 
         If flag_free = "Y" Then
             If CInt(t_net.Text) > 0 Then
@@ -17,38 +17,38 @@ Partial Public Class Order_Bill_dev1600
         End If
 
         'DISPERCENT
-        j = 0
-        k = 0
-        d = 0
+        disPercent = 0
+        disMember = 0
+        sumDiscount = 0
         If CDec(t_disper.Text) > 0 OrElse CInt(Label5.Text) > 0 Then
             For i = 0 To tb_l.Rows.Count - 1
                 If tb_l.Rows(i).Item("fdiscount") = "Y" Then
                     If (CDec(t_disper.Text) + CInt(Label5.Text)) >= tb_l.Rows(i).Item("fodprom") Then
-                        d = d + ((tb_l.Rows(i).Item("fodprom") / 100) * tb_l.Rows(i).Item("ordprice"))
+                        sumDiscount = sumDiscount + ((tb_l.Rows(i).Item("fodprom") / 100) * tb_l.Rows(i).Item("ordprice"))
                         If CInt(Label5.Text) > 0 And CDec(t_disper.Text) > 0 Then
                             If CInt(Label5.Text) >= tb_l.Rows(i).Item("fodprom") Then
-                                k = k + ((tb_l.Rows(i).Item("fodprom") / 100) * tb_l.Rows(i).Item("ordprice"))
-                                j = j + 0
+                                disMember = disMember + ((tb_l.Rows(i).Item("fodprom") / 100) * tb_l.Rows(i).Item("ordprice"))
+                                disPercent = disPercent + 0
                             ElseIf CInt(Label5.Text) < tb_l.Rows(i).Item("fodprom") Then
-                                k = k + ((CDec(Label5.Text) / 100) * tb_l.Rows(i).Item("ordprice"))
+                                disMember = disMember + ((CDec(Label5.Text) / 100) * tb_l.Rows(i).Item("ordprice"))
                                 If CDec(t_disper.Text) >= (tb_l.Rows(i).Item("fodprom") - CInt(Label5.Text)) Then
-                                    j = j + (((tb_l.Rows(i).Item("fodprom") - CInt(Label5.Text)) / 100) * tb_l.Rows(i).Item("ordprice"))
+                                    disPercent = disPercent + (((tb_l.Rows(i).Item("fodprom") - CInt(Label5.Text)) / 100) * tb_l.Rows(i).Item("ordprice"))
                                 ElseIf CDec(t_disper.Text) < (tb_l.Rows(i).Item("fodprom") - CInt(Label5.Text)) Then
-                                    j = j + ((CDec(t_disper.Text) / 100) * tb_l.Rows(i).Item("ordprice"))
+                                    disPercent = disPercent + ((CDec(t_disper.Text) / 100) * tb_l.Rows(i).Item("ordprice"))
                                 End If
 
                             End If
                         ElseIf CInt(Label5.Text) > 0 And CDec(t_disper.Text) = 0 Then
-                            k = k + ((tb_l.Rows(i).Item("fodprom") / 100) * tb_l.Rows(i).Item("ordprice"))
-                            j = j + 0
+                            disMember = disMember + ((tb_l.Rows(i).Item("fodprom") / 100) * tb_l.Rows(i).Item("ordprice"))
+                            disPercent = disPercent + 0
                         ElseIf CInt(Label5.Text) = 0 And CDec(t_disper.Text) > 0 Then
-                            k = k + 0
-                            j = j + ((tb_l.Rows(i).Item("fodprom") / 100) * tb_l.Rows(i).Item("ordprice"))
+                            disMember = disMember + 0
+                            disPercent = disPercent + ((tb_l.Rows(i).Item("fodprom") / 100) * tb_l.Rows(i).Item("ordprice"))
                         End If
                     Else
-                        d = d + (((CDec(t_disper.Text) + CInt(Label5.Text)) / 100) * tb_l.Rows(i).Item("ordprice"))
-                        j = j + ((CDec(t_disper.Text) / 100) * tb_l.Rows(i).Item("ordprice"))
-                        k = k + ((CDec(Label5.Text) / 100) * tb_l.Rows(i).Item("ordprice"))
+                        sumDiscount = sumDiscount + (((CDec(t_disper.Text) + CInt(Label5.Text)) / 100) * tb_l.Rows(i).Item("ordprice"))
+                        disPercent = disPercent + ((CDec(t_disper.Text) / 100) * tb_l.Rows(i).Item("ordprice"))
+                        disMember = disMember + ((CDec(Label5.Text) / 100) * tb_l.Rows(i).Item("ordprice"))
                     End If
 
                 End If
@@ -56,8 +56,8 @@ Partial Public Class Order_Bill_dev1600
         End If
 
 
-        d = Math.Ceiling(d) + CDec(t_discash.Text)
-        If d > CDec(t_total.Text) AndAlso flag_free <> "Y" Then
+        sumDiscount = Math.Ceiling(sumDiscount) + CDec(t_discash.Text)
+        If sumDiscount > CDec(t_total.Text) AndAlso flag_free <> "Y" Then
             MsgBox("ส่วนลดเงินสด+ส่วนลดเปอร์เซ็นต์ ที่ท่านระบุเกินราคาสินค้าจริง")
             t_net.Text = t_total.Text
             t_discash.Text = 0
@@ -68,7 +68,7 @@ Partial Public Class Order_Bill_dev1600
             If flag_free = "Y" Then
                 t_net.Text = "0"
             Else
-                t_net.Text = Format(CDec(t_total.Text) - d, "0,0.00")
+                t_net.Text = Format(CDec(t_total.Text) - sumDiscount, "0,0.00")
             End If
             If t_disper.Text <> 0.0 Then
                 If t_total.Text = t_net.Text Then
@@ -77,8 +77,8 @@ Partial Public Class Order_Bill_dev1600
                 End If
             End If
 
-            TextBox1.Text = Math.Ceiling(j)
-            TextBox2.Text = Math.Ceiling(k)
+            TextBox1.Text = Math.Ceiling(disPercent)
+            TextBox2.Text = Math.Ceiling(disMember)
         End If
     End Sub
 

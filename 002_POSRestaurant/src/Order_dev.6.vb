@@ -229,21 +229,21 @@ Partial Public Class Order_dev
 
 
     Private Sub Button14_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button14.Click
-        Dim re As String
+        Dim status As String
         If DataGridView1.SelectedCells.Count = 0 Then
             Exit Sub
         End If
         Try
-            re = DataGridView1.Rows(DataGridView1.SelectedCells(0).RowIndex).Cells("g_stat").Value
+            status = DataGridView1.Rows(DataGridView1.SelectedCells(0).RowIndex).Cells("g_stat").Value
 
-            If re <> "บิล" And re <> "ยกเลิก" Then
+            If status <> "บิล" And status <> "ยกเลิก" Then
 
 
                 If CheckRole("move order record", False) Then
                     Reason.group = "ย้ายโต๊ะ"
                     Reason.ShowDialog()
                     If Reason.TextBox1.Text <> "" Then
-                        MoveOrder(re, Reason.TextBox1.Text)
+                        MoveOrder(status, Reason.TextBox1.Text)
                     End If
                     Reason.TextBox1.Text = ""
                 Else
@@ -258,7 +258,7 @@ Partial Public Class Order_dev
                             Reason.group = "ย้ายโต๊ะ"
                             Reason.ShowDialog()
                             If Reason.TextBox1.Text <> "" Then
-                                MoveOrder(re, Reason.TextBox1.Text)
+                                MoveOrder(status, Reason.TextBox1.Text)
                             End If
                             Reason.TextBox1.Text = ""
                         End If

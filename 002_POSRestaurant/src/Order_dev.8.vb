@@ -84,9 +84,9 @@ Partial Public Class Order_dev
 
             ' The object from the reply is replaced. It is "Bill" only when printmast lists this
             ' printer with printdesc 'Bill', and empty otherwise.
-            Dim ylsql As String = "select printdesc from printmast WHERE  printername = '" & SqlText(M_printerName) & "'and printdesc = 'Bill'"
+            Dim sql_billprinter As String = "select printdesc from printmast WHERE  printername = '" & SqlText(M_printerName) & "'and printdesc = 'Bill'"
 
-            Dim dtt As DataTable = ObjAcc.GetDataTable(ylsql, "printer")
+            Dim dtt As DataTable = ObjAcc.GetDataTable(sql_billprinter, "printer")
             If dtt.Rows.Count > 0 Then
                 PrintObj = "Bill"
             Else

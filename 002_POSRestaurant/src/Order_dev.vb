@@ -170,7 +170,7 @@ Partial Public Class Order_dev
     End Sub
     Private Sub check_remain_transaction()
         Dim sql As String
-        Dim cou As Integer
+        Dim cnt As Integer
         ' The warning runs only when this table shows no order rows. It therefore has to run after
         ' BindOrder has filled the grid.
         If DataGridView1.Rows.Count = 0 Then
@@ -199,9 +199,9 @@ Partial Public Class Order_dev
                 ' 'จ่าย' or 'ยกเลิก' are not counted.
                 sql = "select count(*) from ordtrans where CASE when packbill_id <> 0  THEN cast(packbill_id as varchar)  ELSE cast('' as varchar) END+CASE WHEN ordbillto_lotid = 0 THEN cast(ordbillto as varchar) ELSE cast(ordbillto as varchar)+'_'+cast(ordbillto_lotid as varchar) END  in ( " & str_join_bill & " ) and ordstat not in ('จ่าย','ยกเลิก')"
 
-                cou = 0
-                cou = ObjAcc.ExecScalar(sql)
-                If cou > 0 Then
+                cnt = 0
+                cnt = ObjAcc.ExecScalar(sql)
+                If cnt > 0 Then
                     MessageBox.Show("มีรายการค้างชำระ เนื่องจากการรวมบิล โปรดกดปุ่มเช็คบิลหรือปุ่มรับชำระเพื่อดูข้อมูล", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
             End If

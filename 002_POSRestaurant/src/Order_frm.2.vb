@@ -70,13 +70,13 @@ Partial Public Class Order_frm
 
     Public Function check_before_BindOrder() As Boolean
         Dim sql As String
-        Dim cou As Integer
+        Dim cnt As Integer
         sql = "select count(*) from ordtrans a where  isnull(memo2,'') <> 'รวมบิลกลับก่อน' and (( a.ordbillto = '" & t_name & "' and a.ordbillto_lotid = " & lotid & " )) and a.ordstat in ('ปกติ','ครัว','ส่ง','บิล')"
-        cou = 0
-        cou = ObjAcc.ExecScalar(sql)
+        cnt = 0
+        cnt = ObjAcc.ExecScalar(sql)
         ' True when any order in one of the four listed statuses is billed to this table and lot.
         ' Rows carrying the excluded memo2 marker do not count.
-        If cou > 0 Then
+        If cnt > 0 Then
             Return True
         Else
             Return False

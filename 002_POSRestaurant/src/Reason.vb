@@ -115,24 +115,24 @@ Public Class Reason
                     page += 1
                     min = tb.Rows(0)("reasonid")
                     max = tb.Rows(tb.Rows.Count - 1)("reasonid")
-                    CreateListFood()
+                    CreateListReason()
                 Else
                     page -= 1
                     ' The result is descending here, so the first row holds the largest id and the
                     ' last row the smallest.
                     max = tb.Rows(0)("reasonid")
                     min = tb.Rows(tb.Rows.Count - 1)("reasonid")
-                    CreateListFood()
+                    CreateListReason()
                 End If
             End If
         Catch ex As Exception
 
         End Try
     End Sub
-    Sub CreateListFood()
+    Sub CreateListReason()
         Dim i As Integer
-        Dim a As Integer = 22 'จุดเริ่มของข้างขวา
-        Dim b As Integer = 30 'จุดเริ่มของข้างบน
+        Dim x As Integer = 22 'จุดเริ่มของข้างขวา
+        Dim y As Integer = 30 'จุดเริ่มของข้างบน
         General.ClearControls(Panel2)
         ' Page count rounds up, e.g. 25 reasons with MaxReason 12 gives 3 pages.
         l_Lfood.Text = page & "/" & CInt(Math.Ceiling(total / ShareValue.MaxReason))
@@ -147,12 +147,12 @@ Public Class Reason
             ' Every PerPageReason-th button ends a row: x returns to 22 and y moves down by one
             ' button height plus 10.
             If (i + 1) Mod ShareValue.PerPageReason = 0 Then
-                button.SetBounds(a, b, ShareValue.W_Reason, ShareValue.H_Reason)
-                b = b + ShareValue.H_Reason + 10
-                a = 22
+                button.SetBounds(x, y, ShareValue.W_Reason, ShareValue.H_Reason)
+                y = y + ShareValue.H_Reason + 10
+                x = 22
             Else
-                button.SetBounds(a, b, ShareValue.W_Reason, ShareValue.H_Reason)
-                a = a + ShareValue.W_Reason + 10
+                button.SetBounds(x, y, ShareValue.W_Reason, ShareValue.H_Reason)
+                x = x + ShareValue.W_Reason + 10
             End If
             SetProperties(button)
             Panel2.Controls.Add(button)

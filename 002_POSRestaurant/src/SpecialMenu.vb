@@ -11,7 +11,7 @@ Public Class SpecialMenu
     Private printsp_id As Integer = 0
     Dim objgen As New General
     Public sp_price As Integer = 0
-    Dim f As Boolean = True
+    Dim flag_numeric As Boolean = True
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Me.Close()
@@ -238,19 +238,19 @@ Public Class SpecialMenu
         ' An extra check with the EditingControlShowing event is needed as you do not want 
         '  textboxes in other columns to use the numeric only check
         If (DataGridView1.CurrentCell.ColumnIndex = 1) Then
-            f = True
+            flag_numeric = True
             Dim tb As TextBox = CType(e.Control, TextBox)
             RemoveHandler tb.KeyPress, AddressOf Me.TextKeyPress
             AddHandler tb.KeyPress, AddressOf Me.TextKeyPress
         Else
             'set the flag to false to allow the grid handle the keyboard
-            f = False
+            flag_numeric = False
         End If
 
     End Sub
 
     Public Sub TextKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
-        If (f = True) Then
+        If (flag_numeric = True) Then
             chkNumericKeyPress(e)
         End If
     End Sub

@@ -203,11 +203,11 @@ Public Class Table_List
         Dim str As String = "select * from  (select * from tblmast )  A left join  ( SELECT  ordtrans.ordbillto, ordtrans.ordbillto_lotid ,ordstat   FROM ordtrans where ordstat  Not In ('ยกเลิก','จ่าย')  and isnull(memo2,'') <> 'รวมบิลกลับก่อน'    union  SELECT   IncludeBill.tableno_parent, IncludeBill.tablelot_parent ,ordstat  FROM IncludeBill INNER JOIN ordtrans  ON (IncludeBill.tablelot_child = ordtrans.ordbillto_lotid)  AND (IncludeBill.ID = ordtrans.packbill_id) AND (IncludeBill.tableno_child = ordtrans.ordbillto)  where  IncludeBill.status in ('A','H') and ordstat  Not In ('ยกเลิก','จ่าย')) B on A.tblname = B.ordbillto  where ordbillto = '" & Replace(Lot_tblname, "'", "''") & "'  and ordbillto_lotid = " & Lotnum & ""
         Dim tb As DataTable = ObjAcc.GetDataTable(str, "ordtrans")
         If tb.Rows.Count > 0 Then
-            Dim y As String
+            Dim status As String
             For i As Integer = 0 To tb.Rows.Count - 1
-                y = ObjGen.CheckNull(tb.Rows(i).Item("ordstat"), "")
+                status = ObjGen.CheckNull(tb.Rows(i).Item("ordstat"), "")
                 ' Red wins over yellow, so stop at the first "บิל" row.
-                If y = "บิล" Then
+                If status = "บิล" Then
                     b.BackColor = System.Drawing.Color.Red
                     b.FlatAppearance.BorderColor = System.Drawing.Color.Red
                     Exit Sub

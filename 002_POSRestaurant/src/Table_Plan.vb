@@ -288,17 +288,17 @@ Public Class Table_Plan
         curr_button.Cursor = Cursors.Hand
 
     End Sub
-    Private d As Point
+    Private last_cursor As Point
     Public Sub Button_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
         curr_button = sender
-        If New Point(Cursor.Position.X, Cursor.Position.Y) <> d Then
+        If New Point(Cursor.Position.X, Cursor.Position.Y) <> last_cursor Then
             ' The button moves only between MouseDown and MouseUp, while myMousedown still holds
             ' its name.
             If myMousedown = curr_button.Name Then
                 curr_button.Location = New Point(Cursor.Position.X - mouseX, Cursor.Position.Y - mouseY)
             End If
-            d = Cursor.Position
+            last_cursor = Cursor.Position
             My.Settings.Save()
         End If
     End Sub

@@ -169,13 +169,13 @@ Public Class Table_frm
                     ' SavePath is joined to the file name with no separator, so it must end with
                     ' one. Missing files are skipped. The opened file stays open while the
                     ' image lives.
-                    Dim d As New FileInfo(SavePath & tb.Rows(icount).Item("tbl_seat_image"))
-                    If d.Exists Then
+                    Dim seat_file As New FileInfo(SavePath & tb.Rows(icount).Item("tbl_seat_image"))
+                    If seat_file.Exists Then
                         btn.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(SavePath & tb.Rows(icount).Item("tbl_seat_image")))
                     End If
                 End If
-                Dim a As New FileInfo(SavePath & tb.Rows(icount).Item("tbl_background"))
-                If a.Exists Then
+                Dim background_file As New FileInfo(SavePath & tb.Rows(icount).Item("tbl_background"))
+                If background_file.Exists Then
                     btn.BackgroundImage = System.Drawing.Image.FromStream(IO.File.OpenRead(SavePath & tb.Rows(icount).Item("tbl_background")))
                 End If
                 btn.TextAlign = ContentAlignment.TopCenter

@@ -1,6 +1,6 @@
 Imports POS_Restaurant.Prepare_data
 ''' <summary>
-''' Read-only view of one paid delivery bill, selected by frm_dev_list.bill_id, frm_dev_list.CD and
+''' Read-only view of one paid delivery bill, selected by frm_dev_list.bill_id, frm_dev_list.create_date and
 ''' frm_dev_list.mem_id.
 ''' </summary>
 Public Class detail_dev
@@ -95,11 +95,11 @@ Public Class detail_dev
     End Sub
     Public Sub BindOrder()
         DataGrid_list.Rows.Clear()
-        ' style 112 turns orddate into yyyymmdd text, so ChgDate(CD, 2) must produce that exact
+        ' style 112 turns orddate into yyyymmdd text, so ChgDate(create_date, 2) must produce that exact
         ' form or no rows match. Only lines with status 'จ่าย' on that day are listed.
         Dim str = "select ordid,ordfnamesp,ordprice,ordqty" _
         & " from ordtrans" _
-        & " where ordbill = " & frm_dev_list.bill_id & " and ordstat = 'จ่าย' and convert(varchar(30),orddate,112) = '" & ObjGen.ChgDate(frm_dev_list.CD, 2) & "' "
+        & " where ordbill = " & frm_dev_list.bill_id & " and ordstat = 'จ่าย' and convert(varchar(30),orddate,112) = '" & ObjGen.ChgDate(frm_dev_list.create_date, 2) & "' "
         Dim tb As New DataTable
         tb = ObjAcc.GetDataTable(str, "")
         If tb.Rows.Count > 0 Then
@@ -116,7 +116,7 @@ Public Class detail_dev
     End Sub
     Dim tmp_total As Integer
     Public Sub bindsum()
-        Dim str = "select billid,bilbeforetotal,biltotal,bildiscountp,bildiscountc,bilstatus,billtbllot,biltblnm,bildiscountpm,biltblnm,bildiscountp_amount,bildiscountpm_amount from billctrl where (bilstatus = 'จ่าย') and billid = " & frm_dev_list.bill_id & " and convert(varchar(30),billctrl.bilcdate,112) = '" & ObjGen.ChgDate(frm_dev_list.CD, 2) & "' "
+        Dim str = "select billid,bilbeforetotal,biltotal,bildiscountp,bildiscountc,bilstatus,billtbllot,biltblnm,bildiscountpm,biltblnm,bildiscountp_amount,bildiscountpm_amount from billctrl where (bilstatus = 'จ่าย') and billid = " & frm_dev_list.bill_id & " and convert(varchar(30),billctrl.bilcdate,112) = '" & ObjGen.ChgDate(frm_dev_list.create_date, 2) & "' "
         tb_S = ObjAcc.GetDataTable(str, "")
         If tb_S.Rows.Count > 0 Then
             t_disp.Text = tb_S.Rows(0).Item("bildiscountp")

@@ -65,12 +65,12 @@ Public Class foodset
             MessageBox.Show(ex.Message & vbNewLine & ex.StackTrace, "Error")
         End Try
 
-        Dim sql_str_pos34ko As String = "select distinct grpdesc from foodgrp where grpdesc <> '' order by grpdesc  "
+        Dim sql_str_foodgroup As String = "select distinct grpdesc from foodgrp where grpdesc <> '' order by grpdesc  "
 
 
         Try
 
-            dt9 = objSQL.GetDataTable(sql_str_pos34ko, "tb1")
+            dt9 = objSQL.GetDataTable(sql_str_foodgroup, "tb1")
             foodgroup_tbx.Items.Clear()
             foodgroup_tbx.Items.Add("ไม่ระบุ")
             foodgroup_tbx.Items.Add("ทุกหมวด")

@@ -166,7 +166,7 @@ Public Class frmAccounting
     End Sub
     Function validate_field() As Boolean
         Dim sql As String
-        ' One account type must be chosen so that Re_Ex sets result. Otherwise result would keep
+        ' One account type must be chosen so that SetAccType sets result. Otherwise result would keep
         ' whatever value it held from an earlier save.
         If CbRe.Checked = False AndAlso CbEx.Checked = False Then
             MessageBox.Show("โปรดเลือกประเภทบัญชี", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -212,7 +212,7 @@ Public Class frmAccounting
         End If
         Return True
     End Function
-    Private Sub Re_Ex()
+    Private Sub SetAccType()
         If CbRe.Checked = True Then
             result = "I"
         ElseIf CbEx.Checked = True Then
@@ -394,13 +394,13 @@ Public Class frmAccounting
     ''' UpdateAcc succeeds but NewAcc fails, the old row stays voided with no replacement.
     ''' </summary>
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        ' This local Boolean hides the form-level result field. Re_Ex still writes the field, and
+        ' This local Boolean hides the form-level result field. SetAccType still writes the field, and
         ' that field is what NewAcc reads.
         Dim result As Boolean
         Type = "Update"
         result = validate_field()
         If result = True Then
-            Re_Ex()
+            SetAccType()
             ' St must be C before UpdateAcc so the old row also gets New_AccID. That value is
             ' Max(AccID)+1, read before the insert below. It only matches the new row if AccID is
             ' issued as max plus one and nothing else inserts in between.
@@ -491,7 +491,7 @@ Public Class frmAccounting
             CheckCat()
             Checkunit()
             CheckSup()
-            Re_Ex()
+            SetAccType()
             If NewAcc("") = True Then
                 MessageBox.Show("เพิ่มข้อมูลเรียบร้อยแล้ว!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ClearAlldata()

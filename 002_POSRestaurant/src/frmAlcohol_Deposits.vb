@@ -16,7 +16,7 @@ Public Class frmAlcohol_Deposits
             ' An AlID of 0 means nothing was picked in the list, so the form stays as it was.
             If frmAllist.AlID <> 0 Then
                 GroupBox1.Enabled = True
-                CHECK()
+                ShowExpiryStatus()
                 ToolStripButton2.Text = "บันทึกการปรับปรุง"
                 ' Collection is blocked once the bottle has expired or has already been received.
                 If Me.lblAl.Text = "หมดอายุแล้ว" Or Me.lblRe.Text = "รับแล้ว" Then
@@ -45,7 +45,7 @@ Public Class frmAlcohol_Deposits
             .txtBrand.Text = ""
             .txtName.Text = ""
             .txtQuantity.Text = ""
-            ' Today in dd/MM/yyyy is the deposit date for a new entry and the base that MD adds
+            ' Today in dd/MM/yyyy is the deposit date for a new entry and the base that SetExpiryDate adds
             ' the storage period to.
             .dtpDe.Text = Format(Now(), "dd/MM/yyyy")
             .txtEx.Text = ""
@@ -75,9 +75,9 @@ Public Class frmAlcohol_Deposits
         Else
             txtID.Text = Alc
         End If
-        ' MD runs after ClearAllData because it reads dtpDe, which ClearAllData has just set to
+        ' SetExpiryDate runs after ClearAllData because it reads dtpDe, which ClearAllData has just set to
         ' today.
-        Call MD()
+        Call SetExpiryDate()
     End Sub
 
     Public Function validate_field() As Boolean
@@ -99,7 +99,7 @@ Public Class frmAlcohol_Deposits
         Return Decimal.Parse(Me.txtQuantity.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
     End Function
 
-    Private Sub MD()
+    Private Sub SetExpiryDate()
         Timede = ShareValue.Time_deposits
         ExDate = Me.dtpDe.Text
         ' Expiry is the deposit date plus ShareValue.Time_deposits days; 01/03/2024 plus 30 gives
@@ -109,7 +109,7 @@ Public Class frmAlcohol_Deposits
         txtEx.Text = ExDate2
     End Sub
 
-    Private Sub CHECK()
+    Private Sub ShowExpiryStatus()
         If frmAllist.AlID <> 0 Then
             ' The deposit counts as expired from the expiry moment itself, not only after it.
             If Now() >= frmAllist.Exp Then
@@ -121,7 +121,7 @@ Public Class frmAlcohol_Deposits
 
     End Sub
 
-    Private Sub SR()
+    Private Sub ReadReceivedStatus()
         If lblRe.Text = "รับแล้ว" Then
             result = "Y"
         ElseIf lblRe.Text = "ยังไม่ได้รับ" Then
@@ -203,7 +203,7 @@ Public Class frmAlcohol_Deposits
         frmAllist.ShowDialog()
         If frmAllist.AlID <> 0 Then
             GroupBox1.Enabled = True
-            CHECK()
+            ShowExpiryStatus()
             ToolStripButton2.Text = "บันทึกการปรับปรุง"
             If Me.lblAl.Text = "หมดอายุแล้ว" Or Me.lblRe.Text = "รับแล้ว" Then
                 BtnRe.Enabled = False
@@ -230,9 +230,9 @@ Public Class frmAlcohol_Deposits
         ElseIf Type = "Update" And txtID.Text <> "" Then
             flag = validate_field()
             If flag Then
-                ' SR must run before UpdateAl, which writes result into Re_Status. If lblRe
+                ' ReadReceivedStatus must run before UpdateAl, which writes result into Re_Status. If lblRe
                 ' matches neither text, result keeps its last value.
-                SR()
+                ReadReceivedStatus()
                 If UpdateAl() Then
                     MessageBox.Show("ปรับปรุงข้อมูลเรียบร้อย", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Call ClearAllData()

@@ -124,7 +124,7 @@ Public Class frmAnalysisofmaterials
 
     Private Sub showReport()
         Dim old As CrysChart = TryCast(Me.CrystalReportViewer1.ReportSource, CrysChart)
-        Dim re As New CrysChart
+        Dim rpt As New CrysChart
         Dim dt As New DataTable
         ' This must match the query in Prepare, or the chart and grid show different items.
         Dim Sqlstr As String = " SELECT top 5 * from ( " & _
@@ -135,12 +135,12 @@ Public Class frmAnalysisofmaterials
 
         ' An empty result is still bound, so the chart shows no data.
         If dt.Rows.Count > 0 Then
-            re.SetDataSource(dt)
+            rpt.SetDataSource(dt)
 
-            Me.CrystalReportViewer1.ReportSource = re
+            Me.CrystalReportViewer1.ReportSource = rpt
         Else
-            re.SetDataSource(dt)
-            Me.CrystalReportViewer1.ReportSource = re
+            rpt.SetDataSource(dt)
+            Me.CrystalReportViewer1.ReportSource = rpt
         End If
         General.CloseReport(old)
 

@@ -6,7 +6,7 @@ Public Class frmBooking
     Dim ObjGen As New General
     Dim Status As String = ""
     Dim Blockdate As Date
-    Dim MyDate, ReleaseDate, PreBookDate, DDate As String
+    Dim MyDate, ReleaseDate, PreBookDate, BookDate As String
     Dim EngClass As New EngClass
     Private Sub frmBooking_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If ShareValue.POS_language = "English" Then
@@ -53,26 +53,26 @@ Public Class frmBooking
         End If
     End Function
 
-    Private Sub BD()
-        D()
-        MyDate = DDate
+    Private Sub SetBlockDate()
+        SetBookDate()
+        MyDate = BookDate
         Blockdate = Format(DateAdd(DateInterval.Minute, Pre_Time * -1, CDate(MyDate)), "dd/MM/yyyy hh:mm:ss tt")
         Blockdate = Blockdate.ToString.Replace("12:00 PM", "11:59 PM")
     End Sub
-    Private Sub RD()
-        D()
-        MyDate = DDate
+    Private Sub SetReleaseDate()
+        SetBookDate()
+        MyDate = BookDate
         ReleaseDate = Format(DateAdd(DateInterval.Minute, Define_Time, CDate(MyDate)), "dd/MM/yyyy hh:mm:ss tt")
         ReleaseDate = ReleaseDate.Replace("12:00 PM", "11:59 PM")
     End Sub
-    Private Sub PT()
+    Private Sub SetPreBookDate()
         MyDate = Now
         PreBookDate = Format(DateAdd(DateInterval.Minute, Pre_Book_Time, CDate(MyDate)), "dd/MM/yyyy hh:mm:ss tt")
         PreBookDate = PreBookDate.Replace("12:00 PM", "11:59 PM")
     End Sub
-    Private Sub D()
-        DDate = dtpBDate.Text & " " & H.Text & ":" & M.Text & " " & Ship.Text
-        DDate = DDate.Replace("12:00 PM", "11:59 PM")
+    Private Sub SetBookDate()
+        BookDate = dtpBDate.Text & " " & H.Text & ":" & M.Text & " " & Ship.Text
+        BookDate = BookDate.Replace("12:00 PM", "11:59 PM")
     End Sub
     Public Function SaveBook() As Boolean
         Status = "A"
@@ -80,7 +80,7 @@ Public Class frmBooking
                             "values('<ResName>','<ResTableno>','<ResDate>',<ResNum>,'<Remark>','<ResStatus>','" & ObjGen.ChgDate(Now, 0) & "','<CreateUser>','<Res_Blockdate>','<Res_ReleaseDate>')"
         sql = sql.Replace("<ResName>", txtName.Text.Replace("'", "''"))
         sql = sql.Replace("<ResTableno>", txtTbName.Text.Replace("'", "''"))
-        sql = sql.Replace("<ResDate>", ObjGen.ChgDate(DDate, 0))
+        sql = sql.Replace("<ResDate>", ObjGen.ChgDate(BookDate, 0))
         sql = sql.Replace("<ResNum>", txtNum.Value.ToString(System.Globalization.CultureInfo.InvariantCulture))
         sql = sql.Replace("<Remark>", "")
         sql = sql.Replace("<ResStatus>", Status)
@@ -96,7 +96,7 @@ Public Class frmBooking
                             "CreateDate = '" & ObjGen.ChgDate(Now, 0) & "', CreateUser = '<CreateUser>',Res_Blockdate = '<Res_Blockdate>',Res_ReleaseDate = '<Res_ReleaseDate>'where ResID = " & txtID.Text
         sql = sql.Replace("<ResName>", txtName.Text.Replace("'", "''"))
         sql = sql.Replace("<ResTableno>", txtTbName.Text.Replace("'", "''"))
-        sql = sql.Replace("<ResDate>", ObjGen.ChgDate(DDate, 0))
+        sql = sql.Replace("<ResDate>", ObjGen.ChgDate(BookDate, 0))
         sql = sql.Replace("<ResNum>", txtNum.Value.ToString(System.Globalization.CultureInfo.InvariantCulture))
         sql = sql.Replace("<Remark>", "")
         sql = sql.Replace("<ResStatus>", Status)
@@ -109,12 +109,12 @@ Public Class frmBooking
     Private Sub tbSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSave.Click
         Type = "ADD"
         If validate_field() = True Then
-            D()
-            PT()  'Pre_Book
-            BD()  'Blockdate
-            RD()  'Release_Date
+            SetBookDate()
+            SetPreBookDate()  'Pre_Book
+            SetBlockDate()  'Blockdate
+            SetReleaseDate()  'Release_Date
 
-            If CDate(DDate) >= CDate(PreBookDate) Then
+            If CDate(BookDate) >= CDate(PreBookDate) Then
                 If SaveBook() = True Then
                     MessageBox.Show("เพิ่มข้อมูลเรียบร้อยแล้ว!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     ClearAlldata()
@@ -147,11 +147,11 @@ Public Class frmBooking
     Private Sub TbUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbUpdate.Click
         Type = "Edit"
         If validate_field() = True Then
-            D()
-            BD()
-            RD()
-            PT()
-            If CDate(DDate) >= CDate(PreBookDate) Then
+            SetBookDate()
+            SetBlockDate()
+            SetReleaseDate()
+            SetPreBookDate()
+            If CDate(BookDate) >= CDate(PreBookDate) Then
                 If UpdateBook() = True Then
                     MessageBox.Show("แก้ไขข้อมูลเรียบร้อยแล้ว!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     ClearAlldata()

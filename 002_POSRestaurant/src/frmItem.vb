@@ -289,7 +289,7 @@ Public Class frmItem
     ''' <summary>
     ''' Fills the cost history grid for the picked item. This replaces dt_item.
     ''' </summary>
-    Private Sub ShowP()
+    Private Sub ShowItemCost()
         Dim sql As String
 
         dgvIwp.Rows.Clear()
@@ -328,7 +328,7 @@ Public Class frmItem
                 cbxZone.SelectedValue = CInt(Val(dgvItem.Rows(e.RowIndex).Cells("ZoneID").Value))
             End If
 
-            ShowP()
+            ShowItemCost()
 
         End If
     End Sub

@@ -274,7 +274,7 @@ Public Class frmItem1
     ''' Reuses dt_item, replacing the list loaded by showdata. The item grid keeps its own copy of
     ''' the values, so the list is not affected.
     ''' </summary>
-    Private Sub ShowP()
+    Private Sub ShowItemCost()
         dgvIwp.Rows.Clear()
         Dim strsql As String
         strsql = "SELECT * from itemWithCost where item_id = " & Me.txtID.Text
@@ -302,7 +302,7 @@ Public Class frmItem1
             If dgvItem.Rows(e.RowIndex).Cells("ZoneID").Value <> 0 Then
                 Me.cbxZone.SelectedValue = CInt(Val(dgvItem.Rows(e.RowIndex).Cells("ZoneID").Value))
             End If
-            ShowP()
+            ShowItemCost()
         End If
     End Sub
 

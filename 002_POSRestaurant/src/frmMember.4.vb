@@ -28,7 +28,7 @@ Partial Public Class frmMember
         Return "'" & SqlText(value) & "'"
     End Function
 
-    Public Function Income2() As Boolean
+    Public Function RenewIncome() As Boolean
         ' Books the renewal fee. ICType must already be set by the caller; the renew button sets
         ' it to "1" just before calling.
         Dim sql As String = "Insert Into IncomeByMember(MemberID,RecieveDate,Total,ICType) values('<MemberID>','" & ObjGen.ChgDate(Now, 0) & "',<Total>,'<ICType>')"
@@ -209,7 +209,7 @@ Partial Public Class frmMember
     ''' A duration counts 365 days per year and ignores leap days. For example, 01/01/2024 plus 1
     ''' year gives 31/12/2024. The method also writes the result into tbx_expired and lb_expired.
     ''' </summary>
-    Function MD(ByVal MDate As Date, ByVal Durations As Integer) As Date
+    Function SetExpireDate(ByVal MDate As Date, ByVal Durations As Integer) As Date
         Duration = Durations * 365
         MyDate = MDate
         MyDate2 = DateAdd(DateInterval.Day, Duration, MyDate)
@@ -399,7 +399,7 @@ Partial Public Class frmMember
                 tbx_memtype.Text = "รายปี"
             End If
             ' Selecting a type shows a default expiry of today plus 365 days.
-            MD(Format(Now(), "dd/MM/yyyy"), 1)
+            SetExpireDate(Format(Now(), "dd/MM/yyyy"), 1)
         End If
     End Sub
     Private Sub B_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Clear.Click
@@ -466,15 +466,15 @@ Partial Public Class frmMember
                     ' For example, an expiry of 15/03/2025 plus 2 years is 730 days, giving
                     ' 15/03/2027.
                     If lblStatus.Text = "Active" Then
-                        NewExpeDate = MD(lb_expired.Text, Calculator.TextBox1.Text)
+                        NewExpeDate = SetExpireDate(lb_expired.Text, Calculator.TextBox1.Text)
                     Else
-                        NewExpeDate = MD(Format(Now(), "dd/MM/yyyy"), Calculator.TextBox1.Text)
+                        NewExpeDate = SetExpireDate(Format(Now(), "dd/MM/yyyy"), Calculator.TextBox1.Text)
                     End If
 
                     If UpdateMember(NewExpeDate, "Renew", Calculator.TextBox1.Text) Then
-                        ' ICType is set after the member update and before Income2 reads it.
+                        ' ICType is set after the member update and before RenewIncome reads it.
                         ICType = "1"
-                        If Income2() Then
+                        If RenewIncome() Then
                             ObjAcc.CheckCat("ค่าต่ออายุสมาชิก")
                             ObjAcc.insert_account(CStr(CDec(txtRenew.Text) * CInt(Calculator.TextBox1.Text)), "ค่าต่ออายุสมาชิก", "หมายเลขสมาชิก :" & txtID.Text, "I")
                             ' The message shows the renew fee multiplied by the years.

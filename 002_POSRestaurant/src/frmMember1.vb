@@ -326,7 +326,7 @@ Public Class frmMember1
         Return ObjAcc.ExecNonquery(stracc_add)
     End Function
 
-    Function Income2() As Boolean
+    Function RenewIncome() As Boolean
         Dim stracc_add As String = "Insert Into IncomeByMember(MemberID,RecieveDate,Total,ICType) " & _
                                 "values('<MemberID>','" & ObjGen.ChgDate(Now, 0) & "',<Total>,'<ICType>')"
         stracc_add = stracc_add.Replace("<MemberID>", txtID.Text)
@@ -412,7 +412,7 @@ Public Class frmMember1
         End If
     End Function
 
-    Public Function MD(ByVal MDate As Date, ByVal Durations As Integer) As Date
+    Public Function SetExpireDate(ByVal MDate As Date, ByVal Durations As Integer) As Date
         Duration = Durations * (365)
         MyDate = MDate
         MyDate2 = DateAdd("d", Duration, MyDate)
@@ -542,7 +542,7 @@ Public Class frmMember1
             End If
 
 
-            MD(Format(Now, "dd/MM/yyyy"), 1)
+            SetExpireDate(Format(Now, "dd/MM/yyyy"), 1)
         End If
 
     End Sub
@@ -590,14 +590,14 @@ Public Class frmMember1
             Else
                 If CheckValid("Update") Then
                     If lblStatus.Text = "Active" Then
-                        newDate = MD(lb_expired.Text, Calculator.TextBox1.Text)
+                        newDate = SetExpireDate(lb_expired.Text, Calculator.TextBox1.Text)
                     Else
-                        newDate = MD(Format(Now, "dd/MM/yyyy"), Calculator.TextBox1.Text)
+                        newDate = SetExpireDate(Format(Now, "dd/MM/yyyy"), Calculator.TextBox1.Text)
 
                     End If
                     If UpdateMember(CDate(newDate), "Renew", Calculator.TextBox1.Text) Then
                         ICType = "1"
-                        If Income2() Then
+                        If RenewIncome() Then
                             ObjAcc.CheckCat("ค่าต่ออายุสมาชิก")
                             ObjAcc.insert_account(CStr(CDec(txtRenew.Text) * CInt(Calculator.TextBox1.Text)), "ค่าต่ออายุสมาชิก", "หมายเลขสมาชิก :" & txtID.Text, "I")
                             MsgBox("ต่ออายุสมาชิกเรียบร้อย" & vbNewLine & "ค่าใช้จ่ายในการต่ออายุสมาชิกคือ " & CInt(txtRenew.Text) * CInt(Calculator.TextBox1.Text) & "บาท", MsgBoxStyle.OkOnly)

@@ -7,7 +7,7 @@ Public Class frmSearchBook
     Dim tb As New DataTable
     Dim dt As New DataTable
 
-    Public A, B, C, D, F, G As String
+    Public SelectedID, SelectedTable, SelectedName, SelectedDate, SelectedNum, SelectedRemark As String
     Public BookID As Integer
     Public Type As String
 
@@ -100,20 +100,20 @@ Public Class frmSearchBook
         End If
     End Sub
 
-    Private Sub Test()
-        If A <> "" Then
-            frmBooking.txtID.Text = A
-            frmBooking.txtTbName.Text = B
-            frmBooking.txtName.Text = C
-            frmBooking.dtpBDate.Value = CDate(D)
-            ' D is the grid text written by ChgDate mode 1, so CDate must be able to parse it
+    Private Sub EditSelected()
+        If SelectedID <> "" Then
+            frmBooking.txtID.Text = SelectedID
+            frmBooking.txtTbName.Text = SelectedTable
+            frmBooking.txtName.Text = SelectedName
+            frmBooking.dtpBDate.Value = CDate(SelectedDate)
+            ' SelectedDate is the grid text written by ChgDate mode 1, so CDate must be able to parse it
             ' back. "hh" is the 12-hour hour and "tt" is the AM/PM designator, so 14:05 gives H
             ' "02", M "05" and Ship "PM".
-            frmBooking.H.Text = Format(CDate(D), "hh")
-            frmBooking.M.Text = Format(CDate(D), "mm")
-            frmBooking.Ship.Text = Format(CDate(D), "tt")
-            frmBooking.txtNum.Text = F
-            frmBooking.txtRemark.Text = G
+            frmBooking.H.Text = Format(CDate(SelectedDate), "hh")
+            frmBooking.M.Text = Format(CDate(SelectedDate), "mm")
+            frmBooking.Ship.Text = Format(CDate(SelectedDate), "tt")
+            frmBooking.txtNum.Text = SelectedNum
+            frmBooking.txtRemark.Text = SelectedRemark
             frmBooking.ShowDialog()
         Else
             MessageBox.Show("กรุณาเลือกรายการ ที่ต้องการแก้ไขก่อน!!", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -127,11 +127,11 @@ Public Class frmSearchBook
     Public Function DeleteTb() As Boolean
 
         Dim str As String
-        str = "select * from Tbl_reserv where ResTableno = '" & If(B, "").Replace("'", "''") & "' "
+        str = "select * from Tbl_reserv where ResTableno = '" & If(SelectedTable, "").Replace("'", "''") & "' "
         Dim tb As DataTable = ObjAcc.GetDataTable(str, "")
 
         Dim flag As Boolean
-        flag = ObjAcc.ExecNonquery("delete from Tbl_reserv where ResID = " & A)
+        flag = ObjAcc.ExecNonquery("delete from Tbl_reserv where ResID = " & SelectedID)
 
         Return flag
 
@@ -151,35 +151,35 @@ Public Class frmSearchBook
     End Sub
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
-        ' Update mode is set even when nothing is selected. In that case Test only shows a
+        ' Update mode is set even when nothing is selected. In that case EditSelected only shows a
         ' message.
         frmBooking.tbSave.Enabled = False
         frmBooking.TbUpdate.Enabled = True
-        Test()
+        EditSelected()
     End Sub
 
     ''' <summary>
-    ''' A to G keep the last clicked row. A header click (row -1) leaves the previous selection in
+    ''' The Selected fields keep the last clicked row. A header click (row -1) leaves the previous selection in
     ''' place.
     ''' </summary>
     Private Sub dgvBook_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvBook.CellClick
         If e.RowIndex <> -1 Then
-            A = dgvBook.Rows(e.RowIndex).Cells("ResID").Value.ToString
-            B = dgvBook.Rows(e.RowIndex).Cells("ResTableno").Value.ToString
-            C = dgvBook.Rows(e.RowIndex).Cells("ResName").Value.ToString
-            D = dgvBook.Rows(e.RowIndex).Cells("ResDate").Value.ToString
-            F = dgvBook.Rows(e.RowIndex).Cells("ResNum").Value.ToString
-            G = dgvBook.Rows(e.RowIndex).Cells("Remark").Value.ToString
+            SelectedID = dgvBook.Rows(e.RowIndex).Cells("ResID").Value.ToString
+            SelectedTable = dgvBook.Rows(e.RowIndex).Cells("ResTableno").Value.ToString
+            SelectedName = dgvBook.Rows(e.RowIndex).Cells("ResName").Value.ToString
+            SelectedDate = dgvBook.Rows(e.RowIndex).Cells("ResDate").Value.ToString
+            SelectedNum = dgvBook.Rows(e.RowIndex).Cells("ResNum").Value.ToString
+            SelectedRemark = dgvBook.Rows(e.RowIndex).Cells("Remark").Value.ToString
         End If
 
     End Sub
 
     Private Sub BtnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDel.Click
-        If A <> "" Then
+        If SelectedID <> "" Then
             If DeleteTb() Then
-                ' Clearing A makes a second click ask for a selection instead of deleting again. B
-                ' to G keep their old values.
-                A = ""
+                ' Clearing SelectedID makes a second click ask for a selection instead of deleting again.
+                ' The other Selected fields keep their old values.
+                SelectedID = ""
                 MessageBox.Show("ยกเลิกการจองเรียบร้อยแล้ว!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ShowData()
             End If

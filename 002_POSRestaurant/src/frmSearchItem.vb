@@ -31,7 +31,7 @@ Public Class frmSearchItem
         Me.cbxOp.Text = "ไม่ระบุ"
         Me.cbxCon.Text = "ใช้เงื่อนไขที่ 2 ในการค้นหา"
     End Sub
-    Private Sub init_sub()
+    Private Sub init_sub_type()
         cbxResult.Items.Clear()
         cbxResult.Items.Add("คลังอาหาร")
         cbxResult.Items.Add("คลังเครื่องดื่ม")
@@ -41,7 +41,7 @@ Public Class frmSearchItem
             dgvItem.Rows.RemoveAt(0)
         Next
     End Sub
-    Private Sub init_sub2()
+    Private Sub init_sub_zone()
         cbxResult.Items.Clear()
         Dim str As String
         str = "select distinct ZoneName,ZoneID from StockZone order by ZoneName  "
@@ -198,7 +198,7 @@ Public Class frmSearchItem
                 cbxOp.Text = "ไม่ระบุ"
             End If
             If cbxCon.Text = "ประเภทวัตถุดิบ" Then
-                init_sub()
+                init_sub_type()
                 Me.cbxResult.Location = New Point(432, 117)
                 cbxResult.Text = "ไม่ระบุ"
                 cbxResult.Visible = True
@@ -207,7 +207,7 @@ Public Class frmSearchItem
                 cbxOp.Text = "ไม่ระบุ"
             End If
             If cbxCon.Text = "พื้นที่จัดเก็บวัตถุดิบ" Then
-                init_sub2()
+                init_sub_zone()
                 Me.cbxResult.Location = New Point(432, 117)
                 cbxResult.Text = "ไม่ระบุ"
                 cbxResult.Visible = True

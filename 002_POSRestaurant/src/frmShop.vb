@@ -341,7 +341,7 @@ Public Class frmShop
     ''' Runs only after NewShop succeeds. It assumes the row just inserted has the largest ShopID,
     ''' and sets every other row to 'N', so the new branch is the only current one.
     ''' </summary>
-    Public Function CheckIn() As Boolean
+    Public Function ClearOtherCurrentAfterNew() As Boolean
         Me.result = "N"
         ' The table has at least the row just inserted, so Max is not empty here.
         Dim intShop As Integer = ObjAcc.ExecScalar("select Max(shopID) from shop_detail")
@@ -355,7 +355,7 @@ Public Class frmShop
     ''' Called after UpdateShop has written 'Y' to the edited row. It clears the flag on every other
     ''' row, leaving that row as the only current branch.
     ''' </summary>
-    Public Function CheckUp() As Boolean
+    Public Function ClearOtherCurrentAfterUpdate() As Boolean
         Me.result = "N"
         Dim sql As String = "Update shop_detail set current_shop = '<current_shop>' " & _
                             " where ShopID <> " & Me.txtID.Text
@@ -366,7 +366,7 @@ Public Class frmShop
 
     ''' <summary>
     ''' Type is set before validate_field so CheckName runs its edit query. The order validate,
-    ''' CheckCerrent, UpdateShop, CheckUp matters: each step uses what the one before left in the
+    ''' CheckCerrent, UpdateShop, ClearOtherCurrentAfterUpdate matters: each step uses what the one before left in the
     ''' boxes or in result.
     ''' </summary>
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
@@ -379,9 +379,9 @@ Public Class frmShop
                 ' another try.
                 If Me.UpdateShop Then
                     If cbxCurrent.Checked = True Then
-                        ' The result of CheckUp does not change what follows; the success message
+                        ' The result of ClearOtherCurrentAfterUpdate does not change what follows; the success message
                         ' and reload happen either way.
-                        If CheckUp() Then
+                        If ClearOtherCurrentAfterUpdate() Then
 
                         End If
                     ElseIf cbxCurrent.Checked = False Then
@@ -398,8 +398,8 @@ Public Class frmShop
     End Sub
 
     ''' <summary>
-    ''' Same order as the edit path, with Type "ADD" and CheckIn used after the insert instead of
-    ''' CheckUp.
+    ''' Same order as the edit path, with Type "ADD" and ClearOtherCurrentAfterNew used after the insert instead of
+    ''' ClearOtherCurrentAfterUpdate.
     ''' </summary>
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Me.Type = "ADD"
@@ -407,7 +407,7 @@ Public Class frmShop
             Me.CheckCerrent()
             If Me.NewShop Then
                 If cbxCurrent.Checked = True Then
-                    If CheckIn() Then
+                    If ClearOtherCurrentAfterNew() Then
 
                     End If
                 ElseIf cbxCurrent.Checked = False Then

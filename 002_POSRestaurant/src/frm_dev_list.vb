@@ -8,7 +8,7 @@ Public Class frm_dev_list
     Dim tbOrd As New DataTable
     Dim ObjGen As New General
     Public Status As String
-    Public CD As String
+    Public create_date As String
     Dim Sts As String = ""
     Dim DelBill As String
     Public bill_id As Integer
@@ -171,7 +171,7 @@ Public Class frm_dev_list
                 ' Only a nonzero bill number opens detail_dev. Otherwise, or on any exception in
                 ' this branch, the lock is closed again and the screen stays as it is.
                 Try
-                    CD = dgvDev.Rows(e.RowIndex).Cells("CreateDate").Value.ToString
+                    create_date = dgvDev.Rows(e.RowIndex).Cells("CreateDate").Value.ToString
 
                     bill_id = ObjGen.CheckNull(dgvDev.Rows(e.RowIndex).Cells("billid").Value.ToString, CStr(0))
                     If bill_id <> 0 Then

@@ -31,7 +31,7 @@ Public Class frmdate2
             MessageBox.Show("คุณยัง Clear โต๊ะไม่หมด!!!ไม่อนุญาติให้แก้ไขวันที่ระบบ โปรดกลับไปตรวจสอบโต๊ะทั้งหมดอีกครั้ง", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         Else
-            Dim sql, sqlins, sqldel, deldata, sqlupdate As String
+            Dim sql, sqlins, sqldel, sqlarchive, sqlupdate As String
             Dim pay As Integer
             sql = "select * from pos_date"
             pay = 0
@@ -39,7 +39,7 @@ Public Class frmdate2
             DT = New DataTable
             sqlins = "insert into pos_date(pos_date, Dstatus,CreateDate) values ('" & objgen.ChgDate(DateTimePicker1.Text, 0).Substring(0, 10) & "','Open',getdate())"
             sqldel = "delete from pos_date"
-            deldata = "insert into trn_pos_date select * from pos_date"
+            sqlarchive = "insert into trn_pos_date select * from pos_date"
             sqlupdate = "update pos_date set Dstatus = 'Close' where Dstatus = 'Open'"
             ' Only the first row of pos_date decides which branch runs.
             DT = objacc.GetDataTable(sql, "")
@@ -50,7 +50,7 @@ Public Class frmdate2
             Else
                 If DT.Rows(0).Item("Dstatus") = "Close" Then
                     ' Archive into trn_pos_date before the delete, or the closed day is lost.
-                    objacc.ExecNonquery(deldata)
+                    objacc.ExecNonquery(sqlarchive)
                     objacc.ExecNonquery(sqldel)
                     objacc.ExecNonquery(sqlins)
                     pos_date = DateTimePicker1.Text
@@ -59,7 +59,7 @@ Public Class frmdate2
                     If MessageBox.Show("มีข้อมูลของวันที่" & DT.Rows(0).Item("pos_date").ToString.Substring(0, 10) & " คุณต้องดำเนินการปิดสิ้นวัน ก่อนแก้ไขวันที่ทำรายการ ยืนยันการปิดสิ้นวันหรือไม่", "ผลการตรวจสอบ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
                         ' Mark the day Close before archiving so the copy records it as closed.
                         objacc.ExecNonquery(sqlupdate)
-                        objacc.ExecNonquery(deldata)
+                        objacc.ExecNonquery(sqlarchive)
                         objacc.ExecNonquery(sqldel)
                         objacc.ExecNonquery(sqlins)
                         pos_date = DateTimePicker1.Text

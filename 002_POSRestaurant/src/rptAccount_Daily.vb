@@ -11,7 +11,7 @@ Public Class rptAccount_Daily
     Dim ShownReport As ReportDocument
     ''' <summary>
     ''' Month bounds as day/month/year text, set on load and again on each month-mode click, then
-    ''' read by showReport2 through ChgDate.
+    ''' read by showMonthReport through ChgDate.
     ''' </summary>
     Public from_date2 As String
     Public to_date2 As String
@@ -62,7 +62,7 @@ Public Class rptAccount_Daily
             Me.SplitContainer1.SplitterDistance = 110
         End If
 
-        ' The same flag picks GetDataTable or GetDataTableHis in showReport and showReport2, so
+        ' The same flag picks GetDataTable or GetDataTableHis in showReport and showMonthReport, so
         ' the title tells the user which database the report reads.
         If ShareValue.select_database_history = "Y" Then
             Me.Text = " ขณะนี้คุณเลือกใช้ฐานข้อมูล History ในการพิมพ์รายงาน"
@@ -234,12 +234,12 @@ Public Class rptAccount_Daily
             'end ดึงข้อมูลเดือน
 
 
-            showReport2()
+            showMonthReport()
         End If
     End Sub
 
     'รายงานแบบเดือน
-    Private Sub showReport2()
+    Private Sub showMonthReport()
         Dim rpt As New CrysAccMonth
         Dim sql As String
 

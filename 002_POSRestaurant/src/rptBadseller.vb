@@ -10,7 +10,7 @@ Imports CrystalDecisions.Shared
 Public Class rptBadseller
     Dim ObjAcc As New POS_Restaurant.Manage.ManageCon
     Dim dt As New DataTable
-    Dim N As Integer
+    Dim ShiftDays As Integer
     Dim NowDate As Date = Nothing
     Dim YtdDate As Date = Nothing
     Dim SevenDate As Date = Nothing
@@ -99,21 +99,21 @@ Public Class rptBadseller
     ''' mode 2, so the time of day the report runs does not matter.
     ''' </summary>
     Private Sub Ytd()
-        N = -1
+        ShiftDays = -1
         NowDate = Now
-        YtdDate = DateAdd(DateInterval.Day, N, NowDate)
+        YtdDate = DateAdd(DateInterval.Day, ShiftDays, NowDate)
     End Sub
 
     Private Sub Seven()
-        N = -7
+        ShiftDays = -7
         NowDate = Now
-        SevenDate = DateAdd(DateInterval.Day, N, NowDate)
+        SevenDate = DateAdd(DateInterval.Day, ShiftDays, NowDate)
     End Sub
 
     Private Sub Thirty()
-        N = -30
+        ShiftDays = -30
         NowDate = Now
-        ThirtyDate = DateAdd(DateInterval.Day, N, NowDate)
+        ThirtyDate = DateAdd(DateInterval.Day, ShiftDays, NowDate)
     End Sub
 
     ''' <summary>

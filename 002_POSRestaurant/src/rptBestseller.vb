@@ -8,7 +8,7 @@ Imports POS_Restaurant.Manage
 Public Class rptBestseller
     Private ObjAcc As New Manage.ManageCon
     Private dt As New DataTable
-    Private N As Integer
+    Private ShiftDays As Integer
     Private NowDate, YtdDate, SevenDate, ThirtyDate As Date
 
     Dim ObjExcel As Excel.Application
@@ -101,10 +101,10 @@ Public Class rptBestseller
     ''' the time of day in Now has no effect.
     ''' </summary>
     Private Sub Ytd()
-        N = -1
-        'N = 'จำนวนวันที่ต้องการให้เลื่อน
+        ShiftDays = -1
+        'ShiftDays = 'จำนวนวันที่ต้องการให้เลื่อน
         NowDate = Now 'ดึงวันที่นะบบ ตอนนี้
-        YtdDate = DateAdd(DateInterval.Day, N, NowDate)
+        YtdDate = DateAdd(DateInterval.Day, ShiftDays, NowDate)
     End Sub
 
     ''' <summary>
@@ -112,20 +112,20 @@ Public Class rptBestseller
     ''' runs from day 3 to day 10, which is 8 calendar days.
     ''' </summary>
     Private Sub Seven()
-        N = -7
-        'N = 'จำนวนวันที่ต้องการให้เลื่อน
+        ShiftDays = -7
+        'ShiftDays = 'จำนวนวันที่ต้องการให้เลื่อน
         NowDate = Now 'ดึงวันที่นะบบ ตอนนี้
-        SevenDate = DateAdd(DateInterval.Day, N, NowDate)
+        SevenDate = DateAdd(DateInterval.Day, ShiftDays, NowDate)
     End Sub
 
     ''' <summary>
     ''' ThirtyDate is Now minus 30 days. With both ends included, the range covers 31 calendar days.
     ''' </summary>
     Private Sub Thirty()
-        N = -30
-        'N = 'จำนวนวันที่ต้องการให้เลื่อน
+        ShiftDays = -30
+        'ShiftDays = 'จำนวนวันที่ต้องการให้เลื่อน
         NowDate = Now 'ดึงวันที่นะบบ ตอนนี้
-        ThirtyDate = DateAdd(DateInterval.Day, N, NowDate)
+        ThirtyDate = DateAdd(DateInterval.Day, ShiftDays, NowDate)
     End Sub
 
 

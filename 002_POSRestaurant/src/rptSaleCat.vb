@@ -5,7 +5,7 @@ Public Class rptSaleCat
     ''' run.
     ''' </summary>
     Dim dt As New DataTable
-    Dim N As Integer
+    Dim ShiftDays As Integer
     Dim NowDate, YtdDate, SevenDate, ThirtyDate As New Date
     ''' <summary>
     ''' Nothing until the first export. tbExport_Click replaces it with a new instance on each
@@ -142,27 +142,27 @@ Public Class rptSaleCat
     ''' format 2.
     ''' </summary>
     Private Sub Ytd()
-        N = -1
+        ShiftDays = -1
         NowDate = Now()
-        YtdDate = DateAdd(DateInterval.Day, N, NowDate)
+        YtdDate = DateAdd(DateInterval.Day, ShiftDays, NowDate)
     End Sub
 
     ''' <summary>
     ''' SevenDate is Now minus 7 days, with the time of day kept until ChgDate cuts it to a day.
     ''' </summary>
     Private Sub Seven()
-        N = -7
+        ShiftDays = -7
         NowDate = Now()
-        SevenDate = DateAdd(DateInterval.Day, N, NowDate)
+        SevenDate = DateAdd(DateInterval.Day, ShiftDays, NowDate)
     End Sub
 
     ''' <summary>
     ''' ThirtyDate is Now minus 30 days, with the time of day kept until ChgDate cuts it to a day.
     ''' </summary>
     Private Sub Thirty()
-        N = -30
+        ShiftDays = -30
         NowDate = Now()
-        ThirtyDate = DateAdd(DateInterval.Day, N, NowDate)
+        ThirtyDate = DateAdd(DateInterval.Day, ShiftDays, NowDate)
     End Sub
 
     Private Sub showdata()

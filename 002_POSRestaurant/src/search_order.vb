@@ -21,8 +21,8 @@ Public Class search_order
         End If
         ' An empty or missing path leaves the form with no background and no error.
         If ShareValue.bg_display_order <> "" Then
-            Dim CheckFile5 As System.IO.FileInfo = New System.IO.FileInfo(ShareValue.bg_display_order)
-            If Not CheckFile5.Exists Then
+            Dim CheckFile As System.IO.FileInfo = New System.IO.FileInfo(ShareValue.bg_display_order)
+            If Not CheckFile.Exists Then
                 Me.BackgroundImage = Nothing
             Else
                 Me.BackgroundImage = System.Drawing.Image.FromFile(ShareValue.bg_display_order)
@@ -208,8 +208,8 @@ Public Class search_order
         ' Accepts the name if the extension text appears anywhere in it; a cancelled dialog leaves
         ' FileName empty and does nothing.
         If OpenFileDialog1.FileName.ToUpper.IndexOf(".JPG") >= 0 OrElse OpenFileDialog1.FileName.ToUpper.IndexOf(".GIF") >= 0 OrElse OpenFileDialog1.FileName.ToUpper.IndexOf(".PNG") >= 0 Then
-            Dim CheckFile22 As System.IO.FileInfo = New System.IO.FileInfo(OpenFileDialog1.FileName)
-            If Not CheckFile22.Exists Then
+            Dim CheckFile As System.IO.FileInfo = New System.IO.FileInfo(OpenFileDialog1.FileName)
+            If Not CheckFile.Exists Then
                 Me.BackgroundImage = Nothing
             Else
                 Me.BackgroundImage = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)

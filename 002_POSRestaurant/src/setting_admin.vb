@@ -167,11 +167,11 @@ Public Class setting_admin
         If MessageBox.Show("ข้อมูลที่คุณล้างจะไม่สามารถกู้กลับได้ โปรดตรวจสอบให้แน่ใจว่าคุณได้ทำการสำเนาข้อมูลไว้แล้ว" & vbCrLf & "ยืนยันการล้างข้อมูลใช่หรือไม่?", "คำยืนยัน", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             ' ordtrans and billctrl are truncated rather than deleted; in SQL Server that also
             ' resets any identity seed.
-            Call delete_table2("ordtrans")
+            Call truncate_table("ordtrans")
             Call delete_table("ordtrans_sp")
             Call delete_table("Devmast")
             Call delete_table("kitstat")
-            Call delete_table2("billctrl")
+            Call truncate_table("billctrl")
             Call delete_table("tblsplit")
             Call delete_table("tbCustNum")
             Call delete_table("money_of_day")
@@ -192,7 +192,7 @@ Public Class setting_admin
             Call delete_table("trn_open_table")
         End If
     End Sub
-    Sub delete_table2(ByVal table_n As String)
+    Sub truncate_table(ByVal table_n As String)
         'คำสั่งคิวรี่
         Dim sqlstmt As String = ""
         ' The table name goes into the SQL text unquoted, so callers pass only the fixed names in

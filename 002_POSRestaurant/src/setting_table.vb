@@ -24,15 +24,15 @@ Public Class setting_table
 
     
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
-        Dim stranme As String
+        Dim strupdate As String
         Dim intValue As Integer
         If TextBox1.Text <> "" AndAlso Not Integer.TryParse(TextBox1.Text, intValue) Then
             MessageBox.Show("กรุณาระบุเป็นตัวเลข!!", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
         ' Single quotes are doubled so the typed text stays inside the SQL string literal.
-        stranme = "update tblsetting set s_value = '" & Replace(TextBox1.Text, "'", "''") & "'  where function_name = 'table_num'"
-        If objacc.ExecNonquery(stranme) = True Then
+        strupdate = "update tblsetting set s_value = '" & Replace(TextBox1.Text, "'", "''") & "'  where function_name = 'table_num'"
+        If objacc.ExecNonquery(strupdate) = True Then
             ' MaxTable changes only when the update reports success; AndAlso keeps CInt off empty
             ' text, and empty or non-positive input falls back to 60.
             If TextBox1.Text <> "" AndAlso CInt(TextBox1.Text) > 0 Then

@@ -348,7 +348,8 @@ Public Class Session
                     End If
                 End SyncLock
                 If kw = "INSERT" OrElse kw = "UPDATE" Then FixEmpty(st)
-                Using cmd As New NpgsqlCommand(Join(st), _pg), watch = Attention(cmd), r = cmd.ExecuteReader()
+                Dim pgSql = Join(st)
+                Using cmd As New NpgsqlCommand(pgSql, _pg), watch = Attention(cmd), r = cmd.ExecuteReader()
                     If r.FieldCount > 0 Then
                         SendRows(r, selNames)
                         Done(token, more Or DoneCount, &HC1, _lastRows)
@@ -365,7 +366,8 @@ Public Class Session
                 Return False
             Catch ex As PostgresException
                 If Cli Then Console.Error.WriteLine("  in: " & Join(st))
-                ErrorToken(Select_(ex.SqlState), ex.MessageText)
+                Dim num = Select_(ex.SqlState)
+                ErrorToken(num, ex.MessageText)
                 Done(token, DoneError, &HC1, 0)
                 Return False
             Catch ex As Exception When Not TypeOf ex Is IOException
@@ -525,7 +527,7 @@ Public Class Session
                     prec(i) = schema(i).NumericPrecision.Value : scale(i) = If(schema(i).NumericScale, 0)
                 Else
                     prec(i) = 38
-                    scale(i) = rows.Select(Function(x) If(x(col) Is DBNull.Value, 0, (Decimal.GetBits(CDec(x(col)))(3) >> 16) And 255)).DefaultIfEmpty(0).Max()
+                    scale(i) = rows.Select(Function(x) If(x(col) Is DBNull.Value, 0, CInt((Decimal.GetBits(CDec(x(col)))(3) >> 16) And 255))).DefaultIfEmpty(0).Max()
                 End If
             ElseIf ft Is GetType(Double) Then
                 k = "float"

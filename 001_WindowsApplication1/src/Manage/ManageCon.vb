@@ -148,18 +148,18 @@ Public Class ManageCon
     End Function
     Public Function ExecScalar(ByVal str As String) As String
         Dim err_msg As String = ""
-        Dim what As String = Nothing
+        Dim result As String = Nothing
         Try
             For i As Integer = 0 To loop_count
                 Try
                     Call OpenSQL()
                     Dim cmd As New SqlClient.SqlCommand(str, Conn)
                     Dim scalar As Object = cmd.ExecuteScalar
-                    what = If(IsDBNull(scalar), Nothing, scalar)
+                    result = If(IsDBNull(scalar), Nothing, scalar)
                     cmd.Dispose()
                     Call CloseSQL()
                     ' A query that returns no row comes back as "0".
-                    Return IIf(what Is Nothing, 0, what)
+                    Return IIf(result Is Nothing, 0, result)
                 Catch ex As Exception
                     If ex.Message.IndexOf("file already in use") <> -1 OrElse _
                         ex.Message.IndexOf("database") <> -1 OrElse _
@@ -170,17 +170,17 @@ Public Class ManageCon
                     Else
                         MsgBox(ex.Message)
                         Call CloseSQL()
-                        Return IIf(what Is Nothing, 0, what)
+                        Return IIf(result Is Nothing, 0, result)
                     End If
                 End Try
             Next
             MsgBox(err_msg)
             Call CloseSQL()
-            Return IIf(what Is Nothing, 0, what)
+            Return IIf(result Is Nothing, 0, result)
         Catch ex As Exception
             MsgBox(ex.Message)
             Call CloseSQL()
-            Return IIf(what Is Nothing, 0, what)
+            Return IIf(result Is Nothing, 0, result)
         End Try
     End Function
 #End Region

@@ -7,7 +7,7 @@ Namespace Prepare_data
         ''' no data, no report printer, or a failed print.
         ''' </summary>
         Public Function genreport_sum_detail(ByVal fdate As String, ByVal tdate As String, Optional ByVal viewreport As String = "", Optional ByVal rpt As String = "") As Boolean
-            Dim tainshat As String = ""
+            Dim strPrinter As String = ""
             Dim vatmode As String = "Y"
             Dim tmp As String = ""
 
@@ -320,12 +320,12 @@ Namespace Prepare_data
                     ' the rows to the monthly or daily screen instead.
                     If viewreport = "" Then
 
-                        tainshat = ObjAcc.checkPrinter_print(printreport_idx, "")
+                        strPrinter = ObjAcc.checkPrinter_print(printreport_idx, "")
                         ' A printer setting of ";;;" means no report printer is configured.
-                        If Trim(tainshat) <> ";;;" Then
+                        If Trim(strPrinter) <> ";;;" Then
 
                             ' The list is cleared only after a successful print.
-                            If objprint.print_command(report_arraylist, "report", CStr(ShareValue.report_type), tainshat, 1, "T", "I", "N") = True Then
+                            If objprint.print_command(report_arraylist, "report", CStr(ShareValue.report_type), strPrinter, 1, "T", "I", "N") = True Then
                                 report_arraylist.Clear()
                                 Return True
 

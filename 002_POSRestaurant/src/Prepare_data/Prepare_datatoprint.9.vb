@@ -15,7 +15,7 @@ Partial Public Class Prepare_datatoprint
     Public Function sum_head(ByVal fdate As String, ByVal tdate As String) As Boolean
         Dim temp As String = ""
         Dim Sqlstr, Sqlstr_freebill, Sqlstr2 As String
-        Dim dt, dtx As DataTable
+        Dim dt, dt_freebill As DataTable
         Dim total As Integer
 
         ' Dates are compared as style-112 text (yyyymmdd), so string order matches date order and
@@ -36,7 +36,7 @@ Partial Public Class Prepare_datatoprint
                       " WHERE bilstatus='จ่าย'   and   convert(varchar(30),billctrl.pos_date,112) >= '" & ObjGen.ChgDate(fdate, 2) & "'   and   convert(varchar(30),billctrl.pos_date,112)  <='" & ObjGen.ChgDate(tdate, 2) & "' and freebill ='Y'"
 
         dt = New DataTable
-        dtx = New DataTable
+        dt_freebill = New DataTable
 
         ' The same flag picks the database for all three queries, so every figure comes from one
         ' database.
@@ -47,9 +47,9 @@ Partial Public Class Prepare_datatoprint
         End If
 
         If ShareValue.select_database_history <> "Y" Then
-            dtx = ObjAcc.GetDataTable(Sqlstr_freebill, "tbreport")
+            dt_freebill = ObjAcc.GetDataTable(Sqlstr_freebill, "tbreport")
         Else
-            dtx = ObjAcc.GetDataTableHis(Sqlstr_freebill, "tbreport")
+            dt_freebill = ObjAcc.GetDataTableHis(Sqlstr_freebill, "tbreport")
         End If
 
 
@@ -286,14 +286,14 @@ Partial Public Class Prepare_datatoprint
                 report_arraylist.Add(temp)
                 temp = ""
 
-                ' This is always true, because dtx is an aggregate. With no free bills the count
+                ' This is always true, because dt_freebill is an aggregate. With no free bills the count
                 ' row shows 0 and the amount row shows 0.00.
-                If dtx.Rows.Count > 0 Then
+                If dt_freebill.Rows.Count > 0 Then
 
                     temp &= 1 & ";"
                     temp &= "จำนวนบิลฟรี;"
 
-                    temp &= ObjGen.CheckNull(dtx.Rows(0).Item("numberofbill"), "") & ";"
+                    temp &= ObjGen.CheckNull(dt_freebill.Rows(0).Item("numberofbill"), "") & ";"
                     temp &= "บิล;"
 
                     report_arraylist.Add(temp)
@@ -302,10 +302,10 @@ Partial Public Class Prepare_datatoprint
                     temp &= 1 & ";"
                     temp &= "ยอดรวมสุทธิบิลฟรี;"
 
-                    If ObjGen.CheckNull(dtx.Rows(0).Item("SumOfbilbeforetotal"), "") = "" OrElse ObjGen.CheckNull(dtx.Rows(0).Item("SumOfbilbeforetotal"), "") = "0" Then
+                    If ObjGen.CheckNull(dt_freebill.Rows(0).Item("SumOfbilbeforetotal"), "") = "" OrElse ObjGen.CheckNull(dt_freebill.Rows(0).Item("SumOfbilbeforetotal"), "") = "0" Then
                         temp &= "0.00;"
                     Else
-                        temp &= Format(CDbl(dtx.Rows(0).Item("SumOfbilbeforetotal")), "#,###.00") & ";"
+                        temp &= Format(CDbl(dt_freebill.Rows(0).Item("SumOfbilbeforetotal")), "#,###.00") & ";"
                     End If
                     temp &= "บาท;"
 
