@@ -95,8 +95,7 @@ Public Module Program
         l.Start()
         Console.WriteLine("SQL Server stand-in listening on 127.0.0.1:1433")
         While True
-            Dim cl = l.AcceptTcpClient()
-            Dim s As New Session(cl)
+            Dim s As New Session(l.AcceptTcpClient())
             Dim th As New Threading.Thread(AddressOf s.Run) With {.IsBackground = True}
             th.Start()
         End While

@@ -10,7 +10,7 @@ Public Class Session
     Public Cli As Boolean
     Public Errors As Integer
     Private ReadOnly _cl As TcpClient
-    Private _s As Stream
+    Private _stream As Stream
     Private _pktSize As Integer = 4096
     Private _pg As NpgsqlConnection
     Private _loginCat As String = "pos_admin", _cat As String
@@ -37,7 +37,7 @@ Public Class Session
     Private Function ReadExact(n As Integer) As Byte()
         Dim b(n - 1) As Byte, o = 0
         While o < n
-            Dim k = _s.Read(b, o, n - o)
+            Dim k = _stream.Read(b, o, n - o)
             If k <= 0 Then Return Nothing
             o += k
         End While
@@ -65,40 +65,40 @@ Public Class Session
             Dim n = Math.Min(max, data.Length - o), last = (o + n >= data.Length)
             _pktId = CByte((_pktId + 1) Mod 256)
             Dim h As Byte() = {type, CByte(If(last, 1, 0)), CByte((n + 8) >> 8), CByte((n + 8) And 255), 0, 0, _pktId, 0}
-            _s.Write(h, 0, 8) : _s.Write(data, o, n)
+            _stream.Write(h, 0, 8) : _stream.Write(data, o, n)
             o += n
         Loop While o < data.Length
-        _s.Flush()
+        _stream.Flush()
     End Sub
 
-    Private Sub B(ParamArray v() As Byte)
+    Private Sub Emit(ParamArray v() As Byte)
         _out.Write(v, 0, v.Length)
     End Sub
     Private Sub U16(v As Integer)
-        B(CByte(v And 255), CByte((v >> 8) And 255))
+        Emit(CByte(v And 255), CByte((v >> 8) And 255))
     End Sub
     Private Sub I32(v As Integer)
-        B(BitConverter.GetBytes(v))
+        Emit(BitConverter.GetBytes(v))
     End Sub
     Private Sub I64(v As Long)
-        B(BitConverter.GetBytes(v))
+        Emit(BitConverter.GetBytes(v))
     End Sub
     Private Sub BStr(s As String) ' B_VARCHAR
-        B(CByte(s.Length)) : B(Encoding.Unicode.GetBytes(s))
+        Emit(CByte(s.Length)) : Emit(Encoding.Unicode.GetBytes(s))
     End Sub
     Private Sub UsStr(s As String) ' US_VARCHAR
-        U16(s.Length) : B(Encoding.Unicode.GetBytes(s))
+        U16(s.Length) : Emit(Encoding.Unicode.GetBytes(s))
     End Sub
 
     Private Sub EnvChange(type As Byte, nv As String, ov As String)
         Dim body = 1 + 1 + nv.Length * 2 + 1 + ov.Length * 2
-        B(&HE3) : U16(body) : B(type) : BStr(nv) : BStr(ov)
+        Emit(&HE3) : U16(body) : Emit(type) : BStr(nv) : BStr(ov)
     End Sub
 
     Private Const DoneMore = 1, DoneError = 2, DoneCount = &H10, DoneAttn = &H20
 
     Private Sub Done(token As Byte, status As Integer, curCmd As Integer, count As Long)
-        B(token) : U16(status) : U16(curCmd) : I64(count)
+        Emit(token) : U16(status) : U16(curCmd) : I64(count)
     End Sub
 
     Private Sub ErrorToken(number As Integer, msg As String)
@@ -106,13 +106,13 @@ Public Class Session
         If Cli Then Console.Error.WriteLine("  error: " & msg)
         If msg.Length > 2000 Then msg = msg.Substring(0, 2000)
         Dim srv = "SQLSTANDIN"
-        B(&HAA) : U16(4 + 1 + 1 + 2 + msg.Length * 2 + 1 + srv.Length * 2 + 1 + 4) : I32(number) : B(1) : B(16) : UsStr(msg) : BStr(srv) : BStr("") : I32(1)
+        Emit(&HAA) : U16(4 + 1 + 1 + 2 + msg.Length * 2 + 1 + srv.Length * 2 + 1 + 4) : I32(number) : Emit(1) : Emit(16) : UsStr(msg) : BStr(srv) : BStr("") : I32(1)
     End Sub
 
     ' ---------- connection loop ----------
     Public Sub Run()
         Try
-            _s = _cl.GetStream()
+            _stream = _cl.GetStream()
             Dim type, status As Integer
             Do
                 Dim m = ReadMessage(type, status) : If m Is Nothing Then Exit Do
@@ -138,13 +138,13 @@ Public Class Session
     Private Sub PreLogin()
         ' VERSION, ENCRYPTION (2 = not supported), INSTOPT, THREADID, MARS, terminator
         Dim hdr = 5 * 5 + 1
-        B(0) : B(0, CByte(hdr)) : B(0, 6)
-        B(1) : B(0, CByte(hdr + 6)) : B(0, 1)
-        B(2) : B(0, CByte(hdr + 7)) : B(0, 1)
-        B(3) : B(0, CByte(hdr + 8)) : B(0, 0)
-        B(4) : B(0, CByte(hdr + 8)) : B(0, 1)
-        B(&HFF)
-        B(15, 0, 7, &HD0, 0, 0) : B(2) : B(0) : B(0)
+        Emit(0) : Emit(0, CByte(hdr)) : Emit(0, 6)
+        Emit(1) : Emit(0, CByte(hdr + 6)) : Emit(0, 1)
+        Emit(2) : Emit(0, CByte(hdr + 7)) : Emit(0, 1)
+        Emit(3) : Emit(0, CByte(hdr + 8)) : Emit(0, 0)
+        Emit(4) : Emit(0, CByte(hdr + 8)) : Emit(0, 1)
+        Emit(&HFF)
+        Emit(15, 0, 7, &HD0, 0, 0) : Emit(2) : Emit(0) : Emit(0)
         Flush()
     End Sub
 
@@ -164,10 +164,10 @@ Public Class Session
             Done(&HFD, DoneError, 0, 0) : Flush() : Return
         End Try
         EnvChange(1, db, "master")
-        B(&HE3) : U16(1 + 1 + 5 + 1) : B(7) : B(5) : B(Collation) : B(0)
+        Emit(&HE3) : U16(1 + 1 + 5 + 1) : Emit(7) : Emit(5) : Emit(Collation) : Emit(0)
         EnvChange(2, "us_english", "")
         Dim prog = "Microsoft SQL Server"
-        B(&HAD) : U16(1 + 4 + 1 + prog.Length * 2 + 4) : B(1) : B(&H74, 0, 0, 4) : BStr(prog) : B(15, 0, 7, &HD0)
+        Emit(&HAD) : U16(1 + 4 + 1 + prog.Length * 2 + 4) : Emit(1) : Emit(&H74, 0, 0, 4) : BStr(prog) : Emit(15, 0, 7, &HD0)
         If pkt >= 512 AndAlso pkt <= 32767 Then _pktSize = pkt
         EnvChange(4, _pktSize.ToString(), "4096")
         Done(&HFD, 0, 0, 0)
@@ -212,7 +212,7 @@ Public Class Session
         Dim byName As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
         For Each kv In vals.Skip(2) : byName(kv.Key) = kv.Value : Next
         Dim ok = RunBatch(sql, byName)
-        B(&H79) : I32(0)
+        Emit(&H79) : I32(0)
         Done(&HFE, If(ok, 0, DoneError), &HE0, 0)
         AckAttention()
         Flush()
@@ -331,7 +331,7 @@ Public Class Session
         If stmts.Count = 0 Then Done(token, 0, 0, 0) : Return True
         For si = 0 To stmts.Count - 1
             Dim st = stmts(si), more = If(si < stmts.Count - 1, DoneMore, 0)
-            Dim kw = If(st(0).Kind = TK.Word, st(0).U, "")
+            Dim kw = If(st(0).Kind = TK.Word, st(0).Upper, "")
             Try
                 If kw = "SET" OrElse kw = "PRINT" Then
                     Done(token, more, &HC0, 0) : Continue For
@@ -348,8 +348,7 @@ Public Class Session
                     End If
                 End SyncLock
                 If kw = "INSERT" OrElse kw = "UPDATE" Then FixEmpty(st)
-                Dim pgSql = Join(st)
-                Using cmd As New NpgsqlCommand(pgSql, _pg), watch = Attention(cmd), r = cmd.ExecuteReader()
+                Using cmd As New NpgsqlCommand(Join(st), _pg), watch = Attention(cmd), r = cmd.ExecuteReader()
                     If r.FieldCount > 0 Then
                         SendRows(r, selNames)
                         Done(token, more Or DoneCount, &HC1, _lastRows)
@@ -366,8 +365,7 @@ Public Class Session
                 Return False
             Catch ex As PostgresException
                 If Cli Then Console.Error.WriteLine("  in: " & Join(st))
-                Dim num = Select_(ex.SqlState)
-                ErrorToken(num, ex.MessageText)
+                ErrorToken(ErrorNumber(ex.SqlState), ex.MessageText)
                 Done(token, DoneError, &HC1, 0)
                 Return False
             Catch ex As Exception When Not TypeOf ex Is IOException
@@ -404,7 +402,7 @@ Public Class Session
         Done(&HFD, DoneAttn, 0, 0)
     End Sub
 
-    Private Shared Function Select_(state As String) As Integer
+    Private Shared Function ErrorNumber(state As String) As Integer
         Select Case state
             Case "42P01" : Return 208
             Case "42703" : Return 207
@@ -513,7 +511,7 @@ Public Class Session
         End While
         _lastRows = rows.Count
         Dim kinds(n - 1) As String, prec(n - 1) As Integer, scale(n - 1) As Integer
-        B(&H81) : U16(n)
+        Emit(&H81) : U16(n)
         For i = 0 To n - 1
             Dim ft = r.GetFieldType(i), col = i
             Dim k As String
@@ -527,7 +525,7 @@ Public Class Session
                     prec(i) = schema(i).NumericPrecision.Value : scale(i) = If(schema(i).NumericScale, 0)
                 Else
                     prec(i) = 38
-                    scale(i) = rows.Select(Function(x) If(x(col) Is DBNull.Value, 0, CInt((Decimal.GetBits(CDec(x(col)))(3) >> 16) And 255))).DefaultIfEmpty(0).Max()
+                    scale(i) = rows.Select(Function(x) If(x(col) Is DBNull.Value, 0, (Decimal.GetBits(CDec(x(col)))(3) >> 16) And 255)).DefaultIfEmpty(0).Max()
                 End If
             ElseIf ft Is GetType(Double) Then
                 k = "float"
@@ -545,21 +543,21 @@ Public Class Session
             kinds(i) = k
             I32(0) : U16(1) ' user type, flags: nullable
             Select Case k
-                Case "int" : B(&H26, 4)
-                Case "bigint" : B(&H26, 8)
-                Case "dec" : B(&H6A, 17, CByte(prec(i)), CByte(scale(i)))
-                Case "float" : B(&H6D, 8)
-                Case "real" : B(&H6D, 4)
-                Case "bit" : B(&H68, 1)
-                Case "datetime" : B(&H6F, 8)
-                Case "binary" : B(&HA5) : U16(&HFFFF)
-                Case "nvarchar" : B(&HE7) : U16(8000) : B(Collation)
-                Case Else : B(&HE7) : U16(&HFFFF) : B(Collation)
+                Case "int" : Emit(&H26, 4)
+                Case "bigint" : Emit(&H26, 8)
+                Case "dec" : Emit(&H6A, 17, CByte(prec(i)), CByte(scale(i)))
+                Case "float" : Emit(&H6D, 8)
+                Case "real" : Emit(&H6D, 4)
+                Case "bit" : Emit(&H68, 1)
+                Case "datetime" : Emit(&H6F, 8)
+                Case "binary" : Emit(&HA5) : U16(&HFFFF)
+                Case "nvarchar" : Emit(&HE7) : U16(8000) : Emit(Collation)
+                Case Else : Emit(&HE7) : U16(&HFFFF) : Emit(Collation)
             End Select
             BStr(ColName(r.GetName(i), selNames))
         Next
         For Each v In rows
-            B(&HD1)
+            Emit(&HD1)
             For i = 0 To n - 1
                 WriteValue(kinds(i), v(i), scale(i))
             Next
@@ -586,14 +584,14 @@ Public Class Session
         Dim isNull = v Is DBNull.Value OrElse v Is Nothing
         Select Case k
             Case "int", "bigint", "float", "real", "bit", "datetime", "dec"
-                If isNull Then B(0) : Return
+                If isNull Then Emit(0) : Return
         End Select
         Select Case k
-            Case "int" : B(4) : I32(Convert.ToInt32(v))
-            Case "bigint" : B(8) : I64(Convert.ToInt64(v))
-            Case "float" : B(8) : B(BitConverter.GetBytes(Convert.ToDouble(v)))
-            Case "real" : B(4) : B(BitConverter.GetBytes(Convert.ToSingle(v)))
-            Case "bit" : B(1) : B(If(CBool(v), 1, 0))
+            Case "int" : Emit(4) : I32(Convert.ToInt32(v))
+            Case "bigint" : Emit(8) : I64(Convert.ToInt64(v))
+            Case "float" : Emit(8) : Emit(BitConverter.GetBytes(Convert.ToDouble(v)))
+            Case "real" : Emit(4) : Emit(BitConverter.GetBytes(Convert.ToSingle(v)))
+            Case "bit" : Emit(1) : Emit(If(CBool(v), 1, 0))
             Case "datetime"
                 Dim d As Date
                 If TypeOf v Is DateTimeOffset Then
@@ -606,7 +604,7 @@ Public Class Session
                 End If
                 Dim days = CInt(Math.Floor((d.Date - New Date(1900, 1, 1)).TotalDays))
                 Dim ticks = CUInt(Math.Min(25919999, Math.Round(d.TimeOfDay.TotalMilliseconds * 0.3)))
-                B(8) : I32(days) : B(BitConverter.GetBytes(ticks))
+                Emit(8) : I32(days) : Emit(BitConverter.GetBytes(ticks))
             Case "dec"
                 Dim dv = CDec(v)
                 If scale <= 28 Then dv = Math.Round(dv, scale)
@@ -616,15 +614,15 @@ Public Class Session
                 Dim bytes = mag.ToByteArray()
                 Dim buf(15) As Byte
                 Array.Copy(bytes, buf, Math.Min(16, bytes.Length))
-                B(17) : B(If(dv < 0, 0, 1)) : B(buf)
+                Emit(17) : Emit(If(dv < 0, 0, 1)) : Emit(buf)
             Case "nvarchar"
                 If isNull Then U16(&HFFFF) : Return
-                Dim bb = Encoding.Unicode.GetBytes(Str(v)) : U16(bb.Length) : B(bb)
+                Dim bb = Encoding.Unicode.GetBytes(Str(v)) : U16(bb.Length) : Emit(bb)
             Case Else ' PLP: nvarchar(max), varbinary(max)
                 If isNull Then I64(-1) : Return
                 Dim bb = If(TypeOf v Is Byte(), CType(v, Byte()), Encoding.Unicode.GetBytes(Str(v)))
                 I64(bb.Length)
-                If bb.Length > 0 Then I32(bb.Length) : B(bb)
+                If bb.Length > 0 Then I32(bb.Length) : Emit(bb)
                 I32(0)
         End Select
     End Sub

@@ -24,7 +24,7 @@ Public Class Tok
         Next
         Return False
     End Function
-    Public ReadOnly Property U As String
+    Public ReadOnly Property Upper As String
         Get
             Return Text.ToUpperInvariant()
         End Get
@@ -98,7 +98,7 @@ Public Module TSql
     End Function
 
     Private Function First(st As List(Of Tok)) As String
-        Return If(st.Count > 0 AndAlso st(0).Kind = TK.Word, st(0).U, "")
+        Return If(st.Count > 0 AndAlso st(0).Kind = TK.Word, st(0).Upper, "")
     End Function
 
     ' Splits a batch into statements: at ';' and where a new statement keyword starts (T-SQL needs no separator).
@@ -113,8 +113,8 @@ Public Module TSql
                 cur = New List(Of Tok) : hasBody = False : Continue For
             End If
             If depth = 0 AndAlso cur.Count > 0 AndAlso t.Kind = TK.Word Then
-                Dim prev = cur(cur.Count - 1).U, f = First(cur), brk = False
-                Select Case t.U
+                Dim prev = cur(cur.Count - 1).Upper, f = First(cur), brk = False
+                Select Case t.Upper
                     Case "INSERT", "CREATE", "DROP", "ALTER", "TRUNCATE", "USE", "DECLARE", "PRINT", "EXEC", "EXECUTE"
                         brk = True
                     Case "DELETE", "UPDATE"
@@ -168,7 +168,7 @@ Public Module TSql
         Return r
     End Function
 
-    Private Function W(ParamArray s() As String) As List(Of Tok)
+    Private Function Tokens(ParamArray s() As String) As List(Of Tok)
         Return s.Select(Function(x) New Tok(If(x.StartsWith("'"), TK.Str, TK.Word), x)).ToList()
     End Function
 
@@ -177,21 +177,21 @@ Public Module TSql
         Dim p = If(parms.Any(Function(t) t.Is_("MAX")), New List(Of Tok), parms)
         Select Case name.ToLowerInvariant()
             Case "nvarchar", "varchar", "nchar", "char", "ntext", "text", "sysname", "xml", "character"
-                If stored Then Return W("citext")
-                Dim b = W(If(name.ToLowerInvariant().EndsWith("char"), If(name.ToLowerInvariant().EndsWith("varchar"), "varchar", "char"), "text"))
+                If stored Then Return Tokens("citext")
+                Dim b = Tokens(If(name.ToLowerInvariant().EndsWith("char"), If(name.ToLowerInvariant().EndsWith("varchar"), "varchar", "char"), "text"))
                 If name.ToLowerInvariant().EndsWith("char") Then b.AddRange(p)
                 Return b
-            Case "datetime", "smalldatetime", "datetime2" : Return W("timestamp")
-            Case "money" : Return W("numeric(19,4)")
-            Case "smallmoney" : Return W("numeric(10,4)")
-            Case "tinyint" : Return W("smallint")
-            Case "bit" : Return W("boolean")
-            Case "float" : Return W("double", "precision")
-            Case "image", "varbinary", "binary" : Return W("bytea")
-            Case "uniqueidentifier" : Return W("uuid")
-            Case "int", "integer", "bigint", "smallint", "real", "date", "time" : Return W(name)
+            Case "datetime", "smalldatetime", "datetime2" : Return Tokens("timestamp")
+            Case "money" : Return Tokens("numeric(19,4)")
+            Case "smallmoney" : Return Tokens("numeric(10,4)")
+            Case "tinyint" : Return Tokens("smallint")
+            Case "bit" : Return Tokens("boolean")
+            Case "float" : Return Tokens("double", "precision")
+            Case "image", "varbinary", "binary" : Return Tokens("bytea")
+            Case "uniqueidentifier" : Return Tokens("uuid")
+            Case "int", "integer", "bigint", "smallint", "real", "date", "time" : Return Tokens(name)
         End Select
-        Dim r = W(name) : r.AddRange(p) : Return r
+        Dim r = Tokens(name) : r.AddRange(p) : Return r
     End Function
 
     ' Type tokens at st(i): returns the end index (exclusive) of the type name plus its "(..)".
@@ -246,7 +246,7 @@ Public Module TSql
                         End If
                         p += 1
                     End While
-                    Dim lim = W("LIMIT") : lim.AddRange(cnt)
+                    Dim lim = Tokens("LIMIT") : lim.AddRange(cnt)
                     st.InsertRange(p, lim)
                 End If
             End If
@@ -257,16 +257,16 @@ Public Module TSql
         While k < st.Count - 1
             Dim t = st(k)
             If t.Kind = TK.Word AndAlso st(k + 1).Is_("(") Then
-                Select Case t.U
+                Select Case t.Upper
                     Case "CONVERT"
                         Dim e As Integer, a = Args(st, k + 1, e)
                         Dim rep As New List(Of Tok)
                         If a.Count >= 3 Then
-                            rep = W(If(IsCharType(a(0)), "tsql_convert", If(a(0).Count > 0 AndAlso a(0)(0).Text.ToLowerInvariant() Like "*date*", "tsql_todate", "tsql_convert")), "(")
-                            rep.AddRange(a(1)) : rep.AddRange(W(",")) : rep.AddRange(a(2)) : rep.AddRange(W(")"))
+                            rep = Tokens(If(IsCharType(a(0)), "tsql_convert", If(a(0).Count > 0 AndAlso a(0)(0).Text.ToLowerInvariant() Like "*date*", "tsql_todate", "tsql_convert")), "(")
+                            rep.AddRange(a(1)) : rep.AddRange(Tokens(",")) : rep.AddRange(a(2)) : rep.AddRange(Tokens(")"))
                         Else
-                            rep = W("CAST", "(") : rep.AddRange(a(1)) : rep.AddRange(W("AS"))
-                            rep.AddRange(MapType(a(0)(0).Text, a(0).Skip(1).ToList(), False)) : rep.AddRange(W(")"))
+                            rep = Tokens("CAST", "(") : rep.AddRange(a(1)) : rep.AddRange(Tokens("AS"))
+                            rep.AddRange(MapType(a(0)(0).Text, a(0).Skip(1).ToList(), False)) : rep.AddRange(Tokens(")"))
                         End If
                         st.RemoveRange(k, e - k + 1) : st.InsertRange(k, rep)
                         Continue While
@@ -284,9 +284,9 @@ Public Module TSql
             k += 1
         End While
         If st.Count = 0 Then Return
-        Select Case st(0).U
+        Select Case st(0).Upper
             Case "UPDATE" : RewriteUpdate(st)
-            Case "TRUNCATE" : st.AddRange(W("RESTART", "IDENTITY"))
+            Case "TRUNCATE" : st.AddRange(Tokens("RESTART", "IDENTITY"))
             Case "CREATE"
                 If st.Count > 3 AndAlso st(1).Is_("TABLE") Then RewriteCreate(st, names)
                 If st.Count > 3 AndAlso st(1).Is_("NONCLUSTERED", "CLUSTERED") Then st.RemoveAt(1)
@@ -295,7 +295,7 @@ Public Module TSql
                 ' ALTER TABLE t ADD col type ... / ALTER COLUMN col type
                 For i = 3 To st.Count - 3
                     If st(i).Is_("ADD", "COLUMN") AndAlso Not st(i + 1).Is_("CONSTRAINT", "PRIMARY", "FOREIGN", "UNIQUE", "CHECK") Then
-                        If st(i).Is_("COLUMN") Then st.InsertRange(i + 2, W("TYPE"))
+                        If st(i).Is_("COLUMN") Then st.InsertRange(i + 2, Tokens("TYPE"))
                         names(st(i + 1).Text.ToLowerInvariant()) = st(i + 1).Text
                         MapTypeAt(st, i + If(st(i).Is_("COLUMN"), 3, 2), True) : Exit For
                     End If
@@ -337,11 +337,11 @@ Public Module TSql
                 Dim cond = st.GetRange(jn + 3, ce - jn - 3)
                 st.RemoveRange(st0, ce - st0)
                 Dim wh = FindTop(st, f, "WHERE")
-                Dim add = W("(") : add.AddRange(cond) : add.AddRange(W(")"))
+                Dim add = Tokens("(") : add.AddRange(cond) : add.AddRange(Tokens(")"))
                 If wh < 0 Then
-                    st.AddRange(W("WHERE")) : st.AddRange(add)
+                    st.AddRange(Tokens("WHERE")) : st.AddRange(add)
                 Else
-                    add.AddRange(W("AND", "(")) : st.InsertRange(wh + 1, add) : st.AddRange(W(")"))
+                    add.AddRange(Tokens("AND", "(")) : st.InsertRange(wh + 1, add) : st.AddRange(Tokens(")"))
                 End If
                 Exit While
             End If
@@ -372,11 +372,11 @@ Public Module TSql
             If t.Is_("CLUSTERED", "NONCLUSTERED", "ASC", "DESC", "ROWGUIDCOL") Then st.RemoveAt(i2) : Continue While
             If t.Is_("COLLATE") Then st.RemoveRange(i2, 2) : Continue While
             If t.Is_("IDENTITY") Then
-                Dim rep = W("GENERATED", "BY", "DEFAULT", "AS", "IDENTITY"), n = 1
+                Dim rep = Tokens("GENERATED", "BY", "DEFAULT", "AS", "IDENTITY"), n = 1
                 If i2 + 1 < st.Count AndAlso st(i2 + 1).Is_("(") Then
                     Dim ce As Integer, a = Args(st, i2 + 1, ce)
                     n = ce - i2 + 1
-                    If a.Count = 2 Then rep.AddRange(W("(", "START", "WITH", a(0)(0).Text, "INCREMENT", "BY", a(1)(0).Text, ")"))
+                    If a.Count = 2 Then rep.AddRange(Tokens("(", "START", "WITH", a(0)(0).Text, "INCREMENT", "BY", a(1)(0).Text, ")"))
                 End If
                 st.RemoveRange(i2, n) : st.InsertRange(i2, rep) : i2 += rep.Count : Continue While
             End If

@@ -319,7 +319,7 @@ Public Class BackOfficeTests
         Assert.Equal({40, 50, 60}, {CInt(after("Red")), CInt(after("Green")), CInt(after("Blue"))})
         Assert.Equal("Y", after("flag_hide"))
         ' MainMenu Button26 → frm_group_arrange → FoodGroup (the group buttons): swap two groups.
-        Dim a As Object = Pos.Scalar("select order_id from foodgrp where grpdesc = 'BO จัด'")
+        Dim firstGroup As Object = Pos.Scalar("select order_id from foodgrp where grpdesc = 'BO จัด'")
         Ui.OnDialog(Of frm_group_arrange)(Sub(m) Later(m, Sub() Ui.Click(m, "Button25")))
         Ui.Run(Sub()
                    Ui.Click(Forms.MainMenu, "Button26")
@@ -331,7 +331,7 @@ Public Class BackOfficeTests
                    Assert.True(Forms.MainMenu.Visible)
                End Sub)
         Check()
-        Assert.Equal(a, Pos.Scalar("select order_id from foodgrp where grpdesc = 'BO วาง'"))
+        Assert.Equal(firstGroup, Pos.Scalar("select order_id from foodgrp where grpdesc = 'BO วาง'"))
         Pos.Query("pos_admin", "delete from fodmast where fodname like 'BO %'")
         Pos.Query("pos_admin", "delete from foodgrp where grpdesc like 'BO %'")
     End Sub

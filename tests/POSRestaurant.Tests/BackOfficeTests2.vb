@@ -261,7 +261,7 @@ Public Class BackOfficeTests2
             Check()
             Assert.Equal("15", Pos.Scalar("select s_value from tblsetting where function_name = 'kit_refresh'"))
             Ui.Run(Sub() Call New Manage.ManageCon().define_setting())
-            Assert.Equal(15, CInt(ShareValue.time_inter))
+            Assert.Equal(15, ShareValue.time_inter)
             ' Minimum card payment: empty refused, then 300; the card amount pad then asks for 300.
             OnModal(Of setting_credit)(Sub(s)
                                            s.TextBox1.Text = ""
@@ -371,8 +371,8 @@ Public Class BackOfficeTests2
             Check()
             Assert.Contains("กรุณาระบุข้อมูลให้ครบ", Ui.Messages)
             Assert.Equal({"45", "Y", "20", "40", "50", "60", "70"}, {"Time_deposits", "Showdressing", "Define_Time", "Pre_Time", "Pretime2", "Pre_Book_Time", "before_reserve_Time"}.Select(AddressOf ConfigValue).ToArray())
-            Assert.Equal("45", CStr(ShareValue.Time_deposits))
-            Assert.Equal(40, CInt(ShareValue.Pre_Time))
+            Assert.Equal("45", ShareValue.Time_deposits)
+            Assert.Equal(40, ShareValue.Pre_Time)
         Finally
             Dim keys As String() = {"Time_deposits", "Showdressing", "Define_Time", "Pre_Time", "Pretime2", "Pre_Book_Time", "before_reserve_Time"}
             For i As Integer = 0 To keys.Length - 1

@@ -1,10 +1,10 @@
 Imports System.Windows.Forms
 Imports POS_Restaurant
 
-''' <summary>Delivery (issue 17 job 7): the delivery list, customer and address, order, and the one-step bill and payment.</summary>
+''' <summary>Delivery: the delivery list, customer and address, order, and the one-step bill and payment.</summary>
 Public Class DeliveryTests
     ''' <summary>The default form instances of the UI thread (each thread has its own).</summary>
-    Private Shared ReadOnly Property F As POS_Restaurant.My.MyProject.MyForms
+    Private Shared ReadOnly Property Forms As POS_Restaurant.My.MyProject.MyForms
         Get
             Return POS_Restaurant.My.MyProject.Forms
         End Get
@@ -41,12 +41,12 @@ Public Class DeliveryTests
         Dim title As Integer = CInt(Pos.Scalar("select InitialID from Initial where InitialName = N'คุณส่ง'"))
         ' «รับ Order» before a customer is chosen is refused.
         Ui.Run(Sub()
-                   F.MainMenu.Show()
-                   Ui.Click(F.MainMenu, "Button8")
-                   Assert.True(F.frm_dev_list.Visible)
-                   Ui.Click(F.frm_dev_list, "Button1")
-                   Assert.True(F.frm_dev_detail.Visible)
-                   Ui.Click(F.frm_dev_detail, "ToolStripButton4")
+                   Forms.MainMenu.Show()
+                   Ui.Click(Forms.MainMenu, "Button8")
+                   Assert.True(Forms.frm_dev_list.Visible)
+                   Ui.Click(Forms.frm_dev_list, "Button1")
+                   Assert.True(Forms.frm_dev_detail.Visible)
+                   Ui.Click(Forms.frm_dev_detail, "ToolStripButton4")
                End Sub)
         Assert.Equal("กรุณาระบุข้อมูลลูกค้าและสถานที่จัดส่งก่อน", Ui.Messages.Last())
         OnModal(Of frmMemberList)(Sub(l)
@@ -55,14 +55,14 @@ Public Class DeliveryTests
                                       ClickCell(l.dgvmember2, 0, 2)
                                   End Sub)
         Ui.Run(Sub()
-                   Dim d As frm_dev_detail = F.frm_dev_detail
+                   Dim d As frm_dev_detail = Forms.frm_dev_detail
                    Ui.Click(d, "ToolStripButton2")
                    Assert.Equal("DLV01", d.lblMem.Text)
                    Assert.Equal("คุณหนึ่ง", d.txtDeName.Text)
                    d.txtroom2.Text = "12"
                    Ui.Click(d, "ToolStripButton3")
                    Ui.Click(d, "ToolStripButton4")
-                   Assert.True(F.Order_dev.Visible)
+                   Assert.True(Forms.Order_dev.Visible)
                End Sub)
         Check()
         Assert.Equal("12", Pos.Scalar("select room2 from Member where MemberID = 'DLV01'"))
@@ -70,15 +70,15 @@ Public Class DeliveryTests
         ' Two rice (quantity on the keypad) and a soup, sent to the kitchen, then billed.
         Keypad("2")
         Ui.Run(Sub()
-                   ClickText(F.Order_dev.p_Gfood_dis, "อาหารจานเดียว")
-                   ClickText(F.Order_dev.GroupBox3, "ข้าวผัดกุ้ง")
+                   ClickText(Forms.Order_dev.p_Gfood_dis, "อาหารจานเดียว")
+                   ClickText(Forms.Order_dev.GroupBox3, "ข้าวผัดกุ้ง")
                End Sub)
         Keypad("1")
         Ui.Run(Sub()
-                   ClickText(F.Order_dev.GroupBox3, "ต้มยำกุ้ง")
-                   Ui.Click(F.Order_dev, "Btn_HoldPage")
-                   Ui.Click(F.Order_dev, "Button7")
-                   Dim b As Order_Bill_dev1 = F.Order_Bill_dev1
+                   ClickText(Forms.Order_dev.GroupBox3, "ต้มยำกุ้ง")
+                   Ui.Click(Forms.Order_dev, "Btn_HoldPage")
+                   Ui.Click(Forms.Order_dev, "Button7")
+                   Dim b As Order_Bill_dev1 = Forms.Order_Bill_dev1
                    Assert.True(b.Visible)
                    Assert.Equal("240.00", b.t_total.Text)
                    Assert.Equal("10.00", b.Label5.Text)
@@ -88,7 +88,7 @@ Public Class DeliveryTests
                    Money("300")
                    Ui.Click(b, "B_Cash")
                    Ui.Click(b, "bt_Bill")
-                   Assert.True(F.frm_dev_list.Visible)
+                   Assert.True(Forms.frm_dev_list.Visible)
                End Sub)
         Assert.Equal("ท่านยังไม่ระบุยอดเงินรับมา โปรดตรวจสอบ!!", Ui.Messages.Last())
         Dim bill As DataRow = Pos.Query("pos_admin", "select billid, bilstatus, biltotal, memid from billctrl where biltblnm = 'D1'").Rows(0)
@@ -101,11 +101,11 @@ Public Class DeliveryTests
         Assert.All(lines.Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal(billid, CInt(r("ordbill"))))
         ' The dispatched bill opens in detail_dev.
         Ui.Run(Sub()
-                   Dim l As frm_dev_list = F.frm_dev_list
+                   Dim l As frm_dev_list = Forms.frm_dev_list
                    Dim r As Integer = Row(l, "D1")
                    Assert.Equal({"จัดส่ง", "237.00"}, {CStr(l.dgvDev.Rows(r).Cells("ordstat").Value), CStr(l.dgvDev.Rows(r).Cells("sumPrice").Value)})
                    ClickCell(l.dgvDev, r, 1)
-                   Dim v As detail_dev = F.detail_dev
+                   Dim v As detail_dev = Forms.detail_dev
                    Assert.True(v.Visible)
                    Assert.Equal(2, v.DataGrid_list.Rows.Count)
                    Assert.Equal({CStr(billid), "237.00", "12"}, {v.TextBox6.Text, v.TextBox4.Text, v.txtroom2.Text})
@@ -123,20 +123,20 @@ Public Class DeliveryTests
                                   Ui.Click(m, "B_save")
                               End Sub)
         Ui.Run(Sub()
-                   Ui.Click(F.frm_dev_list, "Button1")
-                   Dim d As frm_dev_detail = F.frm_dev_detail
+                   Ui.Click(Forms.frm_dev_list, "Button1")
+                   Dim d As frm_dev_detail = Forms.frm_dev_detail
                    Ui.Click(d, "ToolStripButton1")
                    Assert.Equal({"ส่งสอง รักดี", "คุณสอง"}, {d.lblName.Text, d.txtDeName.Text})
                    Ui.Click(d, "ToolStripButton4")
-                   Assert.True(F.Order_dev.Visible)
+                   Assert.True(Forms.Order_dev.Visible)
                    ' «ออก» without an order: the bill waits in the list until «ลบบิลที่ยังไม่รับ order».
-                   Ui.Click(F.Order_dev, "Button1")
-                   Dim l As frm_dev_list = F.frm_dev_list
+                   Ui.Click(Forms.Order_dev, "Button1")
+                   Dim l As frm_dev_list = Forms.frm_dev_list
                    Assert.Equal("ยังไม่รับ  order", CStr(l.dgvDev.Rows(Row(l, "D2")).Cells("ordstat").Value))
                    Ui.Click(l, "Button4")
                    Assert.Equal({"D1"}, l.dgvDev.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells("A").Value)))
                    Ui.Click(l, "Button2")
-                   Assert.True(F.MainMenu.Visible)
+                   Assert.True(Forms.MainMenu.Visible)
                End Sub)
         Check()
         Assert.Equal(1, CInt(Pos.Scalar("select count(*) from Member where FullName = N'ส่งสอง รักดี' and DeliveryName = N'คุณสอง'")))
@@ -161,11 +161,11 @@ Public Class DeliveryTests
                                            End Sub)
         Money("200") : Money("220")
         Ui.Run(Sub()
-                   F.Order_dev.tb_name = "D5"
-                   F.Order_dev.memid = "DLV01"
-                   F.Order_dev.Show()
-                   Ui.Click(F.Order_dev, "Button7")
-                   Dim b As Order_Bill_dev1 = F.Order_Bill_dev1
+                   Forms.Order_dev.tb_name = "D5"
+                   Forms.Order_dev.memid = "DLV01"
+                   Forms.Order_dev.Show()
+                   Ui.Click(Forms.Order_dev, "Button7")
+                   Dim b As Order_Bill_dev1 = Forms.Order_Bill_dev1
                    Assert.Equal("216.00", b.t_net.Text)
                    ' A 300 voucher is over the 240 total: no change is given on it.
                    Ui.Click(b, "B_Gif")
@@ -209,9 +209,9 @@ Public Class DeliveryTests
                   "insert into ordtrans (ordtableno, ordfood, ordfname, ordfnamesp, ordkit, ordstat, ordprice, orddiscpercent, orddisccash, ordprom, ordtax, ordqty, ordtype, orddate, ordtime, ordprn, ordbillto, ordbillto_lotid, ordlot, ordrcvnam, packbill_id, Terminal, pos_date, memo2) " &
                   "select 'D5', fodid, fodname, fodname, '', N'จ่าย', 90, 0, 0, 0, 0, 1, 'D', getdate(), getdate(), fodprinter, 'D5', 0, 0, 52001, 0, 'T', @p0, '' from fodmast where fodname = N'ข้าวผัดกุ้ง'", Date.Today)
         Ui.Run(Sub()
-                   F.MainMenu.Show()
-                   Ui.Click(F.MainMenu, "Button8")
-                   Dim l As frm_dev_list = F.frm_dev_list
+                   Forms.MainMenu.Show()
+                   Ui.Click(Forms.MainMenu, "Button8")
+                   Dim l As frm_dev_list = Forms.frm_dev_list
                    Dim r As Integer = Row(l, "D5")
                    Assert.Equal("จัดส่ง", CStr(l.dgvDev.Rows(r).Cells("ordstat").Value))
                    ClickCell(l.dgvDev, r, 1)

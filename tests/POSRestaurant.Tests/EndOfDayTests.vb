@@ -172,9 +172,9 @@ Public Class EndOfDayTests
                    Forms.MainMenu.Show()
                    GetType(Form).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.MainMenu, New Object() {New KeyEventArgs(Keys.F2)})
                    Forms.Setting_password.TextBox1.Text = "1234"
-                   Press(Forms.Setting_password, Chr(13))
+                   Press(Forms.Setting_password, Chr(Keys.Enter))
                    Forms.Setting_password.TextBox1.Text = "POS123"
-                   Press(Forms.Setting_password, Chr(13))
+                   Press(Forms.Setting_password, Chr(Keys.Enter))
                    shown = Forms.setting_admin.Visible
                    menuHidden = Not Forms.MainMenu.Visible
                    Ui.Click(Forms.setting_admin, "Button1")

@@ -2,10 +2,10 @@ Imports System.Windows.Forms
 Imports POS_Restaurant
 
 ' Kitchen display, print-server and late-ticket switches, members, privileges and titles,
-' table bookings and delivery (issue 17).
+' table bookings and delivery.
 Public Class MemberTests
     ' The default form instances of the UI thread (each thread has its own).
-    Private ReadOnly Property F As POS_Restaurant.My.MyProject.MyForms
+    Private ReadOnly Property Forms As POS_Restaurant.My.MyProject.MyForms
         Get
             Return POS_Restaurant.My.MyProject.Forms
         End Get
@@ -114,8 +114,8 @@ Public Class MemberTests
         ' Table 3 orders Pad Thai and has its bill checked; then tables 2 and 1 order.
         OrderTests.OrderSent("3", "ผัดไทยx1")
         Ui.Run(Sub()
-                   Ui.Click(F.Order_frm, "Button7")
-                   Ui.Click(F.Order_Bill, "bt_Bill")
+                   Ui.Click(Forms.Order_frm, "Button7")
+                   Ui.Click(Forms.Order_Bill, "bt_Bill")
                End Sub)
         Threading.Thread.Sleep(1000) ' the kitchen's times are whole seconds
         OrderTests.OrderSent("2", "ข้าวผัดกุ้งx2")
@@ -127,11 +127,11 @@ Public Class MemberTests
         Dim id As Func(Of String, Integer) = Function(food) CInt(Pos.Scalar("select ordid from ordtrans where ordfname = @p0", food))
         Dim rice As Integer = id("ข้าวผัดกุ้ง"), soup As Integer = id("ต้มยำกุ้ง"), billed As Integer = id("ผัดไทย")
         Ui.Run(Sub()
-                   F.MainMenu.Show()
-                   Ui.Click(F.MainMenu, "Button9")
-                   Dim k As Kitchen = F.Kitchen
+                   Forms.MainMenu.Show()
+                   Ui.Click(Forms.MainMenu, "Button9")
+                   Dim k As Kitchen = Forms.Kitchen
                    Assert.True(k.Visible)
-                   Assert.False(F.MainMenu.Visible)
+                   Assert.False(Forms.MainMenu.Visible)
                    Assert.Equal(5000, k.Timer1.Interval)
                    Assert.Equal(3, Tiles(k).Count)
                    Assert.Equal("3", k.Label3.Text)
@@ -155,14 +155,14 @@ Public Class MemberTests
         Assert.Equal(1, CInt(Pos.Scalar("select count(*) from kitstat")))
         ' «Clear หน้าจอ»: cancelled first, then confirmed; ordtrans stays as it is.
         Ui.Replies.Enqueue(DialogResult.Cancel)
-        Ui.Run(Sub() Ui.Click(F.Kitchen, "Button3"))
+        Ui.Run(Sub() Ui.Click(Forms.Kitchen, "Button3"))
         Assert.Equal(1, CInt(Pos.Scalar("select count(*) from kitstat")))
         Ui.Run(Sub()
-                   Ui.Click(F.Kitchen, "Button3")
-                   Assert.Empty(Tiles(F.Kitchen))
-                   Ui.Click(F.Kitchen, "Button7")
-                   Assert.True(F.MainMenu.Visible)
-                   F.MainMenu.Hide()
+                   Ui.Click(Forms.Kitchen, "Button3")
+                   Assert.Empty(Tiles(Forms.Kitchen))
+                   Ui.Click(Forms.Kitchen, "Button7")
+                   Assert.True(Forms.MainMenu.Visible)
+                   Forms.MainMenu.Hide()
                End Sub)
         Assert.Equal(0, CInt(Pos.Scalar("select count(*) from kitstat")))
         Assert.Equal("ครัว", Pos.Scalar("select ordstat from ordtrans where ordid = @p0", soup))
@@ -182,28 +182,28 @@ Public Class MemberTests
         Try
             Ui.Run(Sub()
                        Pos.LogInAs(Pos.ManagerPin)
-                       F.MainMenu.Show()
+                       Forms.MainMenu.Show()
                    End Sub)
             ' «เปิด»: the warning names the printer; Cancel leaves everything as it was.
             Ui.Replies.Enqueue(DialogResult.Cancel)
-            Assert.Equal(0, RunUpToExit(Sub() Ui.Click(F.MainMenu, "Mtool32")))
+            Assert.Equal(0, RunUpToExit(Sub() Ui.Click(Forms.MainMenu, "Mtool32")))
             Assert.Contains("ที่เครื่องพิมพ์ " & vbCrLf & "KitchenPrinter1", Ui.Messages(0))
             Assert.Equal("N", ConfigValue("ActivePrintserver"))
             ' OK, then a wrong password.
             Ui.OnDialog(Of Member_cal)(Sub(m) TypeOnPad(m, "POS008"))
-            Assert.Equal(0, RunUpToExit(Sub() Ui.Click(F.MainMenu, "Mtool32")))
+            Assert.Equal(0, RunUpToExit(Sub() Ui.Click(Forms.MainMenu, "Mtool32")))
             Assert.Equal("รหัสผ่านไม่ถูกต้อง ไม่มีสิทธิ์แก้ไขข้อมูล", Ui.Messages.Last())
             Assert.Equal("N", ConfigValue("ActivePrintserver"))
             ' POS007: the key is written and the program ends.
             Ui.OnDialog(Of Member_cal)(Sub(m) TypeOnPad(m, "POS007"))
-            Assert.Equal(1, RunUpToExit(Sub() Ui.Click(F.MainMenu, "Mtool32")))
+            Assert.Equal(1, RunUpToExit(Sub() Ui.Click(Forms.MainMenu, "Mtool32")))
             Assert.StartsWith("โปรแกรมกำลังจะปิดการทำงาน!!", Ui.Messages.Last())
             Assert.Equal("Y", ConfigValue("ActivePrintserver"))
             ' «ปิด» with the spooler empty: no warning, straight to the password.
             spooler.EndDoc()
             Ui.Messages.Clear()
             Ui.OnDialog(Of Member_cal)(Sub(m) TypeOnPad(m, "POS007"))
-            Assert.Equal(1, RunUpToExit(Sub() Ui.Click(F.MainMenu, "Mtool31")))
+            Assert.Equal(1, RunUpToExit(Sub() Ui.Click(Forms.MainMenu, "Mtool31")))
             Assert.Single(Ui.Messages)
             Assert.Equal("N", ConfigValue("ActivePrintserver"))
             ' The literal switch stays as the program sets it.
@@ -212,7 +212,7 @@ Public Class MemberTests
             spooler.EndDoc()
             IO.File.WriteAllText(config, saved)
             Pos.Query("pos_admin", "update printmast set pcname = 'POS-PC' where printername = 'KitchenPrinter1'")
-            Ui.Run(Sub() F.MainMenu.Hide())
+            Ui.Run(Sub() Forms.MainMenu.Hide())
         End Try
     End Sub
 
@@ -239,18 +239,18 @@ Public Class MemberTests
         Try
             Ui.Run(Sub()
                        Pos.LogInAs(Pos.ManagerPin)
-                       F.MainMenu.Show()
+                       Forms.MainMenu.Show()
                    End Sub)
             ' «เปิด» with the admin password writes Check_Kit_Delay and ends the program.
             Ui.OnDialog(Of Member_cal)(Sub(m) TypeOnPad(m, "POS007"))
-            Assert.Equal(1, RunUpToExit(Sub() Ui.Click(F.MainMenu, "STool2")))
+            Assert.Equal(1, RunUpToExit(Sub() Ui.Click(Forms.MainMenu, "STool2")))
             Assert.Equal("Y", ConfigValue("Check_Kit_Delay"))
             ' The next start reads it, and MainMenu's Load starts the monitor.
             ShareValue.Check_Kit_Delay = ConfigValue("Check_Kit_Delay")
             Ui.Run(Sub()
-                       F.MainMenu.Dispose()
-                       F.MainMenu.Show()
-                       Assert.True(F.MainMenu.STool2.Checked)
+                       Forms.MainMenu.Dispose()
+                       Forms.MainMenu.Show()
+                       Assert.True(Forms.MainMenu.STool2.Checked)
                    End Sub)
             Dim watch As Stopwatch = Stopwatch.StartNew()
             ' The monitor deletes the rows before it closes (writes) the log.
@@ -269,13 +269,13 @@ Public Class MemberTests
             Assert.DoesNotContain("ผัดไทย", text)
             ' «ปิด» writes it back.
             Ui.OnDialog(Of Member_cal)(Sub(m) TypeOnPad(m, "POS007"))
-            Assert.Equal(1, RunUpToExit(Sub() Ui.Click(F.MainMenu, "STool1")))
+            Assert.Equal(1, RunUpToExit(Sub() Ui.Click(Forms.MainMenu, "STool1")))
             Assert.Equal("N", ConfigValue("Check_Kit_Delay"))
         Finally
             CType(MessageMonitorThread.GetInstance(), MessageMonitorThread).Dispose()
             ShareValue.Check_Kit_Delay = "N"
             IO.File.WriteAllText(config, saved)
-            Ui.Run(Sub() F.MainMenu.Hide())
+            Ui.Run(Sub() Forms.MainMenu.Hide())
         End Try
     End Sub
 
@@ -297,7 +297,7 @@ Public Class MemberTests
         End Using
         Dim signUp As Action(Of String, String) =
             Sub(name, delivery)
-                Dim m As frmMember = F.frmMember
+                Dim m As frmMember = Forms.frmMember
                 Ui.Click(m, "B_add")
                 m.txtCitizen.Text = "1100100100100"
                 m.txtTitle.SelectedValue = title
@@ -310,15 +310,15 @@ Public Class MemberTests
         Try
             Ui.Run(Sub()
                        Pos.LogInAs(Pos.ManagerPin)
-                       F.MainMenu.Show()
-                       Ui.Click(F.MainMenu, "MemberTool")
-                       Ui.Click(F.MainMenu, "signup")
-                       Assert.True(F.frmMember.Visible)
+                       Forms.MainMenu.Show()
+                       Ui.Click(Forms.MainMenu, "MemberTool")
+                       Ui.Click(Forms.MainMenu, "signup")
+                       Assert.True(Forms.frmMember.Visible)
                        ' A missing delivery name is refused; nothing is saved.
                        signUp("สมชาย ใจดี", "")
                        Assert.Equal("ข้อมูลไม่ถูกต้อง" & vbCrLf & "กรุณากรอกชื่อผู้จัดส่ง", Ui.Messages.Last())
-                       F.frmMember.txtDeName.Text = "สมชาย"
-                       Ui.Click(F.frmMember, "B_save")
+                       Forms.frmMember.txtDeName.Text = "สมชาย"
+                       Ui.Click(Forms.frmMember, "B_save")
                        Assert.Equal("สมัครสมาชิกใหม่เรียบร้อย" & vbCrLf & "ค่าใช้จ่ายในการสมัครสมาชิกคือ 500บาท", Ui.Messages.Last())
                        ' Automatic numbers follow on.
                        signUp("สมหญิง รักดี", "สมหญิง")
@@ -349,7 +349,7 @@ Public Class MemberTests
                                                 ClickCell(u.dgvpm, 0, 1)
                                             End Sub)
             Ui.Run(Sub()
-                       Dim m As frmMember = F.frmMember
+                       Dim m As frmMember = Forms.frmMember
                        Ui.Click(m, "B_serch")
                        Assert.Equal(first, m.txtID.Text)
                        Assert.Equal("Active", m.lblStatus.Text)
@@ -371,7 +371,7 @@ Public Class MemberTests
             ' Pick the member again: picture and new dates, then save.
             OnModal(Of frmMemberList)(Sub(l) ClickCell(l.dgvmember2, l.dgvmember2.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = first).Index, 2))
             Ui.OnDialog(Of Form)(Sub(d)
-                                     F.frmMember.OpenFileDialog1.FileName = pic
+                                     Forms.frmMember.OpenFileDialog1.FileName = pic
                                      d.DialogResult = DialogResult.OK
                                  End Sub)
             OnModal(Of frmEdit_member_date)(Sub(d)
@@ -380,7 +380,7 @@ Public Class MemberTests
                                                 Ui.Click(d, "Button1")
                                             End Sub)
             Ui.Run(Sub()
-                       Dim m As frmMember = F.frmMember
+                       Dim m As frmMember = Forms.frmMember
                        Ui.Click(m, "B_serch")
                        Assert.Equal("2", m.lb_use.Text)
                        Ui.Click(m, "Button2")
@@ -410,9 +410,9 @@ Public Class MemberTests
                                           Ui.Click(l, "Button3")
                                       End Sub)
             Ui.Run(Sub()
-                       Ui.Click(F.frmMember, "B_serch")
-                       Ui.Click(F.frmMember, "B_Cancel")
-                       Ui.Click(F.frmMember, "B_serch")
+                       Ui.Click(Forms.frmMember, "B_serch")
+                       Ui.Click(Forms.frmMember, "B_Cancel")
+                       Ui.Click(Forms.frmMember, "B_serch")
                    End Sub)
             CheckModal()
             Assert.Equal("C", Pos.Scalar("select status from Member where MemberID = @p0", second))
@@ -421,20 +421,20 @@ Public Class MemberTests
 
             ' With Auto_gen_memid off the number is typed in.
             Ui.Run(Sub()
-                       Ui.Click(F.MainMenu, "MemberTool2")
-                       Ui.Click(F.frmMember, "B_add")
-                       Assert.Equal("", F.frmMember.txtID.Text)
-                       Assert.False(F.frmMember.txtID.ReadOnly)
-                       Ui.Click(F.frmMember, "B_Close")
-                       Assert.True(F.MainMenu.Visible)
+                       Ui.Click(Forms.MainMenu, "MemberTool2")
+                       Ui.Click(Forms.frmMember, "B_add")
+                       Assert.Equal("", Forms.frmMember.txtID.Text)
+                       Assert.False(Forms.frmMember.txtID.ReadOnly)
+                       Ui.Click(Forms.frmMember, "B_Close")
+                       Assert.True(Forms.MainMenu.Visible)
                    End Sub)
             Assert.Equal("N", ConfigValue("Auto_gen_memid"))
         Finally
             IO.File.WriteAllText(config, saved)
             ShareValue.Auto_gen_memid = "Y"
             Ui.Run(Sub()
-                       F.frmMember.Close()
-                       F.MainMenu.Hide()
+                       Forms.frmMember.Close()
+                       Forms.MainMenu.Hide()
                    End Sub)
         End Try
     End Sub
@@ -445,13 +445,13 @@ Public Class MemberTests
         Pos.Query("pos_admin", "delete from Member where MemberID = 'W17T'; delete from PrivilegeMember where MemberTypeName like 'สิทธิ%'; delete from Initial where InitialName like 'คำนำ%'")
         Ui.Run(Sub()
                    Pos.LogInAs(Pos.ManagerPin)
-                   F.MainMenu.Show()
+                   Forms.MainMenu.Show()
                End Sub)
         ' MainMenu «จัดการสิทธิประโยชน์สมาชิก» → the member admin menu → privileges.
         Ui.OnDialog(Of ManageMember_nemu)(Sub(n) Ui.Click(n, "Button2"))
         Ui.Run(Sub()
-                   Ui.Click(F.MainMenu, "Button3")
-                   Dim p As frmPrivilegeMember = F.frmPrivilegeMember
+                   Ui.Click(Forms.MainMenu, "Button3")
+                   Dim p As frmPrivilegeMember = Forms.frmPrivilegeMember
                    Assert.True(p.Visible)
                    ' An empty name is refused.
                    Ui.Click(p, "ToolStripButton2")
@@ -479,7 +479,7 @@ Public Class MemberTests
         ' A type a member holds stays; a free one goes.
         Pos.Query("pos_admin", "insert into Member (MemberID, FullName, MemberType) values ('W17T', 'ทดสอบ', @p0)", gold("MemberType"))
         Ui.Run(Sub()
-                   Dim p As frmPrivilegeMember = F.frmPrivilegeMember
+                   Dim p As frmPrivilegeMember = Forms.frmPrivilegeMember
                    ClickCell(p.dgvpm, p.dgvpm.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = "สิทธิทอง").Index, 1)
                    Ui.Click(p, "ToolStripButton3")
                    Assert.StartsWith("ไม่สามารถลบข้อมูลประเภทสมาชิกนั้นได้", Ui.Messages.Last())
@@ -487,7 +487,7 @@ Public Class MemberTests
                    Ui.Click(p, "ToolStripButton3")
                    Assert.Equal("ลบข้อมูลเรียบร้อยแล้ว!!", Ui.Messages.Last())
                    Ui.Click(p, "ToolStripButton5")
-                   Assert.True(F.ManageMember_nemu.Visible)
+                   Assert.True(Forms.ManageMember_nemu.Visible)
                End Sub)
         Assert.Equal(1, CInt(Pos.Scalar("select count(*) from PrivilegeMember where MemberTypeName like 'สิทธิ%'")))
 
@@ -509,10 +509,10 @@ Public Class MemberTests
                                    Ui.Click(t, "ToolStripButton5")
                                End Sub)
         Ui.Run(Sub()
-                   Ui.Click(F.ManageMember_nemu, "Button3")
-                   Ui.Click(F.ManageMember_nemu, "Button28")
-                   Assert.True(F.MainMenu.Visible)
-                   F.MainMenu.Hide()
+                   Ui.Click(Forms.ManageMember_nemu, "Button3")
+                   Ui.Click(Forms.ManageMember_nemu, "Button28")
+                   Assert.True(Forms.MainMenu.Visible)
+                   Forms.MainMenu.Hide()
                End Sub)
         CheckModal()
         Assert.Equal({"กรุณาระบุข้อมูลให้ครบ!!", "เพิ่มข้อมูลเรียบร้อยแล้ว!!", "เพิ่มข้อมูลเรียบร้อยแล้ว!!", "แก้ไขข้อมูลเรียบร้อยแล้ว!!"}, Ui.Messages.Skip(Ui.Messages.Count - 6).Take(4))
@@ -586,12 +586,12 @@ Public Class MemberTests
                                       End Sub)
             Ui.Run(Sub()
                        Pos.LogInAs(Pos.ManagerPin)
-                       F.MainMenu.Show()
+                       Forms.MainMenu.Show()
                    End Sub)
             Ui.Messages.Clear()
             Ui.Run(Sub()
-                       Ui.Click(F.MainMenu, "Button27")
-                       Ui.Click(F.MainMenu, "Button5")
+                       Ui.Click(Forms.MainMenu, "Button27")
+                       Ui.Click(Forms.MainMenu, "Button5")
                    End Sub)
             CheckModal()
             Assert.Equal({"กรุณาระบุข้อมูลให้ครบ", "กรุณาระบุข้อมูลเวลาที่ต้องการจอง!!"}, Ui.Messages.Take(2))
@@ -612,13 +612,13 @@ Public Class MemberTests
 
             ' Within the block time the table plan holds table 5 for the booking.
             Ui.Run(Sub()
-                       Ui.Click(F.MainMenu, "Button6")
-                       Dim t5 As Button = CType(F.Table_frm.GroupBox1.Controls("5"), Button)
+                       Ui.Click(Forms.MainMenu, "Button6")
+                       Dim t5 As Button = CType(Forms.Table_frm.GroupBox1.Controls("5"), Button)
                        Assert.Equal(Drawing.Color.Orange, t5.BackColor)
-                       Assert.Equal(Drawing.Color.WhiteSmoke, CType(F.Table_frm.GroupBox1.Controls("4"), Button).BackColor)
-                       Ui.Click(F.Table_frm, "Button8")
-                       Assert.True(F.MainMenu.Visible)
-                       F.MainMenu.Hide()
+                       Assert.Equal(Drawing.Color.WhiteSmoke, CType(Forms.Table_frm.GroupBox1.Controls("4"), Button).BackColor)
+                       Ui.Click(Forms.Table_frm, "Button8")
+                       Assert.True(Forms.MainMenu.Visible)
+                       Forms.MainMenu.Hide()
                    End Sub)
             Assert.Equal("B", Pos.Scalar("select ResStatus from Tbl_reserv"))
         Finally

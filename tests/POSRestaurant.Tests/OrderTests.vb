@@ -94,7 +94,7 @@ Public Class OrderTests
         Return dt
     End Function
 
-    ''' <summary>Job 1: the table plan colours tables by status; a table click takes the lock and opens its order; a split table asks for the sub-table.</summary>
+    ''' <summary>The table plan colours tables by status; a table click takes the lock and opens its order; a split table asks for the sub-table.</summary>
     <Fact>
     Public Sub TablePlan_ColoursLockAndSubTable()
         Start(Pos.EmployeePin, "1", "2", "3", "4")
@@ -129,7 +129,7 @@ Public Class OrderTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 2: foods by group (quantity on the keypad), a priced variant, sold out, search, special items, customers.</summary>
+    ''' <summary>Foods by group (quantity on the keypad), a priced variant, sold out, search, special items, customers.</summary>
     <Fact>
     Public Sub TakeOrder_FoodsVariantSpecialsSearchAndCustomers()
         Start(Pos.ManagerPin, "1")
@@ -209,7 +209,7 @@ Public Class OrderTests
             Pos.Scalar("delete from special_spec_order where spfodid = 2")
         End Try
     End Sub
-    ''' <summary>Job 9: ส่งก่อน sends the new lines and stays; พิมพ์ครัว sends, releases the table and goes back to the plan. With ActivePrintserver "N" no first ticket is queued.</summary>
+    ''' <summary>ส่งก่อน sends the new lines and stays; พิมพ์ครัว sends, releases the table and goes back to the plan. With ActivePrintserver "N" no first ticket is queued.</summary>
     <Fact>
     Public Sub SendToKitchen_SendFirstAndPrintKit()
         Start(Pos.EmployeePin, "1")
@@ -242,7 +242,7 @@ Public Class OrderTests
         End Try
     End Sub
 
-    ''' <summary>Job 9 without the role: an employee who lacks "print ticket" is refused at พิมพ์ครัว with his own PIN and sends with the manager's.</summary>
+    ''' <summary>An employee who lacks "print ticket" is refused at พิมพ์ครัว with his own PIN and sends with the manager's.</summary>
     <Fact>
     Public Sub PrintKit_WithoutTheRole_SentWithTheManagersPin()
         Pos.Scalar("delete from tbUserRole where Emp_ID = 52002 and RoleName = 'print ticket'")
@@ -262,7 +262,7 @@ Public Class OrderTests
         Assert.Equal({"ครัว"}, Lines("1").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ordstat"))).ToArray())
     End Sub
 
-    ''' <summary>Job 3: more, less and a keyed quantity before the kitchen; then, at the kitchen, less and cancel with a reason queue tickets. An employee's less needs a manager's PIN.</summary>
+    ''' <summary>More, less and a keyed quantity before the kitchen; then, at the kitchen, less and cancel with a reason queue tickets. An employee's less needs a manager's PIN.</summary>
     <Fact>
     Public Sub ChangeLines_MoreLessQuantityAndCancel()
         Start(Pos.EmployeePin, "1")
@@ -322,7 +322,7 @@ Public Class OrderTests
         Ui.Run(Sub() Ui.Click(Forms.Order_frm, "Btn_HoldPage"))
     End Sub
 
-    ''' <summary>Job 4: พิมพ์ซ้ำ on a line at the kitchen asks a reason, keeps it on the line and queues a re-print ticket; a line not yet sent is refused.</summary>
+    ''' <summary>พิมพ์ซ้ำ on a line at the kitchen asks a reason, keeps it on the line and queues a re-print ticket; a line not yet sent is refused.</summary>
     <Fact>
     Public Sub Reprint_QueuesTicketWithReason()
         Start(Pos.ManagerPin, "1")
@@ -346,7 +346,7 @@ Public Class OrderTests
         Assert.Equal({"ผัดไทย", "ย้ำรายการ ", "KitchenPrinter1"}, {CStr(t.Rows(0)("ordfname")), CStr(t.Rows(0)("reason_var")), CStr(t.Rows(0)("printername"))})
     End Sub
 
-    ''' <summary>Job 5: ย้ายโต๊ะ in Order_frm moves 2 of 5 of a line to another open table: a reason, the table, the quantity; a move ticket is queued.</summary>
+    ''' <summary>ย้ายโต๊ะ in Order_frm moves 2 of 5 of a line to another open table: a reason, the table, the quantity; a move ticket is queued.</summary>
     <Fact>
     Public Sub MoveLines_TwoOfFiveToAnotherTable()
         Start(Pos.ManagerPin, "1", "2")
@@ -390,7 +390,7 @@ Public Class OrderTests
         End Try
     End Sub
 
-    ''' <summary>Job 6: ย้ายโต๊ะ on the plan moves a table's order to a free table (a free source is refused) and frm_movetable lists the move.</summary>
+    ''' <summary>ย้ายโต๊ะ on the plan moves a table's order to a free table (a free source is refused) and frm_movetable lists the move.</summary>
     <Fact>
     Public Sub MoveTable_AndReviewMoves()
         Start(Pos.ManagerPin, "1", "3")
@@ -420,7 +420,7 @@ Public Class OrderTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 6 without the role: the PIN prompt for an occupied destination is cancelled, and the next table clicked is taken as the destination.</summary>
+    ''' <summary>ย้ายโต๊ะ on the plan without the role: the PIN prompt for an occupied destination is cancelled, and the next table clicked is taken as the destination.</summary>
     <Fact>
     Public Sub MoveTable_WithoutTheRole_CancelledPromptPicksAgain()
         Start(Pos.EmployeePin, "1", "2", "3")
@@ -438,7 +438,7 @@ Public Class OrderTests
         Assert.Equal(1, CInt(Pos.Scalar("select count(*) from ordtrans where ordbillto = '3'")))
     End Sub
 
-    ''' <summary>Job 7: แยกโต๊ะ splits a free table into sub-tables (an occupied one is refused); a sub-table then takes its own order.</summary>
+    ''' <summary>แยกโต๊ะ splits a free table into sub-tables (an occupied one is refused); a sub-table then takes its own order.</summary>
     <Fact>
     Public Sub SplitTable_AndUseSubTable()
         Start(Pos.EmployeePin, "1", "5")
@@ -469,7 +469,7 @@ Public Class OrderTests
         Assert.Equal(1, CInt(Pos.Scalar("select count(*) from tbCustNum where tablename = '5' and tablelot = 3 and status = 'Open'")))
     End Sub
 
-    ''' <summary>Job 8: รวมบิล packs a table's bill onto another table (refused before the kitchen has the order), unpacks it, and closes a child table its parent pays for.</summary>
+    ''' <summary>รวมบิล packs a table's bill onto another table (refused before the kitchen has the order), unpacks it, and closes a child table its parent pays for.</summary>
     <Fact>
     Public Sub MergeBills_PackUnpackAndCloseChild()
         Start(Pos.ManagerPin, "1", "2")
@@ -562,7 +562,7 @@ Public Class OrderTests
         End Try
     End Sub
 
-    ''' <summary>Job 12: opening a table with no lines of its own warns when a sub-table (lot 1) merged into its bill still has unpaid lines.</summary>
+    ''' <summary>Opening a table with no lines of its own warns when a sub-table (lot 1) merged into its bill still has unpaid lines.</summary>
     <Fact>
     Public Sub MergedSubTableUnpaid_WarnsOnOpeningTheParent()
         Start(Pos.ManagerPin, "1", "2")
@@ -573,7 +573,7 @@ Public Class OrderTests
         Assert.Contains("มีรายการค้างชำระ เนื่องจากการรวมบิล โปรดกดปุ่มเช็คบิลหรือปุ่มรับชำระเพื่อดูข้อมูล", Ui.Messages)
     End Sub
 
-    ''' <summary>Job 2's search with «และ» and «ทุกหมวด» looks for the name in every group.</summary>
+    ''' <summary>The food search with «และ» and «ทุกหมวด» looks for the name in every group.</summary>
     <Fact>
     Public Sub SearchFood_AndAllGroups_FindsTheName()
         Start(Pos.ManagerPin, "1")

@@ -139,7 +139,7 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>
-    ''' Job 1 and its export: MainMenu «รายงาน» → «รายงานขาย วัน/เดือน/ปี» → «พิมพ์ออก POS Printer» →
+    ''' MainMenu «รายงาน» → «รายงานขาย วัน/เดือน/ปี» → «พิมพ์ออก POS Printer» →
     ''' «ยอดขายประจำวัน»: print on the Report printer, then «ดูรายงาน (Excel)» to a file.
     ''' </summary>
     <Fact>
@@ -176,7 +176,7 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>
-    ''' Issue 44: with VAT included at 7%, the daily report's VAT is the 7/107 share of the gross
+    ''' With VAT included at 7%, the daily report's VAT is the 7/107 share of the gross
     ''' (335 gives 21.92) and net sales the rest (313.08).
     ''' </summary>
     <Fact>
@@ -202,7 +202,7 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>
-    ''' Issue 29: «ยอดขายประจำเดือน» and then «ยอดขายประจำปี» on the one daily screen, whose date pickers
+    ''' «ยอดขายประจำเดือน» and then «ยอดขายประจำปี» on the one daily screen, whose date pickers
     ''' stay hidden for both; each prints, the year with today's sales.
     ''' </summary>
     <Fact>
@@ -246,7 +246,7 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>
-    ''' Jobs 2, 3 and 6: report screens opened from Report_frm and Report_cat show in their viewers what
+    ''' Report screens opened from Report_frm and Report_cat show in their viewers what
     ''' was sold; rptRe_Name prints the same on the Report printer and frmBillDetail exports it.
     ''' </summary>
     <Fact>
@@ -306,7 +306,7 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>
-    ''' Job 4: ledger entries written as frmAccounting writes them, read by rptAccount_Daily (by day
+    ''' Ledger entries written as frmAccounting writes them, read by rptAccount_Daily (by day
     ''' and by month), rptAnnual_Account and rptBuyAccount; a cancelled entry (status C) is left out.
     ''' </summary>
     <Fact>
@@ -350,7 +350,7 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>
-    ''' Job 7 (and job 5's gate): MainMenu «ฐานข้อมูล History» makes the reports read pos_admin_report;
+    ''' MainMenu «ฐานข้อมูล History» makes the reports read pos_admin_report;
     ''' the stock and commission reports stay shut while Show_Stock and show_Commission are "N".
     ''' </summary>
     <Fact>
@@ -413,7 +413,7 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>
-    ''' Issue 46: «รายงานสินค้าขายดี» (rptBestseller) for the current month counts this year's sales only;
+    ''' «รายงานสินค้าขายดี» (rptBestseller) for the current month counts this year's sales only;
     ''' the tom yum sold in this month a year ago stays out.
     ''' </summary>
     <Fact>
@@ -440,7 +440,7 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>
-    ''' Issue 46: an Excel export gives back the culture the program runs in. After «ยอดขายปัจจุบัน»
+    ''' An Excel export gives back the culture the program runs in. After «ยอดขายปัจจุบัน»
     ''' (rptSales_currenttimex) exports, amounts still format with "฿" and times with AM/PM.
     ''' </summary>
     <Fact>
