@@ -5,7 +5,7 @@ Imports POS_Restaurant.Manage
 ''' Arranges the food-group buttons of the order screen, the way FoodDetail_arrange arranges the
 ''' food buttons: click a source then a destination to swap their order_id, and use the context
 ''' menu to change a button's colour or to hide or show it. Buttons are laid out and paged as the
-''' order screen does (Order_frm.3.vb CreateGroupFood).
+''' order screen does (Order_frm.OrderGridAndFoodGroups.vb CreateGroupFood).
 ''' </summary>
 Public Class FoodGroup
     Dim curr_button As New Button

@@ -28,12 +28,12 @@ Public Class ReportTests
     ''' Orders the items on a table (Order_frm.SaveOrder → InsertOrder, Order.vb sends them), bills
     ''' them (Order_Bill: NewBill, UpdateOrder) and pays (Casheir: Bil_Buy) or, for cash -1, cancels
     ''' the bill (Order_Bill_Cancel). A third item on table 1 is cancelled before the bill
-    ''' (Order_frm.7.vb).
+    ''' (Order_frm.StatusPagingAndMoveOrder.vb).
     ''' </summary>
     Private Shared Function Sale(ByVal table As String, ByVal items(,) As Object, ByVal total As Decimal,
                                  ByVal cash As Decimal, ByVal credit As Decimal, ByVal card As String) As Integer
         Dim billid As Integer
-        ' Order_Bill.5.vb with SV_Charge "Y" and show_invoice "N": service is 10% rounded down, no VAT.
+        ' Order_Bill.DiscountAndBilling.vb with SV_Charge "Y" and show_invoice "N": service is 10% rounded down, no VAT.
         Dim sv As Integer = Math.Floor(total * 10 / 100)
         Dim net As Decimal = total + sv
         Ui.Run(Sub()

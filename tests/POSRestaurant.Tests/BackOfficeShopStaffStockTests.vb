@@ -3,7 +3,7 @@ Imports POS_Restaurant
 Imports POS_Restaurant.My.MyProject
 
 ''' <summary>Shop, suppliers, staff, program defaults, stock and ledger, opened from MainMenu.</summary>
-Public Class BackOfficeTests2
+Public Class BackOfficeShopStaffStockTests
     Private Shared Sub Start()
         Ui.Reset()
         Ui.Run(Sub()

@@ -1,4 +1,0 @@
-Partial Class Order_dev
-    Inherits System.Windows.Forms.Form
-
-End Class
