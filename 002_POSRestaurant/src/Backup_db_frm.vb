@@ -295,7 +295,7 @@ Public Class Backup_db_frm
         sql = "delete  from " & table_n & " "
         objacc.ExecNonquery(sql)
     End Sub
-    Sub delete_table2(ByVal table_n As String)
+    Sub truncate_table(ByVal table_n As String)
         Dim sql As String
         sql = ""
         sql = "TRUNCATE TABLE " & table_n & " "

@@ -22,7 +22,7 @@ Public Class FoodGroup
             EngClass.CheckLang_FoodGroup()
         End If
         If screenWidth <= 1280 And screenHeight < 1024 Then
-            ObjAcc.check_environment_food_arr2()
+            ObjAcc.check_environment_food_group()
         End If
         min_fg = 0
         RefreshForm()

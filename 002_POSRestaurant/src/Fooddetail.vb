@@ -135,7 +135,7 @@ Public Class FoodDetail
             fodgrp_cmb.DataSource = dt1
         End If
 
-        ' This box is hidden, but its text is saved as fodcat and passed to CheckCat2.
+        ' This box is hidden, but its text is saved as fodcat and passed to CheckFoodCat.
         fodsubgrp_cmb.Items.Clear()
         sqlstr_gen = "select distinct catdesc from foodcat order by catdesc   "
 
@@ -690,7 +690,7 @@ Public Class FoodDetail
     ''' <summary>
     ''' Fills blank price, discount and commission with zeros before parsing, so empty boxes pass as
     ''' 0. Side effects: in single-language mode the Thai name is copied into fodname_eng, and
-    ''' CheckCat2 runs only when every check passes.
+    ''' CheckFoodCat runs only when every check passes.
     ''' </summary>
     Function validate_field() As Boolean
         Dim sql As String
@@ -837,7 +837,7 @@ Public Class FoodDetail
             End If
 
 
-            objSQL.CheckCat2(fodsubgrp_cmb.Text)
+            objSQL.CheckFoodCat(fodsubgrp_cmb.Text)
             Return True
         End If
 

@@ -135,9 +135,9 @@ Partial Public Class Order_Bill
             If SpiltOrder() = True Then
                 Dim billid As Integer
                 If flag_free = "Y" Then
-                    ' A free bill ("Y") is created through NewBill2. The flag is passed twice, so
+                    ' A free bill ("Y") is created through NewFreeBill. The flag is passed twice, so
                     ' both of its flag parameters get the same value.
-                    If ObjAcc.NewBill2(billid, tbname, lot, t_total.Text, servicecharge, t_disper.Text, t_discash.Text, t_discount.Text, Label13.Text, Label5.Text, IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), vat, flag_free, ShareValue.Vat_cal, ShareValue.SV_cal, SV_amount, Vat_amount, TextBox1.Text, TextBox2.Text, flag_free) = True Then
+                    If ObjAcc.NewFreeBill(billid, tbname, lot, t_total.Text, servicecharge, t_disper.Text, t_discash.Text, t_discount.Text, Label13.Text, Label5.Text, IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), vat, flag_free, ShareValue.Vat_cal, ShareValue.SV_cal, SV_amount, Vat_amount, TextBox1.Text, TextBox2.Text, flag_free) = True Then
                         If UpdateOrder(billid) = True Then
                             If ShareValue.Bill_Print = "Y" Then
                                 m_MessageMonitorThread = MessageMonitorThread2.GetInstance

@@ -124,9 +124,9 @@ Partial Public Class Order_Bill1
 
         ElseIf SpiltOrder() Then
             If flag_free = "Y" Then
-                ' Complimentary bills go through NewBill2 and all others through NewBill. A False
+                ' Complimentary bills go through NewFreeBill and all others through NewBill. A False
                 ' result leaves billid unusable, hence the warning below.
-                If ObjAcc.NewBill2(billid, tbname, lot, CDec(t_total.Text), netamt, CDec(t_disper.Text), CDec(t_discash.Text), CDec(t_discount.Text), Label13.Text, CInt(Label5.Text), IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), Vat, flag_free, ShareValue.Vat_cal, ShareValue.SV_cal, Chargeamt, vatamt, CInt(TextBox1.Text), CInt(TextBox2.Text), flag_free) Then
+                If ObjAcc.NewFreeBill(billid, tbname, lot, CDec(t_total.Text), netamt, CDec(t_disper.Text), CDec(t_discash.Text), CDec(t_discount.Text), Label13.Text, CInt(Label5.Text), IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), Vat, flag_free, ShareValue.Vat_cal, ShareValue.SV_cal, Chargeamt, vatamt, CInt(TextBox1.Text), CInt(TextBox2.Text), flag_free) Then
                     If UpdateOrder(billid) Then
                         If ShareValue.Bill_Print = "Y" Then
                             m_MessageMonitorThread = MessageMonitorThread2.GetInstance()

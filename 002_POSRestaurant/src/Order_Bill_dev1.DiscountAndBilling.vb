@@ -226,7 +226,7 @@ Partial Public Class Order_Bill_dev1
             If CDec(t_net.Text) < 0 Then
                 MsgBox("ยอดเงินที่ลูกค้าต้องจ่ายติดลบกรุณาตรวจสอบ")
             Else
-                If ObjAcc.NewBill3(bill_id, tbname, lot, CDec(t_total.Text), amt_plus_vat, t_disper.Text, t_discash.Text, t_discount.Text _
+                If ObjAcc.NewPaidBill(bill_id, tbname, lot, CDec(t_total.Text), amt_plus_vat, t_disper.Text, t_discash.Text, t_discount.Text _
                                                    , txt_idm.Text, CInt(Label5.Text), IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0) _
                                                    , VatStatus, ShareValue.Vat_cal, ShareValue.SV_cal, amt_plus, vat, TextBox1.Text, TextBox2.Text, CDec(t_rcash.Text), CDec(t_rcreditcash.Text) _
                                                    , CDec(t_rgif.Text), CDec(t_rnet.Text), t_rcreditno.Text, 0, 0, "", credit_name, flag_free) Then

@@ -256,7 +256,7 @@ Partial Public Class Order_Bill_dev1024
         Dim billid1 As Integer
 
         'เพิ่ม column ใหม่ใน bill_tmp deV 18/02/2563
-        If ObjAcc.NewBill3(billid1, tbname, lot, CDec(t_total.Text), i_net2, CDec(t_disper.Text), CDec(t_discash.Text), CDec(t_discount.Text), txt_idm.Text, Label5.Text, IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), i_vat2, ShareValue.Vat_cal, ShareValue.SV_cal, i_service1, i_vat1, TextBox1.Text, TextBox2.Text, t_rcash.Text, t_rcreditcash.Text, t_rgif.Text, t_rnet.Text, t_rcreditno.Text, 0, 0, "", credit_name, flag_free) Then
+        If ObjAcc.NewPaidBill(billid1, tbname, lot, CDec(t_total.Text), i_net2, CDec(t_disper.Text), CDec(t_discash.Text), CDec(t_discount.Text), txt_idm.Text, Label5.Text, IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), i_vat2, ShareValue.Vat_cal, ShareValue.SV_cal, i_service1, i_vat1, TextBox1.Text, TextBox2.Text, t_rcash.Text, t_rcreditcash.Text, t_rgif.Text, t_rnet.Text, t_rcreditno.Text, 0, 0, "", credit_name, flag_free) Then
             ' If UpdateOrder fails, the form stays open and the table is not closed.
             Dim chk As Boolean = UpdateOrder(billid1)
 
@@ -286,7 +286,7 @@ Partial Public Class Order_Bill_dev1024
                 End If
             End If
         Else
-            ' When NewBill3 fails, nothing else runs, and the order and table stay as they were.
+            ' When NewPaidBill fails, nothing else runs, and the order and table stay as they were.
             MessageBox.Show("โปรดแจ้งเจ้าหน้าที่ระบบเนื่องจาก ระบบสร้าง Billid ที่มีค่าเป็น 0", "โปรดตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
 

@@ -210,7 +210,7 @@ Partial Public Class Order_Bill_dev1600
                 Exit Sub
             End If
 
-            If ObjAcc.NewBill3(billid, tbname, lot, t_total.Text, net, t_disper.Text, t_discash.Text, t_discount.Text, txt_idm.Text, Label5.Text, IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), paperbill, ShareValue.Vat_cal, ShareValue.SV_cal, servicecharge, vatcharge, TextBox1.Text, TextBox2.Text, t_rcash.Text, t_rcreditcash.Text, t_rgif.Text, t_rnet.Text, t_rcreditno.Text, 0, 0, "", credit_name, flag_free) = True Then
+            If ObjAcc.NewPaidBill(billid, tbname, lot, t_total.Text, net, t_disper.Text, t_discash.Text, t_discount.Text, txt_idm.Text, Label5.Text, IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0), paperbill, ShareValue.Vat_cal, ShareValue.SV_cal, servicecharge, vatcharge, TextBox1.Text, TextBox2.Text, t_rcash.Text, t_rcreditcash.Text, t_rgif.Text, t_rnet.Text, t_rcreditno.Text, 0, 0, "", credit_name, flag_free) = True Then
                 If UpdateOrder(billid) Then
                     Call Casheir(billid)
 

@@ -224,7 +224,7 @@ Partial Public Class Order_Bill_dev800
             Else
                 ' A False result only shows the Billid-0 message. Order update, printing and
                 ' closing the table are then skipped.
-                If ObjAcc.NewBill3(billId, tbname, lot, CDec(t_total.Text), netAmount, CDec(t_disper.Text), CDec(t_discash.Text), CDec(t_discount.Text), txt_idm.Text, CInt(Label5.Text), CInt(IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0)), vatPercent, ShareValue.Vat_cal, ShareValue.SV_cal, svAmount, vatAmount, TextBox1.Text, TextBox2.Text, CDec(t_rcash.Text), CDec(t_rcreditcash.Text), CDec(t_rgif.Text), CDec(t_rnet.Text), t_rcreditno.Text, 0, 0, "", credit_name, flag_free) Then
+                If ObjAcc.NewPaidBill(billId, tbname, lot, CDec(t_total.Text), netAmount, CDec(t_disper.Text), CDec(t_discash.Text), CDec(t_discount.Text), txt_idm.Text, CInt(Label5.Text), CInt(IIf(ShareValue.SV_Charge = "Y", ShareValue.SV_Percent, 0)), vatPercent, ShareValue.Vat_cal, ShareValue.SV_cal, svAmount, vatAmount, TextBox1.Text, TextBox2.Text, CDec(t_rcash.Text), CDec(t_rcreditcash.Text), CDec(t_rgif.Text), CDec(t_rnet.Text), t_rcreditno.Text, 0, 0, "", credit_name, flag_free) Then
                     ' If UpdateOrder fails, the form stays open and the table stays open.
                     If UpdateOrder(billId) Then
                         Me.Casheir(billId)

@@ -42,7 +42,7 @@ Public Class SearchBev
         Dim i_formfader As New FormFader
         i_formfader.SetscreenCenter(Me)
         init_sub()
-        clear_grid2()
+        clear_food_grid()
     End Sub
     
     Private Sub init_sub()                                     'โหลดเมนูหมวดกลุ่มตั้งค่าเริ่มต้น ใน Combobox
@@ -132,7 +132,7 @@ IIf(gropid <> "" And foodgroup_tbx.Text <> "ไม่ระบุ", " and fodgrp
         Me.Close()
     End Sub
 
-    Private Sub clear_grid2()
+    Private Sub clear_food_grid()
         ' Always removes index 0, because each removal shifts the remaining rows up. Removing
         ' index i would skip every other row.
         For i As Integer = 0 To dvgFood.Rows.Count - 1

@@ -37,7 +37,7 @@ Public Class SearchFood
         Dim f As New FormFader
         f.SetscreenCenter(Me)
         init_sub()
-        Call clear_grid2()
+        Call clear_food_grid()
     End Sub
     Private Sub init_sub()
 
@@ -202,7 +202,7 @@ Public Class SearchFood
     ''' <summary>
     ''' RemoveAt(0) is repeated once per row because each removal shifts the remaining rows up.
     ''' </summary>
-    Private Sub clear_grid2()
+    Private Sub clear_food_grid()
         For i = 0 To dvgFood.Rows.Count - 1
             dvgFood.Rows.RemoveAt(0)
         Next

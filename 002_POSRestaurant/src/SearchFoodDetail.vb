@@ -56,7 +56,7 @@ Public Class SearchFoodDetail
             flag_eng = True
         End If
         init_sub()
-        Call clear_grid2()
+        Call clear_food_grid()
 
     End Sub
 
@@ -330,7 +330,7 @@ Public Class SearchFoodDetail
         Next
     End Sub
 
-    Private Sub clear_grid2()
+    Private Sub clear_food_grid()
         Dim i As Integer
         ' Runs from Load, before any DataSource is assigned, so the rows removed here are unbound
         ' rows. The same pattern on rows from a bound table goes through the DataTable instead.

@@ -56,7 +56,7 @@ Public Class Table_frm2
 
         ' Only runs on screens no wider than 1280 and shorter than 900.
         If screenWidth <= 1280 And screenHeight < 900 Then
-            ObjAcc.check_environment_table2()
+            ObjAcc.check_environment_table_frm2()
         End If
 
         ' Cleared so a fresh load starts from the first page even if a previous plan left values

@@ -35,9 +35,9 @@ Public Class addfoodset
         Dim f As New FormFader
         f.SetscreenCenter(Me)
         Call init_sub()
-        Call clear_grid2()
+        Call clear_food_grid()
     End Sub
-    Private Sub clear_grid2()
+    Private Sub clear_food_grid()
         ' The upper bound is evaluated once, so removing row 0 Count times empties the grid.
         For i As Integer = 0 To dvgFood.Rows.Count - 1 Step 1
             dvgFood.Rows.RemoveAt(0)

@@ -63,7 +63,7 @@ Public Class daily
                 Me.Cursor = Cursors.WaitCursor
                 ' The print path passes "" as the third argument. The Excel path passes "Y" to the
                 ' same builders.
-                If Prapare_data.genreporttoprintx(from_date, to_date, "") = True Then
+                If Prapare_data.genreporttoprint_daily(from_date, to_date, "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
                     End If
                 Else
@@ -72,7 +72,7 @@ Public Class daily
                 Me.Cursor = Cursors.Default
             ElseIf ShareValue.report_type = "daily_time" Then
                 Me.Cursor = Cursors.WaitCursor
-                If Prapare_data.genreporttoprintx(from_date, to_date, "") = True Then
+                If Prapare_data.genreporttoprint_daily(from_date, to_date, "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
                     End If
                 Else
@@ -119,7 +119,7 @@ Public Class daily
                 from_date1 = "01/01/" & ComboBox2.Text
                 to_date1 = "31/12/" & ComboBox2.Text
                 Me.Cursor = Cursors.WaitCursor
-                If Prapare_data.genreporttoprintx(from_date1, to_date1, "") = True Then
+                If Prapare_data.genreporttoprint_daily(from_date1, to_date1, "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
                     End If
                 Else
@@ -137,7 +137,7 @@ Public Class daily
                 End If
                 Me.Cursor = Cursors.WaitCursor
 
-                If Prapare_data.genreporttoprint2(from_date, to_date, "", "") = True Then
+                If Prapare_data.genreporttoprint_sum(from_date, to_date, "", "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
                     End If
                 Else
@@ -157,7 +157,7 @@ Public Class daily
     Private Sub Thread_Function(ByVal Param As Object)
         Dim p As ThreadParms_Report
         p = CType(Param, ThreadParms_Report)
-        If Prapare_data.genreporttoprintx(p.fdate, p.tdate, "") = True Then
+        If Prapare_data.genreporttoprint_daily(p.fdate, p.tdate, "") = True Then
             If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
             End If
         Else
@@ -165,12 +165,12 @@ Public Class daily
         End If
     End Sub
     ''' <summary>
-    ''' Same as Thread_Function, but calls genreporttoprint2.
+    ''' Same as Thread_Function, but calls genreporttoprint_sum.
     ''' </summary>
-    Private Sub Thread_Function2(ByVal Param As Object)
+    Private Sub Thread_Function_sum(ByVal Param As Object)
         Dim p As ThreadParms_Report
         p = CType(Param, ThreadParms_Report)
-        If Prapare_data.genreporttoprint2(p.fdate, p.tdate, "", "") = True Then
+        If Prapare_data.genreporttoprint_sum(p.fdate, p.tdate, "", "") = True Then
             If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
             End If
         Else
@@ -180,7 +180,7 @@ Public Class daily
     ''' <summary>
     ''' Same as Thread_Function, but calls genreport_sum_detail.
     ''' </summary>
-    Private Sub Thread_Function3(ByVal Param As Object)
+    Private Sub Thread_Function_sum_detail(ByVal Param As Object)
         Dim p As ThreadParms_Report
         p = CType(Param, ThreadParms_Report)
         If Prapare_data.genreport_sum_detail(p.fdate, p.tdate, "", "") = True Then
@@ -358,7 +358,7 @@ Public Class daily
             from_date = Format(fdate.Value, "dd/MM/yyyy")
             If ShareValue.report_type = "daily" Then
                 Me.Cursor = Cursors.WaitCursor
-                If Prapare_data.genreporttoprintx(from_date, to_date, "") = True Then
+                If Prapare_data.genreporttoprint_daily(from_date, to_date, "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
                     End If
                 Else
@@ -367,7 +367,7 @@ Public Class daily
                 Me.Cursor = Cursors.Default
             ElseIf ShareValue.report_type = "daily_time" Then
                 Me.Cursor = Cursors.WaitCursor
-                If Prapare_data.genreporttoprintx(from_date, to_date, "") = True Then
+                If Prapare_data.genreporttoprint_daily(from_date, to_date, "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
                     End If
                 Else
@@ -407,7 +407,7 @@ Public Class daily
                 from_date1 = "01/01/" & ComboBox2.Text
                 to_date1 = "31/12/" & ComboBox2.Text
                 Me.Cursor = Cursors.WaitCursor
-                If Prapare_data.genreporttoprintx(from_date1, to_date1, "") = True Then
+                If Prapare_data.genreporttoprint_daily(from_date1, to_date1, "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
                     End If
                 Else
@@ -422,7 +422,7 @@ Public Class daily
                 End If
                 Me.Cursor = Cursors.WaitCursor
 
-                If Prapare_data.genreporttoprint2(from_date, to_date, "", "") = True Then
+                If Prapare_data.genreporttoprint_sum(from_date, to_date, "", "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
                     End If
                 Else
@@ -444,21 +444,20 @@ Public Class daily
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         to_date = Format(tdate.Value, "dd/MM/yyyy")
         from_date = Format(fdate.Value, "dd/MM/yyyy")
-        ' daily goes to previewdata4, daily_time to previewdata, monthly_detail_time to
-        ' previewdata3, monthly_D to previewdata5, year_detail to previewdata6, and every other
-        ' type to previewdata2.
+        ' Each report type goes to the previewdata_ method named after it; every other type
+        ' (year_sum) goes to previewdata_year_sum.
         If ShareValue.report_type = "daily" Then
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprintx(from_date, to_date, "Y") = True Then
-                previewdata4()
+            If Prapare_data.genreporttoprint_daily(from_date, to_date, "Y") = True Then
+                previewdata_daily()
             Else
 
             End If
             Me.Cursor = Cursors.Default
         ElseIf ShareValue.report_type = "daily_time" Then
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprintx(from_date, to_date, "Y") = True Then
-                previewdata()
+            If Prapare_data.genreporttoprint_daily(from_date, to_date, "Y") = True Then
+                previewdata_daily_time()
             Else
 
             End If
@@ -466,7 +465,7 @@ Public Class daily
         ElseIf ShareValue.report_type = "monthly_detail_time" Then
             Me.Cursor = Cursors.WaitCursor
             If Prapare_data.genreport_sum_detail(from_date, to_date, "Y", "D") = True Then
-                previewdata3()
+                previewdata_monthly_detail_time()
             Else
 
             End If
@@ -485,7 +484,7 @@ Public Class daily
             to_date1 = chk & "/" & ComboBox1.SelectedItem & "/" & Year(Now())
             Me.Cursor = Cursors.WaitCursor
             If Prapare_data.genreporttoprint_monthly(from_date1, to_date1, "Y") = True Then
-                previewdata5()
+                previewdata_monthly_D()
             Else
 
             End If
@@ -494,8 +493,8 @@ Public Class daily
             from_date1 = "01/01/" & ComboBox2.Text
             to_date1 = "31/12/" & ComboBox2.Text
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprintx(from_date1, to_date1, "Y") = True Then
-                previewdata6()
+            If Prapare_data.genreporttoprint_daily(from_date1, to_date1, "Y") = True Then
+                previewdata_year_detail()
             Else
 
             End If
@@ -506,8 +505,8 @@ Public Class daily
                 to_date = "31/12/" & ComboBox2.Text
             End If
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprint2(from_date, to_date, "Y", "D") = True Then
-                previewdata2()
+            If Prapare_data.genreporttoprint_sum(from_date, to_date, "Y", "D") = True Then
+                previewdata_year_sum()
             Else
 
             End If
@@ -519,7 +518,7 @@ Public Class daily
     ''' Fills a copy of Daily_report.xls from myarray with header, summary and detail rows, then
     ''' opens it in Excel.
     ''' </summary>
-    Public Sub previewdata()
+    Public Sub previewdata_daily_time()
         ' If myarray is empty, the no-data message is shown instead of the save dialog.
         If myarray.Count > 0 Then
             Dim myDocument As String = ""
@@ -607,10 +606,10 @@ Public Class daily
         End If
     End Sub
     ''' <summary>
-    ''' Same flow as previewdata, but uses monthly_time_report.xls. Only header and summary records
-    ''' are written, and type "2" records are skipped.
+    ''' Same flow as previewdata_daily_time, but uses monthly_time_report.xls. Only header and
+    ''' summary records are written, and type "2" records are skipped.
     ''' </summary>
-    Public Sub previewdata2()
+    Public Sub previewdata_year_sum()
         If myarray.Count > 0 Then
             Dim myDocument As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
@@ -661,7 +660,7 @@ Public Class daily
     ''' Same flow using monthly_time_report2.xls. Only header and summary records are written, and
     ''' the first summary column is kept as text.
     ''' </summary>
-    Public Sub previewdata3()
+    Public Sub previewdata_monthly_detail_time()
         If myarray.Count > 0 Then
             Dim myDocument As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
@@ -730,10 +729,10 @@ Public Class daily
         End If
     End Sub
     ''' <summary>
-    ''' Same flow as previewdata using daily2.xls, plus the special placement of the free-bill label
-    ''' row.
+    ''' Same flow as previewdata_daily_time using daily2.xls, plus the special placement of the
+    ''' free-bill label row.
     ''' </summary>
-    Public Sub previewdata4()
+    Public Sub previewdata_daily()
         If myarray.Count > 0 Then
             Dim myDocument As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
@@ -800,9 +799,9 @@ Public Class daily
         End If
     End Sub
     ''' <summary>
-    ''' Same row rules as previewdata4, using monthly_D.xls.
+    ''' Same row rules as previewdata_daily, using monthly_D.xls.
     ''' </summary>
-    Public Sub previewdata5()
+    Public Sub previewdata_monthly_D()
         If myarray.Count > 0 Then
             Dim myDocument As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
@@ -827,7 +826,7 @@ Public Class daily
                             ObjWorkSheet.Range("B" & Row_Index + 2).Value = arr(1)
                             ObjWorkSheet.Range("B" & Row_Index + 3).Value = arr(2)
                         ElseIf arr(0) = "1" OrElse arr(0) = "4" Then
-                            ' Same placement rule as in previewdata4: this label goes to the
+                            ' Same placement rule as in previewdata_daily: this label goes to the
                             ' detail offset, not the summary offset.
                             If arr(1) = "รายละเอียดอาหารบิลฟรี" Then
                                 ObjWorkSheet.Range("A" & Row_Index + 7).Value = arr(1)
@@ -869,9 +868,9 @@ Public Class daily
         End If
     End Sub
     ''' <summary>
-    ''' Same row rules as previewdata, using year_detail_report2.xls.
+    ''' Same row rules as previewdata_daily_time, using year_detail_report2.xls.
     ''' </summary>
-    Public Sub previewdata6()
+    Public Sub previewdata_year_detail()
         If myarray.Count > 0 Then
             Dim myDocument As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
@@ -937,16 +936,16 @@ Public Class daily
         from_date = Format(fdate.Value, "dd/MM/yyyy")
         If ShareValue.report_type = "daily" Then
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprintx(from_date, to_date, "Y") = True Then
-                previewdata4()
+            If Prapare_data.genreporttoprint_daily(from_date, to_date, "Y") = True Then
+                previewdata_daily()
             Else
 
             End If
             Me.Cursor = Cursors.Default
         ElseIf ShareValue.report_type = "daily_time" Then
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprintx(from_date, to_date, "Y") = True Then
-                previewdata()
+            If Prapare_data.genreporttoprint_daily(from_date, to_date, "Y") = True Then
+                previewdata_daily_time()
             Else
 
             End If
@@ -954,7 +953,7 @@ Public Class daily
         ElseIf ShareValue.report_type = "monthly_detail_time" Then
             Me.Cursor = Cursors.WaitCursor
             If Prapare_data.genreport_sum_detail(from_date, to_date, "Y", "D") = True Then
-                previewdata3()
+                previewdata_monthly_detail_time()
             Else
 
             End If
@@ -973,7 +972,7 @@ Public Class daily
             to_date1 = chk & "/" & ComboBox1.SelectedItem & "/" & Year(Now())
             Me.Cursor = Cursors.WaitCursor
             If Prapare_data.genreporttoprint_monthly(from_date1, to_date1, "Y") = True Then
-                previewdata5()
+                previewdata_monthly_D()
             Else
 
             End If
@@ -982,8 +981,8 @@ Public Class daily
             from_date1 = "01/01/" & ComboBox2.Text
             to_date1 = "31/12/" & ComboBox2.Text
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprintx(from_date1, to_date1, "Y") = True Then
-                previewdata6()
+            If Prapare_data.genreporttoprint_daily(from_date1, to_date1, "Y") = True Then
+                previewdata_year_detail()
             Else
 
             End If
@@ -994,8 +993,8 @@ Public Class daily
                 to_date = "31/12/" & ComboBox2.Text
             End If
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprint2(from_date, to_date, "Y", "D") = True Then
-                previewdata2()
+            If Prapare_data.genreporttoprint_sum(from_date, to_date, "Y", "D") = True Then
+                previewdata_year_sum()
             Else
 
             End If

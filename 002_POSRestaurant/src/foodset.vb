@@ -26,10 +26,10 @@ Public Class foodset
         End If
         Dim efd As New FormFader
         init_value()
-        clear_grid2()
+        clear_food_grid()
     End Sub
 
-    Private Sub clear_grid2()
+    Private Sub clear_food_grid()
         For i = 0 To dvgFood.Rows.Count - 1
 
             dvgFood.Rows.RemoveAt(0)

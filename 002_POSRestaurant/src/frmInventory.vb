@@ -120,7 +120,7 @@ Public Class frmInventory
         Return ObjAcc.ExecNonquery(sqlNum)
     End Function
 
-    Function UpdateNum2() As Boolean
+    Function ReplaceNum() As Boolean
         Dim Num As Long = 1
         If find_matric(cbxUnit.Text) = find_matric(old_unitname) Then
             Num = 1
@@ -221,7 +221,7 @@ Public Class frmInventory
         Return ObjAcc.ExecNonquery(sql)
     End Function
 
-    Function NewTran2() As Boolean
+    Function ReplaceTran() As Boolean
         'เสต็บแรก บันทับค่าเดิม ด้วยค่าตรงข้ามก่อน
         Dim Amount As Double = (OldAmount * -1)
         Dim Real_Qty As Double = (OldReal_Qty * -1)
@@ -439,8 +439,8 @@ Public Class frmInventory
         If validate_field() Then
             CostPerItem()
             If Not CheckNum() Then
-                If UpdateNum2() Then
-                    If NewTran2() Then
+                If ReplaceNum() Then
+                    If ReplaceTran() Then
                         If InItem() Then
                             MessageBox.Show("แก้ไขข้อมูลเรียบร้อยแล้ว!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If

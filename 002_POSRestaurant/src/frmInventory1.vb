@@ -142,7 +142,7 @@ Public Class frmInventory1
     ''' Same as UpdateNum, but the entered values replace the stored totals instead of adding to
     ''' them.
     ''' </summary>
-    Function UpdateNum2() As Boolean
+    Function ReplaceNum() As Boolean
         Dim Amount As Double
         Dim AvgCost As Decimal
         Dim real_qty As Double
@@ -264,7 +264,7 @@ Public Class frmInventory1
     ''' Writes two history lines. The first reverses the old stock and the second records the new
     ''' values, so the history nets to the new totals.
     ''' </summary>
-    Function NewTran2() As Boolean
+    Function ReplaceTran() As Boolean
 
         Dim Amount As Double
         Dim AvgCost As Decimal
@@ -492,7 +492,7 @@ Public Class frmInventory1
             txtCost.Text = dgvStock.Rows(e.RowIndex).Cells("Amount").Value.ToString
             cbxUnit.SelectedValue = dgvStock.Rows(e.RowIndex).Cells("UnitID").Value
             tbxItemId.Text = dgvStock.Rows(e.RowIndex).Cells("item_id").Value.ToString
-            ' Kept for the unit comparison in UpdateNum, UpdateNum2 and NewTran2.
+            ' Kept for the unit comparison in UpdateNum, ReplaceNum and ReplaceTran.
             old_unitname = dgvStock.Rows(e.RowIndex).Cells("smallunit").Value.ToString
             old_unitid = CInt(dgvStock.Rows(e.RowIndex).Cells("UnitID").Value.ToString)
 
@@ -532,8 +532,8 @@ Public Class frmInventory1
 
         CostPerItem()
         If CheckNum() = False Then
-            If Me.UpdateNum2 Then
-                If NewTran2() Then
+            If Me.ReplaceNum Then
+                If ReplaceTran() Then
                     If InItem() Then
 
                         MessageBox.Show("แก้ไขข้อมูลเรียบร้อยแล้ว!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)

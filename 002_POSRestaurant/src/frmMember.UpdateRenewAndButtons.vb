@@ -310,7 +310,7 @@ Partial Public Class frmMember
                             ' this form closes. The lines after the Close call still run.
                             If Type_Member = "Delivery" Then
                                 De_ID = txtID.Text
-                                frm_dev_detail.BindMemberDetail2(De_ID)
+                                frm_dev_detail.BindMemberDeliveryDetail(De_ID)
                                 Me.Close()
                             End If
                             SelectMember()
@@ -334,7 +334,7 @@ Partial Public Class frmMember
                             TabControl2.Tag = txtID.Text
                             If Type_Member = "Delivery" Then
                                 De_ID = txtID.Text
-                                frm_dev_detail.BindMemberDetail2(De_ID)
+                                frm_dev_detail.BindMemberDeliveryDetail(De_ID)
                                 Me.Close()
                             End If
                             SelectMember()
@@ -409,7 +409,7 @@ Partial Public Class frmMember
     Private Sub B_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Close.Click
         If Type_Member = "Delivery" Then
             De_ID = txtID.Text
-            frm_dev_detail.BindMemberDetail2(De_ID)
+            frm_dev_detail.BindMemberDeliveryDetail(De_ID)
             Me.Close()
         Else
             Me.Close()

@@ -31,7 +31,7 @@ Public Class frmTableList
             Me.Button1.Enabled = True
         End If
         If screenWidth <= 1280 And screenHeight < 1024 Then
-            ObjAcc.check_environment_table2()
+            ObjAcc.check_environment_table_frm2()
         End If
         Me.Cursor = Cursors.WaitCursor
         If bg_display_reserve <> "" Then

@@ -53,7 +53,7 @@ Public Class frm_dev_detail
 
     End Sub
 
-    Sub BindMemberDetail2(ByVal MemberSel As String)
+    Sub BindMemberDeliveryDetail(ByVal MemberSel As String)
         Dim sql As String = "SELECT Member.*, Initial.InitialName, PrivilegeMember.MemberTypeName, " & _
                             "PrivilegeMember.AdmitMemberfee, PrivilegeMember.MemberRenew, PrivilegeMember.MemberDuration, " & _
                             "PrivilegeMember.BuyRateDiscount,MemberUpgrade,YearRenew " & _
@@ -203,7 +203,7 @@ Public Class frm_dev_detail
             ' The selected id is kept in GroupBox2.Tag so a save can reload the same member
             ' afterwards.
             GroupBox2.Tag = frmMemberList.memID
-            BindMemberDetail2(GroupBox2.Tag)
+            BindMemberDeliveryDetail(GroupBox2.Tag)
         Else
 
         End If
@@ -218,7 +218,7 @@ Public Class frm_dev_detail
             MessageBox.Show("แก้ไขข้อมูลการจัดส่งเรียบร้อยแล้ว", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ' Reloading from the database shows what was actually stored rather than what was
             ' typed.
-            BindMemberDetail2(GroupBox2.Tag)
+            BindMemberDeliveryDetail(GroupBox2.Tag)
         End If
     End Sub
 

@@ -79,7 +79,7 @@ Public Class monthly
                 from_date1 = "01/01/" + ComboBox2.Text
                 to_date1 = "31/12/" + ComboBox2.Text
                 Me.Cursor = Cursors.WaitCursor
-                If Prapare_data.genreporttoprint2(from_date1, to_date1, "", "") = True Then
+                If Prapare_data.genreporttoprint_sum(from_date1, to_date1, "", "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
 
                     End If
@@ -101,7 +101,7 @@ Public Class monthly
                 Me.Cursor = Cursors.Default
             Else
                 Me.Cursor = Cursors.WaitCursor
-                If Prapare_data.genreporttoprint2(from_date2, to_date2, "", "") = True Then
+                If Prapare_data.genreporttoprint_sum(from_date2, to_date2, "", "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
 
                     End If
@@ -124,7 +124,7 @@ Public Class monthly
     ''' </summary>
     Private Sub Thread_Function_sum(ByVal Param As Object)
         Dim stc As ThreadParms_Report = Param
-        If Prapare_data.genreporttoprint2(stc.fdate, stc.tdate, "", "") = True Then
+        If Prapare_data.genreporttoprint_sum(stc.fdate, stc.tdate, "", "") = True Then
             If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
 
             End If
@@ -304,7 +304,7 @@ Public Class monthly
                 from_date1 = "01/01/" + ComboBox2.Text
                 to_date1 = "31/12/" + ComboBox2.Text
                 Me.Cursor = Cursors.WaitCursor
-                If Prapare_data.genreporttoprint2(from_date1, to_date1, "", "") = True Then
+                If Prapare_data.genreporttoprint_sum(from_date1, to_date1, "", "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
 
                     End If
@@ -326,7 +326,7 @@ Public Class monthly
                 Me.Cursor = Cursors.Default
             Else
                 Me.Cursor = Cursors.WaitCursor
-                If Prapare_data.genreporttoprint2(from_date2, to_date2, "", "") = True Then
+                If Prapare_data.genreporttoprint_sum(from_date2, to_date2, "", "") = True Then
                     If MessageBox.Show("พิมพ์รายงานเรียบร้อย", "คำยืนยัน", MessageBoxButtons.OK, MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
 
                     End If
@@ -363,15 +363,15 @@ Public Class monthly
         If ShareValue.report_type = "monthly_detail" Then
             Me.Cursor = Cursors.WaitCursor
             If Prapare_data.genreport_sum_detail(from_date2, to_date2, "Y", "M") = True Then
-                previewdata4()
+                previewdata_monthly_detail()
             End If
             Me.Cursor = Cursors.Default
         ElseIf ShareValue.report_type = "year_sum" Then
             from_date1 = "01/01/" + ComboBox2.Text
             to_date1 = "31/12/" + ComboBox2.Text
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprint2(from_date1, to_date1, "Y", "M") = True Then
-                previewdata5()
+            If Prapare_data.genreporttoprint_sum(from_date1, to_date1, "Y", "M") = True Then
+                previewdata_year_sum()
             End If
             Me.Cursor = Cursors.Default
         ElseIf ShareValue.report_type = "year_sum_bymonth" Then
@@ -379,13 +379,13 @@ Public Class monthly
             to_date1 = "31/12/" + ComboBox2.Text
             Me.Cursor = Cursors.WaitCursor
             If Prapare_data.genreport_year_bymonth(from_date1, to_date1, "Y", "M") = True Then
-                previewdata6()
+                previewdata_year_sum_bymonth()
             End If
             Me.Cursor = Cursors.Default
         Else
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprint2(from_date2, to_date2, "Y", "M") = True Then
-                previewdata()
+            If Prapare_data.genreporttoprint_sum(from_date2, to_date2, "Y", "M") = True Then
+                previewdata_monthly()
             End If
             Me.Cursor = Cursors.Default
         End If
@@ -395,7 +395,7 @@ Public Class monthly
     ''' Writes myarray into a copy of monthly_report.xls and opens it in Excel. Each entry is a
     ''' semicolon-separated string whose first field is a row type.
     ''' </summary>
-    Public Sub previewdata()
+    Public Sub previewdata_monthly()
         ' Only entries already in myarray are exported. When it is empty, the message box below
         ' shows and no file dialog opens.
         If myarray.Count > 0 Then
@@ -469,9 +469,9 @@ Public Class monthly
         End If
     End Sub
     ''' <summary>
-    ''' Same as previewdata, but uses monthly_report3.xls and writes column A as text.
+    ''' Same as previewdata_monthly, but uses monthly_report3.xls and writes column A as text.
     ''' </summary>
-    Public Sub previewdata4()
+    Public Sub previewdata_monthly_detail()
         If myarray.Count > 0 Then
             Dim fileName As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
@@ -550,9 +550,9 @@ Public Class monthly
         End If
     End Sub
     ''' <summary>
-    ''' Same as previewdata4, using the year_sum.xls template.
+    ''' Same as previewdata_monthly_detail, using the year_sum.xls template.
     ''' </summary>
-    Public Sub previewdata5()
+    Public Sub previewdata_year_sum()
         If myarray.Count > 0 Then
             Dim fileName As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
@@ -580,7 +580,7 @@ Public Class monthly
                         ElseIf mystr(0) = "1" Or mystr(0) = "4" Then
                             Dim count As Integer
                             Dim w1, w2, w3 As String
-                            ' Same split and text cell as in previewdata4.
+                            ' Same split and text cell as in previewdata_monthly_detail.
                             If mystr(1).IndexOf("/") <> -1 Then
                                 count = 0
                                 count = mystr(1).IndexOf("/")
@@ -626,9 +626,9 @@ Public Class monthly
         End If
     End Sub
     ''' <summary>
-    ''' Same as previewdata4, using the year_sum_bymonth.xls template.
+    ''' Same as previewdata_monthly_detail, using the year_sum_bymonth.xls template.
     ''' </summary>
-    Public Sub previewdata6()
+    Public Sub previewdata_year_sum_bymonth()
         If myarray.Count > 0 Then
             Dim fileName As String = ""
             SaveFileDialog1.Filter = "All Excel files|*.xls"
@@ -656,7 +656,7 @@ Public Class monthly
                         ElseIf mystr(0) = "1" Or mystr(0) = "4" Then
                             Dim count As Integer
                             Dim w1, w2, w3 As String
-                            ' Same split and text cell as in previewdata4.
+                            ' Same split and text cell as in previewdata_monthly_detail.
                             If mystr(1).IndexOf("/") <> -1 Then
                                 count = 0
                                 count = mystr(1).IndexOf("/")
@@ -722,15 +722,15 @@ Public Class monthly
         If ShareValue.report_type = "monthly_detail" Then
             Me.Cursor = Cursors.WaitCursor
             If Prapare_data.genreport_sum_detail(from_date2, to_date2, "Y", "M") = True Then
-                previewdata4()
+                previewdata_monthly_detail()
             End If
             Me.Cursor = Cursors.Default
         ElseIf ShareValue.report_type = "year_sum" Then
             from_date1 = "01/01/" + ComboBox2.Text
             to_date1 = "31/12/" + ComboBox2.Text
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprint2(from_date1, to_date1, "Y", "M") = True Then
-                previewdata5()
+            If Prapare_data.genreporttoprint_sum(from_date1, to_date1, "Y", "M") = True Then
+                previewdata_year_sum()
             End If
             Me.Cursor = Cursors.Default
         ElseIf ShareValue.report_type = "year_sum_bymonth" Then
@@ -738,13 +738,13 @@ Public Class monthly
             to_date1 = "31/12/" + ComboBox2.Text
             Me.Cursor = Cursors.WaitCursor
             If Prapare_data.genreport_year_bymonth(from_date1, to_date1, "Y", "M") = True Then
-                previewdata6()
+                previewdata_year_sum_bymonth()
             End If
             Me.Cursor = Cursors.Default
         Else
             Me.Cursor = Cursors.WaitCursor
-            If Prapare_data.genreporttoprint2(from_date2, to_date2, "Y", "M") = True Then
-                previewdata()
+            If Prapare_data.genreporttoprint_sum(from_date2, to_date2, "Y", "M") = True Then
+                previewdata_monthly()
             End If
             Me.Cursor = Cursors.Default
         End If

@@ -166,7 +166,7 @@ Public Class ReportTests
         Assert.Matches("ยกเลิกบิล ทั้งหมด\s+1", printed)
         Assert.Matches("ข้าวผัดกุ้ง\s+2\s+120\.00", printed)
         Assert.Matches("ผัดไทย\s+1\s+50\.00", printed)
-        ' The workbook holds the same lines where previewdata4 writes them (label in A, figure in B).
+        ' The workbook holds the same lines where previewdata_daily writes them (label in A, figure in B).
         Dim c As Dictionary(Of String, String) = Cells(xls)
         Dim net As String = c.First(Function(k) k.Value.StartsWith("ยอดรับสุทธิ")).Key
         Assert.Equal(335D, CDec(c("B" & net.Substring(1))))

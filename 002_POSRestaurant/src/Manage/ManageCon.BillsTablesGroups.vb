@@ -6,7 +6,7 @@ Imports POS_Restaurant.ShareFunction
 Namespace Manage
 Partial Public Class ManageCon
 #Region " Bill Function "
-    Public Function NewBill2(ByRef BillNo As Integer, _
+    Public Function NewFreeBill(ByRef BillNo As Integer, _
                              ByVal tbname As String, _
                              ByVal Lot As Integer, _
                              ByVal total As Decimal, _
@@ -79,7 +79,7 @@ Partial Public Class ManageCon
         End If
 
     End Function
-    Public Function NewBill3(ByRef BillNo As Integer, _
+    Public Function NewPaidBill(ByRef BillNo As Integer, _
                                 ByVal tbname As String, _
                                 ByVal Lot As Integer, _
                                 ByVal total As Decimal, _
@@ -148,7 +148,7 @@ Partial Public Class ManageCon
                             ChgDate(pos_date, 0) & "')"
         ExecNonquery(CMD)
 
-        ' BillNo is read back the same way as in NewBill2, as the highest billid for this table
+        ' BillNo is read back the same way as in NewFreeBill, as the highest billid for this table
         ' name and lot.
         BillNo = ExecScalar("select Max(billid) as billids from billctrl where biltblnm = '" & QuoteSqlText(tbname) & "' and billtbllot = " & Lot)
         ' Devmast is updated before BillNo is checked, so a BillNo of 0 is also written to the

@@ -412,7 +412,7 @@ Partial Public Class ManageCon
     ''' Same pattern against foodcat, writing the same MaxCat field. A later insert_account would
     ''' store a foodcat id as CatID.
     ''' </summary>
-    Public Function CheckCat2(ByVal reason As String) As Boolean
+    Public Function CheckFoodCat(ByVal reason As String) As Boolean
         Dim MyCount As Integer
         Dim SQL As String
         SQL = "select count(*) from foodcat Where catdesc = '" & Replace(reason, "'", "''") & "'"

@@ -114,7 +114,7 @@ Partial Public Class ManageCon
     ''' This applies the same bottom-bar sizes and positions as check_environment_table, but only to
     ''' Button1, Button2 and Label1.
     ''' </summary>
-    Function check_environment_table2() As Boolean
+    Function check_environment_table_frm2() As Boolean
         If ShareValue.screenWidth >= 1280 And ShareValue.screenHeight >= 900 Then
             Return True
         End If
@@ -216,7 +216,7 @@ Partial Public Class ManageCon
         End If
         Return True
     End Function
-    Function check_environment_food_arr2() As Boolean
+    Function check_environment_food_group() As Boolean
         If ShareValue.screenWidth >= 1280 And ShareValue.screenHeight >= 900 Then
             Return True
         End If

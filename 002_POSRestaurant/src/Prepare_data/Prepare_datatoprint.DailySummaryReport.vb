@@ -14,7 +14,7 @@ Partial Public Class Prepare_datatoprint
     ''' row. Returns True once the rows are printed or copied into the daily preview. Returns False
     ''' when there is no data, no report printer, or the print fails.
     ''' </summary>
-    Public Function genreporttoprintx(ByVal fdate As String, ByVal tdate As String, Optional ByVal preview As String = "") As Boolean
+    Public Function genreporttoprint_daily(ByVal fdate As String, ByVal tdate As String, Optional ByVal preview As String = "") As Boolean
         Dim printername As String = ""
         Dim discount As String
         Dim count_free_cash As Integer

@@ -11,7 +11,7 @@ Partial Public Class Prepare_datatoprint
     ''' of those cases. An empty viewreport prints; otherwise rpt picks the monthly ("M") or daily
     ''' ("D") screen.
     ''' </summary>
-    Public Function genreporttoprint2(ByVal fdate As String, ByVal tdate As String, Optional ByVal viewreport As String = "", Optional ByVal rpt As String = "") As Boolean
+    Public Function genreporttoprint_sum(ByVal fdate As String, ByVal tdate As String, Optional ByVal viewreport As String = "", Optional ByVal rpt As String = "") As Boolean
         Dim printfile_name As String = ""
         Dim field_cash_include_type = "Y"
         Dim sqlstring1 As String
