@@ -105,13 +105,18 @@ Public Class MessageMonitorThread4
         Do While (Me.IsRunning)
 
             parms = Nothing
-            ' The lock is held while the worker runs, so other code locking m_Queue waits for the
-            ' whole job.
             System.Threading.Monitor.Enter(m_Queue)
 
             If (m_Queue.Count > 0) Then
 
                 parms = CType(m_Queue.Dequeue, ThreadParms_EasyReceipt)
+            End If
+
+            ' Released as soon as the job is taken, so Enqueue never waits for a print; jobs still
+            ' run one at a time, as this one thread waits for each worker.
+            System.Threading.Monitor.Exit(m_Queue)
+
+            If parms IsNot Nothing Then
                 workerThread = New EasyReceipt_ThreadWorker(parms, _
                      m_ResetEvent)
 
@@ -131,8 +136,6 @@ Public Class MessageMonitorThread4
                 m_ResetEvent.WaitOne()
             End If
 
-            ' Released before the sleep so the queue is free between passes.
-            System.Threading.Monitor.Exit(m_Queue)
             ' An empty queue is polled every 500 ms.
             System.Threading.Thread.Sleep(500)
 
