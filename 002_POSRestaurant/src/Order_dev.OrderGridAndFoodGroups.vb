@@ -298,19 +298,9 @@ Partial Public Class Order_dev
         Dim i, y, Left, Top As Integer
         Left = 3
         Top = 0
-        Dim old_fg(p_Gfood_dis.Controls.Count - 1) As Control
-        p_Gfood_dis.Controls.CopyTo(old_fg, 0)
-        p_Gfood_dis.Controls.Clear()
-        For Each c As Control In old_fg
-            c.Dispose()
-        Next
+        General.ClearControls(p_Gfood_dis)
         l_Gfood.Text = page_fg & "/" & CInt(Math.Ceiling(total_fg / ShareValue.MaxFoodgroup))
-        If tb_fg_tmp.Rows.Count <= ShareValue.MaxFoodgroup / 2 Then
-            y = tb_fg_tmp.Rows.Count
-
-        Else
-            y = tb_fg_tmp.Rows.Count
-        End If
+        y = tb_fg_tmp.Rows.Count
 
         For i = 0 To y - 1
             Dim Bfg As New Button

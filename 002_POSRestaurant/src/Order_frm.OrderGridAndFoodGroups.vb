@@ -317,20 +317,13 @@ Partial Public Class Order_frm
 
         Dim next_h As Integer = 0
 
-        For i As Integer = p_Gfood_dis.Controls.Count - 1 To 0 Step -1
-            p_Gfood_dis.Controls(i).Dispose()
-        Next
-        p_Gfood_dis.Controls.Clear()
+        General.ClearControls(p_Gfood_dis)
 
         ' Shows "page/total". For example, 23 groups at 10 per page shows "x/3". VB's "/" divides
         ' as floating point, so Ceiling rounds the partial page up.
         l_Gfood.Text = page_fg & "/" & CInt(Math.Ceiling(total_fg / ShareValue.MaxFoodgroup))
 
-        If tb_fg_tmp.Rows.Count <= ShareValue.MaxFoodgroup / 2 Then
-            count = tb_fg_tmp.Rows.Count
-        Else
-            count = tb_fg_tmp.Rows.Count
-        End If
+        count = tb_fg_tmp.Rows.Count
 
         For x = 0 To count - 1
             bt = New Button
