@@ -178,31 +178,14 @@ Public Class frmShop
     ''' </summary>
     Public Function CheckName() As Boolean
         Dim chknameSql As String
-        Dim dtName, dtNameEdit, dtAdd As DataTable
+        Dim dtAdd As DataTable
         If Me.txtBranch.Text <> "" Or Me.txtBranchEng.Text <> "" Then
             If Me.Type = "ADD" Then
-                chknameSql = "Select * from Shop_detail  where ShopName = '" & SqlText(Me.txtName.Text) & "' or ShopName_eng = '" & SqlText(Me.txtNameEng.Text) & "'"
-                dtName = ObjAcc.GetDataTable(chknameSql, "")
-                If dtName.Rows.Count > 0 Then
-                    If CInt(ObjAcc.ExecScalar("select count(*) from Shop_detail where (ShopBranch = @p0 or ShopBranch_eng = @p1) and (ShopName = @p2 or ShopName_eng = @p3)", Me.txtBranch.Text, Me.txtBranchEng.Text, Me.txtName.Text, Me.txtNameEng.Text)) > 0 Then
-                        Return False
-                    End If
-                    Return True
-                End If
-                Return True
+                Return CInt(ObjAcc.ExecScalar("select count(*) from Shop_detail where (ShopBranch = @p0 or ShopBranch_eng = @p1) and (ShopName = @p2 or ShopName_eng = @p3)", Me.txtBranch.Text, Me.txtBranchEng.Text, Me.txtName.Text, Me.txtNameEng.Text)) = 0
             Else
-                ' ShopID <> txtID leaves out the row being edited. txtID is pasted in unquoted, so
-                ' it must hold the numeric id loaded from the grid.
-                chknameSql = "select * from Shop_detail  where (ShopName = '" & SqlText(Me.txtName.Text) & "' or ShopName_eng = '" & SqlText(Me.txtNameEng.Text) & "') and ShopID <> " & Me.txtID.Text
-                dtNameEdit = ObjAcc.GetDataTable(chknameSql, "")
-                If dtNameEdit.Rows.Count > 0 Then
-                    If CInt(ObjAcc.ExecScalar("select count(*) from Shop_detail where (ShopBranch = @p0 or ShopBranch_eng = @p1) and (ShopName = @p2 or ShopName_eng = @p3) and ShopID <> @p4", Me.txtBranch.Text, Me.txtBranchEng.Text, Me.txtName.Text, Me.txtNameEng.Text, CInt(Me.txtID.Text))) > 0 Then
-                        Return False
-
-                    End If
-                    Return True
-                End If
-                Return True
+                ' ShopID <> txtID leaves out the row being edited, so txtID must hold the numeric id
+                ' loaded from the grid.
+                Return CInt(ObjAcc.ExecScalar("select count(*) from Shop_detail where (ShopBranch = @p0 or ShopBranch_eng = @p1) and (ShopName = @p2 or ShopName_eng = @p3) and ShopID <> @p4", Me.txtBranch.Text, Me.txtBranchEng.Text, Me.txtName.Text, Me.txtNameEng.Text, CInt(Me.txtID.Text))) = 0
             End If
         Else
             If Me.Type = "ADD" Then
