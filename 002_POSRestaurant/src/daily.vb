@@ -91,17 +91,10 @@ Public Class daily
             ElseIf ShareValue.report_type = "monthly_D" Then
 
                 Dim chk As String = ""
-                ' CInt reads the month number from the Monthx item. chk is the last day used for
-                ' the range end: 30 for months 4, 6, 9 and 11, 28 or 29 for month 2 depending on
-                ' the current year, and 31 for the rest. Example: month 4 gives a range from day
-                ' 01 to day 30.
-                If CInt(ComboBox1.SelectedItem) = 2 Then
-                    chk = CStr(Date.DaysInMonth(Now.Year, 2))
-                ElseIf CInt(ComboBox1.SelectedItem) = 4 OrElse CInt(ComboBox1.SelectedItem) = 6 OrElse CInt(ComboBox1.SelectedItem) = 9 OrElse CInt(ComboBox1.SelectedItem) = 11 Then
-                    chk = "30"
-                Else
-                    chk = "31"
-                End If
+                ' CInt reads the month number from the Monthx item. chk is the month's last day in
+                ' the current year, the range end. Example: month 4 gives a range from day 01 to
+                ' day 30.
+                chk = CStr(Date.DaysInMonth(Now.Year, CInt(ComboBox1.SelectedItem)))
                 ' The year is always taken from Now. Only the month is selectable.
                 from_date1 = "01/" & ComboBox1.SelectedItem & "/" & Year(Now())
                 to_date1 = chk & "/" & ComboBox1.SelectedItem & "/" & Year(Now())
@@ -386,13 +379,7 @@ Public Class daily
             ElseIf ShareValue.report_type = "monthly_D" Then
 
                 Dim chk As String = ""
-                If CInt(ComboBox1.SelectedItem) = 2 Then
-                    chk = CStr(Date.DaysInMonth(Now.Year, 2))
-                ElseIf CInt(ComboBox1.SelectedItem) = 4 OrElse CInt(ComboBox1.SelectedItem) = 6 OrElse CInt(ComboBox1.SelectedItem) = 9 OrElse CInt(ComboBox1.SelectedItem) = 11 Then
-                    chk = "30"
-                Else
-                    chk = "31"
-                End If
+                chk = CStr(Date.DaysInMonth(Now.Year, CInt(ComboBox1.SelectedItem)))
                 from_date1 = "01/" & ComboBox1.SelectedItem & "/" & Year(Now())
                 to_date1 = chk & "/" & ComboBox1.SelectedItem & "/" & Year(Now())
                 Me.Cursor = Cursors.WaitCursor
@@ -473,13 +460,7 @@ Public Class daily
         ElseIf ShareValue.report_type = "monthly_D" Then
 
             Dim chk As String = ""
-            If CInt(ComboBox1.SelectedItem) = 2 Then
-                chk = CStr(Date.DaysInMonth(Now.Year, 2))
-            ElseIf CInt(ComboBox1.SelectedItem) = 4 OrElse CInt(ComboBox1.SelectedItem) = 6 OrElse CInt(ComboBox1.SelectedItem) = 9 OrElse CInt(ComboBox1.SelectedItem) = 11 Then
-                chk = "30"
-            Else
-                chk = "31"
-            End If
+            chk = CStr(Date.DaysInMonth(Now.Year, CInt(ComboBox1.SelectedItem)))
             from_date1 = "01/" & ComboBox1.SelectedItem & "/" & Year(Now())
             to_date1 = chk & "/" & ComboBox1.SelectedItem & "/" & Year(Now())
             Me.Cursor = Cursors.WaitCursor
@@ -961,13 +942,7 @@ Public Class daily
         ElseIf ShareValue.report_type = "monthly_D" Then
 
             Dim chk As String = ""
-            If CInt(ComboBox1.SelectedItem) = 2 Then
-                chk = CStr(Date.DaysInMonth(Now.Year, 2))
-            ElseIf CInt(ComboBox1.SelectedItem) = 4 OrElse CInt(ComboBox1.SelectedItem) = 6 OrElse CInt(ComboBox1.SelectedItem) = 9 OrElse CInt(ComboBox1.SelectedItem) = 11 Then
-                chk = "30"
-            Else
-                chk = "31"
-            End If
+            chk = CStr(Date.DaysInMonth(Now.Year, CInt(ComboBox1.SelectedItem)))
             from_date1 = "01/" & ComboBox1.SelectedItem & "/" & Year(Now())
             to_date1 = chk & "/" & ComboBox1.SelectedItem & "/" & Year(Now())
             Me.Cursor = Cursors.WaitCursor
