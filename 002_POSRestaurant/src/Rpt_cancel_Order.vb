@@ -55,12 +55,8 @@ Public Class Rpt_cancel_Order
               " and  " & _
               " convert(varchar(8),pos_date,112) <= '" & objgen.ChgDate(tdate.Text, 2) & "' "
 
-        ' The screen title set on load tells the user which of these two databases is in use.
-        If select_database_history <> "Y" Then
-            dt = If(objacc.GetDataTable(sql, ""), New DataTable)
-        Else
-            dt = If(objacc.GetDataTableHis(sql, ""), New DataTable)
-        End If
+        ' The screen title set on load tells the user which database GetReportTable reads.
+        dt = objacc.GetReportTable(sql, "")
 
         ' An empty result is still bound, so the viewer clears what the previous run showed.
         If dt.Rows.Count > 0 Then

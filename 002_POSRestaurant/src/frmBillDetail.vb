@@ -47,11 +47,7 @@ Public Class frmBillDetail
                             " and   convert(varchar(30),billctrl.pos_date,112) " & _
                             " <= '" & objgen.ChgDate(tdate.Text, 2) & "' order by billid"
 
-        If select_database_history = "Y" Then
-            dt = ObjAcc.GetDataTableHis(Sql, "")
-        Else
-            dt = ObjAcc.GetDataTable(Sql, "")
-        End If
+        dt = ObjAcc.GetReportTable(Sql, "")
 
         If Not dt Is Nothing Then
             If dt.Rows.Count > 0 Then
@@ -91,11 +87,7 @@ Public Class frmBillDetail
                             " and   convert(varchar(30),billctrl.pos_date,112) " & _
                             " <= '" & objgen.ChgDate(tdate.Text, 2) & "' order by billid"
 
-        If select_database_history = "Y" Then
-            dt = If(ObjAcc.GetDataTableHis(Sql, ""), New DataTable)
-        Else
-            dt = If(ObjAcc.GetDataTable(Sql, ""), New DataTable)
-        End If
+        dt = ObjAcc.GetReportTable(Sql, "")
 
         ' An empty table is still bound, so the viewer clears instead of keeping the previous
         ' range.

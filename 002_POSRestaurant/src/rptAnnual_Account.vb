@@ -11,7 +11,7 @@ Public Class rptAnnual_Account
             EngClass.CheckLang_rptAnnual_Account()
         End If
         ' The title tells staff which database the report reads, using the same flag that
-        ' showReport checks.
+        ' GetReportTable checks in showReport.
         If ShareValue.select_database_history = "Y" Then
             Me.Text = " ขณะนี้คุณเลือกใช้ฐานข้อมูล History ในการพิมพ์รายงาน"
         Else
@@ -113,13 +113,9 @@ Public Class rptAnnual_Account
                                 " month(Accounting.pos_date) ) " &
                                 "AS C ON A.month1 = C.month3)" &
                                 " order by A.month1"
-        ' Only the value "Y" selects the history database; any other value, including empty, reads
-        ' the live one. This must follow the same rule as the title set on load.
-        If ShareValue.select_database_history <> "Y" Then
-            dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
-        Else
-            dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
-        End If
+        ' GetReportTable reads the history database only for "Y", the same rule as the title set
+        ' on load.
+        dt = ObjAcc.GetReportTable(strSql, "")
         ' Both branches bind the table, so an empty year still shows the report with no rows.
         If dt.Rows.Count > 0 Then
             crtableMonthAccount.SetDataSource(dt)

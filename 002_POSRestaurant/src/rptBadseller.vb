@@ -155,13 +155,7 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty) as b order by qty"
 
 
-            ' A select_database_history of "Y" sends the same SQL to the history database; any
-            ' other value uses the current one. The same test sets the window title on load.
-            If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
-            Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
 
         End If
 
@@ -179,11 +173,7 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty ) as b order by qty"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
-            Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
 
         End If
 
@@ -201,11 +191,7 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty) as b order by qty"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
-            Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
         End If
 
         If Rb7.Checked = True Then
@@ -225,11 +211,7 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty) as b order by qty"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
-            Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
         End If
 
         If Rb30.Checked = True Then
@@ -247,11 +229,7 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty  ) as b order by qty"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
-            Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
         End If
 
         If RbMonth.Checked = True Then
@@ -270,11 +248,7 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty) as b order by qty"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
-            Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
         End If
 
         If RbYear.Checked = True Then
@@ -290,11 +264,7 @@ Public Class rptBadseller
                                        " and ordstat = 'จ่าย'" & _
                              " group by ordfname) A order by qty ) as b order by qty"
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = ObjAcc.GetDataTable(SQL, "")
-            Else
-                dt = ObjAcc.GetDataTableHis(SQL, "")
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
 
         End If
 
@@ -335,11 +305,7 @@ Public Class rptBadseller
                                        " and ordstat = 'จ่าย'" & _
                              " group by ordfname) A order by qty ) as b order by qty"
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
-            Else
-                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
 
         End If
 
@@ -355,11 +321,7 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty) as b order by qty"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
-            Else
-                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
 
         End If
 
@@ -377,11 +339,7 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty) as b order by qty"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
-            Else
-                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
 
         End If
 
@@ -399,11 +357,7 @@ Public Class rptBadseller
                                        " and ordstat = 'จ่าย'" & _
                              " group by ordfname) A order by qty) as b order by qty"
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
-            Else
-                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
 
 
         End If
@@ -423,11 +377,7 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty) as b order by qty"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
-            Else
-                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
         End If
 
         If RbMonth.Checked = True Then
@@ -442,11 +392,7 @@ Public Class rptBadseller
                              " group by ordfname) A order by qty ) as b order by qty"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
-            Else
-                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
         End If
 
         If RbYear.Checked = True Then
@@ -460,11 +406,7 @@ Public Class rptBadseller
                                        "  and ordstat = 'จ่าย'" & _
                              " group by ordfname) A order by qty) as b order by qty"
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt = If(ObjAcc.GetDataTable(SQL, ""), New DataTable)
-            Else
-                dt = If(ObjAcc.GetDataTableHis(SQL, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(SQL, "")
 
         End If
 

@@ -154,15 +154,9 @@ Public Class rptBestseller
                      " and   convert(varchar(8),pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' and ordstat = 'จ่าย' group by ordfname) A order by qty desc ) as b order by qty desc"
 
 
-            ' The same SQL runs against the live or the history database. showReport below uses
-            ' the same switch, so the grid and the report always read the same source.
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = ObjAcc.GetDataTable(strSql, "")
-
-            Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
-            End If
+            ' GetReportTable runs this SQL on the live or the history database. showReport below
+            ' uses it too, so the grid and the report always read the same source.
+            dt = ObjAcc.GetReportTable(strSql, "")
 
         End If
 
@@ -179,13 +173,7 @@ Public Class rptBestseller
                     "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and convert(varchar(8),pos_date,112) = '" & objgen.ChgDate(Now, 2) & "'" & _
                     " and ordstat = 'จ่าย' group by ordfname) A order by qty desc ) as b order by qty desc"
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = ObjAcc.GetDataTable(strSql, "")
-
-            Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
         End If
 
         If RbYtd.Checked = True Then
@@ -199,13 +187,7 @@ Public Class rptBestseller
                     "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and convert(varchar(8),pos_date,112) = '" & objgen.ChgDate(YtdDate, 2) & "'" & _
                     " and ordstat = 'จ่าย' group by ordfname) A order by qty desc ) as b order by qty desc"
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = ObjAcc.GetDataTable(strSql, "")
-
-            Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
 
         End If
 
@@ -220,13 +202,7 @@ Public Class rptBestseller
                     "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and convert(varchar(8),pos_date,112) >= '" & objgen.ChgDate(SevenDate, 2) & "'   " & _
                     " and   convert(varchar(8),pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "' and ordstat = 'จ่าย' group by ordfname) A order by qty desc ) as b order by qty desc"
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = ObjAcc.GetDataTable(strSql, "")
-
-            Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
 
         End If
 
@@ -242,13 +218,7 @@ Public Class rptBestseller
                     "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and convert(varchar(8),pos_date,112) >= '" & objgen.ChgDate(ThirtyDate, 2) & "'   " & _
                     " and   convert(varchar(8),pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "' and ordstat = 'จ่าย' group by ordfname) A order by qty desc ) as b order by qty desc"
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = ObjAcc.GetDataTable(strSql, "")
-
-            Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
 
 
         End If
@@ -266,13 +236,7 @@ Public Class rptBestseller
                     " and ordstat = 'จ่าย' group by ordfname) A order by qty desc) as b order by qty desc"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = ObjAcc.GetDataTable(strSql, "")
-
-            Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
 
         End If
 
@@ -287,13 +251,7 @@ Public Class rptBestseller
                     "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and year(pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(0, 4) & "'" & _
                     " and ordstat = 'จ่าย' group by ordfname) A order by qty desc) as b order by qty desc"
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = ObjAcc.GetDataTable(strSql, "")
-
-            Else
-                dt = ObjAcc.GetDataTableHis(strSql, "")
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
 
         End If
 
@@ -334,13 +292,7 @@ Public Class rptBestseller
                     " and   convert(varchar(8),pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' and ordstat = 'จ่าย' group by ordfname) A order by qty desc ) as b order by qty desc"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
-
-            Else
-                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
 
         End If
 
@@ -354,13 +306,7 @@ Public Class rptBestseller
                      "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and convert(varchar(8),pos_date,112) = '" & objgen.ChgDate(Now, 2) & "'" & _
                      " and ordstat = 'จ่าย' group by ordfname) A order by qty desc) as b order by qty desc"
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
-
-            Else
-                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
 
         End If
 
@@ -376,13 +322,7 @@ Public Class rptBestseller
                     " and ordstat = 'จ่าย' group by ordfname) A order by qty desc) as b order by qty desc"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
-
-            Else
-                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
 
         End If
 
@@ -397,13 +337,7 @@ Public Class rptBestseller
                    "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and convert(varchar(8),pos_date,112) >= '" & objgen.ChgDate(SevenDate, 2) & "' " & _
                    "and   convert(varchar(8),pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "' and ordstat = 'จ่าย' group by ordfname) A order by qty desc) as b order by qty desc"
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
-
-            Else
-                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
 
         End If
 
@@ -419,13 +353,7 @@ Public Class rptBestseller
                     "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and convert(varchar(8),pos_date,112) >= '" & objgen.ChgDate(ThirtyDate, 2) & "'  " & _
                     " and   convert(varchar(8),pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "' and ordstat = 'จ่าย' group by ordfname) A order by qty desc ) as b order by qty desc"
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
-
-            Else
-                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
 
         End If
 
@@ -440,13 +368,7 @@ Public Class rptBestseller
                     " and ordstat = 'จ่าย' group by ordfname) A order by qty desc) as b order by qty desc"
 
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
-
-            Else
-                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
         End If
 
         If RbYear.Checked = True Then
@@ -459,13 +381,7 @@ Public Class rptBestseller
                     "FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid where fodsusales ='Y' and year(pos_date)  =  '" & objgen.ChgDate(Now, 0).Substring(0, 4) & "' " & _
                     " and ordstat = 'จ่าย' group by ordfname) A order by qty desc ) as b order by qty desc"
 
-            If ShareValue.select_database_history <> "Y" Then
-
-                dt = If(ObjAcc.GetDataTable(strSql, ""), New DataTable)
-
-            Else
-                dt = If(ObjAcc.GetDataTableHis(strSql, ""), New DataTable)
-            End If
+            dt = ObjAcc.GetReportTable(strSql, "")
 
         End If
 

@@ -43,12 +43,7 @@ Public Class rptBuyAccount
         sql = " SELECT  CONVERT(VARCHAR(10),Accounting.CreateDate,103) +' '+ convert(varchar(8),Accounting.CreateDate,108) as CreateDate, Accounting.ItemName, Accounting.Quanlity, Accounting.Amount, Unit.UnitName, Accounting.CreateUser " & _
               " FROM Accounting left JOIN Unit ON Accounting.UnitID = Unit.UnitID  WHERE Accounting.Acc_type = 'P' AND Accounting.Status not in ('C','D') AND convert(varchar(30),Accounting.pos_date,112)  >= '" & _
               objgen.ChgDate(fdate.Text, 2) & "' AND convert(varchar(30),Accounting.pos_date,112)   <= '" & objgen.ChgDate(tdate.Text, 2) & "'"
-        ' Only "Y" selects the history database. Any other value reads the current one.
-        If select_database_history <> "Y" Then
-            dt = ObjAcc.GetDataTable(sql, "")
-        Else
-            dt = ObjAcc.GetDataTableHis(sql, "")
-        End If
+        dt = ObjAcc.GetReportTable(sql, "")
 
         If Not dt Is Nothing Then
             If dt.Rows.Count > 0 Then
@@ -71,11 +66,7 @@ Public Class rptBuyAccount
         sql = " SELECT CONVERT(VARCHAR(10),Accounting.CreateDate,103) +' '+ convert(varchar(8),Accounting.CreateDate,108)  as CreateDate , Accounting.ItemName, Accounting.Quanlity, Accounting.Amount, Unit.UnitName, Accounting.CreateUser " & _
               " FROM Accounting left JOIN Unit ON Accounting.UnitID = Unit.UnitID  WHERE Accounting.Acc_type = 'P' AND Accounting.Status not in ('C','D') AND convert(varchar(30),Accounting.pos_date,112)  >= '" & _
               objgen.ChgDate(fdate.Text, 2) & "' AND convert(varchar(30),Accounting.pos_date,112)   <= '" & objgen.ChgDate(tdate.Text, 2) & "'"
-        If select_database_history <> "Y" Then
-            dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-        Else
-            dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-        End If
+        dt = ObjAcc.GetReportTable(sql, "")
 
         If dt.Rows.Count > 0 Then
             ' The viewer gets a newly built report even for an empty result, so an empty range

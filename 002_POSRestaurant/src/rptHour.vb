@@ -84,15 +84,10 @@ Public Class rptHour
                              " GROUP BY  DATEPART(hh,bilcdate) ) A" & _
                              "  ON tbl_hr.number = A.H1 "
 
-        ' Only "Y" selects the history database; any other value reads the current one.
-        If select_database_history <> "Y" Then
-            dt = ObjAcc.GetDataTable(sql, "")
-        Else
-            dt = ObjAcc.GetDataTableHis(sql, "")
-        End If
+        dt = ObjAcc.GetReportTable(sql, "")
 
 
-        ' A Nothing table leaves the grid empty, and the export then shows its no-data message.
+        ' An empty table leaves the grid empty, and the export then shows its no-data message.
         If Not dt Is Nothing Then
             If dt.Rows.Count > 0 Then
                 For i As Integer = 0 To dt.Rows.Count - 1
@@ -150,11 +145,7 @@ Public Class rptHour
                              " GROUP BY  DATEPART(hh,bilcdate) ) A" & _
                              "  ON tbl_hr.number = A.H1 "
 
-        If select_database_history <> "Y" Then
-            dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-        Else
-            dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-        End If
+        dt = ObjAcc.GetReportTable(sql, "")
 
         ' Both branches bind the viewers, even to an empty table, so figures from an earlier date
         ' are replaced. The only difference is the message.

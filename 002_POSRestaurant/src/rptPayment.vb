@@ -38,11 +38,7 @@ Public Class rptPayment
         Dim sqlst As String = "Select convert(varchar(11),billctrl.pos_date,103) as bill_date,billid,'99999' as ID_Pay,biltotal, case when freebill <> 'Y' or freebill is null then (case when billcash_receive > 0 then 'เงินสด ' else ' '  end +case when billcredit_receive > 0 then 'บัตร '  else ' ' end + case when billvoucher_receive > 0 then 'คูปอง '  else ' ' end)+ (case when debt_amount > 0 then 'หนี้ ' else ' ' end ) + (case when deposit_amount > 0 then 'มัดจำ ' else ' ' end ) else 'บิลฟรี' end as detail, case when billcash_receive > 0 then (billcash_receive-bilchng) else 0 end billcash_receive,billcredit_receive,debt_amount As Debt,billvoucher_receive,0.00 As Check1, 0.00 As Transfer,deposit_amount As Pledge,Emp_Name,Terminal  FROM  billctrl INNER JOIN empmast ON billctrl.user_receive = empmast.Emp_ID  where bilstatus in ('จ่าย') and  convert(varchar(8),pos_date,112)   >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   convert(varchar(8),pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' order by billid"
         ' When the history flag is "Y", both the grid and the report read from the history
         ' database.
-        If ShareValue.select_database_history = "Y" Then
-            dt = ObjAcc.GetDataTableHis(sqlst, "")
-        Else
-            dt = ObjAcc.GetDataTable(sqlst, "")
-        End If
+        dt = ObjAcc.GetReportTable(sqlst, "")
         dgvPay.Rows.Clear()
 
         If dt IsNot Nothing Then
@@ -75,11 +71,7 @@ Public Class rptPayment
         ' only extra is ShopName, which comes from a join with Shop_detail that has no condition,
         ' so each bill repeats once per Shop_detail row.
         Dim sqlst As String = "Select convert(varchar(11),billctrl.pos_date,103) as bill_date,billid,'99999' as ID_Pay,biltotal, case when freebill <> 'Y' or freebill is null then (case when billcash_receive > 0 then 'เงินสด ' else ' '  end +case when billcredit_receive > 0 then 'บัตร '  else ' ' end + case when billvoucher_receive > 0 then 'คูปอง '  else ' ' end)+ (case when debt_amount > 0 then 'หนี้ ' else ' ' end ) + (case when deposit_amount > 0 then 'มัดจำ ' else ' ' end ) else 'บิลฟรี' end as detail, case when billcash_receive > 0 then (billcash_receive-bilchng) else 0 end billcash_receive,billcredit_receive, debt_amount As Debt,billvoucher_receive, 0.00 As Check1, 0.00 As Transfer, deposit_amount As Pledge,Emp_Name,Terminal, ltrim(Shop_detail.ShopName) as ShopName  FROM  Shop_detail, billctrl INNER JOIN empmast ON billctrl.user_receive = empmast.Emp_ID  where bilstatus in ('จ่าย') and  convert(varchar(8),pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   convert(varchar(8),pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' order by billid"
-        If ShareValue.select_database_history = "Y" Then
-            dt2 = If(ObjAcc.GetDataTableHis(sqlst, ""), New DataTable)
-        Else
-            dt2 = If(ObjAcc.GetDataTable(sqlst, ""), New DataTable)
-        End If
+        dt2 = ObjAcc.GetReportTable(sqlst, "")
         ' An empty result is still bound, so the viewer replaces the previous range's report.
         If dt2.Rows.Count > 0 Then
             rpt.SetDataSource(dt2)

@@ -80,12 +80,7 @@ Public Class rptRe_Name
                         "inner join billctrl on ordtrans.ordbill = billctrl.billid where   ordstat = 'จ่าย' and bilstatus = 'จ่าย' and  convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   convert(varchar(8),billctrl.pos_date,112) <= '" & objgen.ChgDate(tdate.Text, 2) & "'  and   " & findname() & " group by convert(varchar(11),billctrl.pos_date,103),ordfname " & _
                         "order by convert(varchar(11),billctrl.pos_date,103)"
         End If
-        ' "Y" sends the query to the history database instead of the current one.
-        If ShareValue.select_database_history <> "Y" Then
-            dt = ObjAcc.GetDataTable(sql, "")
-        Else
-            dt = ObjAcc.GetDataTableHis(sql, "")
-        End If
+        dt = ObjAcc.GetReportTable(sql, "")
 
         ' dgvName does not allow user-added rows, so Rows.Count equals the number of data rows,
         ' with no trailing blank row.
@@ -247,11 +242,7 @@ Public Class rptRe_Name
                         " From ordtrans inner join billctrl on ordtrans.ordbill = billctrl.billid where   ordstat = 'จ่าย' and bilstatus = 'จ่าย' and  convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   convert(varchar(8),billctrl.pos_date,112) <= '" & objgen.ChgDate(tdate.Text, 2) & "'  and   " & findname() & " group by convert(varchar(11),billctrl.pos_date,103),ordfname " & _
                         "order by convert(varchar(11),billctrl.pos_date,103)"
         End If
-        If ShareValue.select_database_history <> "Y" Then
-            dt2 = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-        Else
-            dt2 = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-        End If
+        dt2 = ObjAcc.GetReportTable(sql, "")
         ' An empty or failed result is still bound, so the viewer shows an empty report rather
         ' than the previous result.
         If dt2.Rows.Count > 0 Then

@@ -217,13 +217,7 @@ Public Class rptSaleCat
             "convert(varchar(30),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   " & _
             "convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                ' "Y" sends every query in this form to the history database through
-                ' GetDataTableHis; any other value uses GetDataTable.
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
 
@@ -236,11 +230,7 @@ Public Class rptSaleCat
            "  inner join billctrl on ordbill = billid and  convert(varchar(30),ordtrans.pos_date,112) = convert(varchar(30),billctrl.pos_date,112) " & _
           " where ordstat = 'จ่าย' and convert(varchar(8),ordtrans.pos_date,112) = '" & objgen.ChgDate(Now, 2) & "'  and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(Now, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
 
             If RbYtd.Checked = True Then
@@ -251,11 +241,7 @@ Public Class rptSaleCat
            "  inner join billctrl on ordbill = billid and  convert(varchar(30),ordtrans.pos_date,112) = convert(varchar(30),billctrl.pos_date,112)  " & _
           " where ordstat = 'จ่าย' and convert(varchar(8),ordtrans.pos_date,112) = '" & objgen.ChgDate(YtdDate, 2) & "'  and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(YtdDate, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
 
             If Rb7.Checked = True Then
@@ -270,11 +256,7 @@ Public Class rptSaleCat
           "convert(varchar(8),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "' and convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(SevenDate, 2) & "'  and   " & _
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
 
             If Rb30.Checked = True Then
@@ -289,11 +271,7 @@ Public Class rptSaleCat
           "convert(varchar(8),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "' and convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(ThirtyDate, 2) & "'  and   " & _
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
 
             If RbMonth.Checked = True Then
@@ -307,11 +285,7 @@ Public Class rptSaleCat
            "  inner join billctrl on ordbill = billid and  convert(varchar(30),ordtrans.pos_date,112) = convert(varchar(30),billctrl.pos_date,112) " & _
           " where ordstat = 'จ่าย' and  month(ordtrans.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and  month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(billctrl.pos_date) = year(getdate())  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
 
             If RbYear.Checked = True Then
@@ -324,11 +298,7 @@ Public Class rptSaleCat
            "  inner join billctrl on ordbill = billid and  convert(varchar(30),ordtrans.pos_date,112) = convert(varchar(30),billctrl.pos_date,112) " & _
           " where ordstat = 'จ่าย' and   year(ordtrans.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(0, 4) & "'  and   year(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(0, 4) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
         Else
             If RbDuration.Checked = True Then
@@ -362,11 +332,7 @@ Public Class rptSaleCat
                  " and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   " & _
             "convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "'   group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(sql, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(sql, "")
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
 
@@ -377,11 +343,7 @@ Public Class rptSaleCat
            "  inner join billctrl on ordbill = billid   where ordstat = 'จ่าย' " & _
            " and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(Now, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
 
             If RbYtd.Checked = True Then
@@ -392,11 +354,7 @@ Public Class rptSaleCat
            "  inner join billctrl on ordbill = billid   where ordstat = 'จ่าย'  " & _
            " and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(YtdDate, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
 
             If Rb7.Checked = True Then
@@ -409,11 +367,7 @@ Public Class rptSaleCat
            " and convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(SevenDate, 2) & "'  and   " & _
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
 
             If Rb30.Checked = True Then
@@ -426,11 +380,7 @@ Public Class rptSaleCat
            " and convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(ThirtyDate, 2) & "'  and   " & _
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
 
             If RbMonth.Checked = True Then
@@ -441,11 +391,7 @@ Public Class rptSaleCat
           " sum(dis_percent) as discountp,     sum(dis_member) as discountm,     sum(ordprice - dis_percent - dis_member) as price   FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid " & _
            "  inner join billctrl on ordbill = billid  where ordstat = 'จ่าย' " & _
            "and  month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(billctrl.pos_date) = year(getdate())  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
 
             If RbYear.Checked = True Then
@@ -455,11 +401,7 @@ Public Class rptSaleCat
           " sum(dis_percent) as discountp,     sum(dis_member) as discountm,     sum(ordprice - dis_percent - dis_member) as price   FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid " & _
            "  inner join billctrl on ordbill = billid   where ordstat = 'จ่าย' " & _
                " and   year(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(0, 4) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
-                If select_database_history <> "Y" Then
-                    dt = ObjAcc.GetDataTable(str, "")
-                Else
-                    dt = ObjAcc.GetDataTableHis(str, "")
-                End If
+                dt = ObjAcc.GetReportTable(str, "")
             End If
         End If
 
@@ -520,11 +462,7 @@ Public Class rptSaleCat
             "convert(varchar(30),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   " & _
             "convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
 
@@ -535,11 +473,7 @@ Public Class rptSaleCat
            "  inner join billctrl on ordbill = billid and  convert(varchar(30),ordtrans.pos_date,112) = convert(varchar(30),billctrl.pos_date,112) " & _
           " where ordstat = 'จ่าย' and convert(varchar(8),ordtrans.pos_date,112) = '" & objgen.ChgDate(Now, 2) & "' and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(Now, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
             If RbYtd.Checked = True Then
@@ -550,11 +484,7 @@ Public Class rptSaleCat
            "  inner join billctrl on ordbill = billid and  convert(varchar(30),ordtrans.pos_date,112) = convert(varchar(30),billctrl.pos_date,112) " & _
           " where ordstat = 'จ่าย' and convert(varchar(8),ordtrans.pos_date,112) = '" & objgen.ChgDate(YtdDate, 2) & "' and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(YtdDate, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
             If Rb7.Checked = True Then
@@ -567,11 +497,7 @@ Public Class rptSaleCat
           "convert(varchar(8),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "' and convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(SevenDate, 2) & "'  and   " & _
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
             If Rb30.Checked = True Then
@@ -584,11 +510,7 @@ Public Class rptSaleCat
           "convert(varchar(8),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "' and convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(ThirtyDate, 2) & "'  and   " & _
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
             If RbMonth.Checked = True Then
@@ -598,11 +520,7 @@ Public Class rptSaleCat
           " sum(dis_percent) as discountp,     sum(dis_member) as discountm,     sum(ordprice - dis_percent - dis_member) as price   FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid " & _
            "  inner join billctrl on ordbill = billid and  convert(varchar(30),ordtrans.pos_date,112) = convert(varchar(30),billctrl.pos_date,112) " & _
           " where ordstat = 'จ่าย' and month(ordtrans.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(billctrl.pos_date) = year(getdate()) group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
             If RbYear.Checked = True Then
@@ -612,11 +530,7 @@ Public Class rptSaleCat
           " sum(dis_percent) as discountp,     sum(dis_member) as discountm,     sum(ordprice - dis_percent - dis_member) as price   FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid " & _
            "  inner join billctrl on ordbill = billid and  convert(varchar(30),ordtrans.pos_date,112) = convert(varchar(30),billctrl.pos_date,112) " & _
           " where ordstat = 'จ่าย' and year(ordtrans.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(0, 4) & "' and year(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(0, 4) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
         Else
             If RbDuration.Checked = True Then
@@ -648,11 +562,7 @@ Public Class rptSaleCat
                 " where ordstat = 'จ่าย'  and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   " & _
             "convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
 
@@ -663,11 +573,7 @@ Public Class rptSaleCat
            "  inner join billctrl on ordbill = billid " & _
           " where ordstat = 'จ่าย'  and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(Now, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
             If RbYtd.Checked = True Then
@@ -678,11 +584,7 @@ Public Class rptSaleCat
            "  inner join billctrl on ordbill = billid   where ordstat = 'จ่าย'  " & _
           " and convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(YtdDate, 2) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
             If Rb7.Checked = True Then
@@ -694,11 +596,7 @@ Public Class rptSaleCat
            " and convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(SevenDate, 2) & "'  and   " & _
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
             If Rb30.Checked = True Then
@@ -710,11 +608,7 @@ Public Class rptSaleCat
            " and convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(ThirtyDate, 2) & "'  and   " & _
           "convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(Now, 2) & "'  group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
 
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
             If RbMonth.Checked = True Then
@@ -724,11 +618,7 @@ Public Class rptSaleCat
           " sum(dis_percent) as discountp,     sum(dis_member) as discountm,     sum(ordprice - dis_percent - dis_member) as price   FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid " & _
            "  inner join billctrl on ordbill = billid  where ordstat = 'จ่าย'  " & _
            "and  month(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(5, 2) & "' and year(billctrl.pos_date) = year(getdate()) group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
 
             If RbYear.Checked = True Then
@@ -738,11 +628,7 @@ Public Class rptSaleCat
           " sum(dis_percent) as discountp,     sum(dis_member) as discountm,     sum(ordprice - dis_percent - dis_member) as price   FROM ordtrans INNER JOIN fodmast ON ordtrans.ordfood = fodmast.fodid " & _
           " inner join billctrl on ordbill = billid  where ordstat = 'จ่าย'  " & _
                " and   year(billctrl.pos_date)  = '" & objgen.ChgDate(Now, 0).Substring(0, 4) & "' group by grpid ) A on  foodgrp.grpid  = A.grpid WHERE foodgrp.flag_hide = 'N'"
-                If select_database_history <> "Y" Then
-                    dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt = ObjAcc.GetReportTable(sql, "")
             End If
         End If
 

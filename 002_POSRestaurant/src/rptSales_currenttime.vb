@@ -146,13 +146,7 @@ Public Class rptSales_currenttime
              " and  convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
              " and   convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' " & _
              "GROUP BY convert(varchar(30),billctrl.pos_date,103)"
-            ' When select_database_history is "Y", the query runs against the history database
-            ' through GetDataTableHis. Otherwise it uses GetDataTable.
-            If ShareValue.select_database_history <> "Y" Then
-                dt2 = ObjAcc.GetDataTable(stsql, "")
-            Else
-                dt2 = ObjAcc.GetDataTableHis(stsql, "")
-            End If
+            dt2 = ObjAcc.GetReportTable(stsql, "")
             ' A Nothing or empty result leaves the grid empty, and Export then shows the no-data
             ' message.
             If dt2 IsNot Nothing Then
@@ -190,11 +184,7 @@ Public Class rptSales_currenttime
                 " and  convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(from_date1, 2) & "' " & _
                 " and   convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(to_date1, 2) & "' " & _
                 "GROUP BY convert(varchar(30),billctrl.pos_date,103)"
-            If ShareValue.select_database_history <> "Y" Then
-                dt3 = ObjAcc.GetDataTable(stsql, "")
-            Else
-                dt3 = ObjAcc.GetDataTableHis(stsql, "")
-            End If
+            dt3 = ObjAcc.GetReportTable(stsql, "")
             If dt3 IsNot Nothing Then
                 If dt3.Rows.Count > 0 Then
                     For j As Integer = 0 To dt3.Rows.Count - 1 Step 1
@@ -247,11 +237,7 @@ Public Class rptSales_currenttime
                 " and   convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(to_date1, 2) & "' " & _
                 "GROUP BY  month(billctrl.pos_date) order by  month(billctrl.pos_date)"
 
-            If ShareValue.select_database_history <> "Y" Then
-                dt3 = ObjAcc.GetDataTable(stsql, "")
-            Else
-                dt3 = ObjAcc.GetDataTableHis(stsql, "")
-            End If
+            dt3 = ObjAcc.GetReportTable(stsql, "")
             If dt3 IsNot Nothing Then
                 If dt3.Rows.Count > 0 Then
                     For j As Integer = 0 To dt3.Rows.Count - 1 Step 1
@@ -295,11 +281,7 @@ Public Class rptSales_currenttime
                 " and  convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
                 " and   convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' " & _
                 "GROUP BY convert(varchar(30),billctrl.pos_date,103)"
-                If ShareValue.select_database_history <> "Y" Then
-                    dt2 = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(sql, "")
                 ' Both branches bind the table, so an empty range or a failed query replaces any
                 ' earlier report with an empty one.
                 If dt2.Rows.Count > 0 Then
@@ -324,11 +306,7 @@ Public Class rptSales_currenttime
                  " and  convert(varchar(8),billctrl.pos_date,112) >= '" & objgen.ChgDate(from_date1, 2) & "' " & _
                  " and   convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(to_date1, 2) & "' " & _
                  "GROUP BY convert(varchar(30),billctrl.pos_date,103)"
-                If ShareValue.select_database_history <> "Y" Then
-                    dt3 = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt3 = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt3 = ObjAcc.GetReportTable(sql, "")
                 If dt3.Rows.Count > 0 Then
                     rpt.SetDataSource(dt3)
                     crvSales.ReportSource = rpt
@@ -371,11 +349,7 @@ Public Class rptSales_currenttime
                     " and   convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(to_date1, 2) & "' " & _
                     "GROUP BY  month(billctrl.pos_date) order by  month(billctrl.pos_date)"
 
-                If ShareValue.select_database_history <> "Y" Then
-                    dt3 = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-                Else
-                    dt3 = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-                End If
+                dt3 = ObjAcc.GetReportTable(sql, "")
                 If dt3.Rows.Count > 0 Then
                     rpt.SetDataSource(dt3)
                     crvSales.ReportSource = rpt

@@ -48,12 +48,7 @@ Public Class rptSales_currenttimex
                             "and  convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(ShareValue.pos_date, 2) & "'"
 
 
-        ' Any value other than "Y" reads the current database.
-        If Not select_database_history = "Y" Then
-            dt = ObjAcc.GetDataTable(sql, "")
-        Else
-            dt = ObjAcc.GetDataTableHis(sql, "")
-        End If
+        dt = ObjAcc.GetReportTable(sql, "")
 
         ' Leaves the grid empty when no table comes back, so the export reports no data.
         If Not dt Is Nothing Then
@@ -93,11 +88,7 @@ Public Class rptSales_currenttimex
                            "FROM billctrl  " & _
                            "WHERE bilstatus= 'จ่าย'and ( freebill <> 'Y' or freebill is null)  " & _
                            "and  convert(varchar(8),billctrl.pos_date,112) = '" & objgen.ChgDate(ShareValue.pos_date, 2) & "'"
-        If Not select_database_history = "Y" Then
-            dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-        Else
-            dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-        End If
+        dt = ObjAcc.GetReportTable(sql, "")
 
         ' The table is bound even when empty or failed, so the viewer always shows the latest
         ' query result.

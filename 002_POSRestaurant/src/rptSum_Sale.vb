@@ -339,11 +339,7 @@ Public Class rptSum_Sale
                         " and ordstat = 'จ่าย'" & _
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),ordtrans.pos_date,103) "
 
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(strcom2, "tb2"), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(strcom2, "tb2"), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(strcom2, "tb2")
                 
                 ' Both branches bind the same way, so an empty result still replaces the report on
                 ' screen with an empty one.
@@ -375,11 +371,7 @@ Public Class rptSum_Sale
                         " or fodmast.fodgrp='" & fdgrp & "') and ordstat = 'จ่าย'" & _
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),ordtrans.pos_date,103) "
 
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(strcom3, "tb2"), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(strcom3, "tb2"), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(strcom3, "tb2")
 
                 If dt2.Rows.Count > 0 Then
                     rpt2.SetDataSource(dt2)
@@ -409,11 +401,7 @@ Public Class rptSum_Sale
                         " and fodmast.fodgrp='" & fdgrp & "' and ordstat = 'จ่าย'" & _
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),ordtrans.pos_date,103) "
 
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(strcom4, "tb2"), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(strcom4, "tb2"), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(strcom4, "tb2")
 
                 If dt2.Rows.Count > 0 Then
                     rpt2.SetDataSource(dt2)
@@ -450,11 +438,7 @@ Public Class rptSum_Sale
                         " and ordstat = 'จ่าย' and bilstatus = 'จ่าย' " & _
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),billctrl.pos_date,103) "
 
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(strcom2, "tb2"), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(strcom2, "tb2"), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(strcom2, "tb2")
 
                 If dt2.Rows.Count > 0 Then
                     rpt2.SetDataSource(dt2)
@@ -485,11 +469,7 @@ Public Class rptSum_Sale
                         " or fodmast.fodgrp='" & fdgrp & "') and ordstat = 'จ่าย' and bilstatus = 'จ่าย' " & _
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),billctrl.pos_date,103) "
 
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(strcom3, "tb2"), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(strcom3, "tb2"), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(strcom3, "tb2")
 
                 If dt2.Rows.Count > 0 Then
                     rpt2.SetDataSource(dt2)
@@ -520,11 +500,7 @@ Public Class rptSum_Sale
                         " and fodmast.fodgrp='" & fdgrp & "' and ordstat = 'จ่าย' and bilstatus = 'จ่าย' " & _
                         " GROUP BY old_fodid, ordtrans.ordfname, Shop_detail.ShopName,  convert(varchar(11),billctrl.pos_date,103) "
 
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(strcom4, "tb2"), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(strcom4, "tb2"), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(strcom4, "tb2")
 
                 If dt2.Rows.Count > 0 Then
                     rpt2.SetDataSource(dt2)

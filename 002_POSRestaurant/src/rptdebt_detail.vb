@@ -140,12 +140,7 @@ Public Class rptdebt_detail
             " where convert(varchar(8),debt_detail.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' and  " & _
             " convert(varchar(8),debt_detail.pos_date,112) " & _
             " <= '" & objgen.ChgDate(tdate.Text, 2) & "' and billctrl.bilstatus = 'จ่าย'"
-            ' "Y" sends the query to the history database; any other value uses the live one.
-            If ShareValue.select_database_history = "Y" Then
-                dt2 = ObjAcc.GetDataTableHis(strsql, "")
-            Else
-                dt2 = ObjAcc.GetDataTable(strsql, "")
-            End If
+            dt2 = ObjAcc.GetReportTable(strsql, "")
             If Not dt2 Is Nothing Then
                 If dt2.Rows.Count > 0 Then
                     For i As Integer = 0 To dt2.Rows.Count - 1
@@ -173,11 +168,7 @@ Public Class rptdebt_detail
               " where convert(varchar(8),debt_detail.pos_date,112) >= '" & Replace(objgen.ChgDate(from_date1, 2), "'", "''") & "' and  " & _
               " convert(varchar(8),debt_detail.pos_date,112) " & _
               " <= '" & Replace(objgen.ChgDate(to_date1, 2), "'", "''") & "' and billctrl.bilstatus = 'จ่าย'"
-            If ShareValue.select_database_history = "Y" Then
-                dt3 = ObjAcc.GetDataTableHis(strsql, "")
-            Else
-                dt3 = ObjAcc.GetDataTable(strsql, "")
-            End If
+            dt3 = ObjAcc.GetReportTable(strsql, "")
             If Not dt3 Is Nothing Then
                 If dt3.Rows.Count > 0 Then
                     For i As Integer = 0 To dt3.Rows.Count - 1
@@ -204,11 +195,7 @@ Public Class rptdebt_detail
               " where convert(varchar(8),debt_detail.pos_date,112) >= '" & Replace(objgen.ChgDate(from_date1, 2), "'", "''") & "' and  " & _
               " convert(varchar(8),debt_detail.pos_date,112) " & _
               " <= '" & Replace(objgen.ChgDate(to_date1, 2), "'", "''") & "' and billctrl.bilstatus = 'จ่าย'"
-            If ShareValue.select_database_history = "Y" Then
-                dt3 = ObjAcc.GetDataTableHis(strsql, "")
-            Else
-                dt3 = ObjAcc.GetDataTable(strsql, "")
-            End If
+            dt3 = ObjAcc.GetReportTable(strsql, "")
             If Not dt3 Is Nothing Then
                 If dt3.Rows.Count > 0 Then
 
@@ -244,11 +231,7 @@ Public Class rptdebt_detail
                 " where convert(varchar(8),debt_detail.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' and  " & _
                 " convert(varchar(8),debt_detail.pos_date,112) " & _
                 " <= '" & objgen.ChgDate(tdate.Text, 2) & "' and billctrl.bilstatus = 'จ่าย'"
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(strsql, ""), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(strsql, ""), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(strsql, "")
                 ' Both branches bind the table, so an empty result still replaces the report shown
                 ' before.
                 If dt2.Rows.Count > 0 Then
@@ -266,11 +249,7 @@ Public Class rptdebt_detail
                 " where convert(varchar(8),debt_detail.pos_date,112) >= '" & Replace(objgen.ChgDate(from_date1, 2), "'", "''") & "' and  " & _
                 " convert(varchar(8),debt_detail.pos_date,112) " & _
                 " <= '" & Replace(objgen.ChgDate(to_date1, 2), "'", "''") & "' and billctrl.bilstatus = 'จ่าย'"
-                If ShareValue.select_database_history = "Y" Then
-                    dt3 = If(ObjAcc.GetDataTableHis(strsql, ""), New DataTable)
-                Else
-                    dt3 = If(ObjAcc.GetDataTable(strsql, ""), New DataTable)
-                End If
+                dt3 = ObjAcc.GetReportTable(strsql, "")
                 If dt3.Rows.Count > 0 Then
                     obj.SetDataSource(dt3)
                     crvSales.ReportSource = obj
@@ -291,11 +270,7 @@ Public Class rptdebt_detail
                  "  where convert(varchar(8),debt_detail.pos_date,112) >= '" & Replace(objgen.ChgDate(from_date1, 2), "'", "''") & "' and  " & _
                  " convert(varchar(8),debt_detail.pos_date,112) " & _
                  " <= '" & Replace(objgen.ChgDate(to_date1, 2), "'", "''") & "' and billctrl.bilstatus = 'จ่าย'"
-                If ShareValue.select_database_history = "Y" Then
-                    dt3 = If(ObjAcc.GetDataTableHis(strsql, ""), New DataTable)
-                Else
-                    dt3 = If(ObjAcc.GetDataTable(strsql, ""), New DataTable)
-                End If
+                dt3 = ObjAcc.GetReportTable(strsql, "")
                 If dt3.Rows.Count > 0 Then
                     obj.SetDataSource(dt3)
                     crvSales.ReportSource = obj

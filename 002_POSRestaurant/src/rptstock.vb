@@ -31,12 +31,7 @@ Public Class rptStock
         dgvBuy.Rows.Clear()
         Dim sql As String = " SELECT  D.CatName,B.item_name,A.Real_Qty,Unit.smallunit,A.Amount,B.Pointlow  " & _
         " FROM (((Inventory A INNER JOIN item_detail  B ON A.item_id = B.item_id))  left  JOIN ItemCategory D ON B.CatID = D.CatID) left JOIN unit on A.UnitID = Unit.UnitID "
-        ' A value of "Y" reads the history database; any other value reads the current one.
-        If select_database_history <> "Y" Then
-            dt = ObjAcc.GetDataTable(sql, "")
-        Else
-            dt = ObjAcc.GetDataTableHis(sql, "")
-        End If
+        dt = ObjAcc.GetReportTable(sql, "")
         If dt IsNot Nothing Then
             If dt.Rows.Count > 0 Then
                 For i As Integer = 0 To dt.Rows.Count - 1
@@ -57,11 +52,7 @@ Public Class rptStock
         Dim rptBarCode As New CrysStock
         Dim sql As String = " SELECT  D.CatName,B.item_name,A.Real_Qty,Unit.smallunit,A.Amount,B.Pointlow  " & _
         " FROM (((Inventory A INNER JOIN item_detail  B ON A.item_id = 	B.item_id))  left  JOIN ItemCategory D ON B.CatID = D.CatID) left JOIN unit on A.UnitID = Unit.UnitID "
-        If select_database_history <> "Y" Then
-            dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable)
-        Else
-            dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-        End If
+        dt = ObjAcc.GetReportTable(sql, "")
         If dt.Rows.Count > 0 Then
             rptBarCode.SetDataSource(dt)
             crvStock.ReportSource = rptBarCode

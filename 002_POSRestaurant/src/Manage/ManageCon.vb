@@ -165,6 +165,20 @@ Partial Public Class ManageCon
         End Try
     End Function
 
+    ''' <summary>
+    ''' A report screen's query: it runs on the history database when select_database_history is
+    ''' "Y", else on the main one. A failed query gives an empty table, so the report shows no rows.
+    ''' </summary>
+    Public Function GetReportTable(ByVal qry As String, ByVal table_name As String) As DataTable
+        Dim mytable As DataTable
+        If ShareValue.select_database_history = "Y" Then
+            mytable = GetDataTableHis(qry, table_name)
+        Else
+            mytable = GetDataTable(qry, table_name)
+        End If
+        Return If(mytable, New DataTable)
+    End Function
+
     Public Function GetDataTable_PrintServer(ByVal qry As String, ByVal table_name As String) As DataTable
         Dim loop_count As Integer
         Dim errmsg As String = ""
