@@ -13,9 +13,10 @@ Public Class frmAnalysisofmaterials
     Dim ObjExcel As Excel.Application
     Dim ds As New DataSet
     Dim objgen As New General
+    Dim ShownReport As CrysChart
 
     Private Sub frmAnalysisofmaterials_Disposed(sender As Object, e As System.EventArgs) Handles Me.Disposed
-        General.CloseReport(TryCast(Me.CrystalReportViewer1.ReportSource, CrysChart))
+        General.CloseReport(ShownReport)
     End Sub
 
     Private Sub frmAnalysisofmaterials_Load(sender As Object, e As System.EventArgs) Handles Me.Load
@@ -23,6 +24,8 @@ Public Class frmAnalysisofmaterials
             EngClass.CheckLang_frmAnalysisofmaterials()
         End If
         Me.TabControl1.SelectedTab = Me.TabPage1
+        ' The designer's chart is the one shown first, so it is closed when showReport replaces it.
+        ShownReport = Me.CrysChart1
     End Sub
 
     Private Sub Prepare()
@@ -123,7 +126,6 @@ Public Class frmAnalysisofmaterials
     End Sub
 
     Private Sub showReport()
-        Dim old As CrysChart = TryCast(Me.CrystalReportViewer1.ReportSource, CrysChart)
         Dim rpt As New CrysChart
         Dim dt As New DataTable
         ' This must match the query in Prepare, or the chart and grid show different items.
@@ -142,7 +144,8 @@ Public Class frmAnalysisofmaterials
             rpt.SetDataSource(dt)
             Me.CrystalReportViewer1.ReportSource = rpt
         End If
-        General.CloseReport(old)
+        General.CloseReport(ShownReport)
+        ShownReport = rpt
 
     End Sub
 

@@ -52,13 +52,9 @@ Public Class frmCash_drawer_open
               " WHERE convert(varchar(30),opncashdrawer.pos_date,112)  >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
               " and  convert(varchar(30),opncashdrawer.pos_date,112)   <= '" & objgen.ChgDate(tdate.Text, 2) & "'"
 
-        If select_database_history = "Y" Then
-            dt = ObjAcc.GetDataTableHis(sql, "")
-        Else
-            dt = ObjAcc.GetDataTable(sql, "")
-        End If
+        dt = ObjAcc.GetReportTable(sql, "")
 
-        ' A null or empty result leaves the grid empty.
+        ' An empty result leaves the grid empty.
         If Not dt Is Nothing Then
             If dt.Rows.Count > 0 Then
                 For i As Integer = 0 To dt.Rows.Count - 1
@@ -96,14 +92,10 @@ Public Class frmCash_drawer_open
             dt = ObjAcc.GetDataTable(sql, "")
         End If
 
+        ' A failed query (Nothing) keeps the report already shown; an empty result is still bound.
         If Not dt Is Nothing Then
-            If dt.Rows.Count > 0 Then
-                Report.SetDataSource(dt)
-                crvCash.ReportSource = Report
-            Else
-                Report.SetDataSource(dt)
-                crvCash.ReportSource = Report
-            End If
+            Report.SetDataSource(dt)
+            crvCash.ReportSource = Report
             General.CloseReport(objReport)
             objReport = Report
         Else
@@ -137,7 +129,6 @@ Public Class frmCash_drawer_open
                     ' the saved culture back afterwards.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
-                    ObjExcel = Nothing
                     ObjExcel = New Excel.ApplicationClass
                     ' The template is copied over the chosen path, replacing any file already
                     ' there, so the template itself is never opened for writing.

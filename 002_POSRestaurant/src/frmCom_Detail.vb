@@ -261,11 +261,7 @@ Public Class frmCom_Detail
                     " WHERE ordtrans.ordstat = 'จ่าย' and convert(varchar(30),ordtrans.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
                     " and   convert(varchar(30),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' or empmast.Emp_Name = '" & sql_sub_and & "'" & _
                     " and ordtrans.ordstat = 'จ่าย'  ORDER BY empmast.Emp_Name "
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(sql_o_and, ""), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(sql_o_and, ""), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(sql_o_and, "")
                 ' Both branches bind dt2, even when it is empty. That way the viewer shows an
                 ' empty report rather than keeping the last one.
                 If dt2.Rows.Count > 0 Then
@@ -285,11 +281,7 @@ Public Class frmCom_Detail
                     " WHERE ordtrans.ordstat = 'จ่าย' and convert(varchar(30),ordtrans.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
                     " and   convert(varchar(30),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' and empmast.Emp_Name = '" & sql_sub_and & "'" & _
                     " ORDER BY empmast.Emp_Name "
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(sql_sub_and, ""), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(sql_sub_and, ""), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(sql_sub_and, "")
 
                 If dt2.Rows.Count > 0 Then
                     ' รายงาน
@@ -309,11 +301,7 @@ Public Class frmCom_Detail
                     " FROM (ordtrans INNER JOIN empmast ON ordtrans.ordrcvnam = empmast.Emp_ID) " & _
                     " WHERE ordtrans.ordstat = 'จ่าย' and convert(varchar(30),ordtrans.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
                     " and   convert(varchar(30),ordtrans.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' ORDER BY empmast.Emp_Name "
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(sql_refer, ""), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(sql_refer, ""), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(sql_refer, "")
 
                 If dt2.Rows.Count > 0 Then
                     rpt.SetDataSource(dt2)
@@ -339,11 +327,7 @@ Public Class frmCom_Detail
                     "WHERE ordtrans.ordstat = 'จ่าย' and bilstatus = 'จ่าย' and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
                     " and   convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' or empmast.Emp_Name = '" & sql_sub_and & "'" & _
                     " and ordtrans.ordstat = 'จ่าย'  ORDER BY empmast.Emp_Name "
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(sql_o_and, ""), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(sql_o_and, ""), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(sql_o_and, "")
 
                 If dt2.Rows.Count > 0 Then
                     ' รายงาน
@@ -365,11 +349,7 @@ Public Class frmCom_Detail
                     "WHERE ordtrans.ordstat = 'จ่าย' and bilstatus = 'จ่าย' and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
                     " and   convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' and empmast.Emp_Name = '" & sql_sub_and & "'" & _
                     " ORDER BY empmast.Emp_Name "
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(sql_sub_and, ""), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(sql_sub_and, ""), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(sql_sub_and, "")
 
                 If dt2.Rows.Count > 0 Then
                     ' รายงาน
@@ -390,11 +370,7 @@ Public Class frmCom_Detail
                     " inner join billctrl on ordtrans.ordbill = billctrl.billid " & _
                     "WHERE ordtrans.ordstat = 'จ่าย' and bilstatus = 'จ่าย' and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "' " & _
                     " and   convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' ORDER BY empmast.Emp_Name "
-                If ShareValue.select_database_history = "Y" Then
-                    dt2 = If(ObjAcc.GetDataTableHis(sql_refer, ""), New DataTable)
-                Else
-                    dt2 = If(ObjAcc.GetDataTable(sql_refer, ""), New DataTable)
-                End If
+                dt2 = ObjAcc.GetReportTable(sql_refer, "")
 
                 If dt2.Rows.Count > 0 Then
                     rpt.SetDataSource(dt2)
@@ -412,7 +388,7 @@ Public Class frmCom_Detail
         End If
       
         If crvCom.ReportSource Is rpt Then
-            If shownRpt IsNot rpt Then General.CloseReport(shownRpt)
+            General.CloseReport(shownRpt)
             shownRpt = rpt
         Else
             General.CloseReport(rpt)
@@ -491,8 +467,6 @@ Public Class frmCom_Detail
             MyBook = Nothing
 
             Cursor.Current = Cursors.Default
-
-            System.Threading.Thread.CurrentThread.CurrentCulture = culture
         Catch ex As Exception
             General.QuitExcel(ObjExcel)
             MessageBox.Show(ex.Message & vbNewLine & ex.StackTrace, "Error")

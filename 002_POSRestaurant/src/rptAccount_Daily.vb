@@ -62,7 +62,7 @@ Public Class rptAccount_Daily
             Me.SplitContainer1.SplitterDistance = 110
         End If
 
-        ' The same flag picks GetDataTable or GetDataTableHis in showReport and showMonthReport, so
+        ' GetReportTable reads by the same flag in showReport and showMonthReport, so
         ' the title tells the user which database the report reads.
         If ShareValue.select_database_history = "Y" Then
             Me.Text = " ขณะนี้คุณเลือกใช้ฐานข้อมูล History ในการพิมพ์รายงาน"
@@ -176,13 +176,16 @@ Public Class rptAccount_Daily
         sql = "SELECT  date1,D.CatName,Income,Payment,Income-Payment as remain FROM (((SELECT  distinct(Accounting.CatID) as ID1 , convert(varchar(30),Accounting.pos_date,103)  as date1  FROM Accounting  where Accounting.Status not in ( 'C','D')  and convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.fdate.Text, 2) & "'  and   convert(varchar(30),Accounting.pos_date,112)  <= '" & objgen.ChgDate(Me.tdate.Text, 2) & "') AS A  Left Join  (SELECT Accounting.CatID as ID2, sum(Accounting.Amount) as Income , convert(varchar(30),Accounting.pos_date,103) as date2  FROM Accounting where Acc_type = 'I' and  Accounting.Status not in ( 'C','D')  and  convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.fdate.Text, 2) & "'  and   convert(varchar(30),Accounting.pos_date,112)  <= '" & objgen.ChgDate(Me.tdate.Text, 2) & "'  group by  Accounting.CatID, convert(varchar(30),Accounting.pos_date,103)  ) AS B ON A.ID1 = B.ID2 and a.date1 = b.date2 ) Left Join  (SELECT Accounting.CatID as ID3, sum(Accounting.Amount) as Payment , convert(varchar(30),Accounting.pos_date,103) as date3  FROM Accounting where Acc_type = 'P' and  Accounting.Status not in ( 'C','D')   and  convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.fdate.Text, 2) & "'  and  convert(varchar(30),Accounting.pos_date,112) <= '" & objgen.ChgDate(Me.tdate.Text, 2) & "'  group by  Accounting.CatID, convert(varchar(30),Accounting.pos_date,103)) AS C ON A.ID1 = C.ID3 and a.date1 = c.date3) Left JOIN AccItemCategory as D ON A.ID1 = D.CatID order by convert(varchar(30),date1,112)  "
 
 
-        If ShareValue.select_database_history <> "Y" Then dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable) Else dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
-        ' When there are no rows, the viewer keeps the report it showed before.
+        dt = ObjAcc.GetReportTable(sql, "")
+        ' When there are no rows, the viewer keeps the report it showed before and the new one is
+        ' closed.
         If dt.Rows.Count > 0 Then
             rpt.SetDataSource(dt)
             crvDaily.ReportSource = rpt
             General.CloseReport(ShownReport)
             ShownReport = rpt
+        Else
+            General.CloseReport(rpt)
         End If
     End Sub
     Private Sub BtReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -249,7 +252,7 @@ Public Class rptAccount_Daily
         sql = "SELECT  date1,D.CatName,Income,Payment  FROM (((SELECT  distinct(Accounting.CatID) as ID1 , convert(varchar(30),Accounting.pos_date,103) as date1  FROM Accounting  where Accounting.Status not in ( 'C','D')  and convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.from_date2, 2) & "'  and   convert(varchar(30),Accounting.pos_date,112)  <= '" & objgen.ChgDate(Me.to_date2, 2) & "') AS A  Left Join  (SELECT Accounting.CatID as ID2, sum(Accounting.Amount) as Income , convert(varchar(30),Accounting.pos_date,103) as date2  FROM Accounting where Acc_type = 'I' and  Accounting.Status not in ( 'C','D')  and  convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.from_date2, 2) & "'  and   convert(varchar(30),Accounting.pos_date,112)  <= '" & objgen.ChgDate(Me.to_date2, 2) & "'  group by  Accounting.CatID, convert(varchar(30),Accounting.pos_date,103)) AS B ON A.ID1 = B.ID2 and a.date1 = b.date2 ) Left Join  (SELECT Accounting.CatID as ID3, sum(Accounting.Amount) as Payment , convert(varchar(30),Accounting.pos_date,103) as date3  FROM Accounting where Acc_type = 'P' and  Accounting.Status not in ( 'C','D')   and  convert(varchar(30),Accounting.pos_date,112)  >= '" & objgen.ChgDate(Me.from_date2, 2) & "'  and   convert(varchar(30),Accounting.pos_date,112)  <= '" & objgen.ChgDate(Me.to_date2, 2) & "'  group by  Accounting.CatID, convert(varchar(30),Accounting.pos_date,103)    ) AS C ON A.ID1 = C.ID3 and a.date1 = c.date3) Left JOIN AccItemCategory as D ON A.ID1 = D.CatID order by date1 "
 
 
-        If ShareValue.select_database_history <> "Y" Then dt = If(ObjAcc.GetDataTable(sql, ""), New DataTable) Else dt = If(ObjAcc.GetDataTableHis(sql, ""), New DataTable)
+        dt = ObjAcc.GetReportTable(sql, "")
         ' Both branches bind the result, so an empty month clears the viewer.
         If dt.Rows.Count > 0 Then
             rpt.SetDataSource(dt)

@@ -140,11 +140,7 @@ Public Class rptCredit2
                             " FROM billctrl INNER JOIN empmast ON billctrl.user_receive = empmast.Emp_ID " & _
                              " WHERE (((billctrl.bilstatus)='จ่าย')) and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   credit_type <> '' and convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "'"
 
-            If select_database_history = "Y" Then
-                dt2 = If(ObjAcc.GetDataTableHis(sqlTxt3, "tb2"), New DataTable)
-            Else
-                dt2 = If(ObjAcc.GetDataTable(sqlTxt3, "tb2"), New DataTable)
-            End If
+            dt2 = ObjAcc.GetReportTable(sqlTxt3, "tb2")
 
             ' Both branches bind, so an empty result still replaces the previous report with an
             ' empty one.
@@ -165,11 +161,7 @@ Public Class rptCredit2
                               " WHERE (((billctrl.bilstatus)='จ่าย')) and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   credit_type <> '' and convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "'" & _
                               " or (((billctrl.bilstatus)='จ่าย')) and credit_type ='" & cno & "'"
 
-            If select_database_history = "Y" Then
-                dt2 = If(ObjAcc.GetDataTableHis(sqlTxt4, "tb2"), New DataTable)
-            Else
-                dt2 = If(ObjAcc.GetDataTable(sqlTxt4, "tb2"), New DataTable)
-            End If
+            dt2 = ObjAcc.GetReportTable(sqlTxt4, "tb2")
 
             If dt2.Rows.Count > 0 Then
                 RptDetail.SetDataSource(dt2)
@@ -185,11 +177,7 @@ Public Class rptCredit2
                               " FROM billctrl INNER JOIN empmast ON billctrl.user_receive = empmast.Emp_ID " & _
                                " WHERE (((billctrl.bilstatus)='จ่าย')) and convert(varchar(30),billctrl.pos_date,112) >= '" & objgen.ChgDate(fdate.Text, 2) & "'  and   convert(varchar(30),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' and credit_type <> '' and credit_type ='" & cno & "'"
 
-            If select_database_history = "Y" Then
-                dt2 = If(ObjAcc.GetDataTableHis(sqlTxt5, "tb2"), New DataTable)
-            Else
-                dt2 = If(ObjAcc.GetDataTable(sqlTxt5, "tb2"), New DataTable)
-            End If
+            dt2 = ObjAcc.GetReportTable(sqlTxt5, "tb2")
 
             If dt2.Rows.Count > 0 Then
                 RptDetail.SetDataSource(dt2)
@@ -209,6 +197,8 @@ Public Class rptCredit2
         If crvCredit2.ReportSource Is RptDetail Then
             General.CloseReport(ShownReport)
             ShownReport = RptDetail
+        Else
+            General.CloseReport(RptDetail)
         End If
 
     End Sub
