@@ -119,16 +119,7 @@ Public Class EmpList
         Dim x As Integer = 20
         Dim y As Integer = 16
         Dim fgBTN As Integer
-        Dim old_btns(GroupBox1.Controls.Count - 1) As Control
-        GroupBox1.Controls.CopyTo(old_btns, 0)
-        GroupBox1.Controls.Clear()
-        For Each old_btn As Control In old_btns
-            If TypeOf old_btn Is Button AndAlso old_btn.Name.StartsWith("bg") Then
-                Dim old_font As Font = old_btn.Font
-                old_btn.Dispose()
-                old_font.Dispose()
-            End If
-        Next
+        General.ClearControls(GroupBox1)
         ' Division is floating point, so 23 employees at 10 per page shows 3 pages.
         l_Gfood.Text = page_fg & "/" & CInt(Math.Ceiling(total_fg / ShareValue.MaxEmpbtn))
         For fgBTN = 0 To tb_fg_tmp.Rows.Count - 1

@@ -81,8 +81,6 @@ Partial Public Class Order_dev
                 Dim charFodId As Integer = (ShareValue.W_foodlist / 10) - (Len(tb_fl_tmp.Rows(i).Item("fodid"))) + (Len(tb_fl_tmp.Rows(i).Item("fodprice")))
 
             End If
-            Dim font1 As New Font("Tahoma", ShareValue.fontHeight_foodlist, FontStyle.Bold)
-            Dim font2 As New Font("Tahoma", ShareValue.fontHeight_foodlist2, FontStyle.Bold)
             ' Captions are cut to 30 characters.
             b.Text = IIf(ObjGen.CheckNull(tb_fl_tmp.Rows(i).Item("fodname"), "").Length > 30, Mid(ObjGen.CheckNull(tb_fl_tmp.Rows(i).Item("fodname"), ""), 1, 30), ObjGen.CheckNull(tb_fl_tmp.Rows(i).Item("fodname"), ""))
             ' A food with a picture gets the smaller font and text at the top. The price picture
@@ -102,8 +100,7 @@ Partial Public Class Order_dev
                     End If
                 End If
 
-                b.Font = font2
-                font1.Dispose()
+                b.Font = New Font("Tahoma", ShareValue.fontHeight_foodlist2, FontStyle.Bold)
                 b.TextAlign = ContentAlignment.TopCenter
             Else
                 If button_fg.Text = "ตามราคา" Then
@@ -116,8 +113,7 @@ Partial Public Class Order_dev
                     End If
                 End If
 
-                b.Font = font1
-                font2.Dispose()
+                b.Font = New Font("Tahoma", ShareValue.fontHeight_foodlist, FontStyle.Bold)
                 b.TextAlign = ContentAlignment.MiddleCenter
             End If
 
@@ -293,8 +289,6 @@ Partial Public Class Order_dev
 
             Dim SizeChar As Integer = 11
             Dim SizeChar2 As Integer = 10
-            Dim font1 As New Font("Tahoma", SizeChar, FontStyle.Bold)
-            Dim font2 As New Font("Tahoma", SizeChar2, FontStyle.Bold)
 
             If ObjGen.CheckNull(dv(i)("spec_background"), "") <> "" Then
                 Dim f As New FileInfo(ShareValue.SavePath & dv(i)("spec_background"))
@@ -302,10 +296,10 @@ Partial Public Class Order_dev
                     b.Image = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & dv(i)("spec_background")))
                 End If
                 b.TextAlign = ContentAlignment.BottomLeft
-                b.Font = font2
+                b.Font = New Font("Tahoma", SizeChar2, FontStyle.Bold)
             Else
                 b.TextAlign = ContentAlignment.MiddleCenter
-                b.Font = font1
+                b.Font = New Font("Tahoma", SizeChar, FontStyle.Bold)
             End If
             b.ImageAlign = ContentAlignment.MiddleRight
             b.BackgroundImageLayout = ImageLayout.Center

@@ -228,8 +228,6 @@ Partial Public Class Order_frm
         Dim start_x As Integer = 4
         Dim start_y As Integer = 16
         Dim splen As Integer
-        Dim fnt As Font
-        Dim fnt_long As Font
 
         General.ClearControls(GroupBox3)
 
@@ -252,9 +250,6 @@ Partial Public Class Order_frm
                 b.Tag = Me.tb_fl_tmp.Rows(i)("fodname") & ";" & ObjGen.CheckNull(Me.tb_fl_tmp.Rows(i)("fodprice"), "") & ";" & ObjGen.CheckNull(Me.tb_fl_tmp.Rows(i)("fodsusales"), "") & ";" & ObjGen.CheckNull(Me.tb_fl_tmp.Rows(i)("fodunit"), "") & ";" & Me.tb_fl_tmp.Rows(i)("fodprinter") & ";" & Me.tb_fl_tmp.Rows(i)("outofstock") & ";" & Me.tb_fl_tmp.Rows(i)("fodname_eng")
                 splen = ShareValue.W_foodlist / 10 - Len(Me.tb_fl_tmp.Rows(i)("fodid")) + Len(Me.tb_fl_tmp.Rows(i)("fodprice"))
             End If
-
-            fnt = New Font("Tahoma", ShareValue.fontHeight_foodlist, FontStyle.Bold)
-            fnt_long = New Font("Tahoma", ShareValue.fontHeight_foodlist2, FontStyle.Bold)
 
             ' Names longer than 30 characters show only their first 30.
             b.Text = IIf(ObjGen.CheckNull(Me.tb_fl_tmp.Rows(i)("fodname"), "").Length > 30, Mid(ObjGen.CheckNull(Me.tb_fl_tmp.Rows(i)("fodname"), ""), 1, 30), ObjGen.CheckNull(Me.tb_fl_tmp.Rows(i)("fodname"), ""))
@@ -281,8 +276,7 @@ Partial Public Class Order_frm
                     End If
                 End If
 
-                b.Font = fnt_long
-                fnt.Dispose()
+                b.Font = New Font("Tahoma", ShareValue.fontHeight_foodlist2, FontStyle.Bold)
                 b.TextAlign = ContentAlignment.TopCenter
 
             Else
@@ -299,8 +293,7 @@ Partial Public Class Order_frm
 
                 End If
 
-                b.Font = fnt
-                fnt_long.Dispose()
+                b.Font = New Font("Tahoma", ShareValue.fontHeight_foodlist, FontStyle.Bold)
                 b.TextAlign = ContentAlignment.MiddleCenter
             End If
 

@@ -208,25 +208,16 @@ Public Class Order_special
             b.Text = ObjGen.CheckNull(dv(i)("specialdesc"), "")
 
 
-            Dim fsize1, fsize2 As Integer
-            fsize1 = 10
-            fsize2 = 10
-            Dim fon1, fon2 As Font
-            fon1 = New Font("Tahoma", fsize1, FontStyle.Bold)
-            fon2 = New Font("Tahoma", fsize2, FontStyle.Bold)
-
             If ObjGen.CheckNull(dv(i)("sp_background"), "") <> "" Then
                 Dim imagefile As New IO.FileInfo(ShareValue.SavePath & ObjGen.CheckNull(dv(i)("sp_background"), ""))
                 If imagefile.Exists Then
                     b.BackgroundImage = Bitmap.FromFile(ShareValue.SavePath & dv(i)("sp_background"))
                 End If
                 b.TextAlign = ContentAlignment.BottomCenter
-                b.Font = fon2
-                fon1.Dispose()
+                b.Font = New Font("Tahoma", 10, FontStyle.Bold)
             Else
                 b.TextAlign = ContentAlignment.MiddleCenter
-                b.Font = fon1
-                fon2.Dispose()
+                b.Font = New Font("Tahoma", 10, FontStyle.Bold)
             End If
 
             ' After every PerPageSP buttons, the next button starts a new row at the left. Buttons
@@ -344,9 +335,7 @@ Public Class Order_special
         For i As Integer = GroupBox1.Controls.Count - 1 To 0 Step -1
             Dim c As Control = GroupBox1.Controls(i)
             If TypeOf c Is Button AndAlso c.Name.StartsWith("bg") Then
-                If c.BackgroundImage IsNot Nothing Then c.BackgroundImage.Dispose()
-                c.Font.Dispose()
-                c.Dispose()
+                General.DisposeControl(c)
             End If
         Next
         GroupBox1.Controls.Clear()

@@ -126,7 +126,7 @@ Public Class Table_List
                 min = max + 1
                 max = max + ShareValue.Maxtblsplit
             Else
-                If total = 0 Then Panel1.Controls.Clear()
+                If total = 0 Then General.ClearControls(Panel1)
                 Exit Sub
 
             End If
@@ -138,7 +138,7 @@ Public Class Table_List
                 max = max - ShareValue.Maxtblsplit
                 min = max - ShareValue.Maxtblsplit + 1
             Else
-                If total = 0 Then Panel1.Controls.Clear()
+                If total = 0 Then General.ClearControls(Panel1)
                 Exit Sub
             End If
         End If

@@ -155,17 +155,7 @@ Public Class Table_Plan
         End Try
     End Sub
     Public Sub ClearTable()
-        Dim oldCtrls(GroupBox1.Controls.Count - 1) As Control
-        GroupBox1.Controls.CopyTo(oldCtrls, 0)
-        GroupBox1.Controls.Clear()
-        For Each c As Control In oldCtrls
-            Dim b As Button = TryCast(c, Button)
-            If b IsNot Nothing AndAlso b.Image IsNot Nothing Then
-                b.Image.Dispose()
-                b.Image = Nothing
-            End If
-            c.Dispose()
-        Next
+        General.ClearControls(GroupBox1)
     End Sub
     Public Sub CreateTable()
         ClearTable()

@@ -159,8 +159,6 @@ Public Class Table_frm
             btn.Tag = ObjGen.CheckNull(tb.Rows(icount).Item("tblid"), "") & ";" & ObjGen.CheckNull(tb.Rows(icount).Item("tblseat"), "") & ";" & ObjGen.CheckNull(tb.Rows(icount).Item("empid"), "") & ";" & ObjGen.CheckNull(tb.Rows(icount).Item("tblname"), "")
             Dim font_Height As Integer = fontHeight_table
             Dim font_dat As Integer = 13
-            Dim font_tbl As New Font("Angsana New", font_Height, FontStyle.Bold)
-            Dim font_dat_font As New Font("Tahoma", font_dat, FontStyle.Bold)
             btn.Text = ObjGen.CheckNull(tb.Rows(icount).Item("tblname"), "")
             ' With a background image, the name is drawn in 13pt Tahoma at the top. Without one,
             ' it is centred in Angsana New at fontHeight_table.
@@ -179,8 +177,7 @@ Public Class Table_frm
                     btn.BackgroundImage = System.Drawing.Image.FromStream(IO.File.OpenRead(SavePath & tb.Rows(icount).Item("tbl_background")))
                 End If
                 btn.TextAlign = ContentAlignment.TopCenter
-                btn.Font = font_dat_font
-                font_tbl.Dispose()
+                btn.Font = New Font("Tahoma", font_dat, FontStyle.Bold)
             Else
                 If ObjGen.CheckNull(tb.Rows(icount).Item("tbl_seat_image"), "") <> "" Then
                     Dim b As New FileInfo(SavePath & tb.Rows(icount).Item("tbl_seat_image"))
@@ -189,8 +186,7 @@ Public Class Table_frm
                     End If
                 End If
                 btn.TextAlign = ContentAlignment.MiddleCenter
-                btn.Font = font_tbl
-                font_dat_font.Dispose()
+                btn.Font = New Font("Angsana New", font_Height, FontStyle.Bold)
             End If
             CheckStatus(btn, IIf(IsDBNull(tb.Rows(icount).Item("tblname")) = True, "", tb.Rows(icount).Item("tblname")))
             btn.SetBounds(tb.Rows(icount).Item("POS_X"), tb.Rows(icount).Item("POS_Y"), W, H)
@@ -199,10 +195,10 @@ Public Class Table_frm
             ' plan.
             If ObjGen.CheckNull(tb.Rows(icount).Item("flag_hide"), "") <> "Y" Then
                 GroupBox1.Controls.Add(btn)
+                AddHandler btn.Click, AddressOf Me.ButtonClick
             Else
                 General.DisposeControl(btn)
             End If
-            AddHandler btn.Click, AddressOf Me.ButtonClick
         Next
 
     End Sub

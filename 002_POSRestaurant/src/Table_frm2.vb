@@ -240,8 +240,6 @@ Public Class Table_frm2
 
             Dim fontHeight1 As Int32 = ShareValue.fontHeight_table
             Dim fontHeight2 As Int32 = 13
-            Dim fnt1 As New Font("Angsana New", fontHeight1, FontStyle.Bold)
-            Dim fnt2 As New Font("Tahoma", fontHeight2, FontStyle.Bold)
 
 
             bt.Text = ObjGen.CheckNull(tb.Rows(n)("tblname"), "")
@@ -257,8 +255,7 @@ Public Class Table_frm2
                     bt.BackgroundImage = Image.FromStream(IO.File.OpenRead(ShareValue.SavePath & tb.Rows(n)("tbl_background")))
                 End If
                 bt.TextAlign = ContentAlignment.TopCenter
-                bt.Font = fnt2
-                fnt1.Dispose()
+                bt.Font = New Font("Tahoma", fontHeight2, FontStyle.Bold)
             Else
                 If ObjGen.CheckNull(tb.Rows(n)("tbl_seat_image"), "") <> "" Then
                     Dim ptr As New System.IO.FileInfo(ShareValue.SavePath & tb.Rows(n)("tbl_seat_image"))
@@ -267,8 +264,7 @@ Public Class Table_frm2
                     End If
                 End If
                 bt.TextAlign = ContentAlignment.MiddleCenter
-                bt.Font = fnt1
-                fnt2.Dispose()
+                bt.Font = New Font("Angsana New", fontHeight1, FontStyle.Bold)
             End If
 
             CheckStatus(bt, IIf(IsDBNull(tb.Rows(n)("tblname")), "", tb.Rows(n)("tblname")))
@@ -282,11 +278,10 @@ Public Class Table_frm2
             ' updates run; they just get no button on the plan.
             If ObjGen.CheckNull(tb.Rows(n)("flag_hide"), "") <> "Y" Then
                 GroupBox1.Controls.Add(bt)
+                AddHandler bt.Click, AddressOf ButtonClick
             Else
                 General.DisposeControl(bt)
             End If
-
-            AddHandler bt.Click, AddressOf ButtonClick
         Next
 
     End Sub

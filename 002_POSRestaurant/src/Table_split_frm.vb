@@ -109,10 +109,7 @@ Public Class Table_split_frm
         Dim table_location_y As Integer = 35
         Dim visiablenumtableRowState As DataViewRowState = DataViewRowState.CurrentRows
         Dim new_button As Button
-        While Panel2.Controls.Count > 0
-            Panel2.Controls(0).Dispose()
-        End While
-        Panel2.Controls.Clear()
+        General.ClearControls(Panel2)
 
         ' Page count is rounded up: 23 sub-tables at 10 per page gives "1/3".
         Label1.Text = page_spilt & "/" & CInt(Math.Ceiling(total_split / Maxtblsplit_main))

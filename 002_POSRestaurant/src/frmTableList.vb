@@ -92,13 +92,13 @@ Public Class frmTableList
         st = 0
         en = 0
         For i As Integer = 0 To tb.Rows.Count - 1
+            ' A hidden table gets no button.
+            If ObjGen.CheckNull(tb.Rows(i)("flag_hide"), "") = "Y" Then Continue For
             Dim b As New Button
             b.Name = ObjGen.CheckNull(tb.Rows(i)("tblname"), "")
             b.Tag = ObjGen.CheckNull(tb.Rows(i)("tblid"), "") & ";" & ObjGen.CheckNull(tb.Rows(i)("tblseat"), "") & ";" & _
                   ObjGen.CheckNull(tb.Rows(i)("empid"), "") & ";" & ObjGen.CheckNull(tb.Rows(i)("tblname"), "")
             Dim webh As Integer = 13
-            Dim normalFont As New Font("Angsana New", fontHeight_table, FontStyle.Bold)
-            Dim fontweb As New Font("Tahoma", webh, FontStyle.Bold)
             b.Text = ObjGen.CheckNull(tb.Rows(i)("tblname"), "")
             If ObjGen.CheckNull(tb.Rows(i)("tbl_background"), "") <> "" Then
                 If ObjGen.CheckNull(tb.Rows(i)("tbl_seat_image"), "") <> "" Then
@@ -112,8 +112,7 @@ Public Class frmTableList
                     b.BackgroundImage = Image.FromStream(IO.File.OpenRead(SavePath & tb.Rows(i)("tbl_background")))
                 End If
                 b.TextAlign = System.Drawing.ContentAlignment.TopCenter
-                b.Font = fontweb
-                normalFont.Dispose()
+                b.Font = New Font("Tahoma", webh, FontStyle.Bold)
             Else
                 If ObjGen.CheckNull(tb.Rows(i)("tbl_seat_image"), "") <> "" Then
                     Dim file1 As New System.IO.FileInfo(SavePath & tb.Rows(i)("tbl_seat_image"))
@@ -122,13 +121,12 @@ Public Class frmTableList
                     End If
                 End If
                 b.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-                b.Font = normalFont
-                fontweb.Dispose()
+                b.Font = New Font("Angsana New", fontHeight_table, FontStyle.Bold)
             End If
             CheckStatus(b, tb.Rows(i)("status"))
             b.SetBounds(CInt(tb.Rows(i)("POS_X")), CInt(tb.Rows(i)("POS_Y")), W, H)
             SetProperties(b)
-            If ObjGen.CheckNull(tb.Rows(i)("flag_hide"), "") <> "Y" Then Me.GroupBox1.Controls.Add(b) Else General.DisposeControl(b)
+            Me.GroupBox1.Controls.Add(b)
             AddHandler b.Click, AddressOf ButtonClick
 
         Next
