@@ -226,9 +226,8 @@ Partial Public Class Casheir
         End Try
     End Sub
     ''' <summary>
-    ''' Besides the tenders, with debt, deposit, debtor name and card name, this also resets the
-    ''' member id, member discount, VAT and service charge boxes. SetValue fills those four again
-    ''' from the bill, and B_Clear puts them back.
+    ''' Resets the tenders, with debt, deposit, debtor name and card name. The member id, member
+    ''' discount, VAT and service charge boxes are left as they are.
     ''' </summary>
     Sub ClearRecieve()
         Me.t_rcash.Text = "0"
@@ -237,10 +236,6 @@ Partial Public Class Casheir
         Me.t_rgif.Text = "0"
         Me.t_rnet.Text = "0"
         Me.t_rtotal.Text = "0"
-        Me.t_dispm.Text = "0"
-        Me.T_memid.Text = "00000"
-        Me.t_vat.Text = "0"
-        Me.t_sv.Text = "0"
         Me.debt_tbx1.Text = "0"
         Me.dep_tbx1.Text = "0"
         Me.TextBox1.Text = ""
@@ -248,6 +243,12 @@ Partial Public Class Casheir
     End Sub
     Sub SetValue(ByVal idx As Integer)
         Call ClearRecieve()
+        ' ClearRecieve leaves these four alone. They are reset here before the row is read, so a
+        ' row that fails to convert does not leave the previous bill's values in them.
+        Me.t_dispm.Text = "0"
+        Me.T_memid.Text = "00000"
+        Me.t_vat.Text = "0"
+        Me.t_sv.Text = "0"
         billid = Me.DataGrid_Bill.Rows(idx).Cells("billids").Value
         ' The lot suffix is shown only when the lot is not 0. For example, "A5" with lot 2 shows
         ' as "A5_2".
@@ -267,15 +268,7 @@ Partial Public Class Casheir
         Me.t_dispm_amt.Text = Me.DataGrid_Bill.Rows(idx).Cells("bildiscountpm_amount").Value
     End Sub
     Private Sub B_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Clear.Click
-        Dim keepDispm As String = Me.t_dispm.Text
-        Dim keepMemid As String = Me.T_memid.Text
-        Dim keepVat As String = Me.t_vat.Text
-        Dim keepSv As String = Me.t_sv.Text
         Call ClearRecieve()
-        Me.t_dispm.Text = keepDispm
-        Me.T_memid.Text = keepMemid
-        Me.t_vat.Text = keepVat
-        Me.t_sv.Text = keepSv
     End Sub
     Function SumMoney() As Boolean
         ' This is the sum of all five tenders. For example, with cash of 1,000.00 and a total of

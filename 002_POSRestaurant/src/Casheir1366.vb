@@ -224,8 +224,7 @@ Public Class Casheir1366
     End Sub
     ''' <summary>
     ''' The debt and deposit amounts, the debtor name and credit_name are reset with the tenders.
-    ''' The bill fields reset here (member, VAT, service, member discount) are refilled by
-    ''' SetValue, and B_Clear puts them back.
+    ''' The bill fields (member, VAT, service, member discount) are left as they are.
     ''' </summary>
     Sub ClearRecieve()
         t_rcash.Text = "0"
@@ -234,10 +233,6 @@ Public Class Casheir1366
         t_rgif.Text = "0"
         t_rnet.Text = "0"
         t_rtotal.Text = "0"
-        t_dispm.Text = "0"
-        T_memid.Text = "00000"
-        t_vat.Text = "0"
-        t_sv.Text = "0"
         debt_tbx1.Text = "0"
         dep_tbx1.Text = "0"
         TextBox1.Text = ""
@@ -250,6 +245,12 @@ Public Class Casheir1366
     ''' </summary>
     Sub SetValue(ByVal idx As Integer)
         ClearRecieve()
+        ' ClearRecieve leaves these four alone. They are reset here before the row is read, so a
+        ' row that fails to convert does not leave the previous bill's values in them.
+        t_dispm.Text = "0"
+        T_memid.Text = "00000"
+        t_vat.Text = "0"
+        t_sv.Text = "0"
         billid = DataGrid_Bill.Rows(idx).Cells("billids").Value
         t_table.Text = DataGrid_Bill.Rows(idx).Cells("biltblnm").Value & IIf(DataGrid_Bill.Rows(idx).Cells("billtbllot").Value <> 0, "_" & DataGrid_Bill.Rows(idx).Cells("billtbllot").Value, "")
         t_total.Text = Format(CDec(DataGrid_Bill.Rows(idx).Cells("biltotal").Value), "0,0.00")
@@ -266,15 +267,7 @@ Public Class Casheir1366
     End Sub
 
     Private Sub B_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Clear.Click
-        Dim keepDispm As String = t_dispm.Text
-        Dim keepMemid As String = T_memid.Text
-        Dim keepVat As String = t_vat.Text
-        Dim keepSv As String = t_sv.Text
         ClearRecieve()
-        t_dispm.Text = keepDispm
-        T_memid.Text = keepMemid
-        t_vat.Text = keepVat
-        t_sv.Text = keepSv
 
     End Sub
     Function SumMoney() As Boolean

@@ -270,10 +270,6 @@ Public Class Casheir1600
         t_rgif.Text = "0"
         t_rnet.Text = "0"
         t_rtotal.Text = "0"
-        t_dispm.Text = "0"
-        T_memid.Text = "00000"
-        t_vat.Text = "0"
-        t_sv.Text = "0"
         debt_tbx1.Text = "0"
         dep_tbx1.Text = "0"
         TextBox1.Text = ""
@@ -286,6 +282,12 @@ Public Class Casheir1600
     ''' </summary>
     Public Sub SetValue(ByVal idx As Integer)
         Call ClearRecieve()
+        ' ClearRecieve leaves these four alone. They are reset here before the row is read, so a
+        ' row that fails to convert does not leave the previous bill's values in them.
+        t_dispm.Text = "0"
+        T_memid.Text = "00000"
+        t_vat.Text = "0"
+        t_sv.Text = "0"
 
         billid = DataGrid_Bill.Rows(idx).Cells("billids").Value
         ' Shows the table with its lot, e.g. table "A3" lot 2 shows as "A3_2"; lot 0 shows as
@@ -309,15 +311,7 @@ Public Class Casheir1600
     End Sub
 
     Private Sub B_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Clear.Click
-        Dim keepDispm As String = t_dispm.Text
-        Dim keepMemid As String = T_memid.Text
-        Dim keepVat As String = t_vat.Text
-        Dim keepSv As String = t_sv.Text
         ClearRecieve()
-        t_dispm.Text = keepDispm
-        T_memid.Text = keepMemid
-        t_vat.Text = keepVat
-        t_sv.Text = keepSv
     End Sub
     ''' <summary>
     ''' Received = cash + card + voucher + debt + deposit; change = received - bill. Bill 350 with

@@ -286,12 +286,6 @@ Public Class Casheir800
         t_rgif.Text = "0"
         t_rnet.Text = "0"
         t_rtotal.Text = "0"
-        ' Discount, member, VAT and service charge also reset here. SetValue fills them again
-        ' from the bill, and B_Clear puts them back.
-        t_dispm.Text = "0"
-        T_memid.Text = "00000"
-        t_vat.Text = "0"
-        t_sv.Text = "0"
         debt_tbx1.Text = "0"
         dep_tbx1.Text = "0"
         TextBox1.Text = ""
@@ -301,6 +295,12 @@ Public Class Casheir800
     Public Sub SetValue(ByVal idx As Integer)
         ' Clearing first stops amounts entered for one bill from carrying over to another.
         ClearRecieve()
+        ' ClearRecieve leaves these four alone. They are reset here before the row is read, so a
+        ' row that fails to convert does not leave the previous bill's values in them.
+        t_dispm.Text = "0"
+        T_memid.Text = "00000"
+        t_vat.Text = "0"
+        t_sv.Text = "0"
         billid = DataGrid_Bill.Rows(idx).Cells("billids").Value
         ' The table is shown as name_lot only when the lot is non-zero.
         t_table.Text = DataGrid_Bill.Rows(idx).Cells("biltblnm").Value & IIf(DataGrid_Bill.Rows(idx).Cells("billtbllot").Value <> 0, "_" & DataGrid_Bill.Rows(idx).Cells("billtbllot").Value, "")
@@ -316,15 +316,7 @@ Public Class Casheir800
         t_dispm_amt.Text = DataGrid_Bill.Rows(idx).Cells("bildiscountpm_amount").Value
     End Sub
     Private Sub B_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Clear.Click
-        Dim keepDispm As String = t_dispm.Text
-        Dim keepMemid As String = T_memid.Text
-        Dim keepVat As String = t_vat.Text
-        Dim keepSv As String = t_sv.Text
         Call ClearRecieve()
-        t_dispm.Text = keepDispm
-        T_memid.Text = keepMemid
-        t_vat.Text = keepVat
-        t_sv.Text = keepSv
     End Sub
 
     Public Function SumMoney() As Boolean
