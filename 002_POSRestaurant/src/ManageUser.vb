@@ -123,10 +123,8 @@ Public Class ManageUser
                     node.Checked = True
                     CheckChildren(node)
                 Next
-                TreeView1.Enabled = True
-            Else
-                TreeView1.Enabled = True
             End If
+            TreeView1.Enabled = True
         End If
 
     End Sub

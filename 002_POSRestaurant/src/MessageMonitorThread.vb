@@ -135,10 +135,9 @@ Public Class MessageMonitorThread
         Catch ThreadAbort As System.Threading.ThreadAbortException
             MessageBox.Show("ThreadAbortException: " & ThreadAbort.Message, "ThreadTutorial")
         Catch ex As Exception
-            ' Any other exception ends the thread after this message. m_ThreadAlive is cleared, so
+            ' Any other exception ends the thread after this message. The flag is cleared, so
             ' Start can begin a new thread.
-            m_ThreadAlive = False
-            System.Threading.Thread.MemoryBarrier()
+            IsRunning = False
             MessageBox.Show("Exception: " & ex.Message, "ThreadTutorial")
         End Try
     End Sub

@@ -184,7 +184,6 @@ Partial Public Class Order_dev
             Exit Sub
         ElseIf (qty = 1 Or res = "Y") And DataGridView1.Rows.Count > 1 Then
             MoveOrder(oid, Table_List.tbname, Table_List.lotid, reason)
-            ObjAcc.manage_kit(oid, "update2", 0, Table_List.tbname, Table_List.lotid)
 
             Prapare_data.gendata(oid, IIf(Ticket_language = "T", "ย้ายโต๊ะ", "Move"), "ครัว", 0, IIf(Table_List.lotid <> 0, Table_List.tbname & "_" & Table_List.lotid, Table_List.tbname), "", 1, Ticket_language, oid)
 
@@ -197,7 +196,6 @@ Partial Public Class Order_dev
 
 
                     MoveOrder(oid, Table_List.tbname, Table_List.lotid, reason)
-                    ObjAcc.manage_kit(oid, "update2", 0, Table_List.tbname, Table_List.lotid)
 
                     Prapare_data.gendata(oid, IIf(Ticket_language = "T", "ย้ายโต๊ะ", "Move"), "ครัว", Order_QTY.selQTY, IIf(Table_List.lotid <> 0, Table_List.tbname & "_" & Table_List.lotid, Table_List.tbname), "", 1, Ticket_language, oid)
 
@@ -216,7 +214,6 @@ Partial Public Class Order_dev
             End If
         ElseIf qty = 1 And res = "N" Then
             MoveOrder(oid, Table_List.tbname, Table_List.lotid, reason)
-            ObjAcc.manage_kit(oid, "update2", 0, Table_List.tbname, Table_List.lotid)
             Prapare_data.gendata(oid, IIf(Ticket_language = "T", "ย้ายโต๊ะ", "Move"), "ครัว", 0, IIf(Table_List.lotid <> 0, Table_List.tbname & "_" & Table_List.lotid, Table_List.tbname), "", 1, Ticket_language, oid)
 
 
@@ -282,15 +279,12 @@ Partial Public Class Order_dev
     End Sub
     Public Sub MoveOrder(ByVal ordid As Integer, ByVal tbname As String, ByVal lot As Integer, ByVal reason As String)
 
-        Try
-            If ObjAcc.MoveOrder(ordid, tbname, lot, reason) Then
-                BindOrder("Load", page_ord)
-            Else
-                Throw New Exception("ย้ายรายการไม่สำเร็จ")
-            End If
-        Catch ex As Exception
-            Throw
-        End Try
+        If ObjAcc.MoveOrder(ordid, tbname, lot, reason) Then
+            BindOrder("Load", page_ord)
+            ObjAcc.manage_kit(ordid, "update2", 0, tbname, lot)
+        Else
+            Throw New Exception("ย้ายรายการไม่สำเร็จ")
+        End If
 
 
     End Sub

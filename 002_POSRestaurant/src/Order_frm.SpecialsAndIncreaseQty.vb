@@ -248,7 +248,6 @@ Partial Public Class Order_frm
                 Dim sp_price As String = ObjAcc.ExecScalar("select isnull(sum(specprice),0) as specprices from special_spec_order where spfodname = '" & Replace(tmp_fd.Rows(0).Item("fodname").ToString(), "'", "''") & "' and specialdesc in (select specialfoodname from ordtrans_sp where ordid = " & oid & ")")
 
 
-                Dim Sp_qty As Object = IIf(sp_price Is Nothing, 0, sp_price)
                 If tmp_fd.Rows(0).Item("fodsusales") = "Y" Then
                     total_price = ((qty * CDec(tmp_fd.Rows(0).Item("fodprice"))) / CDec(tmp_fd.Rows(0).Item("fodunit"))) + sp_price
                     ObjAcc.ExecNonquery("Update ordtrans set ordqty = " & qty & ", ordprice = " & total_price & " where ordid = " & oid)

@@ -154,7 +154,6 @@ Partial Public Class Order_frm
         Else
             If (qty = 1 OrElse k_status = "Y") AndAlso DataGridView1.Rows.Count > 1 Then
                 Call MoveOrder(ordid, Table_List.tbname, Table_List.lotid, reason)
-                ObjAcc.manage_kit(ordid, "update2", 0, Table_List.tbname, Table_List.lotid)
                 Prapare_data.gendata(ordid, IIf(Ticket_language = "T", "ย้ายโต๊ะ", "Move"), "ครัว", 0, IIf(Table_List.lotid <> 0, Table_List.tbname & "_" & Table_List.lotid, Table_List.tbname), "", 1, Ticket_language, ordid)
 
             Else
@@ -165,7 +164,6 @@ Partial Public Class Order_frm
                     If Order_QTY.selQTY <> 0 Then
                         If Order_QTY.selQTY = qty Then
                             Call MoveOrder(ordid, Table_List.tbname, Table_List.lotid, reason)
-                            ObjAcc.manage_kit(ordid, "update2", 0, Table_List.tbname, Table_List.lotid)
                             Prapare_data.gendata(ordid, IIf(Ticket_language = "T", "ย้ายโต๊ะ", "Move"), "ครัว", Order_QTY.selQTY, IIf(Table_List.lotid <> 0, Table_List.tbname & "_" & Table_List.lotid, Table_List.tbname), "", 1, Ticket_language, ordid)
                         Else
                             ObjAcc.SpiltOrder(newID, ordid, t_name, Table_List.tbname, Table_List.lotid, Order_QTY.selQTY, sts)
@@ -179,7 +177,6 @@ Partial Public Class Order_frm
                 Else
                     If qty = 1 And k_status = "N" Then
                         Call MoveOrder(ordid, Table_List.tbname, Table_List.lotid, reason)
-                        ObjAcc.manage_kit(ordid, "update2", 0, Table_List.tbname, Table_List.lotid)
                         Prapare_data.gendata(ordid, IIf(Ticket_language = "T", "ย้ายโต๊ะ", "Move"), "ครัว", 0, IIf(Table_List.lotid <> 0, Table_List.tbname & "_" & Table_List.lotid, Table_List.tbname), "", 1, Ticket_language, ordid)
 
                     End If
@@ -240,16 +237,12 @@ Partial Public Class Order_frm
     End Sub
 
     Sub MoveOrder(ByVal ordid As Integer, ByVal tbname As String, ByVal lot As Integer, ByVal reason As String)
-        Try
-            If ObjAcc.MoveOrder(ordid, tbname, lot, reason) Then
-                BindOrder("Load", page_ord)
-            Else
-                Throw New Exception("ย้ายรายการไม่สำเร็จ")
-            End If
-
-        Catch ex As Exception
-            Throw
-        End Try
+        If ObjAcc.MoveOrder(ordid, tbname, lot, reason) Then
+            BindOrder("Load", page_ord)
+            ObjAcc.manage_kit(ordid, "update2", 0, tbname, lot)
+        Else
+            Throw New Exception("ย้ายรายการไม่สำเร็จ")
+        End If
 
     End Sub
 

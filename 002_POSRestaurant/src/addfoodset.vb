@@ -19,7 +19,6 @@ Public Class addfoodset
     Public FoodSetDiagram As String
     Public FoodSetimage As String
     Public FoodSetflag_hide As String
-    Public Anount_foodset As Integer
     Public FoodSetfodunit As Integer
 
     Dim dt9 As New DataTable
@@ -167,10 +166,8 @@ Public Class addfoodset
             foodset.Dvg_foodset.Rows(foodset.Dvg_foodset.Rows.Count - 1).Cells(5).Value = FoodSetfodunit
 
 
-            ' The label keeps the cents of the sum, while the Integer field holds it rounded to a
-            ' whole number (halves round to even).
+            ' The label keeps the cents of the sum.
             Dim totalWithCents As Double = CDbl(foodset.T_Anount_foodset.Text) + CDbl(FoodSetPrice)
-            Anount_foodset = CInt(totalWithCents)
             ' A zero total formats as ".00" with this pattern.
             foodset.T_Anount_foodset.Text = Format(totalWithCents, "#,###.00")
         End If

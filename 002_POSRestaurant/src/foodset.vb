@@ -39,7 +39,6 @@ Public Class foodset
 
     Sub init_value()
 
-        addfoodset.Anount_foodset = 0
         T_Anount_foodset.Text = 0
         T_fodid.Text = ""
 

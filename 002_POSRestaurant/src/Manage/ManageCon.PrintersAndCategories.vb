@@ -232,6 +232,8 @@ Partial Public Class ManageCon
                     End If
 
                 End If
+                ' The first printer is not installed and there is no 'Bill' row.
+                Return " ;;;"
             End If
         Else
 
@@ -268,9 +270,7 @@ Partial Public Class ManageCon
                 End If
             End If
         End If
-        ' Reached only when no 'Bill' row exists. After a failed first lookup this returns
-        ' " ;;;"; with no rows at all it returns ";;;".
-        If myDT.Rows.Count > 0 Then Return " ;;;"
+        ' Reached only when neither the printer row nor a 'Bill' row exists, and then gives ";;;".
         Return printer_bill & ";" & checkprinter & ";" & print_version & ";" & orderstyles
     End Function
 
