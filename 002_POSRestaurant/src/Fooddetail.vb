@@ -529,8 +529,8 @@ Public Class FoodDetail
 
     ''' <summary>
     ''' Draws the price text onto a small transparent PNG, 20 px high. Width depends on character
-    ''' count: up to 2 gives 30 px, 3 gives 35 px, 4 gives 42 px. Widths are set only for lengths up
-    ''' to 4.
+    ''' count: up to 2 gives 30 px, 3 gives 35 px, 4 gives 42 px, and each further character 7 px
+    ''' more.
     ''' </summary>
     Private Sub create_image(ByVal str As String, ByVal fod_id As String)
         Dim strText As String
@@ -549,8 +549,8 @@ Public Class FoodDetail
         Dim fontWidth As Integer
         If str.Length = 3 Then
             fontWidth = 35
-        ElseIf str.Length = 4 Then
-            fontWidth = 42
+        ElseIf str.Length >= 4 Then
+            fontWidth = 7 * str.Length + 14
         ElseIf str.Length <= 2 Then
             fontWidth = 30
         End If

@@ -372,6 +372,8 @@ Public Class GetGlobal
     Public Customer_signature As String = ConfigurationSettings.AppSettings("Customer_signature")
     Public Prirolia_Shop As String = ConfigurationSettings.AppSettings("Prirolia_Shop")
     Public Network_version As String = ConfigurationSettings.AppSettings("Network_version")
+    Public Admin_password As String = ConfigurationSettings.AppSettings("Admin_password")
+    Public Setting_admin_password As String = ConfigurationSettings.AppSettings("Setting_admin_password")
 End Class
 
 Public Class GetPrinterAllJob

@@ -511,9 +511,9 @@ Public Class LogIn
                         If Demo = "Y" Then
                             MaxFoodlist = 20
                         Else
-                            MaxFoodlist = Food_Max_Button_row
+                            MaxFoodlist = Food_Max_Button_page
                         End If
-                        PerPageFoodlist = Food_Max_Button_page
+                        PerPageFoodlist = Food_Max_Button_row
                         fontHeight_foodlist = 12
                         fontHeight_foodlist2 = 9
                         fontHeight_foodpic = 12

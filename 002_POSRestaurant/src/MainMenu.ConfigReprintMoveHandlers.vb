@@ -18,7 +18,7 @@ Partial Public Class MainMenu
             Member_cal.Text = "โปรดระบุรหัสผ่าน"
             Member_cal.TextBox1.PasswordChar = "*"
             Member_cal.ShowDialog()
-            If Member_cal.TextBox1.Text.ToUpper = "POS007" Then
+            If Member_cal.TextBox1.Text.ToUpper = Admin_password Then
                 ' The flag is written to the config file before exiting, so the next start reads
                 ' it.
                 AppConfigFileSettings.UpdateAppSettings("ActivePrintserver", "Y")
@@ -55,7 +55,7 @@ Partial Public Class MainMenu
                 Member_cal.TextBox1.PasswordChar = "*"
                 Member_cal.ShowDialog()
 
-                If Member_cal.TextBox1.Text.ToUpper = "POS007" Then
+                If Member_cal.TextBox1.Text.ToUpper = Admin_password Then
                     AppConfigFileSettings.UpdateAppSettings("ActivePrintserver", "Y")
 
                     If ShareValue.UserDetail.Count > 0 AndAlso ShareValue.Strict_login = "Y" Then

@@ -155,7 +155,7 @@ Partial Public Class MainMenu
             Member_cal.Text = "โปรดระบุรหัสผ่าน"
             Member_cal.TextBox1.PasswordChar = "*"
             Member_cal.ShowDialog()
-            If UCase(Member_cal.TextBox1.Text) = "POS007" Then
+            If UCase(Member_cal.TextBox1.Text) = Admin_password Then
                 Dim logined As Integer
                 AppConfigFileSettings.UpdateAppSettings("Check_Kit_Delay", "N")
                 If UserDetail.Count > 0 AndAlso Strict_login = "Y" Then
@@ -181,7 +181,7 @@ Partial Public Class MainMenu
                 Member_cal.Text = "โปรดระบุรหัสผ่าน"
                 Member_cal.TextBox1.PasswordChar = "*"
                 Member_cal.ShowDialog()
-                If UCase(Member_cal.TextBox1.Text) = "POS007" Then
+                If UCase(Member_cal.TextBox1.Text) = Admin_password Then
                     Dim sqlStr2 As String
                     Dim logined As Integer
                     AppConfigFileSettings.UpdateAppSettings("Check_Kit_Delay", "N")
@@ -216,7 +216,7 @@ Partial Public Class MainMenu
             Member_cal.Text = "โปรดระบุรหัสผ่าน"
             Member_cal.TextBox1.PasswordChar = "*"
             Member_cal.ShowDialog()
-            If UCase(Member_cal.TextBox1.Text) = "POS007" Then
+            If UCase(Member_cal.TextBox1.Text) = Admin_password Then
                 Dim logined As Integer
                 AppConfigFileSettings.UpdateAppSettings("Check_Kit_Delay", "Y")
                 If UserDetail.Count > 0 AndAlso Strict_login = "Y" Then
@@ -242,7 +242,7 @@ Partial Public Class MainMenu
                 Member_cal.Text = "โปรดระบุรหัสผ่าน"
                 Member_cal.TextBox1.PasswordChar = "*"
                 Member_cal.ShowDialog()
-                If UCase(Member_cal.TextBox1.Text) = "POS007" Then
+                If UCase(Member_cal.TextBox1.Text) = Admin_password Then
                     Dim sqlstr2 As String
 
                     Dim logined As Integer
@@ -277,7 +277,7 @@ Partial Public Class MainMenu
             Member_cal.Text = "โปรดระบุรหัสผ่าน"
             Member_cal.TextBox1.PasswordChar = "*"
             Member_cal.ShowDialog()
-            If UCase(Member_cal.TextBox1.Text) = "POS007" Then
+            If UCase(Member_cal.TextBox1.Text) = Admin_password Then
                 Dim logined As Integer
                 AppConfigFileSettings.UpdateAppSettings("ActivePrintserver", "N")
                 If UserDetail.Count > 0 AndAlso Strict_login = "Y" Then
@@ -316,7 +316,7 @@ Partial Public Class MainMenu
                 Member_cal.Text = "โปรดระบุรหัสผ่าน"
                 Member_cal.TextBox1.PasswordChar = "*"
                 Member_cal.ShowDialog()
-                If UCase(Member_cal.TextBox1.Text) = "POS007" Then
+                If UCase(Member_cal.TextBox1.Text) = Admin_password Then
                     Dim sqlstr2 As String
 
                     Dim logined As Integer

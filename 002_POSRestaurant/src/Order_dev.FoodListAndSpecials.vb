@@ -251,6 +251,7 @@ Partial Public Class Order_dev
     End Function
 
     'special*********************************************************************************************************************************************************
+    Dim min_sp, max_sp As Integer ' the lowest and highest special group id on the page, for Next and Back
     Sub BindSpecial(ByVal Type As String)
         Try
             General.ClearControls(GroupBox7)
@@ -260,14 +261,16 @@ Partial Public Class Order_dev
                 ' longer holds the food list.
                 food_l = "select top " & 9 & " * from specgrp_tbl where  flag_hide = 'N' order by specgrpid "
             ElseIf Type = "Next" Then
-                food_l = "select top " & 9 & " * from specgrp_tbl where  specgrpid > " & max_fl & " and flag_hide = 'N'  order by specgrpid"
+                food_l = "select top " & 9 & " * from specgrp_tbl where  specgrpid > " & max_sp & " and flag_hide = 'N'  order by specgrpid"
             Else
                 ' Back reads the groups in descending order. CreateSpecial sorts them ascending
                 ' again.
-                food_l = "select top " & 9 & " * from specgrp_tbl where  specgrpid < " & min_fl & " and flag_hide = 'N' order by specgrpid desc"
+                food_l = "select top " & 9 & " * from specgrp_tbl where  specgrpid < " & min_sp & " and flag_hide = 'N' order by specgrpid desc"
             End If
             tb_fl = ObjAcc.GetDataTable(food_l, "specgrp_tbl")
             If tb_fl.Rows.Count > 0 Then
+                min_sp = tb_fl.Compute("min(specgrpid)", "")
+                max_sp = tb_fl.Compute("max(specgrpid)", "")
                 CreateSpecial()
             End If
         Catch ex As Exception

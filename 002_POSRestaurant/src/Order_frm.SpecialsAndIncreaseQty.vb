@@ -20,6 +20,7 @@ Partial Public Class Order_frm
 
     End Function
 
+    Dim min_sp, max_sp As Integer ' the lowest and highest special group id on the page, for Next and Back
     Public Sub BindSpecial(ByVal Type As String)
 
         Try
@@ -29,14 +30,16 @@ Partial Public Class Order_frm
             If Type = "Load" Then
                 food_l = "select top " & 9 & " * from specgrp_tbl where  flag_hide = 'N' order by specgrpid "
             ElseIf Type = "Next" Then
-                food_l = "select top " & 9 & " * from specgrp_tbl where  specgrpid > " & max_fl & " and flag_hide = 'N' " & " order by specgrpid"
+                food_l = "select top " & 9 & " * from specgrp_tbl where  specgrpid > " & max_sp & " and flag_hide = 'N' " & " order by specgrpid"
             Else
-                food_l = "select top " & 9 & " * from specgrp_tbl where  specgrpid < " & min_fl & " and flag_hide = 'N'" & " order by specgrpid desc"
+                food_l = "select top " & 9 & " * from specgrp_tbl where  specgrpid < " & min_sp & " and flag_hide = 'N'" & " order by specgrpid desc"
             End If
 
             tb_fl = ObjAcc.GetDataTable(food_l, "specgrp_tbl")
 
             If tb_fl.Rows.Count > 0 Then
+                min_sp = tb_fl.Compute("min(specgrpid)", "")
+                max_sp = tb_fl.Compute("max(specgrpid)", "")
                 CreateSpecial()
             End If
 

@@ -59,7 +59,7 @@ Public Class PrintBill_ThreadWorker
         Dim nBill As Integer = WorkItem.nBill
         Dim t_disper As Integer = WorkItem.t_disper
         Dim t_discash As Integer = WorkItem.t_discash
-        Dim t_net As Integer = WorkItem.t_net
+        Dim t_net As Decimal = WorkItem.t_net
         Dim t_table As String = WorkItem.t_table
         Dim t_lot As Integer = WorkItem.t_lot
         Dim t_memid As String = WorkItem.t_memid

@@ -338,5 +338,7 @@ Public NotInheritable Class ShareValue
     Public Shared show_cashchecker_on_report As String = glo.show_cashchecker_on_report
     Public Shared Com_after_discount As String = glo.Com_after_discount
     Public Shared Customer_signature As String = glo.Customer_signature
+    Public Shared Admin_password As String = glo.Admin_password
+    Public Shared Setting_admin_password As String = glo.Setting_admin_password
     Public Shared POS_language As String
 End Class

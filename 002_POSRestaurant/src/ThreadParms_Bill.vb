@@ -12,7 +12,7 @@ Public Class ThreadParms_Bill
     Dim m_nBill As Integer
     Dim m_t_disper As Integer
     Dim m_t_discash As Integer
-    Dim m_t_net As Integer
+    Dim m_t_net As Decimal
     Dim m_table As String
     Dim m_lot As Integer
     Dim m_t_dispm As Integer
@@ -51,7 +51,7 @@ Public Class ThreadParms_Bill
     ''' them matched. Omitted trailing arguments give debt 0, deposit 0 and an empty
     ''' reprint_billDate.
     ''' </summary>
-    Public Sub New(ByVal Doctype As String, ByVal bill_typ As String, ByVal nBill As Integer, ByVal t_disper As Integer, ByVal t_discash As Integer, ByVal t_net As Integer, ByVal t_table As String, ByVal t_lot As Integer, ByVal t_memid As String, ByVal t_dispm As Integer, ByVal sv_percent As Integer, ByVal vat_percent As Integer, ByVal numof_copy As Integer, ByVal Bill_lang As String, ByVal vat_type As String, ByVal tb_name As String, ByVal t_bilbeforetotal As Integer, ByVal t_total As Integer, ByVal t_rcash As Integer, ByVal t_rcreditcash As Integer, ByVal t_rgif As Integer, ByVal t_rnet As Integer, ByVal Vat_cal As String, ByVal SV_cal As String, ByVal SV_Charge As String, ByVal Print_logo As String, ByVal disp_amount As Integer, ByVal dispm_amount As Integer, Optional ByVal debt As Integer = 0, Optional ByVal deposit As Integer = 0, Optional ByVal reprint_billDate As String = "")
+    Public Sub New(ByVal Doctype As String, ByVal bill_typ As String, ByVal nBill As Integer, ByVal t_disper As Integer, ByVal t_discash As Integer, ByVal t_net As Decimal, ByVal t_table As String, ByVal t_lot As Integer, ByVal t_memid As String, ByVal t_dispm As Integer, ByVal sv_percent As Integer, ByVal vat_percent As Integer, ByVal numof_copy As Integer, ByVal Bill_lang As String, ByVal vat_type As String, ByVal tb_name As String, ByVal t_bilbeforetotal As Integer, ByVal t_total As Integer, ByVal t_rcash As Integer, ByVal t_rcreditcash As Integer, ByVal t_rgif As Integer, ByVal t_rnet As Integer, ByVal Vat_cal As String, ByVal SV_cal As String, ByVal SV_Charge As String, ByVal Print_logo As String, ByVal disp_amount As Integer, ByVal dispm_amount As Integer, Optional ByVal debt As Integer = 0, Optional ByVal deposit As Integer = 0, Optional ByVal reprint_billDate As String = "")
         m_bill_typ = bill_typ
         m_nBill = nBill
         m_t_disper = t_disper
@@ -116,7 +116,7 @@ Public Class ThreadParms_Bill
             Return m_t_discash
         End Get
     End Property
-    Public ReadOnly Property t_net() As Integer
+    Public ReadOnly Property t_net() As Decimal
         Get
             Return m_t_net
         End Get

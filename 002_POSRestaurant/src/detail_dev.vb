@@ -33,11 +33,11 @@ Public Class detail_dev
         TextBox3.Text = "0"
         TextBox6.Text = ""
         TextBox5.Text = ""
-        ' Order matters. findcustomer_info runs last, and its ClearData path overwrites the bill
-        ' and slot numbers that bindsum filled in.
+        ' findcustomer_info runs before bindsum: its ClearData path also blanks the bill and slot
+        ' numbers, which bindsum then fills in.
         Call BindOrder()
-        bindsum()
         findcustomer_info()
+        bindsum()
     End Sub
     Public Sub findcustomer_info()
 
@@ -138,9 +138,8 @@ Public Class detail_dev
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        ' TextBox5 holds biltblnm only when bindsum found the paid bill and findcustomer_info
-        ' found the member, because ClearData also blanks it. Otherwise the slot name passed here
-        ' is the blank text set at load.
+        ' TextBox5 holds biltblnm when bindsum found the paid bill. Otherwise the slot name passed
+        ' here is the blank text set at load.
         ObjAcc.close_table(TextBox5.Text)
         Me.Close()
     End Sub

@@ -253,11 +253,10 @@ Public Class foodset
 
     Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
         If T_fodid.Text <> "" Then
-            If del_data() = True Then
-                If insert_date() = True Then
-                    MessageBox.Show("บันทึกข้อมูลเรียบร้อยแล้ว!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    clear_All_data()
-                End If
+            ' insert_date runs del_data once every row is built.
+            If insert_date() = True Then
+                MessageBox.Show("บันทึกข้อมูลเรียบร้อยแล้ว!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                clear_All_data()
             End If
         Else
             foodsetname_tbx.Focus()
@@ -297,14 +296,15 @@ Public Class foodset
                 fodsetname_eng = ObjGen.CheckNull(Dvg_foodset.Rows(i).Cells("fodname_eng").Value, "")
                 fodsetprice = Format(CDbl(ObjGen.CheckNull(Dvg_foodset.Rows(i).Cells("fodprice").Value, "")), "0.00")
 
-                sql_str = "insert into fodsetmast (fodid,foodsetold_id,fodsetname,fodsetprice,CreateName,CreateDate,fodsetname_eng) values  (" & T_fodid.Text & "," & foodid & ",'" & foodsetold_id.Replace("'", "''") & "'," & fodsetprice & ", " & ShareValue.UserDetail(0) & ",'" & ObjGen.ChgDate(Now, 0) & "','" & fodsetname_eng.Replace("'", "''") & "') "
-
-                If objSQL.ExecNonquery(sql_str) <> True Then ok = False
+                sql_str = sql_str & "insert into fodsetmast (fodid,foodsetold_id,fodsetname,fodsetprice,CreateName,CreateDate,fodsetname_eng) values  (" & T_fodid.Text & "," & foodid & ",'" & foodsetold_id.Replace("'", "''") & "'," & fodsetprice & ", " & ShareValue.UserDetail(0) & ",'" & ObjGen.ChgDate(Now, 0) & "','" & fodsetname_eng.Replace("'", "''") & "') ;"
 
             Next
+            ' The old items are deleted only once every row is built, and the rows go in one batch.
+            ok = del_data() AndAlso (sql_str = "" OrElse objSQL.ExecNonquery(sql_str))
             If Not ok Then MessageBox.Show("บันทึกข้อมูลไม่สำเร็จ!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return ok
         Catch ex As Exception
+            MessageBox.Show("บันทึกข้อมูลไม่สำเร็จ!!", "ผลการทำงาน", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End Try
     End Function

@@ -49,15 +49,18 @@ Public Class frmFoodformula
     Function Newfood() As Boolean
         If dgvItem2.Rows.Count > 0 Then
             Dim sql As String
+            Dim rows As String = ""
             For i As Integer = 0 To dgvItem2.Rows.Count - 1
                 sql = "Insert Into food_formula(fodid,item_id,amount)values(<fodid>,<item_id>,<amount>)"
                 sql = sql.Replace("<fodid>", txtid.Text)
                 sql = sql.Replace("<item_id>", dgvItem2.Rows(i).Cells(0).Value.ToString())
                 sql = sql.Replace("<amount>", Format(CDbl(ObjGen.CheckNull(dgvItem2.Rows(i).Cells(2).Value.ToString(), "")), "0.00"))
 
-                ObjAcc.ExecNonquery(sql)
+                rows = rows & sql & ";"
             Next
-            Return (True)
+            ' Every row is built before the old formula is deleted, so a bad amount leaves it as it
+            ' was; the rows then go in one batch.
+            Return Deletefood() AndAlso ObjAcc.ExecNonquery(rows)
         Else
             Return (False)
         End If
@@ -123,7 +126,6 @@ Public Class frmFoodformula
                     Try
                         Me.Cursor = Cursors.WaitCursor
                         Type = "ADD"
-                        Deletefood()
                         Newfood()
                         Me.Cursor = Cursors.Default
 

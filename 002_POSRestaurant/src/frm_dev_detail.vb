@@ -154,6 +154,9 @@ Public Class frm_dev_detail
         sql = sql.Replace("<mobile>", Replace(txtmobile.Text, "'", "''"))
         sql = sql.Replace("<Detial>", Replace(txtDetail.Text, "'", "''"))
         sql = sql.Replace("<Remark>", Replace(txtRemark.Text, "'", "''"))
+        ' The delivery address is typed here, not copied from the member's own address, so the
+        ' flag behind frmMember's copy box is written as "N".
+        sql = sql.Replace("<copy_flag>", "N")
         Return ObjAcc.ExecNonquery(sql)
     End Function
 
@@ -200,8 +203,7 @@ Public Class frm_dev_detail
         ' A memID of "0" means the list was closed without a selection, and the current screen is
         ' left unchanged.
         If frmMemberList.memID <> "0" Then
-            ' The selected id is kept in GroupBox2.Tag so a save can reload the same member
-            ' afterwards.
+            ' The selected id is kept in GroupBox2.Tag.
             GroupBox2.Tag = frmMemberList.memID
             BindMemberDeliveryDetail(GroupBox2.Tag)
         Else
@@ -214,11 +216,14 @@ Public Class frm_dev_detail
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        If UpdateMemberDev() = True Then
+        ' Without a loaded customer the update matches no row, so nothing would be saved.
+        If lblMem.Text = "" Then
+            MessageBox.Show("กรุณาระบุข้อมูลลูกค้าและสถานที่จัดส่งก่อน", "ผลการตรวจสอบ", MessageBoxButtons.OK)
+        ElseIf UpdateMemberDev() = True Then
             MessageBox.Show("แก้ไขข้อมูลการจัดส่งเรียบร้อยแล้ว", "ผลการตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ' Reloading from the database shows what was actually stored rather than what was
-            ' typed.
-            BindMemberDeliveryDetail(GroupBox2.Tag)
+            ' typed, for the member just saved (frmMember's sign-up fills lblMem, not GroupBox2.Tag).
+            BindMemberDeliveryDetail(lblMem.Text)
         End If
     End Sub
 

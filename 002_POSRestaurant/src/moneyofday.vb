@@ -38,9 +38,9 @@ Public Class moneyofday
 
     Sub showdata()
         Dim dt As New DataTable
-        ' Each save inserts a new row, so several saves on one date all match here; only the first
-        ' returned row is shown.
-        Dim strSQL As String = "select u_money,u_date from money_of_day  where  u_date = (select max(u_date)  from money_of_day)"
+        ' Each save inserts a new row, so several saves on one date all match here; the newest
+        ' (highest ID) comes first and is shown.
+        Dim strSQL As String = "select u_money,u_date from money_of_day  where  u_date = (select max(u_date)  from money_of_day) order by ID desc"
         dt = objAcc.GetDataTable(strSQL, "")
         If dt.Rows.Count > 0 Then
             t_money.Text = objgen.CheckNull(dt.Rows(0)("u_money"), "")

@@ -7,7 +7,7 @@ Public Class re_printbill
     Dim Prapare_data As New Prepare_data.Prepare_datatoprint
     Dim tb_S As New DataTable
     Dim ObjGen As New General
-    Dim tmp_total As Integer
+    Dim tmp_total As Decimal
 
 
     Private Sub re_printbill_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

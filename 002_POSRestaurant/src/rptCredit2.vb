@@ -54,9 +54,12 @@ Public Class rptCredit2
             cno = cbxType.Text
         End If
 
-        ' Only "ไม่ระบุ" in both boxes, "หรือ", or "และ" with a specific card refill the grid.
-        ' Every other combination leaves dt and the grid as they were.
-        If op_tbx.Text = "ไม่ระบุ" And cbxType.Text = "ไม่ระบุ" Then
+        ' The same combinations as ShowReport's refill the grid with the same queries; only a card
+        ' chosen without an operator leaves dt and the grid as they were.
+        If (op_tbx.Text = "ไม่ระบุ" And cbxType.Text = "ไม่ระบุ") OrElse (op_tbx.Text = "และ" And cbxType.Text = "ไม่ระบุ") OrElse _
+               (op_tbx.Text = "หรือ" And cbxType.Text = "ทั้งหมด") OrElse _
+               (op_tbx.Text = "และ" And cbxType.Text = "ทั้งหมด") OrElse _
+               (op_tbx.Text = "หรือ" And cbxType.Text = "ไม่ระบุ") Then
             ' pos_date is turned into style 112 text (eight-digit year, month, day) and compared
             ' as strings. ChgDate(..., 2) has to return the same layout for the range to order by
             ' date. Style 103 makes bilcdate day/month/year text, so the grid and the spreadsheet
@@ -79,7 +82,7 @@ Public Class rptCredit2
             End If
         End If
 
-        If op_tbx.Text = "หรือ" Then
+        If op_tbx.Text = "หรือ" And cbxType.Text <> "ทั้งหมด" And cbxType.Text <> "ไม่ระบุ" Then
             sqlTxt1 = " SELECT billctrl.billid,  CONVERT(VARCHAR(11),billctrl.bilcdate,103) as bilcdate, billctrl.biltblnm, empmast.Emp_Name," & _
                        "bilbeforetotal, billctrl.bildiscountc, billctrl.bildiscountp_amount, billctrl.bildiscountpm_amount," & _
                               " billctrl.biltotal,credit_type,billcredit_receive" & _
@@ -154,7 +157,7 @@ Public Class rptCredit2
 
         End If
 
-        If op_tbx.Text = "หรือ" Then
+        If op_tbx.Text = "หรือ" And cbxType.Text <> "ทั้งหมด" And cbxType.Text <> "ไม่ระบุ" Then
             sqlTxt4 = " SELECT billctrl.billid,  CONVERT(VARCHAR(11),billctrl.bilcdate,103) as bilcdate, billctrl.biltblnm, " & _
                       "empmast.Emp_Name,bilbeforetotal, billctrl.bildiscountc, billctrl.bildiscountp_amount, billctrl.bildiscountpm_amount, billctrl.biltotal,credit_type,billcredit_receive" & _
                              " FROM billctrl INNER JOIN empmast ON billctrl.user_receive = empmast.Emp_ID " & _
@@ -209,7 +212,7 @@ Public Class rptCredit2
         Dim ci As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         ' The grid disallows user-added rows, so Rows.Count holds only fetched bills and no blank
         ' new-row placeholder is exported. The grid is hidden; it exists to feed this export, so
-        ' the spreadsheet follows ShowData's query, not the report's.
+        ' the spreadsheet follows ShowData's query, the same as the report's.
         If dgvCredit.Rows.Count = 0 Then
             MessageBox.Show("ไม่พบข้อมูล", "ผลการตรวจสอบ", MessageBoxButtons.OK)
             Return

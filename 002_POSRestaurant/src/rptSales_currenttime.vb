@@ -444,11 +444,11 @@ Public Class rptSales_currenttime
             Else
                 var_day = "31"
             End If
-            ' The month range always uses the current year (Year(Now)), not the year in ComboBox2.
+            ' The month range uses the year in ComboBox2, as year mode does.
             ' Both bounds are built day first, as dd/month/yyyy plus a time, and pass through
             ' objgen.ChgDate before they reach the query.
-            from_date1 = "01/" & ComboBox1.SelectedItem & "/" & Year(Now) & " 00:00:01 AM"
-            to_date1 = var_day & "/" & ComboBox1.SelectedItem & "/" & Year(Now) & " 11:59:59 PM"
+            from_date1 = "01/" & ComboBox1.SelectedItem & "/" & ComboBox2.Text & " 00:00:01 AM"
+            to_date1 = var_day & "/" & ComboBox1.SelectedItem & "/" & ComboBox2.Text & " 11:59:59 PM"
         End If
         If rbYear.Checked = True Then
             ' Year mode covers 1 January to 31 December of the year shown in ComboBox2.

@@ -378,11 +378,10 @@ Public Class rptdebt_detail
             Else
                 var_day = "31"
             End If
-            ' The month number is concatenated without padding, and the year comes from the clock,
-            ' not from ComboBox2. For April this gives "01/4/" and "30/4/" followed by the current
-            ' year.
-            from_date1 = "01/" & ComboBox1.SelectedItem & "/" & Year(Now)
-            to_date1 = var_day & "/" & ComboBox1.SelectedItem & "/" & Year(Now)
+            ' The month number is concatenated without padding, and the year comes from ComboBox2,
+            ' as in year mode. For April this gives "01/4/" and "30/4/" followed by that year.
+            from_date1 = "01/" & ComboBox1.SelectedItem & "/" & ComboBox2.Text
+            to_date1 = var_day & "/" & ComboBox1.SelectedItem & "/" & ComboBox2.Text
         End If
         If rbYear.Checked = True Then
             ' Covers the whole selected year, from 1 January to 31 December.

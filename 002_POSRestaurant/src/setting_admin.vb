@@ -79,8 +79,8 @@ Public Class setting_admin
         dt8 = objSQL.GetDataTable(strSQL_disc, "tb1")
         If Not dt8 Is Nothing Then
             For i = 0 To dt8.Rows.Count - 1
-                ' CStr throws on a DBNull tblseat or tblid, and this loop does not catch it.
-                Call create_image_seat(CStr(dt8.Rows(i)("tblseat")), CStr(dt8.Rows(i)("tblid")))
+                ' A table without a seat count gets an empty image.
+                Call create_image_seat(ObjGen.CheckNull(dt8.Rows(i)("tblseat"), ""), CStr(dt8.Rows(i)("tblid")))
             Next i
         End If
     End Sub
@@ -94,11 +94,11 @@ Public Class setting_admin
             Dim min_w As Integer = 20
             Dim min_h As Integer = 30
             ' Width follows the text length: up to 2 characters gives 30, 3 gives 35, 4 gives 42,
-            ' and 5 or more keeps the starting 30.
+            ' and each further character 7 more, as FoodDetail draws it.
             If str.Length = 3 Then
                 min_h = 35
-            ElseIf str.Length = 4 Then
-                min_h = 42
+            ElseIf str.Length >= 4 Then
+                min_h = 7 * str.Length + 14
             ElseIf str.Length <= 2 Then
                 min_h = 30
             End If

@@ -6,7 +6,7 @@ Public Class Setting_password
     ''' </summary>
     Private Sub Setting_password_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         If e.KeyChar = Chr(Keys.Enter) Then
-            If TextBox1.Text = "POS123" Then
+            If TextBox1.Text = Setting_admin_password Then
                 setting_admin.Show()
                 Me.Hide()
                 MainMenu.Hide()

@@ -466,4 +466,94 @@ Public Class BackOfficeTests
         Pos.Query("pos_admin", "delete from ordtrans where ordbillto = 'BO 9'")
     End Sub
 
+    ''' <summary>A new dish priced 12345 is saved with its price image, and success is shown.</summary>
+    <Fact>
+    Public Sub DishWithFiveDigitPriceIsSaved()
+        Start()
+        Pos.Query("pos_admin", "delete from fodmast where fodname = 'BO ล็อบสเตอร์'")
+        Ui.Run(Sub()
+                   Ui.Click(Forms.MainMenu, "Button15")
+                   Dim f As FoodDetail = Forms.FoodDetail
+                   f.fodname_tbx.Text = "BO ล็อบสเตอร์"
+                   f.fodgrp_cmb.Text = "อาหารจานเดียว"
+                   f.fodprice_tbx.Text = "12345"
+                   Ui.Replies.Enqueue(DialogResult.Yes)
+                   Ui.Click(f, "ToolStripButton3")
+               End Sub)
+        Assert.Contains("เพิ่มข้อมูลเรียบร้อยแล้ว!!", Ui.Messages)
+        Dim image As String = CStr(Pos.Scalar("select fodprice_iamge from fodmast where fodname = 'BO ล็อบสเตอร์'"))
+        Assert.True(IO.File.Exists(IO.Path.Combine(ShareValue.SavePath, image.Replace("\"c, "/"c))))
+    End Sub
+
+    ''' <summary>A set item whose price cell was emptied: the save fails with a message and the set keeps its items.</summary>
+    <Fact>
+    Public Sub SetWithEmptiedPriceKeepsItsItems()
+        Start()
+        Pos.Query("pos_admin", "delete from fodsetmast where fodid in (select fodid from fodmast where fodname = 'BO ชุด')")
+        Pos.Query("pos_admin", "delete from fodmast where fodname = 'BO ชุด'")
+        Pos.Query("pos_admin", "insert into fodmast (fodname, fodname_eng, fodprice, fodgrp, grpid, flag_hide, order_id) values ('BO ชุด', 'BO set', 99, 'อาหารชุด', 1, 'N', 99)")
+        Dim setid As Integer = CInt(Pos.Scalar("select fodid from fodmast where fodname = 'BO ชุด'"))
+        Pos.Query("pos_admin", "insert into fodsetmast (fodid, foodsetold_id, fodsetname, fodsetprice) select @p0, fodid, fodname, fodprice from fodmast where fodname in (N'ผัดไทย', N'ข้าวผัดกุ้ง')", setid)
+        Ui.Run(Sub()
+                   Ui.Click(Forms.MainMenu, "Button19")
+                   Dim f As foodset = Forms.foodset
+                   f.foodsetname_tbx.SelectedItem = "BO ชุด|BO set"
+                   Assert.Equal(2, f.Dvg_foodset.Rows.Count)
+                   f.Dvg_foodset.Rows(1).Cells("fodprice").Value = ""
+                   Ui.Click(f, "ToolStripButton8")
+               End Sub)
+        Assert.Contains("บันทึกข้อมูลไม่สำเร็จ!!", Ui.Messages)
+        Assert.Equal(2, CInt(Pos.Scalar("select count(*) from fodsetmast where fodid = @p0", setid)))
+    End Sub
+
+    ''' <summary>A formula saved with a mistyped amount ("1..5") leaves the food's old formula as it was.</summary>
+    <Fact>
+    Public Sub FormulaWithBadAmountKeepsTheOldOne()
+        Start()
+        Dim fodid As Integer = CInt(Pos.Scalar("select fodid from fodmast where fodname = N'ผัดไทย'"))
+        Pos.Query("pos_admin", "delete from food_formula where fodid = @p0; insert into food_formula (fodid, item_id, amount) values (@p0, 1, 2), (@p0, 2, 3)", fodid)
+        Ui.Run(Sub()
+                   Dim f As frmFoodformula = Forms.frmFoodformula
+                   f.Show()
+                   f.txtid.Text = CStr(fodid)
+                   For Each row As String() In {New String() {"1", "BO หมู", "2"}, New String() {"2", "BO กุ้ง", "1..5"}}
+                       f.cbxItem.Tag = row(0)
+                       f.cbxItem.Text = row(1)
+                       f.txtAmount.Text = row(2)
+                       Ui.Click(f, "btAdd")
+                   Next
+                   Ui.Replies.Enqueue(DialogResult.Yes)
+                   Ui.Click(f, "ToolStripButton2")
+                   f.Close()
+               End Sub)
+        Dim dt As DataTable = Pos.Query("pos_admin", "select item_id, amount from food_formula where fodid = @p0 order by item_id", fodid)
+        Assert.Equal({2D, 3D}, dt.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("amount"))).ToArray())
+    End Sub
+
+    ''' <summary>The history copy of fodmast keeps a dish whose English name has a quote in it.</summary>
+    <Fact>
+    Public Sub HistoryCopyKeepsNameWithQuote()
+        Start()
+        Pos.Query("pos_admin", "update fodmast set fodname_eng = 'Chef''s noodles' where fodname = N'ผัดไทย'")
+        Ui.Run(Sub() Call New Manage.ManageCon().BackupDatabase("fodmast", 0))
+        Assert.Equal(1, CInt(Pos.Query("pos_admin_report", "select count(*) from fodmast where fodname_eng = @p0", "Chef's noodles").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>Rebuilding the seat images draws every table, one without a seat count too, and gives the cursor back.</summary>
+    <Fact>
+    Public Sub SeatImagesWithTableWithoutSeatCount()
+        Start()
+        Pos.Query("pos_admin", "update tblmast set tblseat = null where tblname = '1'")
+        Dim tblid As Integer = CInt(Pos.Scalar("select tblid from tblmast where tblname = '1'"))
+        Dim cursor As Cursor = Nothing
+        Ui.Run(Sub()
+                   Dim f As setting_admin = Forms.setting_admin
+                   f.Show()
+                   Ui.Click(f, "Button2")
+                   cursor = f.Cursor
+                   f.Close()
+               End Sub)
+        Assert.Equal(Cursors.Default, cursor)
+        Assert.True(IO.File.Exists(IO.Path.Combine(ShareValue.SavePath, "table_seat/" & tblid & ".PNG")))
+    End Sub
 End Class

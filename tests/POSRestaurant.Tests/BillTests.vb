@@ -384,7 +384,7 @@ Public Class BillTests
     <Fact>
     Public Sub ReprintBill_PaidBillOfThePosDate_GoesToTheBillPrinter()
         Ui.Reset()
-        SeedTable("ต้มยำกุ้ง", 1, 120)
+        SeedTable("ต้มยำกุ้ง", 1, 125.5D)
         Dim printedBefore As Integer = Pos.Printed("BillPrinter").Length
         ' Bill printing on (as the print settings screen sets it): LoginPG then starts the bill queue.
         ShareValue.SetParameter("Bill_Print", "Y")
@@ -395,7 +395,8 @@ Public Class BillTests
                                                        End Sub)
             Dim printed As String = PrintedSince(printedBefore, "ต้มยำกุ้ง")
             Assert.Contains("ต้มยำกุ้ง", printed)
-            Assert.Contains("132.00", printed)
+            ' 125.50 and 12 of service: the total keeps its satang.
+            Assert.Contains("137.50", printed)
         Finally
             ShareValue.SetParameter("Bill_Print", "N")
         End Try
@@ -681,5 +682,23 @@ Public Class BillTests
         Finally
             Pos.Query("pos_admin", "update fodmast set fodprom = 0; update empmast set Dis_Percent = 0, Dis_Cash = 0")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub OpeningAmountShowsTheLastSaveOfTheDay()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        Pos.Query("pos_admin", "delete from money_of_day")
+        For Each amount As Decimal In {100D, 250D}
+            Pos.Query("pos_admin", "insert into money_of_day (u_money, u_date) values (@p0, @p1)", amount, Date.Today)
+        Next
+        Dim shown As String = Nothing
+        Ui.Run(Sub()
+                   Dim m As New moneyofday
+                   m.Show()
+                   shown = m.t_money.Text
+                   m.Close()
+               End Sub)
+        Assert.Equal(250D, CDec(shown))
     End Sub
 End Class

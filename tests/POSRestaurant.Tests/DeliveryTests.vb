@@ -222,4 +222,107 @@ Public Class DeliveryTests
         ' No screen holds the bill, so no terminal may be kept out of it.
         Assert.NotEqual("Open", CStr(Pos.Scalar("select tstatus from trn_open_table where tableno = 'D5'")))
     End Sub
+
+    ''' <summary>A delivery member with a delivery address, no delivery rows, and the manager logged in.</summary>
+    Private Shared Sub StartWithOneMember()
+        Ui.Reset()
+        Pos.Query("pos_admin", "delete from ordtrans where ordtableno like 'D%' or ordbillto like 'D%'; delete from billctrl where biltblnm like 'D%'; " &
+                  "delete from trn_open_table where tableno like 'D%'; delete from Devmast; delete from Member where MemberID = 'DLV11'; " &
+                  "insert into Member (MemberID, FullName, status, DeliveryName, Home2, Birthday, AdmitDate, Expiredate, copy_flag) " &
+                  "values ('DLV11', N'ส่งสิบเอ็ด ใจดี', 'A', N'คุณสิบเอ็ด', '9/1', '1990-05-01', getdate(), dateadd(year, 1, getdate()), 'Y')")
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        Ui.Messages.Clear()
+    End Sub
+
+    ''' <summary>A paid delivery bill opened from the list after its member row is gone: closing detail_dev releases the bill.</summary>
+    <Fact>
+    Public Sub DetailDev_MemberRowGone_CloseReleasesTheBill()
+        StartWithOneMember()
+        Pos.Query("pos_admin", "insert into billctrl (bilcdate, biltblnm, billtbllot, bilbeforetotal, biltotal, bildiscountp, bildiscountc, bilstatus, memid, bildiscountpm, pos_date) " &
+                  "values (getdate(), 'D7', 0, 90, 90, 0, 0, N'จ่าย', 'DLV11', 0, @p0)", Date.Today)
+        Dim billid As Integer = CInt(Pos.Scalar("select billid from billctrl where biltblnm = 'D7'"))
+        Pos.Query("pos_admin", "insert into Devmast (dev_id, Mem_id, Emp_ID, billid, CreateDate, pos_date) values ('D7', 'DLV11', '52001', @p1, getdate(), @p0); " &
+                  "insert into ordtrans (ordtableno, ordfood, ordfname, ordfnamesp, ordkit, ordstat, ordprice, orddiscpercent, orddisccash, ordprom, ordtax, ordqty, ordtype, orddate, ordtime, ordprn, ordbillto, ordbillto_lotid, ordlot, ordrcvnam, packbill_id, Terminal, pos_date, memo2, ordbill) " &
+                  "select 'D7', fodid, fodname, fodname, '', N'จ่าย', 90, 0, 0, 0, 0, 1, 'D', getdate(), getdate(), fodprinter, 'D7', 0, 0, 52001, 0, 'T', @p0, '', @p1 from fodmast where fodname = N'ข้าวผัดกุ้ง'", Date.Today, billid)
+        Ui.Run(Sub()
+                   Forms.MainMenu.Show()
+                   Ui.Click(Forms.MainMenu, "Button8")
+                   Dim l As frm_dev_list = Forms.frm_dev_list
+                   Dim r As Integer = l.dgvDev.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("A").Value) = "D7").Index
+                   ' The member is removed after the list was shown.
+                   Pos.Query("pos_admin", "delete from Member where MemberID = 'DLV11'")
+                   ClickCell(l.dgvDev, r, 1)
+                   Dim v As detail_dev = Forms.detail_dev
+                   Assert.True(v.Visible)
+                   Ui.Click(v, "ToolStripButton3")
+               End Sub)
+        Check()
+        Assert.Equal("Close", CStr(Pos.Scalar("select tstatus from trn_open_table where tableno = 'D7'")))
+    End Sub
+
+    ''' <summary>«แก้ไข» on frm_dev_detail writes a real copy flag, not the template's placeholder.</summary>
+    <Fact>
+    Public Sub DevDetail_EditDelivery_WritesTheCopyFlag()
+        StartWithOneMember()
+        Ui.Run(Sub()
+                   Dim d As frm_dev_detail = Forms.frm_dev_detail
+                   d.Show()
+                   d.GroupBox2.Tag = "DLV11"
+                   d.BindMemberDeliveryDetail("DLV11")
+                   d.txtroom2.Text = "12"
+                   Ui.Click(d, "ToolStripButton3")
+               End Sub)
+        Assert.Equal({"12", "N"}, Pos.Query("pos_admin", "select room2, copy_flag from Member where MemberID = 'DLV11'").Rows(0).ItemArray.Select(Function(o) CStr(o)))
+    End Sub
+
+    ''' <summary>«แก้ไข» with no customer on frm_dev_detail saves nothing, and says so instead of reporting it saved.</summary>
+    <Fact>
+    Public Sub DevDetail_EditWithoutCustomer_IsNotReportedAsSaved()
+        StartWithOneMember()
+        Ui.Run(Sub()
+                   Dim d As frm_dev_detail = Forms.frm_dev_detail
+                   d.Show()
+                   d.txtroom2.Text = "12"
+                   Ui.Click(d, "ToolStripButton3")
+               End Sub)
+        Assert.Equal({"กรุณาระบุข้อมูลลูกค้าและสถานที่จัดส่งก่อน"}, Ui.Messages)
+    End Sub
+
+    ''' <summary>After a sign-up hands its member to frm_dev_detail (as frmMember does), «แก้ไข» keeps that member on screen.</summary>
+    <Fact>
+    Public Sub DevDetail_EditAfterSignUp_KeepsTheMember()
+        StartWithOneMember()
+        Ui.Run(Sub()
+                   Dim d As frm_dev_detail = Forms.frm_dev_detail
+                   d.Show()
+                   d.BindMemberDeliveryDetail("DLV11")
+                   d.txtroom2.Text = "12"
+                   Ui.Click(d, "ToolStripButton3")
+                   Assert.Equal({"DLV11", "12"}, {d.lblMem.Text, d.txtroom2.Text})
+               End Sub)
+    End Sub
+
+    ''' <summary>Next and Back on the delivery order screen's special groups page through the groups nine at a time.</summary>
+    <Fact>
+    Public Sub OrderDev_SpecialGroups_NextAndBackPageByGroup()
+        StartWithOneMember()
+        For i As Integer = 1 To 10
+            Pos.Query("pos_admin", "insert into specgrp_tbl (specgrp, specgrp_eng, memo1, memo2, spec_background, flag_hide) values (@p0, @p0, '', '', '', 'N')", "กลุ่ม" & i.ToString("00"))
+        Next
+        Dim names As String() = Pos.Query("pos_admin", "select specgrp from specgrp_tbl where flag_hide = 'N' and specgrpid <> 0 order by specgrpid").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray()
+        Assert.Equal(12, names.Length)
+        Pos.Query("pos_admin", "insert into Devmast (dev_id, Mem_id, Emp_ID, CreateDate, pos_date) values ('D5', 'DLV11', '', getdate(), getdate())")
+        Ui.Run(Sub()
+                   Dim o As Order_dev = Forms.Order_dev
+                   o.tb_name = "D5"
+                   o.memid = "DLV11"
+                   o.Show()
+                   Dim shown = Function() o.GroupBox7.Controls.OfType(Of Button)().Select(Function(b) b.Text).ToArray()
+                   Assert.Equal(names.Take(9), shown())
+                   o.BindSpecial("Next")
+                   Assert.Equal(names.Skip(9), shown())
+                   o.BindSpecial("Back")
+                   Assert.Equal(names.Take(9), shown())
+               End Sub)
+    End Sub
 End Class

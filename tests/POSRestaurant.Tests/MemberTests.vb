@@ -199,16 +199,19 @@ Public Class MemberTests
             Assert.Equal(1, RunUpToExit(Sub() Ui.Click(Forms.MainMenu, "Mtool32")))
             Assert.StartsWith("โปรแกรมกำลังจะปิดการทำงาน!!", Ui.Messages.Last())
             Assert.Equal("Y", ConfigValue("ActivePrintserver"))
-            ' «ปิด» with the spooler empty: no warning, straight to the password.
+            ' «ปิด» with the spooler empty: no warning, straight to the password, here a site's own
+            ' code from the Admin_password setting.
             spooler.EndDoc()
             Ui.Messages.Clear()
-            Ui.OnDialog(Of Member_cal)(Sub(m) TypeOnPad(m, "POS007"))
+            ShareValue.Admin_password = "POS009"
+            Ui.OnDialog(Of Member_cal)(Sub(m) TypeOnPad(m, "POS009"))
             Assert.Equal(1, RunUpToExit(Sub() Ui.Click(Forms.MainMenu, "Mtool31")))
             Assert.Single(Ui.Messages)
             Assert.Equal("N", ConfigValue("ActivePrintserver"))
             ' The literal switch stays as the program sets it.
             Assert.Equal("N", ShareValue.ActivePrintserver)
         Finally
+            ShareValue.Admin_password = "POS007"
             spooler.EndDoc()
             IO.File.WriteAllText(config, saved)
             Pos.Query("pos_admin", "update printmast set pcname = 'POS-PC' where printername = 'KitchenPrinter1'")

@@ -467,4 +467,122 @@ Public Class ReportTests
         ' Sales_CurrentTime.xls: the day's one row at row 4, net received in J.
         Assert.Equal(335D, CDec(Cells(xls)("J4")))
     End Sub
+
+    ''' <summary>Opens rptCredit2 from the report menu, picks operator and card, and presses «รายงาน».</summary>
+    Private Shared Function RefreshCredit(ByVal op As String, ByVal card As String, Optional ByVal daysBack As Integer = 0) As rptCredit2
+        Dim menu As Report_frm = POS_Restaurant.My.MyProject.Forms.Report_frm
+        menu.Show()
+        Ui.Click(menu, "Button23")
+        Dim f As rptCredit2 = Application.OpenForms.OfType(Of rptCredit2)().Single()
+        f.fdate.Value = f.fdate.Value.AddDays(-daysBack)
+        f.tdate.Value = f.tdate.Value.AddDays(-daysBack)
+        f.op_tbx.Text = op
+        f.cbxType.Text = card
+        Ui.Click(f, "TbReport")
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' «หรือ» with «ทั้งหมด» lists the card bills of the range only, in the viewer and in the grid
+    ''' the export writes: not the cash bill, here paid a year ago.
+    ''' </summary>
+    <Fact>
+    Public Sub OrAllCardsListsCardBillsOfTheRangeOnly()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        ShareValue.select_database_history = "N"
+        SellToday()
+        Pos.Query("pos_admin", "update billctrl set pos_date = @p0 where biltblnm = '1'", Now.AddYears(-1))
+        Dim shown As DataTable = Nothing, grid As DataTable = Nothing
+        Ui.Run(Sub()
+                   Dim f As rptCredit2 = RefreshCredit("หรือ", "ทั้งหมด")
+                   shown = ReportTests.Shown(f).First()
+                   grid = CType(f.dgvCredit.DataSource, DataTable)
+                   f.Close()
+               End Sub)
+        Assert.Equal({"VISA"}, shown.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("credit_type"))).ToArray())
+        Assert.Equal({"VISA"}, grid.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("credit_type"))).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' «และ» with «ทั้งหมด» for yesterday, with no bills, refills the grid the export writes: it
+    ''' no longer holds today's VISA bill from the first load.
+    ''' </summary>
+    <Fact>
+    Public Sub AndAllCardsRefillsTheExportedGrid()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        ShareValue.select_database_history = "N"
+        SellToday()
+        Dim shown As DataTable = Nothing
+        Dim rows As Integer
+        Ui.Run(Sub()
+                   Dim f As rptCredit2 = RefreshCredit("และ", "ทั้งหมด", 1)
+                   shown = ReportTests.Shown(f).First()
+                   rows = f.dgvCredit.Rows.Count
+                   f.Close()
+               End Sub)
+        Assert.Equal(0, shown.Rows.Count)
+        Assert.Equal(0, rows)
+    End Sub
+
+    ''' <summary>A paid bill of 15 March last year, with its id.</summary>
+    Private Shared Function PaidBillLastMarch(ByVal total As Decimal) As Object
+        Return Pos.Scalar("insert into billctrl (bilstatus, pos_date, bilbeforetotal, SV_value, Vat_Value, biltotal, billcash_receive, bilchng, freebill) values (N'จ่าย', @p0, @p1, 0, 0, @p1, @p1, 0, 'N'); select max(billid) from billctrl",
+                          New Date(Now.Year - 1, 3, 15), total)
+    End Function
+
+    ''' <summary>Shows a report screen in month mode for March of last year (the year combo's second item), as shown.</summary>
+    Private Shared Function MarchOfLastYear(ByVal f As Form) As DataTable
+        Dim rows As DataTable = Nothing
+        Dim find = Function(name As String) f.Controls.Find(name, True)(0)
+        Ui.Run(Sub()
+                   f.Show()
+                   CType(find("rbMonth"), RadioButton).Checked = True
+                   CType(find("ComboBox1"), ComboBox).SelectedIndex = 2
+                   CType(find("ComboBox2"), ComboBox).SelectedIndex = 1
+                   Ui.Click(f, "TbReport")
+                   rows = Shown(f).First()
+                   f.Close()
+               End Sub)
+        Return rows
+    End Function
+
+    <Fact>
+    Public Sub MonthReportsReadTheYearPicked()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        ShareValue.select_database_history = "N"
+        Dim billid As Object = PaidBillLastMarch(400D)
+        Pos.Query("pos_admin", "insert into debt_detail (dept_owner, billid, debt_date, Payment, payment_date, deposit_amount, pos_date) values (N'คุณเอ', @p0, @p1, 0, @p1, 400, @p1)",
+                  billid, New Date(Now.Year - 1, 3, 15))
+        Dim rows As DataTable = MarchOfLastYear(New rptdebt_detail)
+        Assert.Contains(CInt(billid), rows.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("billid"))))
+        rows = MarchOfLastYear(New rptSales_currenttime)
+        Assert.Equal(400D, CDec(rows.Rows.Cast(Of DataRow).Single()("get_get")))
+    End Sub
+
+    <Fact>
+    Public Sub AccountDailyRangeAcrossMonthsIsInDateOrder()
+        Ui.Reset()
+        Ui.Run(Sub() Pos.LogInAs(Pos.ManagerPin))
+        ShareValue.select_database_history = "N"
+        Pos.Query("pos_admin", "delete from Accounting")
+        Dim y As Integer = Now.Year - 1
+        For Each d As Date In {New Date(y, 2, 1), New Date(y, 1, 2)}
+            Pos.Query("pos_admin", "Insert Into Accounting(Acc_type,ItemName,CatID,Quanlity,UnitID,Amount,AvgCost,Remark,CreateDate,CreateUser,SupID,Status,pos_date)values('I','ขายเศษอาหาร',0,1,0,100,100,'',getdate(),@p0,0,'A',@p1)",
+                      UserDetail(2), d)
+        Next
+        Dim rows As DataTable = Nothing
+        Ui.Run(Sub()
+                   Dim f As New rptAccount_Daily
+                   f.Show()
+                   f.fdate.Value = New Date(y, 1, 1)
+                   f.tdate.Value = New Date(y, 2, 28)
+                   Ui.Click(f, "ToolStripButton1")
+                   rows = Shown(f).First()
+                   f.Close()
+               End Sub)
+        Assert.Equal({"02/01/" & y, "01/02/" & y}, rows.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("date1"))).ToArray())
+    End Sub
 End Class

@@ -152,7 +152,8 @@ Partial Public Class ManageCon
                     ElseIf tb_old.Columns(a).ColumnName = "pos_date" Or tb_old.Columns(a).ColumnName = "bilccldt" Then
                         tmp2 = tmp2.Replace("<" & tb_old.Columns(a).ColumnName & ">", IIf(ChgDate(tb_old.Rows(b).Item(a).ToString, 0) = "0000-00-00 00:00:00", ChgDate(Now, 0), ChgDate(tb_old.Rows(b).Item(a).ToString, 0)))
                     Else
-                        tmp2 = tmp2.Replace("<" & tb_old.Columns(a).ColumnName & ">", CheckType(tb_old.Rows(b).Item(a)))
+                        ' A quote in a text value is doubled, so a name like O'Neil does not break its row's insert.
+                        tmp2 = tmp2.Replace("<" & tb_old.Columns(a).ColumnName & ">", CheckType(tb_old.Rows(b).Item(a)).Replace("'", "''"))
                     End If
                 Next
                 tmp2 = tmp2.Replace("'Null'", "Null")
