@@ -208,16 +208,15 @@ Public Class Order_special
             b.Text = ObjGen.CheckNull(dv(i)("specialdesc"), "")
 
 
+            b.Font = New Font("Tahoma", 10, FontStyle.Bold)
             If ObjGen.CheckNull(dv(i)("sp_background"), "") <> "" Then
                 Dim imagefile As New IO.FileInfo(ShareValue.SavePath & ObjGen.CheckNull(dv(i)("sp_background"), ""))
                 If imagefile.Exists Then
                     b.BackgroundImage = Bitmap.FromFile(ShareValue.SavePath & dv(i)("sp_background"))
                 End If
                 b.TextAlign = ContentAlignment.BottomCenter
-                b.Font = New Font("Tahoma", 10, FontStyle.Bold)
             Else
                 b.TextAlign = ContentAlignment.MiddleCenter
-                b.Font = New Font("Tahoma", 10, FontStyle.Bold)
             End If
 
             ' After every PerPageSP buttons, the next button starts a new row at the left. Buttons

@@ -49,25 +49,23 @@ Public Class frmBillDetail
 
         dt = ObjAcc.GetReportTable(Sql, "")
 
-        If Not dt Is Nothing Then
-            If dt.Rows.Count > 0 Then
-                Dim Dti As Integer
-                Dim row_count_Dt As Integer = dt.Rows.Count - 1
-                For Dti = 0 To row_count_Dt
-                    dgvBill.Rows.Add()
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("billid").Value = dt.Rows(Dti).Item("billid")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("pos_date").Value = objgen.ChgDate(dt.Rows(Dti).Item("pos_date").ToString, 1)
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bilcdate").Value = objgen.ChgDate(dt.Rows(Dti).Item("bilcdate").ToString, 1)
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("biltblnm").Value = dt.Rows(Dti).Item("biltblnm")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("Emp_Name").Value = dt.Rows(Dti).Item("Emp_Name")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bildiscountc").Value = dt.Rows(Dti).Item("bildiscountc")
-                    ' The grid column bildiscountp holds the amount column bildiscountp_amount.
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bildiscountp").Value = dt.Rows(Dti).Item("bildiscountp_amount")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bildiscountpm").Value = dt.Rows(Dti).Item("bildiscountpm_amount")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("biltotal").Value = dt.Rows(Dti).Item("biltotal")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bilbeforetotal").Value = dt.Rows(Dti).Item("bilbeforetotal")
-                Next
-            End If
+        If dt.Rows.Count > 0 Then
+            Dim Dti As Integer
+            Dim row_count_Dt As Integer = dt.Rows.Count - 1
+            For Dti = 0 To row_count_Dt
+                dgvBill.Rows.Add()
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("billid").Value = dt.Rows(Dti).Item("billid")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("pos_date").Value = objgen.ChgDate(dt.Rows(Dti).Item("pos_date").ToString, 1)
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bilcdate").Value = objgen.ChgDate(dt.Rows(Dti).Item("bilcdate").ToString, 1)
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("biltblnm").Value = dt.Rows(Dti).Item("biltblnm")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("Emp_Name").Value = dt.Rows(Dti).Item("Emp_Name")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bildiscountc").Value = dt.Rows(Dti).Item("bildiscountc")
+                ' The grid column bildiscountp holds the amount column bildiscountp_amount.
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bildiscountp").Value = dt.Rows(Dti).Item("bildiscountp_amount")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bildiscountpm").Value = dt.Rows(Dti).Item("bildiscountpm_amount")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("biltotal").Value = dt.Rows(Dti).Item("biltotal")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bilbeforetotal").Value = dt.Rows(Dti).Item("bilbeforetotal")
+            Next
         End If
     End Sub
     Private Sub ShowReport()

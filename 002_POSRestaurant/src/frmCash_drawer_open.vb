@@ -55,18 +55,16 @@ Public Class frmCash_drawer_open
         dt = ObjAcc.GetReportTable(sql, "")
 
         ' An empty result leaves the grid empty.
-        If Not dt Is Nothing Then
-            If dt.Rows.Count > 0 Then
-                For i As Integer = 0 To dt.Rows.Count - 1
-                    dgvCash.Rows.Add()
-                    dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("pos_date").Value = dt.Rows(i)("pos_date")
-                    dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("bilcdate").Value = dt.Rows(i)("bilcdate")
-                    dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("biltotal").Value = dt.Rows(i)("biltotal")
-                    dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("Emp_Name").Value = dt.Rows(i)("Emp_Name")
-                    dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("billid").Value = dt.Rows(i)("billid")
-                    dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("A").Value = dt.Rows(i)("A")
-                Next
-            End If
+        If dt.Rows.Count > 0 Then
+            For i As Integer = 0 To dt.Rows.Count - 1
+                dgvCash.Rows.Add()
+                dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("pos_date").Value = dt.Rows(i)("pos_date")
+                dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("bilcdate").Value = dt.Rows(i)("bilcdate")
+                dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("biltotal").Value = dt.Rows(i)("biltotal")
+                dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("Emp_Name").Value = dt.Rows(i)("Emp_Name")
+                dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("billid").Value = dt.Rows(i)("billid")
+                dgvCash.Rows(dgvCash.Rows.Count - 1).Cells("A").Value = dt.Rows(i)("A")
+            Next
         End If
 
     End Sub

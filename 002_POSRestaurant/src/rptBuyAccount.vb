@@ -45,18 +45,16 @@ Public Class rptBuyAccount
               objgen.ChgDate(fdate.Text, 2) & "' AND convert(varchar(30),Accounting.pos_date,112)   <= '" & objgen.ChgDate(tdate.Text, 2) & "'"
         dt = ObjAcc.GetReportTable(sql, "")
 
-        If Not dt Is Nothing Then
-            If dt.Rows.Count > 0 Then
-                For i As Integer = 0 To dt.Rows.Count - 1
-                    dgvBuy.Rows.Add()
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("CreateDate").Value = dt.Rows(i).Item("CreateDate")
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("ItemName").Value = dt.Rows(i).Item("ItemName")
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("Quanlity").Value = dt.Rows(i).Item("Quanlity")
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("Amount").Value = dt.Rows(i).Item("Amount")
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("UnitName").Value = dt.Rows(i).Item("UnitName")
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("CreateUser").Value = dt.Rows(i).Item("CreateUser")
-                Next
-            End If
+        If dt.Rows.Count > 0 Then
+            For i As Integer = 0 To dt.Rows.Count - 1
+                dgvBuy.Rows.Add()
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("CreateDate").Value = dt.Rows(i).Item("CreateDate")
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("ItemName").Value = dt.Rows(i).Item("ItemName")
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("Quanlity").Value = dt.Rows(i).Item("Quanlity")
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("Amount").Value = dt.Rows(i).Item("Amount")
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("UnitName").Value = dt.Rows(i).Item("UnitName")
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("CreateUser").Value = dt.Rows(i).Item("CreateUser")
+            Next
         End If
     End Sub
     Private Sub showReport()

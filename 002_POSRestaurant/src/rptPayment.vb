@@ -41,28 +41,26 @@ Public Class rptPayment
         dt = ObjAcc.GetReportTable(sqlst, "")
         dgvPay.Rows.Clear()
 
-        If dt IsNot Nothing Then
-            If dt.Rows.Count > 0 Then
-                For i As Integer = 0 To dt.Rows.Count - 1
-                    dgvPay.Rows.Add()
-                    ' The row was just added, so Rows.Count gives a 1-based running number.
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("order").Value = dgvPay.Rows.Count
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("bill_date").Value = dt.Rows(i).Item("bill_date")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("billid").Value = dt.Rows(i).Item("billid")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("ID_Pay").Value = dt.Rows(i).Item("ID_Pay")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("biltotal").Value = dt.Rows(i).Item("biltotal")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("detail").Value = dt.Rows(i).Item("detail")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("billcash_receive").Value = dt.Rows(i).Item("billcash_receive")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("billcredit_receive").Value = dt.Rows(i).Item("billcredit_receive")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Debt").Value = dt.Rows(i).Item("Debt")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("billvoucher_receive").Value = dt.Rows(i).Item("billvoucher_receive")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Check1").Value = dt.Rows(i).Item("Check1")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Transfer").Value = dt.Rows(i).Item("Transfer")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Pledge").Value = dt.Rows(i).Item("Pledge")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Emp_Name").Value = dt.Rows(i).Item("Emp_Name")
-                    dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Terminal").Value = dt.Rows(i).Item("Terminal")
-                Next
-            End If
+        If dt.Rows.Count > 0 Then
+            For i As Integer = 0 To dt.Rows.Count - 1
+                dgvPay.Rows.Add()
+                ' The row was just added, so Rows.Count gives a 1-based running number.
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("order").Value = dgvPay.Rows.Count
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("bill_date").Value = dt.Rows(i).Item("bill_date")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("billid").Value = dt.Rows(i).Item("billid")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("ID_Pay").Value = dt.Rows(i).Item("ID_Pay")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("biltotal").Value = dt.Rows(i).Item("biltotal")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("detail").Value = dt.Rows(i).Item("detail")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("billcash_receive").Value = dt.Rows(i).Item("billcash_receive")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("billcredit_receive").Value = dt.Rows(i).Item("billcredit_receive")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Debt").Value = dt.Rows(i).Item("Debt")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("billvoucher_receive").Value = dt.Rows(i).Item("billvoucher_receive")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Check1").Value = dt.Rows(i).Item("Check1")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Transfer").Value = dt.Rows(i).Item("Transfer")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Pledge").Value = dt.Rows(i).Item("Pledge")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Emp_Name").Value = dt.Rows(i).Item("Emp_Name")
+                dgvPay.Rows(dgvPay.Rows.Count - 1).Cells("Terminal").Value = dt.Rows(i).Item("Terminal")
+            Next
         End If
     End Sub
     Sub showReport()

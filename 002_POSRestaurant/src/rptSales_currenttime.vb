@@ -147,25 +147,22 @@ Public Class rptSales_currenttime
              " and   convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(tdate.Text, 2) & "' " & _
              "GROUP BY convert(varchar(30),billctrl.pos_date,103)"
             dt2 = ObjAcc.GetReportTable(stsql, "")
-            ' A Nothing or empty result leaves the grid empty, and Export then shows the no-data
-            ' message.
-            If dt2 IsNot Nothing Then
-                If dt2.Rows.Count > 0 Then
-                    For j As Integer = 0 To dt2.Rows.Count - 1 Step 1
-                        dgvBill.Rows.Add()
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("BD").Value = dt2.Rows(j).Item("BD")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("SumOfbilbeforetotal").Value = dt2.Rows(j).Item("SumOfbilbeforetotal")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("cash_get").Value = dt2.Rows(j).Item("cash_get")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("credit_get").Value = dt2.Rows(j).Item("credit_get")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("voucher").Value = dt2.Rows(j).Item("voucher")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_cash").Value = dt2.Rows(j).Item("discount_cash")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_amount").Value = dt2.Rows(j).Item("debt_amount")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt2.Rows(j).Item("deposit_amount")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_percent").Value = dt2.Rows(j).Item("discount_percent")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_member").Value = dt2.Rows(j).Item("discount_member")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("get_get").Value = dt2.Rows(j).Item("get_get")
-                    Next
-                End If
+            ' An empty result leaves the grid empty, and Export then shows the no-data message.
+            If dt2.Rows.Count > 0 Then
+                For j As Integer = 0 To dt2.Rows.Count - 1 Step 1
+                    dgvBill.Rows.Add()
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("BD").Value = dt2.Rows(j).Item("BD")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("SumOfbilbeforetotal").Value = dt2.Rows(j).Item("SumOfbilbeforetotal")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("cash_get").Value = dt2.Rows(j).Item("cash_get")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("credit_get").Value = dt2.Rows(j).Item("credit_get")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("voucher").Value = dt2.Rows(j).Item("voucher")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_cash").Value = dt2.Rows(j).Item("discount_cash")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_amount").Value = dt2.Rows(j).Item("debt_amount")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt2.Rows(j).Item("deposit_amount")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_percent").Value = dt2.Rows(j).Item("discount_percent")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_member").Value = dt2.Rows(j).Item("discount_member")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("get_get").Value = dt2.Rows(j).Item("get_get")
+                Next
             End If
         End If
         ' Month mode reads from_date1 and to_date1, which only TbReport_Click sets. Load checks
@@ -185,23 +182,21 @@ Public Class rptSales_currenttime
                 " and   convert(varchar(8),billctrl.pos_date,112)  <= '" & objgen.ChgDate(to_date1, 2) & "' " & _
                 "GROUP BY convert(varchar(30),billctrl.pos_date,103)"
             dt3 = ObjAcc.GetReportTable(stsql, "")
-            If dt3 IsNot Nothing Then
-                If dt3.Rows.Count > 0 Then
-                    For j As Integer = 0 To dt3.Rows.Count - 1 Step 1
-                        dgvBill.Rows.Add()
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("BD").Value = dt3.Rows(j).Item("BD")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("SumOfbilbeforetotal").Value = dt3.Rows(j).Item("SumOfbilbeforetotal")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("cash_get").Value = dt3.Rows(j).Item("cash_get")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("credit_get").Value = dt3.Rows(j).Item("credit_get")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("voucher").Value = dt3.Rows(j).Item("voucher")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_cash").Value = dt3.Rows(j).Item("discount_cash")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_amount").Value = dt3.Rows(j).Item("debt_amount")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt3.Rows(j).Item("deposit_amount")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_percent").Value = dt3.Rows(j).Item("discount_percent")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_member").Value = dt3.Rows(j).Item("discount_member")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("get_get").Value = dt3.Rows(j).Item("get_get")
-                    Next
-                End If
+            If dt3.Rows.Count > 0 Then
+                For j As Integer = 0 To dt3.Rows.Count - 1 Step 1
+                    dgvBill.Rows.Add()
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("BD").Value = dt3.Rows(j).Item("BD")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("SumOfbilbeforetotal").Value = dt3.Rows(j).Item("SumOfbilbeforetotal")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("cash_get").Value = dt3.Rows(j).Item("cash_get")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("credit_get").Value = dt3.Rows(j).Item("credit_get")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("voucher").Value = dt3.Rows(j).Item("voucher")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_cash").Value = dt3.Rows(j).Item("discount_cash")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_amount").Value = dt3.Rows(j).Item("debt_amount")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt3.Rows(j).Item("deposit_amount")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_percent").Value = dt3.Rows(j).Item("discount_percent")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_member").Value = dt3.Rows(j).Item("discount_member")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("get_get").Value = dt3.Rows(j).Item("get_get")
+                Next
             End If
         End If
 
@@ -238,23 +233,21 @@ Public Class rptSales_currenttime
                 "GROUP BY  month(billctrl.pos_date) order by  month(billctrl.pos_date)"
 
             dt3 = ObjAcc.GetReportTable(stsql, "")
-            If dt3 IsNot Nothing Then
-                If dt3.Rows.Count > 0 Then
-                    For j As Integer = 0 To dt3.Rows.Count - 1 Step 1
-                        dgvBill.Rows.Add()
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("BD").Value = dt3.Rows(j).Item("BD")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("SumOfbilbeforetotal").Value = dt3.Rows(j).Item("SumOfbilbeforetotal")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("cash_get").Value = dt3.Rows(j).Item("cash_get")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("credit_get").Value = dt3.Rows(j).Item("credit_get")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("voucher").Value = dt3.Rows(j).Item("voucher")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_cash").Value = dt3.Rows(j).Item("discount_cash")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_amount").Value = dt3.Rows(j).Item("debt_amount")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt3.Rows(j).Item("deposit_amount")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_percent").Value = dt3.Rows(j).Item("discount_percent")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_member").Value = dt3.Rows(j).Item("discount_member")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("get_get").Value = dt3.Rows(j).Item("get_get")
-                    Next
-                End If
+            If dt3.Rows.Count > 0 Then
+                For j As Integer = 0 To dt3.Rows.Count - 1 Step 1
+                    dgvBill.Rows.Add()
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("BD").Value = dt3.Rows(j).Item("BD")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("SumOfbilbeforetotal").Value = dt3.Rows(j).Item("SumOfbilbeforetotal")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("cash_get").Value = dt3.Rows(j).Item("cash_get")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("credit_get").Value = dt3.Rows(j).Item("credit_get")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("voucher").Value = dt3.Rows(j).Item("voucher")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_cash").Value = dt3.Rows(j).Item("discount_cash")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_amount").Value = dt3.Rows(j).Item("debt_amount")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt3.Rows(j).Item("deposit_amount")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_percent").Value = dt3.Rows(j).Item("discount_percent")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_member").Value = dt3.Rows(j).Item("discount_member")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("get_get").Value = dt3.Rows(j).Item("get_get")
+                Next
             End If
         End If
 

@@ -50,24 +50,22 @@ Public Class rptSales_currenttimex
 
         dt = ObjAcc.GetReportTable(sql, "")
 
-        ' Leaves the grid empty when no table comes back, so the export reports no data.
-        If Not dt Is Nothing Then
-            If dt.Rows.Count > 0 Then
-                For i As Integer = 0 To dt.Rows.Count - 1
-                    dgvBill.Rows.Add()
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("SumOfbilbeforetotal").Value = dt.Rows(i)("SumOfbilbeforetotal")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("cash_get").Value = dt.Rows(i)("cash_get")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("credit_get").Value = dt.Rows(i)("credit_get")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("voucher").Value = dt.Rows(i)("voucher")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_cash").Value = dt.Rows(i)("discount_cash")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_amount").Value = dt.Rows(i)("debt_amount")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt.Rows(i)("deposit_amount")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_percent").Value = dt.Rows(i)("discount_percent")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_member").Value = dt.Rows(i)("discount_member")
-                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("get_get").Value = dt.Rows(i)("get_get")
+        ' Leaves the grid empty when no rows come back, so the export reports no data.
+        If dt.Rows.Count > 0 Then
+            For i As Integer = 0 To dt.Rows.Count - 1
+                dgvBill.Rows.Add()
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("SumOfbilbeforetotal").Value = dt.Rows(i)("SumOfbilbeforetotal")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("cash_get").Value = dt.Rows(i)("cash_get")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("credit_get").Value = dt.Rows(i)("credit_get")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("voucher").Value = dt.Rows(i)("voucher")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_cash").Value = dt.Rows(i)("discount_cash")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_amount").Value = dt.Rows(i)("debt_amount")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt.Rows(i)("deposit_amount")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_percent").Value = dt.Rows(i)("discount_percent")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("discount_member").Value = dt.Rows(i)("discount_member")
+                dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("get_get").Value = dt.Rows(i)("get_get")
 
-                Next
-            End If
+            Next
         End If
     End Sub
     Private Sub ShowReport()

@@ -141,21 +141,19 @@ Public Class rptdebt_detail
             " convert(varchar(8),debt_detail.pos_date,112) " & _
             " <= '" & objgen.ChgDate(tdate.Text, 2) & "' and billctrl.bilstatus = 'จ่าย'"
             dt2 = ObjAcc.GetReportTable(strsql, "")
-            If Not dt2 Is Nothing Then
-                If dt2.Rows.Count > 0 Then
-                    For i As Integer = 0 To dt2.Rows.Count - 1
-                        dgvBill.Rows.Add()
-                        ' Emp_Name is left empty, because the query returns no such column.
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("ShopName").Value = dt2.Rows(i)("ShopName")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("dept_owner").Value = dt2.Rows(i)("dept_owner")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("billid").Value = dt2.Rows(i)("billid")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_date").Value = dt2.Rows(i)("debt_date")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment").Value = dt2.Rows(i)("payment")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment_date").Value = dt2.Rows(i)("payment_date")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt2.Rows(i)("deposit_amount")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bilcdate").Value = dt2.Rows(i)("bilcdate")
-                    Next
-                End If
+            If dt2.Rows.Count > 0 Then
+                For i As Integer = 0 To dt2.Rows.Count - 1
+                    dgvBill.Rows.Add()
+                    ' Emp_Name is left empty, because the query returns no such column.
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("ShopName").Value = dt2.Rows(i)("ShopName")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("dept_owner").Value = dt2.Rows(i)("dept_owner")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("billid").Value = dt2.Rows(i)("billid")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_date").Value = dt2.Rows(i)("debt_date")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment").Value = dt2.Rows(i)("payment")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment_date").Value = dt2.Rows(i)("payment_date")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt2.Rows(i)("deposit_amount")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bilcdate").Value = dt2.Rows(i)("bilcdate")
+                Next
             End If
 
         End If
@@ -169,22 +167,20 @@ Public Class rptdebt_detail
               " convert(varchar(8),debt_detail.pos_date,112) " & _
               " <= '" & Replace(objgen.ChgDate(to_date1, 2), "'", "''") & "' and billctrl.bilstatus = 'จ่าย'"
             dt3 = ObjAcc.GetReportTable(strsql, "")
-            If Not dt3 Is Nothing Then
-                If dt3.Rows.Count > 0 Then
-                    For i As Integer = 0 To dt3.Rows.Count - 1
+            If dt3.Rows.Count > 0 Then
+                For i As Integer = 0 To dt3.Rows.Count - 1
 
-                        dgvBill.Rows.Add()
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("ShopName").Value = dt3.Rows(i)("ShopName")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("dept_owner").Value = dt3.Rows(i)("dept_owner")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("billid").Value = dt3.Rows(i)("billid")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_date").Value = dt3.Rows(i)("debt_date")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment").Value = dt3.Rows(i)("payment")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment_date").Value = dt3.Rows(i)("payment_date")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt3.Rows(i)("deposit_amount")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bilcdate").Value = dt3.Rows(i)("bilcdate")
+                    dgvBill.Rows.Add()
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("ShopName").Value = dt3.Rows(i)("ShopName")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("dept_owner").Value = dt3.Rows(i)("dept_owner")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("billid").Value = dt3.Rows(i)("billid")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_date").Value = dt3.Rows(i)("debt_date")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment").Value = dt3.Rows(i)("payment")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment_date").Value = dt3.Rows(i)("payment_date")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt3.Rows(i)("deposit_amount")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bilcdate").Value = dt3.Rows(i)("bilcdate")
 
-                    Next
-                End If
+                Next
             End If
         End If
 
@@ -196,21 +192,19 @@ Public Class rptdebt_detail
               " convert(varchar(8),debt_detail.pos_date,112) " & _
               " <= '" & Replace(objgen.ChgDate(to_date1, 2), "'", "''") & "' and billctrl.bilstatus = 'จ่าย'"
             dt3 = ObjAcc.GetReportTable(strsql, "")
-            If Not dt3 Is Nothing Then
-                If dt3.Rows.Count > 0 Then
+            If dt3.Rows.Count > 0 Then
 
-                    For i As Integer = 0 To dt3.Rows.Count - 1
-                        dgvBill.Rows.Add()
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("ShopName").Value = dt3.Rows(i)("ShopName")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("dept_owner").Value = dt3.Rows(i)("dept_owner")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("billid").Value = dt3.Rows(i)("billid")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_date").Value = dt3.Rows(i)("debt_date")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment").Value = dt3.Rows(i)("payment")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment_date").Value = dt3.Rows(i)("payment_date")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt3.Rows(i)("deposit_amount")
-                        dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bilcdate").Value = dt3.Rows(i)("bilcdate")
-                    Next
-                End If
+                For i As Integer = 0 To dt3.Rows.Count - 1
+                    dgvBill.Rows.Add()
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("ShopName").Value = dt3.Rows(i)("ShopName")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("dept_owner").Value = dt3.Rows(i)("dept_owner")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("billid").Value = dt3.Rows(i)("billid")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("debt_date").Value = dt3.Rows(i)("debt_date")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment").Value = dt3.Rows(i)("payment")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("payment_date").Value = dt3.Rows(i)("payment_date")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("deposit_amount").Value = dt3.Rows(i)("deposit_amount")
+                    dgvBill.Rows(dgvBill.Rows.Count - 1).Cells("bilcdate").Value = dt3.Rows(i)("bilcdate")
+                Next
             End If
         End If
     End Sub

@@ -32,20 +32,18 @@ Public Class rptStock
         Dim sql As String = " SELECT  D.CatName,B.item_name,A.Real_Qty,Unit.smallunit,A.Amount,B.Pointlow  " & _
         " FROM (((Inventory A INNER JOIN item_detail  B ON A.item_id = B.item_id))  left  JOIN ItemCategory D ON B.CatID = D.CatID) left JOIN unit on A.UnitID = Unit.UnitID "
         dt = ObjAcc.GetReportTable(sql, "")
-        If dt IsNot Nothing Then
-            If dt.Rows.Count > 0 Then
-                For i As Integer = 0 To dt.Rows.Count - 1
-                    dgvBuy.Rows.Add()
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("CatName").Value = dt.Rows(i).Item("CatName")
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("item_name").Value = dt.Rows(i).Item("item_name")
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("Real_Qty").Value = dt.Rows(i).Item("Real_Qty")
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("smallunit").Value = dt.Rows(i).Item("smallunit")
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("Amount").Value = dt.Rows(i).Item("Amount")
-                    dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("Pointlow").Value = dt.Rows(i).Item("Pointlow")
-                Next
-            End If
-
+        If dt.Rows.Count > 0 Then
+            For i As Integer = 0 To dt.Rows.Count - 1
+                dgvBuy.Rows.Add()
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("CatName").Value = dt.Rows(i).Item("CatName")
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("item_name").Value = dt.Rows(i).Item("item_name")
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("Real_Qty").Value = dt.Rows(i).Item("Real_Qty")
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("smallunit").Value = dt.Rows(i).Item("smallunit")
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("Amount").Value = dt.Rows(i).Item("Amount")
+                dgvBuy.Rows(dgvBuy.Rows.Count - 1).Cells("Pointlow").Value = dt.Rows(i).Item("Pointlow")
+            Next
         End If
+
     End Sub
 
     Private Sub showReport()

@@ -473,7 +473,7 @@ Public Class ReportTests
         Dim menu As Report_frm = POS_Restaurant.My.MyProject.Forms.Report_frm
         menu.Show()
         Ui.Click(menu, "Button23")
-        Dim f As rptCredit2 = Application.OpenForms.OfType(Of rptCredit2)().Single()
+        Dim f As rptCredit2 = Opened(Of rptCredit2)()
         f.fdate.Value = f.fdate.Value.AddDays(-daysBack)
         f.tdate.Value = f.tdate.Value.AddDays(-daysBack)
         f.op_tbx.Text = op
